@@ -1,0 +1,50 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents WorkfichesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentOfferts_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentOrders_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentDeliveryNotes_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentWorkfiches_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentCreditNotes_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubscriptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubscriptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubscriptionsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SubscriptionsTableAdapter As ZensaTo.simplyfactDBDataSetTableAdapters.SubscriptionsTableAdapter
+    Friend WithEvents CustomersBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CustomersTableAdapter As ZensaTo.simplyfactDBDataSetTableAdapters.CustomersTableAdapter
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents AdminToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CustomersFromExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupCenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LastCheckDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckNowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AllSubscriptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectSubscriptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductsFromExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataViewInOutProductsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeSubscriptionPaymentDaysToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HolidaysToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DirectDebitsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DirectDebitsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportDirectDebitsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FromXlsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeUpdateServerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConvertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SingleOrderToInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MultipleOrdersToInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditNrsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoicesToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutgoingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SubmitBugRequestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IllegalStockViewBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents IllegalStockViewTableAdapter As ZensaTo.simplyfactDBDataSetTableAdapters.IllegalStockViewTableAdapter
+End Class

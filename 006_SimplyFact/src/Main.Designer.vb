@@ -1,0 +1,54 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetLogoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrenciesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OffertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WorkficheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoiceToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditnoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BookyearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewBookyearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimplyfactDBDataSet As ZensaTo.simplyfactDBDataSet
+    Friend WithEvents BookyearsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents InvoicesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MailCenter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewMailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdressBookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewAdressBookMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportAdressBookMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OnlineLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewStockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputStockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimplyfactDBDataSet1 As ZensaTo.simplyfactDBDataSet
+    Friend WithEvents InProductsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents In_ProductsTableAdapter As ZensaTo.simplyfactDBDataSetTableAdapters.In_ProductsTableAdapter
+    Friend WithEvents CurrentBookyearsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents BookyearsTableAdapter1 As ZensaTo.simplyfactDBDataSetTableAdapters.BookyearsTableAdapter
+    Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DbBackupSPTableAdapter1 As ZensaTo.simplyfactDBDataSetTableAdapters.DbBackupSPTableAdapter
+    Friend WithEvents AutoBackupSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecoverAutoBackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeliveryNoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoicesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentIncomingInvoices_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutgoingInvoicesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CurrentOutgoingInvoices_tsmi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OffertsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeliveryNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

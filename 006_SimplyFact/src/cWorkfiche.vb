@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members, so instances carry no data of their own.
+''' </summary>
+Public Class cWorkfiche
+
+End Class

@@ -1,0 +1,102 @@
+Option Strict On
+Imports System.Data.OleDb
+
+Public Class f_ImportCustomersXls
+
+    Private mMessages As languageFile
+    Private mLang As languageFile
+    Private mOpenLoc As String
+    Public Delegate Sub SetProgressBarInvoke(ByVal WSteps As Integer)
+
+
+    Public Sub New()
+        mLang = cGeneral.languageFile
+        mMessages = cGeneral.mMessages
+        InitializeComponent()
+        mLang.LoadCaptions(Me)
+        AddHandler SaveCust_btn.Click, AddressOf SaveCust_btn_Click
+    End Sub
+
+    Private Sub Select_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Select_btn.Click
+        ' The file dialog can change the process working directory, so it is saved here and
+        ' restored after the dialog, whether or not a file was picked.
+        Dim pathLoc As String = Environment.CurrentDirectory
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            mOpenLoc = OpenFileDialog1.FileName
+            BULocationTextBox.Text = mOpenLoc
+        End If
+        Environment.CurrentDirectory = pathLoc
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Import_Button.Click
+
+        Dim cmdExcel As OleDbCommand
+        Dim qry, stexConn As String
+        Dim cnExcel As OleDbConnection
+        Dim daExcel As OleDbDataAdapter
+        Dim simpDBDataSet As DataSet = New DataSet
+
+        ' Rejects an empty path and any path too short to hold more than the four-character ".xls"
+        ' extension.
+        If BULocationTextBox.Text.Length <= 4 Then
+            MessageBox.Show(mMessages.translateEntry("<Invalid or no file defined>"))
+            Exit Sub
+        End If
+
+        ' The Jet provider only reads the .xls format, matching the dialog filter, and only runs
+        ' in a 32-bit process.
+        stexConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BULocationTextBox.Text & ";Extended Properties=Excel 8.0;"
+        cnExcel = New OleDbConnection(stexConn)
+        daExcel = New OleDbDataAdapter
+
+        cmdExcel = New OleDbCommand
+        cmdExcel.Connection = cnExcel
+        ' Only a sheet named Sheet1 is read; any other sheet name makes Fill fail into the Catch
+        ' below.
+        cmdExcel.CommandText = "SELECT * FROM [Sheet1$]"
+        daExcel.SelectCommand = cmdExcel
+
+        Try
+            daExcel.Fill(simpDBDataSet, "sheet1")
+            MessageBox.Show("The import is complete!")
+            DataGridView1.DataSource = simpDBDataSet
+            DataGridView1.DataMember = "sheet1"
+
+            For Each col As DataGridViewColumn In DataGridView1.Columns
+                col.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            Next col
+
+        Catch ex As Exception
+            Main.err.appendError(ex, "Import failed, invalid Column name found in excel sheet")
+            MessageBox.Show("Import Failed, correct Column name in the sheet!")
+
+        End Try
+
+
+        If DataGridView1.RowCount > 0 Then
+            SaveCust_btn.Enabled = True
+        Else
+            SaveCust_btn.Enabled = False
+        End If
+    End Sub
+
+    Private Sub f_ImportXls_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        PaymentTypesTableAdapter.Fill(SimplyfactDBDataSet.PaymentTypes)
+        BanksTableAdapter.Fill(SimplyfactDBDataSet.Banks)
+        CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
+    End Sub
+
+    ''' <summary>
+    ''' Matches the SetProgressBarInvoke signature so another thread can marshal it through Invoke.
+    ''' </summary>
+    Public Sub SetProgress(ByVal WSteps As Integer)
+        Me.ToolStripProgressBar1.Step = WSteps
+        Me.ToolStripProgressBar1.PerformStep()
+    End Sub
+
+End Class

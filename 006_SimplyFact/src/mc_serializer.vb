@@ -1,0 +1,139 @@
+Imports System.IO
+Imports System.Runtime.Serialization.Formatters.Soap
+
+Public Class mc_serializer
+
+#Region "Constructors"
+    Public Sub New(ByVal title As String)
+        m_title = title
+        checkFolders()
+    End Sub
+
+#End Region
+
+#Region "Private Members"
+    Private m_title As String
+    Private m_userAppFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\SimplyFact"
+#End Region
+
+#Region "Methods"
+
+    Private Sub checkFolders()
+        If Not Directory.Exists(m_userAppFolder & "\CustomerHolidays\") Then
+            Directory.CreateDirectory(m_userAppFolder & "\CustomerHolidays\")
+        End If
+    End Sub
+
+    Public Function SerializeMe(ByVal whichObject As Object) As Boolean
+        Try
+            Dim fileStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
+            Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+            binaryFormatter.Serialize(fileStream, whichObject)
+            fileStream.Close()
+        Catch ex As Exception
+
+        End Try
+    End Function
+
+    Public Function SerializeMeToFile(ByVal whichObject As Object, ByVal whichDestFileName As String) As Boolean
+        Try
+            Dim fileStream As Stream = File.Create(whichDestFileName)
+            Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+            binaryFormatter.Serialize(fileStream, whichObject)
+            fileStream.Close()
+        Catch ex As Exception
+
+        End Try
+    End Function
+
+    Public Function deSerializeToColAndState() As Object()
+        If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim mycolstate As s_ColumnAndState() = CType(binaryFormatter.Deserialize(fileStream), s_ColumnAndState())
+                fileStream.Close()
+                Return mycolstate
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+
+    Public Function deSerializeToHoliday() As Object
+        If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim myholiday As s_Holidays = CType(binaryFormatter.Deserialize(fileStream), s_Holidays)
+                fileStream.Close()
+                Return myholiday
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+
+    Public Function deSerializeToPrintOrder() As Object
+        If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim myprintorder As s_cPrintOrderItem() = CType(binaryFormatter.Deserialize(fileStream), s_cPrintOrderItem())
+                fileStream.Close()
+                Return myprintorder
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+
+    Public Function deSerializeToMarkable() As Object
+        If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim mymarkable As s_MarkableItem() = CType(binaryFormatter.Deserialize(fileStream), s_MarkableItem())
+                fileStream.Close()
+                Return mymarkable
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+
+    Public Function deSerializeToListItem() As Object
+        If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim myListItem As s_ListItem = CType(binaryFormatter.Deserialize(fileStream), s_ListItem)
+                fileStream.Close()
+                Return myListItem
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+
+    Public Function deSerializeToTemplateInstaller(ByVal whichFolder As String) As Object
+        If File.Exists(whichFolder & "\" & m_title & ".xml") Then
+            Try
+                Dim fileStream As Stream = File.OpenRead(whichFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                Dim mytemplateinstaller As s_TemplateInstaller = CType(binaryFormatter.Deserialize(fileStream), s_TemplateInstaller)
+                fileStream.Close()
+                Return mytemplateinstaller
+            Catch ex As Exception
+
+            End Try
+        End If
+        Return Nothing
+    End Function
+#End Region
+End Class

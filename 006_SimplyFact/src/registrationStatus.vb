@@ -1,0 +1,13 @@
+''' <summary>
+''' Unassigned members number from 0 in order, so inserting one shifts later values.
+''' </summary>
+Public Enum registrationStatus
+
+    registered
+    unregistered
+    invalidkey
+    invalidhash
+    illegal
+    expired
+
+End Enum
