@@ -7,6 +7,7 @@ Partial Public Class simplyfactDBDataSet
     Partial Public Class CompleteSubscriptionsViewDataTable
         Inherits Global.System.Data.TypedTableBase(Of CompleteSubscriptionsViewRow)
         
+#If False Then 'the column fields stand already in pritafenDBDataSet.Designer.vb
         Private columnid As Global.System.Data.DataColumn
         
         Private columncustomer As Global.System.Data.DataColumn
@@ -52,6 +53,7 @@ Partial Public Class simplyfactDBDataSet
         Private columnPayTypeName As Global.System.Data.DataColumn
         
         Private columnautoinvoicetimer As Global.System.Data.DataColumn
+#End If
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overloads Function AddCompleteSubscriptionsViewRow(ByVal id As Long, ByVal customer As Long, ByVal startdate As DateTime, ByVal periodcount As Integer, ByVal intervalcount As Integer, ByVal intervalkind As String, ByVal paytype As Long, ByVal topaywithindays As Integer, ByVal autocreateinvoice As Boolean, ByVal autoinvoicecount As Integer, ByVal autoinvoiceplusmin As Boolean, ByVal autoinvoiceprealertcount As Integer, ByVal autoinvoiceprealertkind As String, ByVal taxfree As Boolean, ByVal useremark As Boolean, ByVal remark As String, ByVal overruleprodprices As Boolean, ByVal overruledperiodnetprice As Decimal, ByVal overruledintervalnetpirce As Decimal, ByVal overruledvat As Double, ByVal name As String, ByVal PayTypeName As String, ByVal autoinvoicetimer As String) As CompleteSubscriptionsViewRow

@@ -2,7 +2,7 @@ Partial Public Class simplyfactDBDataSet
     Inherits Global.System.Data.DataSet
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Friend Sub InitVars(ByVal initTable As Boolean)
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
         Me.tableCountries = CType(MyBase.Tables("Countries"),CountriesDataTable)
         If (initTable = true) Then
             If (Not (Me.tableCountries) Is Nothing) Then

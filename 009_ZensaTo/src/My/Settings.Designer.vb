@@ -46,8 +46,7 @@ Namespace My
       
       <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
        Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-       Global.System.Configuration.DefaultSettingValueAttribute("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\connection\simplyfactDB" & _
-          ".mdf;Integrated Security=True;MultipleActiveResultSets=True;User Instance=True"), _
+       Global.System.Configuration.DefaultSettingValueAttribute("Data Source=localhost\SQLEXPRESS;Initial Catalog=simplyfactDB;User ID=sa;Password=simplyfact"), _
        Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)> _
       Public ReadOnly Property simplyfactDBConnectionString() As String
          Get
@@ -67,6 +66,19 @@ Namespace My
          End Get
       End Property
    End Class
+   
+   <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+    Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+    Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+   Friend Module MySettingsProperty
+      
+      <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+      Friend ReadOnly Property Settings() As Global.ZensaTo.My.MySettings
+         Get
+            Return Global.ZensaTo.My.MySettings.Default
+         End Get
+      End Property
+   End Module
 End Namespace
 
 Namespace My

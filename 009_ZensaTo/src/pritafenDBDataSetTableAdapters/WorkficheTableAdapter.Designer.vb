@@ -1,4 +1,4 @@
-Namespace pritafenDBDataSetTableAdapters
+Namespace simplyfactDBDataSetTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -200,7 +200,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.ZensaTo.My.MySettings.Default.pritafenDBConnectionString
+            Me._connection.ConnectionString = Global.ZensaTo.My.MySettings.Default.simplyfactDBConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -277,7 +277,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As pritafenDBDataSet.WorkficheDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As simplyfactDBDataSet.WorkficheDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
@@ -289,9 +289,9 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-        Public Overloads Overridable Function GetData() As pritafenDBDataSet.WorkficheDataTable
+        Public Overloads Overridable Function GetData() As simplyfactDBDataSet.WorkficheDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As pritafenDBDataSet.WorkficheDataTable = New pritafenDBDataSet.WorkficheDataTable()
+            Dim dataTable As simplyfactDBDataSet.WorkficheDataTable = New simplyfactDBDataSet.WorkficheDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -299,7 +299,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
-        Public Overloads Overridable Function FillByCustomer(ByVal dataTable As pritafenDBDataSet.WorkficheDataTable, ByVal whichCustomer As Long) As Integer
+        Public Overloads Overridable Function FillByCustomer(ByVal dataTable As simplyfactDBDataSet.WorkficheDataTable, ByVal whichCustomer As Long) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(2)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichCustomer,Long)
             If (Me.ClearBeforeFill = true) Then
@@ -312,10 +312,10 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
-        Public Overloads Overridable Function GetDataByCustomer(ByVal whichCustomer As Long) As pritafenDBDataSet.WorkficheDataTable
+        Public Overloads Overridable Function GetDataByCustomer(ByVal whichCustomer As Long) As simplyfactDBDataSet.WorkficheDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(2)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichCustomer,Long)
-            Dim dataTable As pritafenDBDataSet.WorkficheDataTable = New pritafenDBDataSet.WorkficheDataTable()
+            Dim dataTable As simplyfactDBDataSet.WorkficheDataTable = New simplyfactDBDataSet.WorkficheDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -323,7 +323,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
-        Public Overloads Overridable Function FillByEmployee(ByVal dataTable As pritafenDBDataSet.WorkficheDataTable, ByVal whichEmployee As Global.System.Nullable(Of Long)) As Integer
+        Public Overloads Overridable Function FillByEmployee(ByVal dataTable As simplyfactDBDataSet.WorkficheDataTable, ByVal whichEmployee As Global.System.Nullable(Of Long)) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(3)
             If (whichEmployee.HasValue = true) Then
                 Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichEmployee.Value,Long)
@@ -340,14 +340,14 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
-        Public Overloads Overridable Function GetDataByEmployee(ByVal whichEmployee As Global.System.Nullable(Of Long)) As pritafenDBDataSet.WorkficheDataTable
+        Public Overloads Overridable Function GetDataByEmployee(ByVal whichEmployee As Global.System.Nullable(Of Long)) As simplyfactDBDataSet.WorkficheDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(3)
             If (whichEmployee.HasValue = true) Then
                 Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichEmployee.Value,Long)
             Else
                 Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
             End If
-            Dim dataTable As pritafenDBDataSet.WorkficheDataTable = New pritafenDBDataSet.WorkficheDataTable()
+            Dim dataTable As simplyfactDBDataSet.WorkficheDataTable = New simplyfactDBDataSet.WorkficheDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -355,7 +355,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
-        Public Overloads Overridable Function FillById(ByVal dataTable As pritafenDBDataSet.WorkficheDataTable, ByVal orig_id As Long) As Integer
+        Public Overloads Overridable Function FillById(ByVal dataTable As simplyfactDBDataSet.WorkficheDataTable, ByVal orig_id As Long) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(4)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(orig_id,Long)
             If (Me.ClearBeforeFill = true) Then
@@ -368,23 +368,23 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
-        Public Overloads Overridable Function GetDataById(ByVal orig_id As Long) As pritafenDBDataSet.WorkficheDataTable
+        Public Overloads Overridable Function GetDataById(ByVal orig_id As Long) As simplyfactDBDataSet.WorkficheDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(4)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(orig_id,Long)
-            Dim dataTable As pritafenDBDataSet.WorkficheDataTable = New pritafenDBDataSet.WorkficheDataTable()
+            Dim dataTable As simplyfactDBDataSet.WorkficheDataTable = New simplyfactDBDataSet.WorkficheDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataTable As pritafenDBDataSet.WorkficheDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As simplyfactDBDataSet.WorkficheDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataSet As pritafenDBDataSet) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As simplyfactDBDataSet) As Integer
             Return Me.Adapter.Update(dataSet, "Workfiche")
         End Function
         

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Namespace pritafenDBDataSetTableAdapters
+Namespace simplyfactDBDataSetTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -153,7 +153,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Global.ZensaTo.My.MySettings.Default.pritafenDBConnectionString
+            Me._connection.ConnectionString = Global.ZensaTo.My.MySettings.Default.simplyfactDBConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -187,7 +187,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As pritafenDBDataSet.accountant_mailsDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As simplyfactDBDataSet.accountant_mailsDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
@@ -199,9 +199,9 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-        Public Overloads Overridable Function GetData() As pritafenDBDataSet.accountant_mailsDataTable
+        Public Overloads Overridable Function GetData() As simplyfactDBDataSet.accountant_mailsDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As pritafenDBDataSet.accountant_mailsDataTable = New pritafenDBDataSet.accountant_mailsDataTable()
+            Dim dataTable As simplyfactDBDataSet.accountant_mailsDataTable = New simplyfactDBDataSet.accountant_mailsDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -209,7 +209,7 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
-        Public Overloads Overridable Function FillById(ByVal dataTable As pritafenDBDataSet.accountant_mailsDataTable, ByVal whichId As Long) As Integer
+        Public Overloads Overridable Function FillById(ByVal dataTable As simplyfactDBDataSet.accountant_mailsDataTable, ByVal whichId As Long) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(1)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichId,Long)
             If (Me.ClearBeforeFill = true) Then
@@ -222,23 +222,23 @@ Namespace pritafenDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
-        Public Overloads Overridable Function GetDataById(ByVal whichId As Long) As pritafenDBDataSet.accountant_mailsDataTable
+        Public Overloads Overridable Function GetDataById(ByVal whichId As Long) As simplyfactDBDataSet.accountant_mailsDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(1)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(whichId,Long)
-            Dim dataTable As pritafenDBDataSet.accountant_mailsDataTable = New pritafenDBDataSet.accountant_mailsDataTable()
+            Dim dataTable As simplyfactDBDataSet.accountant_mailsDataTable = New simplyfactDBDataSet.accountant_mailsDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataTable As pritafenDBDataSet.accountant_mailsDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As simplyfactDBDataSet.accountant_mailsDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataSet As pritafenDBDataSet) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As simplyfactDBDataSet) As Integer
             Return Me.Adapter.Update(dataSet, "accountant_mails")
         End Function
         
