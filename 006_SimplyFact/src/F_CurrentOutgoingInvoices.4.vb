@@ -82,7 +82,7 @@ Partial Public Class f_CurrentOutgoingInvoices
             End Select
 
 
-            Me.Invoke(d1, New Object() {translateEntry("<Creating invoices...>")})
+            Me.Invoke(d1, New Object() {mMessages.translateEntry("<Creating invoices...>")})
             Dim counenumerator As Integer = 0
 
             For Each row As DataGridViewRow In DataGridView1.SelectedRows
@@ -120,7 +120,7 @@ Partial Public Class f_CurrentOutgoingInvoices
 
             ' The list is sorted before the worker starts.
             compListSmallObjects.Sort(Sorter)
-            Me.Invoke(d1, New Object() {translateEntry("<Sorting invoices...>")})
+            Me.Invoke(d1, New Object() {mMessages.translateEntry("<Sorting invoices...>")})
 
 
             Dim printSorted As Boolean = False
@@ -238,11 +238,11 @@ Partial Public Class f_CurrentOutgoingInvoices
         ' Load errors are logged and shown, then the code goes on with whatever the contact type
         ' and contact list hold.
         Try : myCnttype.loadPropertiesById()
-        Catch ex As Exception : Main.err.appendError(ex, translateEntry("<Error while loading properties>")) : MessageBox.Show(translateEntry("<Error while loading properties>")) : End Try
+        Catch ex As Exception : Main.err.appendError(ex, mMessages.translateEntry("<Error while loading properties>")) : MessageBox.Show(mMessages.translateEntry("<Error while loading properties>")) : End Try
         'then select the contacts for the customer and contacttype combination
         Dim my_contacts As New cContact(customerid, myCnttype)
         Try : my_contacts.loadContactListByCustIdAndContactType()
-        Catch ex As Exception : Main.err.appendError(ex, translateEntry("<Error while loading contact list>")) : MessageBox.Show(translateEntry("<Error while loading contact list>")) : End Try
+        Catch ex As Exception : Main.err.appendError(ex, mMessages.translateEntry("<Error while loading contact list>")) : MessageBox.Show(mMessages.translateEntry("<Error while loading contact list>")) : End Try
 
         Me.Cursor = Cursors.WaitCursor
         Dim toPrintFact As New FactObject(selectedID, typeOfDoc.outgoing)
@@ -261,7 +261,7 @@ Partial Public Class f_CurrentOutgoingInvoices
             For Each customertempconact As cContact In my_contacts.listOfContact
                 addresses = addresses & customertempconact.name & ";"
             Next
-            OpenEmail(addresses, translateEntry("<New invoice>") & " : " & invoiceIDString, "")
+            OpenEmail(addresses, mMessages.translateEntry("<New invoice>") & " : " & invoiceIDString, "")
 
         ElseIf My.Settings.myEmailUseBuiltinEmail = testFlag Then
             Dim myEmail As New m_Mail(toPrintFact, emailBody)
@@ -277,7 +277,7 @@ Partial Public Class f_CurrentOutgoingInvoices
                 addresses = ""
             End If
             myEmail.TextBoxAan.Text = addresses
-            myEmail.TextBoxOnderwerp.Text = translateEntry("<New invoice>") & " : " & invoiceIDString
+            myEmail.TextBoxOnderwerp.Text = mMessages.translateEntry("<New invoice>") & " : " & invoiceIDString
             myEmail.RadHigh.Checked = True
             myEmail.RadStyleHtml.Checked = True
             myEmail.ShowDialog()
@@ -301,17 +301,17 @@ Partial Public Class f_CurrentOutgoingInvoices
 
         Else
             Dim d2 As New SetLastMailedTextInvoke(AddressOf SetLastMailedText)
-            Me.Invoke(d2, New Object() {translateEntry("<Logging not enabled>")})
+            Me.Invoke(d2, New Object() {mMessages.translateEntry("<Logging not enabled>")})
         End If
 
     End Sub
     Private Sub ChangePayed_btn_Click(sender As Object, e As EventArgs) Handles ChangePayed_btn.Click
 
         If PaymentType_combo.SelectedValue Is Nothing Then
-            MessageBox.Show(translateEntry("<No payment type selected>"))
+            MessageBox.Show(mMessages.translateEntry("<No payment type selected>"))
 
         ElseIf DataGridView1.SelectedRows Is Nothing OrElse DataGridView1.SelectedRows.Count < 1 Then
-            MessageBox.Show(translateEntry("<No row selected>"))
+            MessageBox.Show(mMessages.translateEntry("<No row selected>"))
 
         Else
 
@@ -326,8 +326,8 @@ Partial Public Class f_CurrentOutgoingInvoices
                     Out_InvoiceTableAdapter.UpdatePayedQuery(Not CBool(row.Cells("payed").Value), Now.Date, PaymentType_combo.SelectedValue, row.Cells("inv_id").Value)
                 Catch ex As Exception
                     ' A failing row is reported and the loop continues with the remaining rows.
-                    Main.err.appendError(ex, translateEntry("<Error while updating payed status>"))
-                    MessageBox.Show(translateEntry("<Error while updating payed status>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating payed status>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while updating payed status>"))
                 End Try
 
             Next
@@ -341,7 +341,7 @@ Partial Public Class f_CurrentOutgoingInvoices
     Private Sub Delete_button_Click(sender As Object, e As EventArgs) Handles Delete_button.Click
 
         ' Only Yes continues; No and Cancel both leave without deleting anything.
-        If MsgBox(translateEntry("<Are you sure, this action cannot be reversed !>"), MsgBoxStyle.YesNoCancel, translateEntry("<Delete invoice>")) <> MsgBoxResult.Yes Then
+        If MsgBox(mMessages.translateEntry("<Are you sure, this action cannot be reversed !>"), MsgBoxStyle.YesNoCancel, mMessages.translateEntry("<Delete invoice>")) <> MsgBoxResult.Yes Then
             Exit Sub
         Else
 
@@ -368,8 +368,8 @@ Partial Public Class f_CurrentOutgoingInvoices
                                 Out_ProductsTableAdapter.DeleteByIdQuery(CLng(delrow.Item("id")))
 
                             Catch ex As Exception
-                                Main.err.appendError(ex, translateEntry("<Error while trying to delete related products>"))
-                                MessageBox.Show(translateEntry("<Error while trying to delete related products>"))
+                                Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete related products>"))
+                                MessageBox.Show(mMessages.translateEntry("<Error while trying to delete related products>"))
                                 ' A failed product delete leaves the whole handler, so later
                                 ' selected invoices and this invoice's row stay, products deleted
                                 ' before the failure stay deleted, and the view is not refiltered.
@@ -397,7 +397,7 @@ Partial Public Class f_CurrentOutgoingInvoices
                             ' failure is only logged and the invoice row is still deleted.
                             System.IO.Directory.Delete(folderToDel.FullName, True)
                         Catch ex As Exception
-                            Main.err.appendError(ex, translateEntry("<Error while trying to delete related attachments>"))
+                            Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete related attachments>"))
                         End Try
                     End If
                     Try
@@ -405,8 +405,8 @@ Partial Public Class f_CurrentOutgoingInvoices
 
 
                     Catch ex As Exception
-                        Main.err.appendError(ex, translateEntry("<Error while trying to delete selected invoice>"))
-                        MessageBox.Show(translateEntry("<Error while trying to delete selected invoice>"))
+                        Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete selected invoice>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected invoice>"))
                     End Try
                 Catch ex As Exception
 
@@ -428,8 +428,8 @@ Partial Public Class f_CurrentOutgoingInvoices
                     Try
                         In_ProductsTableAdapter.AddQuantityQuery(-CDbl(prodrow.Item("quantity")), CLng(prodrow.Item("InProd_id")))
                     Catch ex As Exception
-                        Main.err.appendError(ex, translateEntry("<Error while trying to restore related incoming products quantity>"))
-                        MessageBox.Show(translateEntry("<Error while trying to restore related incoming products quantity>"))
+                        Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to restore related incoming products quantity>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while trying to restore related incoming products quantity>"))
                     End Try
                 End If
 
@@ -440,7 +440,7 @@ Partial Public Class f_CurrentOutgoingInvoices
 
     End Sub
     Private Sub DeleteProducts_btn_Click(sender As Object, e As EventArgs) Handles DeleteProducts_btn.Click
-        If MsgBox(translateEntry("<Are you sure, this action cannot be reversed !>"), MsgBoxStyle.YesNoCancel, translateEntry("<Delete all products>")) <> MsgBoxResult.Yes Then
+        If MsgBox(mMessages.translateEntry("<Are you sure, this action cannot be reversed !>"), MsgBoxStyle.YesNoCancel, mMessages.translateEntry("<Delete all products>")) <> MsgBoxResult.Yes Then
             Exit Sub
         Else
 
@@ -462,8 +462,8 @@ Partial Public Class f_CurrentOutgoingInvoices
                             Out_ProductsTableAdapter.DeleteByIdQuery(CLng(delrow.Item("id")))
 
                         Catch ex As Exception
-                            Main.err.appendError(ex, translateEntry("<Error while trying to delete related products>"))
-                            MessageBox.Show(translateEntry("<Error while trying to delete related products>"))
+                            Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete related products>"))
+                            MessageBox.Show(mMessages.translateEntry("<Error while trying to delete related products>"))
                             ' Leaves the whole handler, so remaining selected invoices keep their
                             ' products.
                             Exit Sub
@@ -474,7 +474,7 @@ Partial Public Class f_CurrentOutgoingInvoices
                     ' Runs only for invoices that had product rows; invoices without products get
                     ' no message.
                     deleteRelatedNonStockIncoming()
-                    MessageBox.Show(translateEntry("<All products are now deleted from the invoice>"))
+                    MessageBox.Show(mMessages.translateEntry("<All products are now deleted from the invoice>"))
                 End If
 
 
@@ -537,7 +537,7 @@ Partial Public Class f_CurrentOutgoingInvoices
         Dim d2 As New SetStatusTextInvoke(AddressOf SetStatusText)
         ToolStripProgressBar1.Value = 0
         ' Calls the delegate directly on the current thread.
-        d2.Invoke(translateEntry("<Print cancelled>"))
+        d2.Invoke(mMessages.translateEntry("<Print cancelled>"))
         CancelPrint_btn.Enabled = False
     End Sub
 
@@ -559,7 +559,7 @@ Partial Public Class f_CurrentOutgoingInvoices
                 Try
                     filterThisTableOn(filter_in.Text, FilterTitlesCollection_CB.SelectedItem.title)
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while filtering on selected column>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while filtering on selected column>"))
                 End Try
             End If
         Else

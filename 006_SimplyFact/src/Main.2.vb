@@ -18,8 +18,6 @@ Partial Public Class Main
     Private m_currentDirectory As String
     Private flaggedAsJustUpdated As Boolean
 
-    Public Property err As cErrorHandler
-
 #Region "authentication"
 
     Public Shared Function checkRegistration() As Boolean

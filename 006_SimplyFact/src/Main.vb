@@ -99,7 +99,7 @@ Partial Public Class Main
 
 
             ' This runs only after the event log write succeeds. The local err is a new handler,
-            ' not the instance err property, which a Shared method cannot reach.
+            ' not the shared err property.
             Dim err As New cErrorHandler
             err.appendError(ex, "CRITICAL ERROR")
         Catch exc As Exception
@@ -156,10 +156,13 @@ Partial Public Class Main
         End Set
     End Property
 
+    Private Shared m_err As New cErrorHandler
+    Private mGeneral As cGeneral
+
     ''' <summary>
     ''' Settable from outside, so callers may see a different handler instance over time.
     ''' </summary>
-    Public Property err As cErrorHandler
+    Public Shared Property err As cErrorHandler
         Get
             Return m_err
         End Get

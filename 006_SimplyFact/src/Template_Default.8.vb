@@ -86,7 +86,7 @@ Partial Public Class template_Default
             cAdresscel.HorizontalAlignment = Element.ALIGN_LEFT
             cTable.AddCell(cAdresscel, New System.Drawing.Point(2, 0))
 
-            Dim cTelPhonecel As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Tel>") & ": " & Me.m_myFactObject.telNr _
+            Dim cTelPhonecel As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Tel>") & ": " & Me.m_myFactObject.telNr _
                                                      , Me.m_Css.tSmallGrey))
             cTelPhonecel.Border = iTextSharp.text.Rectangle.NO_BORDER
             cTelPhonecel.HorizontalAlignment = Element.ALIGN_LEFT
@@ -107,7 +107,7 @@ Partial Public Class template_Default
             cAccountcel.VerticalAlignment = Element.ALIGN_BOTTOM
             cTable.AddCell(cAccountcel, New System.Drawing.Point(6, 0))
 
-            Dim cVATcel As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<VAT>") & ": " & Me.m_myFactObject.VatNr _
+            Dim cVATcel As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<VAT>") & ": " & Me.m_myFactObject.VatNr _
                                                        , Me.m_Css.tMedium))
             cVATcel.Border = iTextSharp.text.Rectangle.NO_BORDER
             cVATcel.HorizontalAlignment = Element.ALIGN_LEFT
@@ -117,7 +117,7 @@ Partial Public Class template_Default
             ' Both branches fill row 8 of the sender column. With myInvoiceMentionRpr set, it
             ' shows the label and the company city; otherwise a dotted line in the same font.
             If My.MySettings.Default.myInvoiceMentionRpr Then
-                cRPRcel = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<RPR>") & ": " & Me.m_myFactObject.adressCity _
+                cRPRcel = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<RPR>") & ": " & Me.m_myFactObject.adressCity _
                                                     , Me.m_Css.tMedium))
                 cRPRcel.Border = iTextSharp.text.Rectangle.NO_BORDER
                 cRPRcel.HorizontalAlignment = Element.ALIGN_LEFT
@@ -177,7 +177,7 @@ Partial Public Class template_Default
             '************
             'second empty spot
             '************
-            Dim invoiceTermcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Invoice>").ToUpper _
+            Dim invoiceTermcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Invoice>").ToUpper _
                                                      , Me.m_Css.tSixteenBold))
             invoiceTermcell.Border = iTextSharp.text.Rectangle.NO_BORDER
             invoiceTermcell.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -256,7 +256,7 @@ Partial Public Class template_Default
             invoiceTable.DefaultVerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE
             invoiceTable.Widths = invoiceWidhts
 
-            Dim phaseIdentificationtcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Expiration date>") _
+            Dim phaseIdentificationtcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Expiration date>") _
                                               , Me.m_Css.tTenBold))
             phaseIdentificationtcell.Leading = 8
             phaseIdentificationtcell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -271,7 +271,7 @@ Partial Public Class template_Default
             paseIDententrycell.VerticalAlignment = Element.ALIGN_MIDDLE
             invoiceTable.AddCell(paseIDententrycell, New System.Drawing.Point(1, 4))
             '
-            Dim vatIdentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Vat>") _
+            Dim vatIdentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Vat>") _
                                               , Me.m_Css.tTenBold))
             vatIdentificationcell.Leading = 8
             vatIdentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -286,7 +286,7 @@ Partial Public Class template_Default
             vatidentificationentrycell.VerticalAlignment = Element.ALIGN_MIDDLE
             invoiceTable.AddCell(vatidentificationentrycell, New System.Drawing.Point(1, 3))
             '
-            Dim customerIdentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Customer>") _
+            Dim customerIdentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Customer>") _
                                                , Me.m_Css.tTenBold))
             customerIdentificationcell.Leading = 8
             customerIdentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -301,7 +301,7 @@ Partial Public Class template_Default
             customerIdentificationEntrycell.VerticalAlignment = Element.ALIGN_MIDDLE
             invoiceTable.AddCell(customerIdentificationEntrycell, New System.Drawing.Point(1, 2))
             '
-            Dim dateldentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Date>") _
+            Dim dateldentificationcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Date>") _
                                          , Me.m_Css.tTenBold))
             dateldentificationcell.Leading = 8
             dateldentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -317,7 +317,7 @@ Partial Public Class template_Default
             invoiceTable.AddCell(dateldentificationEntrycellcell, New System.Drawing.Point(1, 1))
             '
             '
-            Dim invoiceIdentificationCell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Invoice nr>") _
+            Dim invoiceIdentificationCell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Invoice nr>") _
                                              , Me.m_Css.tTenBold))
             invoiceIdentificationCell.Leading = 8
             invoiceIdentificationCell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -378,7 +378,7 @@ Partial Public Class template_Default
             descriptionTable.Cellpadding = 1.5
             descriptionTable.Widths = quantityWidths2
 
-            Dim descriptionquantitycell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Description>").ToUpper _
+            Dim descriptionquantitycell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Description>").ToUpper _
                                                 , Me.m_Css.tTenBold))
             descriptionquantitycell.Colspan = 2
             descriptionquantitycell.Leading = 8
@@ -387,28 +387,28 @@ Partial Public Class template_Default
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 0))
 
             '
-            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Quantity>").ToUpper _
+            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Quantity>").ToUpper _
                                               , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
             descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 2))
             '
-            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Tarif/Price>").ToUpper _
+            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
             descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 3))
             '
-            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<VAT>").ToUpper _
+            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<VAT>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
             descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 4))
             '
-            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Amount>").ToUpper _
+            descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Amount>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -552,7 +552,7 @@ Partial Public Class template_Default
             descriptionTable.AddCell(mempentryname1Cell, New System.Drawing.Point(mainItr + 1, 4))
             descriptionTable.AddCell(mempentryname1Cell, New System.Drawing.Point(mainItr + 1, 5))
             '
-            Dim autrePmtName As New iTextSharp.text.Phrase(" " & translateEntry("<Payment terms : >") & " " + _
+            Dim autrePmtName As New iTextSharp.text.Phrase(" " & mMessages.translateEntry("<Payment terms : >") & " " + _
                                                           Me.m_myFactObject.out_Invoice.paymenttype.Name, Me.m_Css.tSmallBold)
             Dim autrePmtNameCell As New iTextSharp.text.Cell(autrePmtName)
             autrePmtNameCell.Colspan = 2
@@ -574,7 +574,7 @@ Partial Public Class template_Default
                 ' sit in row 6, the paid date in row 7 and the closing row in row 8. Without
                 ' payment, the closing row is row 7.
                 mainItr = mainItr + 1
-                Dim autrePayedName As New iTextSharp.text.Phrase(" " & translateEntry("<Invoice payed : >") & " " + _
+                Dim autrePayedName As New iTextSharp.text.Phrase(" " & mMessages.translateEntry("<Invoice payed : >") & " " + _
                                                                 CStr(Me.m_myFactObject.out_Invoice.paydate), Me.m_Css.tSmallBold)
                 Dim autrePayedNameCell As New iTextSharp.text.Cell(autrePayedName)
                 autrePayedNameCell.Colspan = 2
@@ -627,7 +627,7 @@ Partial Public Class template_Default
             ' of this table.
             reportTable.AddCell(reportword1a, New System.Drawing.Point(0, 0))
             '
-            Dim reportword2 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Subtotal>").ToUpper & " " _
+            Dim reportword2 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Subtotal>").ToUpper & " " _
                                                , Me.m_Css.tTen))
             reportword2.Leading = 8
             reportword2.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -655,7 +655,7 @@ Partial Public Class template_Default
 
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(1, 0))
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(1, 1))
-                Dim reportword2Remat As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Discount>").ToUpper & " " _
+                Dim reportword2Remat As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Discount>").ToUpper & " " _
                                                    , Me.m_Css.tTen))
                 reportword2Remat.Leading = 8
                 reportword2Remat.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -681,7 +681,7 @@ Partial Public Class template_Default
 
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow, 0))
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow, 1))
-                Dim reportword2Rematp As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Discount>").ToUpper & " (" + CStr(CDbl(Me.m_myFactObject.out_Invoice.percent_discount)) & "%) " _
+                Dim reportword2Rematp As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Discount>").ToUpper & " (" + CStr(CDbl(Me.m_myFactObject.out_Invoice.percent_discount)) & "%) " _
                                                , Me.m_Css.tTen))
                 reportword2Rematp.Leading = 8
                 reportword2Rematp.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -706,7 +706,7 @@ Partial Public Class template_Default
 
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow, 0))
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow, 1))
-                Dim reportword2Rematot As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Total>").ToUpper & " " _
+                Dim reportword2Rematot As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Total>").ToUpper & " " _
                                                    , Me.m_Css.tTen))
                 reportword2Rematot.Leading = 8
                 reportword2Rematot.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -740,7 +740,7 @@ Partial Public Class template_Default
             End If
 
             reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow, 1))
-            Dim reportword3 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Tax>").ToUpper & " " _
+            Dim reportword3 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Tax>").ToUpper & " " _
                                                , Me.m_Css.tTen))
             reportword3.Leading = 8
             reportword3.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -764,7 +764,7 @@ Partial Public Class template_Default
             ' The backside notice shares the grand total row. It sits in column 0, to the left of
             ' the total label.
             If Me.m_myFactObject.printDuplex Then
-                Dim cwVatForceCell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<General conditions printed on backside>") _
+                Dim cwVatForceCell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<General conditions printed on backside>") _
                                                         , Me.m_Css.tSmall))
                 cwVatForceCell.Leading = 8
                 cwVatForceCell.HorizontalAlignment = Element.ALIGN_LEFT
@@ -775,7 +775,7 @@ Partial Public Class template_Default
             End If
 
             reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow + 2, 1))
-            Dim reportword4 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Total>").ToUpper & " " _
+            Dim reportword4 As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Total>").ToUpper & " " _
                                                , Me.m_Css.tElevenBold))
             reportword4.Leading = 12
             reportword4.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -807,7 +807,7 @@ Partial Public Class template_Default
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow + 4, 0))
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow + 4, 1))
 
-                Dim pAmountText As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<Prepaid>").ToUpper & " " _
+                Dim pAmountText As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Prepaid>").ToUpper & " " _
                                                , Me.m_Css.tTen))
                 pAmountText.Leading = 8
                 pAmountText.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -831,7 +831,7 @@ Partial Public Class template_Default
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow + 6, 0))
                 reportTable.AddCell(reportword1a, New System.Drawing.Point(counterThisRow + 6, 1))
 
-                Dim pAmount2Text As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(translateEntry("<To pay>").ToUpper & " " _
+                Dim pAmount2Text As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<To pay>").ToUpper & " " _
                                                , Me.m_Css.tElevenBold))
                 pAmount2Text.Leading = 12
                 pAmount2Text.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -870,7 +870,7 @@ Partial Public Class template_Default
 
                 Dim remarkParra2 As New iTextSharp.text.Paragraph
                 remarkParra2.Alignment = Element.ALIGN_CENTER
-                Dim remarkCnk2 As New iTextSharp.text.Chunk(translateEntry("<Remark>") _
+                Dim remarkCnk2 As New iTextSharp.text.Chunk(mMessages.translateEntry("<Remark>") _
                                                         , Me.m_Css.tMediumBold)
                 remarkParra2.Add(remarkCnk2)
 
@@ -904,13 +904,13 @@ Partial Public Class template_Default
             ' Only DocumentException, IOException and NullReferenceException are handled. Each is
             ' logged and shown in a message box, layout stops, and the document is closed with
             ' whatever was already added.
-            main.err.appendError(ex, translateEntry("<Template document exception>"))
+            main.err.appendError(ex, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(ex.Message)
         Catch ex As IOException
-            main.err.appendError(ex, translateEntry("<Template I/O exception>"))
+            main.err.appendError(ex, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ex.Message)
         Catch ex As NullReferenceException
-            main.err.appendError(ex, translateEntry("<Template null reference exception>"))
+            main.err.appendError(ex, mMessages.translateEntry("<Template null reference exception>"))
             MessageBox.Show(ex.Message)
         End Try
 

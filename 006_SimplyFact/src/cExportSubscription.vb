@@ -187,9 +187,9 @@ Public Class cExportSubscription
         'objectClass is parent of all classes.
         'Typecast obj to our object type
         Select Case mintSortOrder
-            Case dateSortOrder.ascending
+            Case dateSortOrder.DateAsc
                 Return ((Me.myStartDate < CType(obj, cExportSubscription).myStartDate) = True)
-            Case dateSortOrder.descending
+            Case dateSortOrder.DateDesc
                 Return ((Me.myStartDate > CType(obj, cExportSubscription).myStartDate) = True)
             ' Any SortMethod value other than descending sorts the same way as ascending,
             ' including the default 0 before SortMethod is set.

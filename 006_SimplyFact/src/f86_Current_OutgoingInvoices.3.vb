@@ -32,25 +32,25 @@ Partial Public Class f86_Current_OutgoingInvoices
             Case "Payed"
                 With itemToAdd
                     .ItemValue = "Payed"
-                    .ItemName = translateEntry("<Payed>")
+                    .ItemName = mMessages.translateEntry("<Payed>")
                     .ChosenColor = System.Drawing.Color.LightGreen
                 End With
             Case "Unpayed"
                 With itemToAdd
                     .ItemValue = "Unpayed"
-                    .ItemName = translateEntry("<Unpayed>")
+                    .ItemName = mMessages.translateEntry("<Unpayed>")
                     .ChosenColor = System.Drawing.Color.OrangeRed
                 End With
             Case "Unpayed&Expired"
                 With itemToAdd
                     .ItemValue = "Unpayed&Expired"
-                    .ItemName = translateEntry("<Unpayed&Expired>")
+                    .ItemName = mMessages.translateEntry("<Unpayed&Expired>")
                     .ChosenColor = System.Drawing.Color.Silver
                 End With
             Case Else
                 With itemToAdd
                     .ItemValue = whichItem
-                    .ItemName = translateEntry("<" & whichItem & ">")
+                    .ItemName = mMessages.translateEntry("<" & whichItem & ">")
                     .ChosenColor = System.Drawing.Color.SteelBlue
                 End With
         End Select
@@ -96,19 +96,19 @@ Partial Public Class f86_Current_OutgoingInvoices
                 Dim myItem1 As New s_MarkableItem
                 With myItem1
                     .ItemValue = "Payed"
-                    .ItemName = translateEntry("<Payed>")
+                    .ItemName = mMessages.translateEntry("<Payed>")
                     .ChosenColor = System.Drawing.Color.LightGreen
                 End With
                 Dim myItem2 As New s_MarkableItem
                 With myItem2
                     .ItemValue = "Unpayed"
-                    .ItemName = translateEntry("<Unpayed>")
+                    .ItemName = mMessages.translateEntry("<Unpayed>")
                     .ChosenColor = System.Drawing.Color.OrangeRed
                 End With
                 Dim myItem3 As New s_MarkableItem
                 With myItem3
                     .ItemValue = "Unpayed&Expired"
-                    .ItemName = translateEntry("<Unpayed&Expired>")
+                    .ItemName = mMessages.translateEntry("<Unpayed&Expired>")
                     .ChosenColor = System.Drawing.Color.Silver
                 End With
 
@@ -210,8 +210,8 @@ Partial Public Class f86_Current_OutgoingInvoices
         Try
             loadCurrentBookyears()
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while loading current bookyears>"))
-            MessageBox.Show(translateEntry("<Error while loading current bookyears>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while loading current bookyears>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while loading current bookyears>"))
             Return Nothing
         End Try
 
@@ -348,7 +348,7 @@ Partial Public Class f86_Current_OutgoingInvoices
         Dim setBar As New f86_Current_OutgoingInvoices.SetStatusTextInvoke(AddressOf SetStatusText)
         Me.ToolStripProgressBar1.Value = 0
 
-        Me.Invoke(setBar, translateEntry("<Creation completed, printing launched>"))
+        Me.Invoke(setBar, mMessages.translateEntry("<Creation completed, printing launched>"))
         Me.print_invoice_button.Enabled = True
         Me.print_preview_button.Enabled = True
         Me.print_order_button.Enabled = True
@@ -395,7 +395,7 @@ Partial Public Class f86_Current_OutgoingInvoices
             End If
             step_id = step_id + 1
             Dim myBaseObject As New FactObject(CDec(obj.docId), typeOfDoc.outgoing)
-            Me.Invoke(setStatus, translateEntry("<Creating pdf>") & " " & obj.docId & " (" & step_id & " / " & totalSteps & ")")
+            Me.Invoke(setStatus, mMessages.translateEntry("<Creating pdf>") & " " & obj.docId & " (" & step_id & " / " & totalSteps & ")")
             ' The progress bar moves one step per document.
             Me.Invoke(setBar, 1)
             Me.CreatePdf(myBaseObject, True)
@@ -415,7 +415,7 @@ Partial Public Class f86_Current_OutgoingInvoices
                 Exit Sub
             End If
             Dim objId As Long = CLng(obj.Cells.Item("inv_id").Value)
-            Me.Invoke(setStatus, translateEntry("<Creating pdf>") & " " & objId & " (" & step_id & " / " & totalSteps & ")")
+            Me.Invoke(setStatus, mMessages.translateEntry("<Creating pdf>") & " " & objId & " (" & step_id & " / " & totalSteps & ")")
             Me.Invoke(setBar, 1)
             Dim myBaseObject As New FactObject(CDec(objId), typeOfDoc.outgoing)
             Dim myPdf As New cToPDF(myBaseObject)
@@ -492,7 +492,7 @@ Partial Public Class f86_Current_OutgoingInvoices
                 Me.Out_CompleteInvoicesViewTableAdapter.FillByDates(Me.SimplyfactDBDataSet.Out_CompleteInvoicesView, myVateRange(0), myVateRange(1))
                 myVateRange.Clear()
             Else
-                MessageBox.Show(translateEntry("<Error while generating view>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while generating view>"))
                 Exit Sub
             End If
         ElseIf m_customerToFilter > 0 AndAlso m_bookyearToFilter <= 0 Then
@@ -506,7 +506,7 @@ Partial Public Class f86_Current_OutgoingInvoices
                 Me.Out_CompleteInvoicesViewTableAdapter.FillByDateAndCustomer(Me.SimplyfactDBDataSet.Out_CompleteInvoicesView, myVateRange(0), myVateRange(1), m_customerToFilter)
                 myVateRange.Clear()
             Else
-                MessageBox.Show(translateEntry("<Error while generating view>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while generating view>"))
                 Exit Sub
             End If
         End If

@@ -91,8 +91,8 @@ Partial Public Class f86_Current_OutgoingInvoices
     ''' Field initializers run before the constructor body, so cGeneral.languagefile must already be
     ''' set when this form is created; otherwise the LoadCaptions call in New fails on Nothing.
     ''' </summary>
-    Dim mLang As cLanguage = cGeneral.languagefile
-    Dim mMessages As cLanguage.Messages = cGeneral.mMessages
+    Dim mLang As languageFile = cGeneral.languagefile
+    Dim mMessages As languageFile = cGeneral.mMessages
 
     ''' <summary>
     ''' Captions are loaded only after InitializeComponent, because the controls they apply to are

@@ -15,8 +15,8 @@ Partial Public Class f86_Offert
   Private m_currentOffertId As Long = 0
   Private m_currencyFactor As Double = 1
 
-  Private mLang As cLanguages = cGeneral.languagefile
-  Private mMessages As cLanguages = cGeneral.mMessages
+  Private mLang As languageFile = cGeneral.languagefile
+  Private mMessages As languageFile = cGeneral.mMessages
 
   Public Sub New()
     InitializeComponent()

@@ -12,7 +12,7 @@ Partial Public Class f86_Order
     Private Sub Save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click
 
         If Customer_combo.SelectedIndex < 0 Then
-            MessageBox.Show(translateEntry("<No customer selected>"))
+            MessageBox.Show(mMessages.translateEntry("<No customer selected>"))
             Exit Sub
         End If
 
@@ -51,7 +51,7 @@ Partial Public Class f86_Order
             ' A payment method is required only when the order is marked paid and that checkbox is
             ' enabled.
             If Not PrepaidPaymentType_combo.SelectedValue > 0 Then
-                Windows.Forms.MessageBox.Show(translateEntry("<No payment method selected>"))
+                Windows.Forms.MessageBox.Show(mMessages.translateEntry("<No payment method selected>"))
                 Exit Sub
             End If
         End If
@@ -62,8 +62,8 @@ Partial Public Class f86_Order
             ' delivery date keeps the picker's time.
             OrderTableAdapter.Insert(Customer_combo.SelectedValue, OrderDate_dtp.Value.Date, ExpectedDeliveryDate_dtp.Value, discShare, discMoney, IsTaxFree_cb.Checked, UseRemark_cb.Checked, Remark_tb.Text, IsDelivered_cb.Checked, 0, 0, nPayed, isPayed_cb.Checked, PrepaidDate_dtp.Value.Date, PrepaidPaymentType_combo.SelectedValue)
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while saving current general order settings>"))
-            MessageBox.Show(translateEntry("<Error while saving current general order settings>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while saving current general order settings>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while saving current general order settings>"))
             Exit Sub
         End Try
 
@@ -74,13 +74,13 @@ Partial Public Class f86_Order
             ' afterwards as the latest id in the table.
             tId = OrderTableAdapter.SelectLatestIdQuery()
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while fetching last id>"))
-            MessageBox.Show(translateEntry("<Error while fetching last id>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching last id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while fetching last id>"))
             Exit Sub
         End Try
 
         ' Stops before any line or attachment is reassigned to id 0.
-        If tId = 0 Then MessageBox.Show(translateEntry("<Invalid id (0)>")) : Exit Sub
+        If tId = 0 Then MessageBox.Show(mMessages.translateEntry("<Invalid id (0)>")) : Exit Sub
 
 
         For Each dr As DataGridViewRow In DataGridView1.Rows
@@ -90,8 +90,8 @@ Partial Public Class f86_Order
                 Try
                     Order_ProductsTableAdapter.UpdateOrderIdByIdQuery(tId, CLng(dr.Cells("theId").Value))
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
-                    MessageBox.Show(translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
+                    MessageBox.Show(mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
                 End Try
             End If
         Next
@@ -116,7 +116,7 @@ Partial Public Class f86_Order
             Next
         End If
 
-        MessageBox.Show(translateEntry("<New order saved>"))
+        MessageBox.Show(mMessages.translateEntry("<New order saved>"))
 
         Me.Cursor = Cursors.WaitCursor
         ' When checkScreenResolution(1024, 1000) returns False, or the MDI parent is below
@@ -181,8 +181,8 @@ Partial Public Class f86_Order
                         'id, out_prod_id , order_id , quantity , netsellprice , tax, remark
                         Order_ProductsTableAdapter.Insert(id, 0, m_currentOrderId, F1.MyProductIn.quantity, F1.MyProduct.price_out_net, F1.MyProduct.out_taxrate, F1.MyProductIn.remark)
                     Catch ex As Exception
-                        Main.err.appendError(ex, translateEntry("<Error while adding product to current list>"))
-                        MessageBox.Show(translateEntry("<Error while adding product to current list>"))
+                        Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
                         Exit Sub
                     End Try
 
@@ -219,8 +219,8 @@ Partial Public Class f86_Order
                         'id, out_prod_id , order_id , quantity , netsellprice , tax, remark
                         Order_ProductsTableAdapter.Insert(id, 0, m_currentOrderId, F1.MyProductIn.quantity, F1.MyProduct.price_out_net, F1.MyProduct.out_taxrate, F1.MyProductIn.remark)
                     Catch ex As Exception
-                        Main.err.appendError(ex, translateEntry("<Error while adding product to current list>"))
-                        MessageBox.Show(translateEntry("<Error while adding product to current list>"))
+                        Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
                         Exit Sub
                     End Try
 
@@ -263,8 +263,8 @@ Partial Public Class f86_Order
                                 Try
                                     Order_ProductsTableAdapter.AddQuantityQuery(item.quantity, dr.Cells("theId").Value)
                                 Catch ex As Exception
-                                    Main.err.appendError(ex, translateEntry("<Error while updating selected product quantity>"))
-                                    MessageBox.Show(translateEntry("<Error while updating selected product quantity>"))
+                                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
+                                    MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
                                     Exit Sub
                                 End Try
 
@@ -279,8 +279,8 @@ Partial Public Class f86_Order
                                 'id, out_prod_id , order_id , quantity , netsellprice , tax, remark
                                 Order_ProductsTableAdapter.Insert(item.prodid, 0, m_currentOrderId, item.quantity, F1.MyProduct.price_out_net, F1.MyProduct.out_taxrate, F1.MyProductIn.remark)
                             Catch ex As Exception
-                                Main.err.appendError(ex, translateEntry("<Error while adding product to current list>"))
-                                MessageBox.Show(translateEntry("<Error while adding product to current list>") & vbCrLf & ex.ToString)
+                                Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
+                                MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") & vbCrLf & ex.ToString)
                                 Exit Sub
                             End Try
                         Else
@@ -315,8 +315,8 @@ Partial Public Class f86_Order
                             Try
                                 Order_ProductsTableAdapter.AddQuantityQuery(item.quantity, mc_lng(dr.Cells("theId").Value))
                             Catch ex As Exception
-                                Main.err.appendError(ex, translateEntry("<Error while updating selected product quantity>"))
-                                MessageBox.Show(translateEntry("<Error while updating selected product quantity>"))
+                                Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
+                                MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 Exit Sub
                             End Try
 
@@ -332,8 +332,8 @@ Partial Public Class f86_Order
                             'id, out_prod_id , order_id , quantity , netsellprice , tax, remark
                             Order_ProductsTableAdapter.Insert(item.prodDetails.id, item.inProdId, m_currentOrderId, item.quantity, item.netprice, item.outtax, item.remark)
                         Catch ex As Exception
-                            Main.err.appendError(ex, translateEntry("<Error while adding product to current list>"))
-                            MessageBox.Show(translateEntry("<Error while adding product to current list>"))
+                            Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
+                            MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
                             Exit Sub
                         End Try
                     Else
@@ -357,7 +357,7 @@ Partial Public Class f86_Order
     Private Sub Change_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Change_Button.Click
 
         If Customer_combo.SelectedIndex < 0 Then
-            MessageBox.Show(translateEntry("<No customer selected>"))
+            MessageBox.Show(mMessages.translateEntry("<No customer selected>"))
             Exit Sub
         End If
 
@@ -387,7 +387,7 @@ Partial Public Class f86_Order
 
         If isPayed_cb.Checked = True AndAlso isPayed_cb.Enabled Then
             If Not PrepaidPaymentType_combo.SelectedValue > 0 Then
-                Windows.Forms.MessageBox.Show(translateEntry("<No payment method selected>"))
+                Windows.Forms.MessageBox.Show(mMessages.translateEntry("<No payment method selected>"))
                 Exit Sub
             End If
         End If
@@ -395,8 +395,8 @@ Partial Public Class f86_Order
         Try
             OrderTableAdapter.UpdateByIdQuery(Customer_combo.SelectedValue, OrderDate_dtp.Value.Date, ExpectedDeliveryDate_dtp.Value, discShare, discMoney, IsTaxFree_cb.Checked, UseRemark_cb.Checked, Remark_tb.Text, IsDelivered_cb.Checked, m_changingOrder.delnote_id, m_changingOrder.invoiceId, nPayed, isPayed_cb.Checked, PrepaidDate_dtp.Value.Date, PrepaidPaymentType_combo.SelectedValue, m_currentOrderId)
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while saving current general order settings>"))
-            MessageBox.Show(translateEntry("<Error while saving current general order settings>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while saving current general order settings>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while saving current general order settings>"))
             Exit Sub
         End Try
 
@@ -413,7 +413,7 @@ Partial Public Class f86_Order
         End If
 
 
-        MessageBox.Show(translateEntry("<Order changed>"))
+        MessageBox.Show(mMessages.translateEntry("<Order changed>"))
 
         Me.Close()
     End Sub
@@ -426,7 +426,7 @@ Partial Public Class f86_Order
 
         Dim iResult As Integer = 0
 
-        iResult = MessageBox.Show(translateEntry("<Are you sure, this action cannot be reversed !>"), translateEntry("<Attention required>"), MessageBoxButtons.YesNoCancel)
+        iResult = MessageBox.Show(mMessages.translateEntry("<Are you sure, this action cannot be reversed !>"), mMessages.translateEntry("<Attention required>"), MessageBoxButtons.YesNoCancel)
         ' No and Cancel both leave the line untouched.
         If Not iResult = Windows.Forms.DialogResult.Yes Then
             Exit Sub
@@ -435,10 +435,10 @@ Partial Public Class f86_Order
         Try
             ' The line is removed from the database at once, independent of Save or Change.
             Order_ProductsTableAdapter.DeleteByIdQuery(DataGridView1.SelectedRows(0).Cells("theId").Value)
-            MessageBox.Show(translateEntry("<Item deleted>"))
+            MessageBox.Show(mMessages.translateEntry("<Item deleted>"))
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error during deleting current entry>"))
-            MessageBox.Show(translateEntry("<Error during deleting current entry>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error during deleting current entry>"))
+            MessageBox.Show(mMessages.translateEntry("<Error during deleting current entry>"))
         End Try
 
         ' The reload runs whether or not the delete succeeded.

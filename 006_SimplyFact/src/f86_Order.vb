@@ -44,8 +44,8 @@ Partial Public Class f86_Order
     ''' Stays 0 for a new order, so the product view is filled with id 0.
     ''' </summary>
     Private m_currentOrderId As Long = 0
-    Private mLang As SimplyFactTranslationFile
-    Private mMessages As SimplyFactTranslationFile
+    Private mLang As languageFile
+    Private mMessages As languageFile
     Private m_CurrentCustomers As List(Of cTinyCustomer)
     Private m_customerCodeList As AutoCompleteStringCollection
 

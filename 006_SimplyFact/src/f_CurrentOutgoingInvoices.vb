@@ -71,8 +71,8 @@ Partial Public Class f_CurrentOutgoingInvoices
 
     Dim selectedInvId As Long = 0
     Dim selectionFreezed As Boolean = False
-    Private mLang As SimplyFact.Utility.Languages = SimplyFact.cGeneral.languagefile
-    Private mMessages As SimplyFact.Utility.Messages = SimplyFact.cGeneral.mMessages
+    Private mLang As languageFile = SimplyFact.cGeneral.languagefile
+    Private mMessages As languageFile = SimplyFact.cGeneral.mMessages
 
     Dim dezeDir As String
     Sub New()

@@ -81,7 +81,7 @@ Partial Public Class f_Customer
                 ' keeps whatever it held before.
                 m_currentContacts = m_changingCustomer.listOfContacts
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<No current contactlist found for customer>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<No current contactlist found for customer>"))
             End Try
 
             If (Not m_currentContacts Is Nothing) AndAlso (m_currentContacts.Count > 0) Then
@@ -91,7 +91,7 @@ Partial Public Class f_Customer
                         Try
                             k.ContactType.Name = CStr(ContactTypesTableAdapter.SelectNameFromIdQuery(k.ContactType.Id))
                         Catch ex As Exception
-                            Main.err.appendError(ex, translateEntry("<Error fetching contact name>"))
+                            Main.err.appendError(ex, mMessages.translateEntry("<Error fetching contact name>"))
                         End Try
                     End If
                 Next
@@ -106,8 +106,8 @@ Partial Public Class f_Customer
                 ' from the database.
                 deserializeCurrent()
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<Error while deserialising>"))
-                MessageBox.Show(translateEntry("<Error while deserialising>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while deserialising>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while deserialising>"))
             End Try
 
             'Fill the SoldViewDatagridView, filtered by Customer
@@ -252,7 +252,7 @@ Partial Public Class f_Customer
             DataGridView1.DataSource = AnnualSource 'adding class 
 
             '"Start day" column
-            DataGridView1.Columns("startDay").HeaderText = translateEntry("<startDay>")
+            DataGridView1.Columns("startDay").HeaderText = mMessages.translateEntry("<startDay>")
             ' Fill weights are relative: 20, 60, 20, 60 and 100 add up to 260, so the comment
             ' column gets about 38% of the width.
             DataGridView1.Columns("startDay").FillWeight = 20
@@ -263,7 +263,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("startDay").DisplayIndex = 0
 
             '"Start Month" column
-            DataGridView1.Columns("startMonthDisplay").HeaderText = translateEntry("<startMonth>")
+            DataGridView1.Columns("startMonthDisplay").HeaderText = mMessages.translateEntry("<startMonth>")
             DataGridView1.Columns("startMonthDisplay").FillWeight = 60
             DataGridView1.Columns("startMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView1.Columns("startMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
@@ -272,7 +272,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("startMonthDisplay").DisplayIndex = 1
 
             '"End Day" column
-            DataGridView1.Columns("endDay").HeaderText = translateEntry("<endDay>")
+            DataGridView1.Columns("endDay").HeaderText = mMessages.translateEntry("<endDay>")
             DataGridView1.Columns("endDay").FillWeight = 20
             DataGridView1.Columns("endDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView1.Columns("endDay").ValueType = GetType(DataGridViewTextBoxColumn)
@@ -282,7 +282,7 @@ Partial Public Class f_Customer
 
 
             '"End Month" column
-            DataGridView1.Columns("endMonthDisplay").HeaderText = translateEntry("<endMonth>")
+            DataGridView1.Columns("endMonthDisplay").HeaderText = mMessages.translateEntry("<endMonth>")
             DataGridView1.Columns("endMonthDisplay").FillWeight = 60
             DataGridView1.Columns("endMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView1.Columns("endMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
@@ -291,7 +291,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("endMonthDisplay").DisplayIndex = 3
 
             ' "comment" column
-            DataGridView1.Columns("comment").HeaderText = translateEntry("<comment>")
+            DataGridView1.Columns("comment").HeaderText = mMessages.translateEntry("<comment>")
             DataGridView1.Columns("comment").FillWeight = 100
             DataGridView1.Columns("comment").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView1.Columns("comment").ValueType = GetType(DataGridViewTextBoxColumn)
@@ -352,7 +352,7 @@ Partial Public Class f_Customer
             holidaySerializer.SerializeMe(m_HolidayClass)
         Catch ex As Exception
             ' The error is shown but not raised, so the save goes on without a holiday file.
-            MessageBox.Show(translateEntry("<Error while trying to serialize>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while trying to serialize>") & vbNewLine & ex.ToString)
         End Try
     End Sub
 
@@ -445,8 +445,8 @@ Partial Public Class f_Customer
 
             setCurrentContactListBox(m_currentContacts)
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error during save of new contactrecord>"))
-            MessageBox.Show(translateEntry("<Error during save of new contactrecord>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error during save of new contactrecord>"))
+            MessageBox.Show(mMessages.translateEntry("<Error during save of new contactrecord>"))
         End Try
 
         'clean
@@ -457,7 +457,7 @@ Partial Public Class f_Customer
     Private Sub Remove_Btn_Click(sender As Object, e As EventArgs) Handles Remove_Btn.Click
         'check if we have anything selected to remove
         If Not checkIfContactListItemSelected() Then
-            MessageBox.Show(translateEntry("<No item selected, synchronising error>"))
+            MessageBox.Show(mMessages.translateEntry("<No item selected, synchronising error>"))
             Exit Sub
         End If
 
@@ -476,13 +476,13 @@ Partial Public Class f_Customer
     Private Sub Save_Btn_Click(sender As Object, e As EventArgs) Handles Save_Btn.Click
         ' Only the name and the code are checked. Every other field may be empty.
         If Not m_isValidname Then
-            MessageBox.Show(translateEntry("<Invalid name>"))
+            MessageBox.Show(mMessages.translateEntry("<Invalid name>"))
             in_CompanyName.Focus()
             Exit Sub
         End If
 
         If Not m_isValidcode Then
-            MessageBox.Show(translateEntry("<Invalid code>"))
+            MessageBox.Show(mMessages.translateEntry("<Invalid code>"))
             in_Code.Focus()
             Exit Sub
         End If
@@ -549,8 +549,8 @@ Partial Public Class f_Customer
                                   )
 
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error during save of new customer>"))
-            MessageBox.Show(translateEntry("<Error during save of new customer>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error during save of new customer>"))
+            MessageBox.Show(mMessages.translateEntry("<Error during save of new customer>"))
         End Try
 
         Dim NextCustomerId As Long = 0
@@ -560,8 +560,8 @@ Partial Public Class f_Customer
             ' the customer row stays stored but nothing else is saved.
             NextCustomerId = CustomersTableAdapter.SelectLatestIdQuery()
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error during fetch of latest id>"))
-            MessageBox.Show(translateEntry("<Error during fetch of latest id>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error during fetch of latest id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error during fetch of latest id>"))
             Exit Sub
         End Try
 
@@ -579,8 +579,8 @@ Partial Public Class f_Customer
                                                 item.ContactType.Id
                                                 )
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while updating contacts>"))
-                    MessageBox.Show(translateEntry("<Error while updating contacts>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating contacts>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while updating contacts>"))
                     Exit Sub
                 End Try
             Next

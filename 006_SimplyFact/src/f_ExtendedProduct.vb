@@ -39,8 +39,8 @@ Partial Public Class f_ExtendedProduct
 
 #End Region
 
-    Private mLang As LanguageFile.LanguageFile = cGeneral.languagefile
-    Private mMessages As LanguageFile.LanguageFile = cGeneral.mMessages
+    Private mLang As languageFile = cGeneral.languagefile
+    Private mMessages As languageFile = cGeneral.mMessages
 
 
     Public Sub New()

@@ -78,8 +78,8 @@ Partial Public Class f_In_Invoice
     End Sub
 
 #Region "language"
-    Private mLang As cLanguage
-    Private mMessages As cMessages
+    Private mLang As languageFile
+    Private mMessages As languageFile
     Public Sub New()
 
         mLang = cGeneral.languagefile

@@ -12,8 +12,8 @@ Partial Public Class f_Offert
     Private m_changingFactor As Double = 1
     Private m_currentOffertId As Long = 0
     Private m_currencyFactor As Double = 1
-    Private mLang As cLanguage = cGeneral.languagefile
-    Private mMessages As cLanguage = cGeneral.mMessages
+    Private mLang As languageFile = cGeneral.languagefile
+    Private mMessages As languageFile = cGeneral.mMessages
 
 #End Region
 

@@ -44,8 +44,8 @@ Partial Public Class f_Order
     ''' </summary>
     Dim m_currentOrderId As Long = 0
 
-    Public mLang As cLanguage
-    Public mMessages As cLanguage
+    Public mLang As languageFile
+    Public mMessages As languageFile
 
     Dim sTempFN As String = System.IO.Path.GetRandomFileName
 

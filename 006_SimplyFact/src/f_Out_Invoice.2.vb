@@ -29,9 +29,9 @@ Partial Public Class f_Out_Invoice
                     m_CurrentCustomers.Add(New cTinyCustomer(currentTable.Rows(rowcount).Item("id"), currentTable.Rows(rowcount).Item("code")))
                     m_customerCodeList.Add((currentTable.Rows(rowcount).Item("code")))
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while loading current customers>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while loading current customers>"))
 
-                    MessageBox.Show(translateEntry("<Error while loading current customers>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while loading current customers>"))
                     ' Loading stops at the first failing row. Customers added before it remain in
                     ' the list.
                     Exit For
@@ -84,9 +84,9 @@ Partial Public Class f_Out_Invoice
             ' Bookyears are reloaded on every call, so the result reflects current data.
             Call loadCurrentBookyears()
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while loading current bookyears>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while loading current bookyears>"))
 
-            MessageBox.Show(translateEntry("<Error while loading current bookyears>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while loading current bookyears>"))
             Return Nothing
         End Try
         For Each thisBookyear As cBookyear In m_myCurrentBookyears
@@ -102,7 +102,7 @@ Partial Public Class f_Out_Invoice
         Try
             Return CLng(Out_InvoiceTableAdapter.SelectLatestFactIdByMinAndMaxDateQuery(whichBookyear.startDate, whichBookyear.endDate))
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while fetching min value>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching min value>"))
             MessageBox.Show(ex.ToString)
             ' Returns 0 on error, which the caller treats as no previous invoice.
             Return 0
@@ -157,7 +157,7 @@ Partial Public Class f_Out_Invoice
         End If
         ' A zero number is treated as failure, and the number field is left unchanged.
         If newId = 0 Then
-            MessageBox.Show(translateEntry("<Error while generating next invoice number>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while generating next invoice number>"))
             Return False
         End If
 
@@ -207,15 +207,15 @@ Partial Public Class f_Out_Invoice
     End Function
 
     Private Sub setSelectedCurrency()
-        Dim currentsymbol As String = translateEntry("<No default>")
+        Dim currentsymbol As String = mMessages.translateEntry("<No default>")
         If Currency_combo.SelectedIndex >= 0 Then
             Try
                 currentsymbol = CurrenciesTableAdapter.SelectSymbolByIdQuery(CLng(Currency_combo.SelectedValue))
                 ' A failure while converting prices also shows "No default" as the symbol.
                 Call changeTableToCurrency()
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<No default currency found>"))
-                currentsymbol = translateEntry("<No default>")
+                Main.err.appendError(ex, mMessages.translateEntry("<No default currency found>"))
+                currentsymbol = mMessages.translateEntry("<No default>")
             End Try
         End If
         Me.CurrentCurrency_label.Text = currentsymbol
@@ -238,8 +238,8 @@ Partial Public Class f_Out_Invoice
                 ' overwritten below.
                 currentCurrencyFactor = CurrenciesTableAdapter.SelectValueByIdQuery(m_previousCurrencyId)
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<Error while fetching previous currency value, values not corrected>"))
-                MessageBox.Show(translateEntry("<Error while fetching previous currency value, values not corrected>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching previous currency value, values not corrected>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while fetching previous currency value, values not corrected>"))
                 Exit Sub
             End Try
             ' A zero factor is replaced by 1 so that the divisions below never divide by zero.
@@ -250,8 +250,8 @@ Partial Public Class f_Out_Invoice
             Try
                 m_currencyFactor = CurrenciesTableAdapter.SelectValueByIdQuery(newCurrencyId)
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<Error while fetching currency value, values not corrected>"))
-                MessageBox.Show(translateEntry("<Error while fetching currency value, values not corrected>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching currency value, values not corrected>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while fetching currency value, values not corrected>"))
                 Exit Sub
             End Try
             If m_currencyFactor = 0.0R Then
@@ -264,7 +264,7 @@ Partial Public Class f_Out_Invoice
                 Try
                     amount = Out_CompleteProductsViewTableAdapter.SelectPriceOutByIdQuery(thisRow.Cells.Item("id").Value)
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Row current db value = 0>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Row current db value = 0>"))
                     amount = 0.0R
                 End Try
                 ' The price is always recomputed from the stored price, never from the grid value,
@@ -334,7 +334,7 @@ Partial Public Class f_Out_Invoice
                     ' There is one item per distinct rate, matched by exact Double equality. The
                     ' per-rate values are not rounded.
                     currentTaxRateItem = taxeList.Find( _
-                        Function(thisItem) thisItem.taxrate = currentTaxRate)
+                        Function(thisItem) thisItem.taxratename = currentTaxRate)
 
                     If currentTaxRateItem Is Nothing Then
                         taxeList.Add(New cTaxRateItem(currentTaxRate, OutTaxValue))
@@ -343,7 +343,7 @@ Partial Public Class f_Out_Invoice
                     End If
 
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while computing totals>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while computing totals>"))
                 End Try
             Next
             ' Rounding to 2 decimals is applied only to the totals, never per row.
@@ -369,9 +369,9 @@ Partial Public Class f_Out_Invoice
         Try
             m_changingFactor = CurrenciesTableAdapter.SelectValueByIdQuery(CLng(Currency_combo.SelectedValue))
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while fetching currency value, values not corrected>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching currency value, values not corrected>"))
 
-            MessageBox.Show(translateEntry("<Error while fetching currency value, values not corrected>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while fetching currency value, values not corrected>"))
             Exit Sub
         End Try
         ' A zero factor is replaced by 1 so that later multiplications keep their values.
@@ -389,7 +389,7 @@ Partial Public Class f_Out_Invoice
             firstStartDate = CDate(BookyearsTableAdapter.SelectFirstStartdateQuery)
             lastEndDate = CDate(BookyearsTableAdapter.SelectLastEnddateQuery)
         Catch ex As Exception
-            Main.err.appendError(Nothing, translateEntry("<No bookyear present>"))
+            Main.err.appendError(Nothing, mMessages.translateEntry("<No bookyear present>"))
 
             ' On failure the start date lies after the end date.
             firstStartDate = CDate("01/01/3000")
@@ -401,9 +401,9 @@ Partial Public Class f_Out_Invoice
         Try
             result = CLng(Out_InvoiceTableAdapter.SelectLatestInvNrWithoutBookyearQuery(firstStartDate, lastEndDate))
         Catch ex As Exception
-            Main.err.appendError(ex, translateEntry("<Error while fetching last invoice id or no current invoices found>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching last invoice id or no current invoices found>"))
 
-            MessageBox.Show(translateEntry("<Error while fetching last invoice id or no current invoices found>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while fetching last invoice id or no current invoices found>"))
         End Try
         Return result
     End Function
@@ -417,8 +417,8 @@ Partial Public Class f_Out_Invoice
             Try
                 whichCustomer.loadPropertiesById()
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<Error while loading customer properties>"))
-                MessageBox.Show(translateEntry("<Error while loading customer properties>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while loading customer properties>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while loading customer properties>"))
                 Exit Sub
             End Try
 
@@ -450,8 +450,8 @@ Partial Public Class f_Out_Invoice
                     End If
                 End If
             Catch ex As Exception
-                Main.err.appendError(ex, translateEntry("<Error while loading customer preferences>"))
-                MessageBox.Show(translateEntry("<Error while loading customer preferences>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while loading customer preferences>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while loading customer preferences>"))
             End Try
         Else
             Exit Sub
@@ -528,8 +528,8 @@ Partial Public Class f_Out_Invoice
                 Try
                     Out_ProductsTableAdapter.AddQuantityQuery(Math.Round(NewOutProd.quantity, 4), mc_lng(ProdRow.Cells("id").Value))
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while updating selected product quantity>"))
-                    MessageBox.Show(translateEntry("<Error while updating selected product quantity>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
                     Return False
                 End Try
                 existingRowFound = True
@@ -552,8 +552,8 @@ Partial Public Class f_Out_Invoice
                                                     NewOutProd.discount_amount, _
                                                     NewOutProd.discount_percent)
                 Catch ex As Exception
-                    Main.err.appendError(ex, translateEntry("<Error while adding product to current list>"))
-                    MessageBox.Show(translateEntry("<Error while adding product to current list>"))
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
                     Return False
                 End Try
         End Select

@@ -12,7 +12,7 @@ Partial Class f_Out_Invoice
             Out_ProductsTableAdapter.UpdateOutProdSpecs(Quantity_nud.Value, nud_out_PricePerPiece.Value, nud_out_TaxRate.Value, nud_out_discount_amount.Value, nud_out_discount_percent.Value, DataGridView1.SelectedRows(0).Cells("id").Value)   '22 feb 2011, added discount
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while trying to update outgoing product details>")
-            MessageBox.Show(translateEntry("<Error while trying to update outgoing product details>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while trying to update outgoing product details>"))
             errorUpdate()
             Exit Sub
         End Try
@@ -22,7 +22,7 @@ Partial Class f_Out_Invoice
             current_in_prod_id = DataGridView1.SelectedRows(0).Cells("InProd_id").Value
         Catch ex As Exception
             Main.err.appendError(ex, "<Error reading current selected in product id>")
-            MessageBox.Show(translateEntry("<Error reading current selected in product id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error reading current selected in product id>"))
             errorUpdate()
             Exit Sub
         End Try
@@ -62,7 +62,7 @@ Partial Class f_Out_Invoice
                 total_in_prod_quantity_linked_to_current_id = InProductsTableAdapter.SelectQuantityByIdQuery(current_in_prod_id)
             Catch ex As Exception
                 Main.err.appendError(ex, "<Error while trying to fetch current total incoming products with specific id>")
-                MessageBox.Show(translateEntry("<Error while trying to fetch current total incoming products with specific id>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while trying to fetch current total incoming products with specific id>"))
                 errorUpdate()
                 Exit Sub
             End Try
@@ -78,7 +78,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.AddQuantityQuery(1, existing_in_prod_with_serial_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing original in products quantity>")
-                        MessageBox.Show(translateEntry("<Error while changing original in products quantity>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing original in products quantity>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -86,7 +86,7 @@ Partial Class f_Out_Invoice
                         Out_ProductsTableAdapter.UpdateInprodidByIdQuery(existing_in_prod_with_serial_id, DataGridView1.SelectedRows(0).Cells("id").Value)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing in product id on out product>")
-                        MessageBox.Show(translateEntry("<Error while changing in product id on out product>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing in product id on out product>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -97,7 +97,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.DeleteByIdQuery(current_in_prod_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while deleting unused in product row>")
-                        MessageBox.Show(translateEntry("<Error while deleting unused in product row>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while deleting unused in product row>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -107,7 +107,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.UpdateSerialByIdQuery(in_serial_tb.Text, current_in_prod_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while updating serial>")
-                        MessageBox.Show(translateEntry("<Error while updating serial>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while updating serial>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -124,7 +124,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.AddQuantityQuery(1, existing_in_prod_with_serial_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing original in products quantity>")
-                        MessageBox.Show(translateEntry("<Error while changing original in products quantity>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing original in products quantity>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -132,7 +132,7 @@ Partial Class f_Out_Invoice
                         Out_ProductsTableAdapter.UpdateInprodidByIdQuery(existing_in_prod_with_serial_id, DataGridView1.SelectedRows(0).Cells("id").Value)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing in product id on out product>")
-                        MessageBox.Show(translateEntry("<Error while changing in product id on out product>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing in product id on out product>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -140,7 +140,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.DeleteByIdQuery(current_in_prod_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while deleting unused in product row>")
-                        MessageBox.Show(translateEntry("<Error while deleting unused in product row>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while deleting unused in product row>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -159,7 +159,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.AddQuantityQuery(-1, current_in_prod_id)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing original in products quantity>")
-                        MessageBox.Show(translateEntry("<Error while changing original in products quantity>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing original in products quantity>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -169,7 +169,7 @@ Partial Class f_Out_Invoice
                         InProductsTableAdapter.Insert(prd_in.prodid, prd_in.invid, 1, in_serial_tb.Text, prd_in.netprice, prd_in.intax, prd_in.remark, prd_in.manual) '20 feb 2011 added prd_in.remark
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while adding seperate in_product with serial>")
-                        MessageBox.Show(translateEntry("<Error while adding seperate in_product with serial>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while adding seperate in_product with serial>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -182,7 +182,7 @@ Partial Class f_Out_Invoice
                         total_new_in_prod_id = InProductsTableAdapter.SelectLatestIdQuery()
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while fetching last new id>")
-                        MessageBox.Show(translateEntry("<Error while fetching last new id>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while fetching last new id>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -190,7 +190,7 @@ Partial Class f_Out_Invoice
                         Out_ProductsTableAdapter.UpdateInprodidByIdQuery(total_new_in_prod_id, DataGridView1.SelectedRows(0).Cells("id").Value)
                     Catch ex As Exception
                         Main.err.appendError(ex, "<Error while changing in product id on out product>")
-                        MessageBox.Show(translateEntry("<Error while changing in product id on out product>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing in product id on out product>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -230,7 +230,7 @@ Partial Class f_Out_Invoice
             current_prod_id = DataGridView1.SelectedRows(0).Cells("Prod_id").Value
         Catch ex As Exception
             Main.err.appendError(ex, "<Error reading current selected product id>")
-            MessageBox.Show(translateEntry("<Error reading current selected product id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error reading current selected product id>"))
             errorUpdate()
             Exit Sub
         End Try
@@ -238,7 +238,7 @@ Partial Class f_Out_Invoice
             current_in_prod_id = DataGridView1.SelectedRows(0).Cells("InProd_id").Value
         Catch ex As Exception
             Main.err.appendError(ex, "<Error reading current selected in product id>")
-            MessageBox.Show(translateEntry("<Error reading current selected in product id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error reading current selected in product id>"))
             errorUpdate()
             Exit Sub
         End Try
@@ -246,7 +246,7 @@ Partial Class f_Out_Invoice
             current_out_prod_id = DataGridView1.SelectedRows(0).Cells("id").Value
         Catch ex As Exception
             Main.err.appendError(ex, "<Error reading current selected out product id>")
-            MessageBox.Show(translateEntry("<Error reading current selected out product id>"))
+            MessageBox.Show(mMessages.translateEntry("<Error reading current selected out product id>"))
             errorUpdate()
             Exit Sub
         End Try
@@ -257,7 +257,7 @@ Partial Class f_Out_Invoice
             Dim input_serial As String = "" 'Crucial
             ' Cancelling the box returns an empty string, and that empty string is stored as the
             ' serial of that piece.
-            input_serial = InputBox(translateEntry("<Please provide the serial number for this product>") & " (" & i & " of " & totalItems & ")", translateEntry("<New serial>"), translateEntry("<s/n>"))
+            input_serial = InputBox(mMessages.translateEntry("<Please provide the serial number for this product>") & " (" & i & " of " & totalItems & ")", mMessages.translateEntry("<New serial>"), mMessages.translateEntry("<s/n>"))
 
             Try
                 ' An insert failure is ignored here. The latest-id lookup below then returns
@@ -282,7 +282,7 @@ Partial Class f_Out_Invoice
                 Out_ProductsTableAdapter.Insert(m_currentOutInvoiceId, total_new_in_prod_id, 1, nud_out_PricePerPiece.Value, nud_out_TaxRate.Value, mc_str(DataGridView1.SelectedRows(0).Cells("remark").Value), mc_dec(DataGridView1.SelectedRows(0).Cells("OutProd_discount_amount").Value), mc_dec(DataGridView1.SelectedRows(0).Cells("OutProd_discount_percent").Value))
             Catch ex As Exception
                 Main.err.appendError(ex, "<Error while creating new product during serial split>")
-                MessageBox.Show(translateEntry("<Error while creating new product during serial split>") & vbNewLine & ex.ToString)
+                MessageBox.Show(mMessages.translateEntry("<Error while creating new product during serial split>") & vbNewLine & ex.ToString)
             End Try
         Next
 
@@ -292,14 +292,14 @@ Partial Class f_Out_Invoice
             InProductsTableAdapter.AddQuantityQuery(-totalItems, current_in_prod_id)
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while changing total available in products>")
-            MessageBox.Show(translateEntry("<Error while changing total available in products>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while changing total available in products>") & vbNewLine & ex.ToString)
         End Try
         Dim total_in_quantity_in_product As Double = 0
         Try
             total_in_quantity_in_product = InProductsTableAdapter.SelectQuantityByIdQuery(current_in_prod_id)
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while fetching total in products>")
-            MessageBox.Show(translateEntry("<Error while fetching total in products>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while fetching total in products>") & vbNewLine & ex.ToString)
         End Try
         'Delete this in product if after splitting there is nothing remaining
         If total_in_quantity_in_product = 0 Then
@@ -307,7 +307,7 @@ Partial Class f_Out_Invoice
                 InProductsTableAdapter.DeleteByIdQuery(current_in_prod_id)
             Catch ex As Exception
                 Main.err.appendError(ex, "<Error while deleting unused in product>")
-                MessageBox.Show(translateEntry("<Error while deleting unused in product>") & vbNewLine & ex.ToString)
+                MessageBox.Show(mMessages.translateEntry("<Error while deleting unused in product>") & vbNewLine & ex.ToString)
             End Try
         End If
         Dim total_out_quantity_linked_to_current_id As Double = 0
@@ -315,7 +315,7 @@ Partial Class f_Out_Invoice
             total_out_quantity_linked_to_current_id = Out_ProductsTableAdapter.CountQuantityByIdQuery(current_out_prod_id)
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while getting total out products by id>")
-            MessageBox.Show(translateEntry("<Error while getting total out products by id>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while getting total out products by id>") & vbNewLine & ex.ToString)
         End Try
         Dim new_total_out_quantity As Double = 0
         ' For example, an out line of 3.5 split into 3 pieces keeps 0.5, rounded to the configured
@@ -326,7 +326,7 @@ Partial Class f_Out_Invoice
             Out_ProductsTableAdapter.UpdateQuantityByIdQuery(new_total_out_quantity, current_out_prod_id)
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while changing out product quantity>")
-            MessageBox.Show(translateEntry("<Error while changing out product quantity>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while changing out product quantity>") & vbNewLine & ex.ToString)
         End Try
         Try
             ' Read again from the database so the delete check uses the stored quantity, not the
@@ -334,7 +334,7 @@ Partial Class f_Out_Invoice
             total_out_quantity_linked_to_current_id = Out_ProductsTableAdapter.CountQuantityByIdQuery(current_out_prod_id)
         Catch ex As Exception
             Main.err.appendError(ex, "<Error while getting total out products by id>")
-            MessageBox.Show(translateEntry("<Error while getting total out products by id>") & vbNewLine & ex.ToString)
+            MessageBox.Show(mMessages.translateEntry("<Error while getting total out products by id>") & vbNewLine & ex.ToString)
         End Try
         'Delete this out product if after splitting there is nothing remaining
         If total_out_quantity_linked_to_current_id = 0 Then
@@ -342,7 +342,7 @@ Partial Class f_Out_Invoice
                 Out_ProductsTableAdapter.DeleteByIdQuery(current_out_prod_id)
             Catch ex As Exception
                 Main.err.appendError(ex, "<Error while trying to remove unused out product row>")
-                MessageBox.Show(translateEntry("<Error while trying to remove unused out product row>") & vbNewLine & ex.ToString)
+                MessageBox.Show(mMessages.translateEntry("<Error while trying to remove unused out product row>") & vbNewLine & ex.ToString)
             End Try
         End If
         errorUpdate()
@@ -374,16 +374,16 @@ Partial Class f_Out_Invoice
                     Select Case currentInInvId
                         Case 0
                             ' Shown when the item was entered directly into stock.
-                            MessageBox.Show(translateEntry("<No related incoming invoice found, product was entered directly into stock>"))
+                            MessageBox.Show(mMessages.translateEntry("<No related incoming invoice found, product was entered directly into stock>"))
                         Case -1
-                            MessageBox.Show(translateEntry("<No related incoming invoice found, product was auto-created by a subscription>"))
+                            MessageBox.Show(mMessages.translateEntry("<No related incoming invoice found, product was auto-created by a subscription>"))
                         Case Else
-                            MessageBox.Show(translateEntry("<No related incoming invoice found, either product was entered directly into stock or product was auto-created with a subscription>") & vbNewLine & "Id = " & currentInInvId)
+                            MessageBox.Show(mMessages.translateEntry("<No related incoming invoice found, either product was entered directly into stock or product was auto-created with a subscription>") & vbNewLine & "Id = " & currentInInvId)
                     End Select
                 End If
             Catch ex As Exception
-                MessageBox.Show(translateEntry("<Error while trying to edit related incoming invoice>"))
-                Main.err.appendError(ex, translateEntry("<Error while trying to edit related incoming invoice>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while trying to edit related incoming invoice>"))
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to edit related incoming invoice>"))
             End Try
         Next
     End Sub
@@ -411,7 +411,7 @@ Partial Class f_Out_Invoice
             End While
         Catch ex As Exception
             ' Failures are logged only, with no message shown to the user.
-            Main.err.appendError(ex, translateEntry("<Error while opening default scan program>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while opening default scan program>"))
             Return
         End Try
         Return

@@ -57,8 +57,8 @@ Partial Public Class f_Out_Invoice
         mLang.LoadCaptions(Me)
     End Sub
     Private sTempFN As String = System.IO.Path.GetRandomFileName
-    Private mLang As cLanguage
-    Private mMessages As cMessages
+    Private mLang As languageFile
+    Private mMessages As languageFile
     'this is the object used by the form to change. If "Nothing" he's adding new.
     Private m_changingInvoice As cOut_Invoice
     Public Property changingInvoice() As cOut_Invoice

@@ -38,8 +38,8 @@ Partial Public Class f_Settings
     ''' These take the objects cGeneral holds when the form is constructed. If cGeneral is later
     ''' pointed at other objects, this form keeps the old ones.
     ''' </summary>
-    Private mLang As TemplateParser.clsLanguage = cGeneral.languagefile
-    Private mMessages As TemplateParser.clsMessages = cGeneral.mMessages
+    Private mLang As languageFile = cGeneral.languagefile
+    Private mMessages As languageFile = cGeneral.mMessages
 
     ''' <summary>
     ''' WithEvents lets handlers declared with Handles attach to these controls. Assigning a new

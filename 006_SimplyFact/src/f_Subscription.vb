@@ -42,9 +42,9 @@ Partial Public Class f_Subscription
     Friend WithEvents Label10 As System.Windows.Forms.Label
 
 #Region "SP"
-    Dim mLang As cLanguageScanner
-    Dim mMessages As cMessagelog
-    Dim m_subscriptionProductList As List(Of cSubscriptionProduct)
+    Dim mLang As languageFile
+    Dim mMessages As languageFile
+    Dim m_subscriptionProductList As List(Of cSubscription_Product)
     ''' <summary>
     ''' This stays 0 for a new subscription, and Load still fills the products view with this value.
     ''' </summary>

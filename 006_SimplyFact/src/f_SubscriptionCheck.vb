@@ -30,7 +30,7 @@ Public Class f_SubscriptionCheck
 
     Public Sub New()
 
-        mLang = languagefile
+        mLang = cGeneral.languagefile
         mMessages = cGeneral.mMessages
 
         ' This call is required by the Windows Form Designer.

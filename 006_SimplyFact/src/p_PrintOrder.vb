@@ -63,16 +63,16 @@ Public Class p_PrintOrder
         ' unbound.
         Dim lijst() As s_cPrintOrderItem = New s_cPrintOrderItem() {}
         Select Case m_FObject
-            Case typeOfDoc.OutgoingInvoice
+            Case typeOfDoc.outgoing
                 Try
                     Dim deserializer As mc_serializer = New mc_serializer("PrintOrderItems_outgoing")
                     lijst = deserializer.deSerializeToPrintOrder
                 Catch ex As Exception
                     MessageBox.Show("error while trying to deserialize" & vbNewLine & ex.ToString)
                 End Try
-            Case typeOfDoc.IncomingInvoice
+            Case typeOfDoc.incoming
             Case typeOfDoc.Creditnote
-            Case typeOfDoc.Delivernote
+            Case typeOfDoc.deliverynote
             Case typeOfDoc.Offert
             Case typeOfDoc.Order
 
@@ -96,7 +96,7 @@ Public Class p_PrintOrder
     Private Sub loadObjectPossibilities()
         With posList
             Select Case m_FObject
-                Case typeOfDoc.OutgoingInvoice
+                Case typeOfDoc.outgoing
                     .Add(New cListItem(mMessages.translateEntry("<docId>"), "inv_id"))
                     .Add(New cListItem(mMessages.translateEntry("<docNr>"), "inv_nr"))
                     .Add(New cListItem(mMessages.translateEntry("<docDate>"), "inv_date"))
@@ -118,9 +118,9 @@ Public Class p_PrintOrder
                     .Add(New cListItem(mMessages.translateEntry("<custDelStreet>"), "del_adress_street"))
                     .Add(New cListItem(mMessages.translateEntry("<custDelZip>"), "del_adress_zip"))
                     .Add(New cListItem(mMessages.translateEntry("<custDelCountry>"), "del_adress_country"))
-                Case typeOfDoc.IncomingInvoice
+                Case typeOfDoc.incoming
                 Case typeOfDoc.Creditnote
-                Case typeOfDoc.Delivernote
+                Case typeOfDoc.deliverynote
                 Case typeOfDoc.Offert
                 Case typeOfDoc.Order
 
@@ -174,7 +174,7 @@ Public Class p_PrintOrder
         Dim queryString As String = ""
         Dim queryString1 As String = ""
         Select Case m_FObject
-            Case typeOfDoc.OutgoingInvoice
+            Case typeOfDoc.outgoing
                 Dim i As Integer = 0
                 ' Builds "column direction" pairs joined by commas, for example "inv_date
                 ' Descending,payed Ascending". The first pair has no leading comma.
@@ -186,9 +186,9 @@ Public Class p_PrintOrder
                         queryString = queryString & "," & actItem.myNameValue & " " & actItem.myValueValue
                     End If
                 Next
-            Case typeOfDoc.IncomingInvoice
+            Case typeOfDoc.incoming
             Case typeOfDoc.Creditnote
-            Case typeOfDoc.Delivernote
+            Case typeOfDoc.deliverynote
             Case typeOfDoc.Offert
             Case typeOfDoc.Order
 
@@ -212,11 +212,11 @@ Public Class p_PrintOrder
         ' The listed non-outgoing types leave the setting as it is. Only a type not listed here
         ' clears the outgoing-invoice setting.
         Select Case m_FObject
-            Case typeOfDoc.OutgoingInvoice
+            Case typeOfDoc.outgoing
                 My.Settings.SortOrderQueryOutgoingInvoices = queryString
-            Case typeOfDoc.IncomingInvoice
+            Case typeOfDoc.incoming
             Case typeOfDoc.Creditnote
-            Case typeOfDoc.Delivernote
+            Case typeOfDoc.deliverynote
             Case typeOfDoc.Offert
             Case typeOfDoc.Order
             Case Else
@@ -231,8 +231,8 @@ Public Class p_PrintOrder
         myHash.Add("Descending", "DESC")
         myHash.Add("Nothing", Nothing)
         Select Case m_FObject
-            Case typeOfDoc.IncomingInvoice
-            Case typeOfDoc.OutgoingInvoice
+            Case typeOfDoc.incoming
+            Case typeOfDoc.outgoing
                 myHash.Add("docId", "outinv_id")
                 myHash.Add("docNr", "outinv_invoice_nr")
                 myHash.Add("docDate", "outinv_invoice_date")
@@ -261,7 +261,7 @@ Public Class p_PrintOrder
                 myHash.Add("custDelCountry", "outinv_cust_del_adressCountryName")
             Case typeOfDoc.Offert
             Case typeOfDoc.Order
-            Case typeOfDoc.Delivernote
+            Case typeOfDoc.deliverynote
             Case typeOfDoc.Creditnote
             Case typeOfDoc.WorkFiche
         End Select
@@ -314,13 +314,13 @@ Public Class p_PrintOrder
     Delegate Sub SetTitleTextInvoke(ByVal typed As typeOfDoc)
     Public Sub SetTitleText(ByVal typed As typeOfDoc)
         Select Case typed
-            Case typeOfDoc.OutgoingInvoice
+            Case typeOfDoc.outgoing
                 Me.DocTypeLabel.Text = mMessages.translateEntry("<Outgoing invoice>")
-            Case typeOfDoc.IncomingInvoice
+            Case typeOfDoc.incoming
                 Me.DocTypeLabel.Text = mMessages.translateEntry("<Incoming invoice>")
             Case typeOfDoc.Creditnote
                 Me.DocTypeLabel.Text = mMessages.translateEntry("<Creditnote>")
-            Case typeOfDoc.Delivernote
+            Case typeOfDoc.deliverynote
                 Me.DocTypeLabel.Text = mMessages.translateEntry("<Delivernote>")
             Case typeOfDoc.Offert
                 Me.DocTypeLabel.Text = mMessages.translateEntry("<Offert>")

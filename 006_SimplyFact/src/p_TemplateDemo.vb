@@ -36,19 +36,19 @@ Public Class p_TemplateDemo
         ' Document types not listed add no prefix, so the file is looked up as samples\ plus the
         ' template name.
         Select Case m_myDocType
-            Case typeOfDoc.factuurUit
+            Case typeOfDoc.outgoing
                 m_assignedDir += "out_"
-            Case typeOfDoc.factuurIn
+            Case typeOfDoc.incoming
                 m_assignedDir += "in_"
-            Case typeOfDoc.creditNota
+            Case typeOfDoc.creditnote
                 m_assignedDir += "credit_"
-            Case typeOfDoc.leveringsBon
+            Case typeOfDoc.deliverynote
                 m_assignedDir += "delnote_"
-            Case typeOfDoc.offerte
+            Case typeOfDoc.offert
                 m_assignedDir += "offert_"
-            Case typeOfDoc.bestelbon
+            Case typeOfDoc.order
                 m_assignedDir += "order_"
-            Case typeOfDoc.werkFiche
+            Case typeOfDoc.workfiche
                 m_assignedDir += "workfiche_"
         End Select
 

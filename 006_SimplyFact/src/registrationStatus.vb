@@ -9,5 +9,9 @@ Public Enum registrationStatus
     invalidhash
     illegal
     expired
+    ' The names Main.extendedCheckRegInfo gives the same states.
+    corruptSubkey = invalidhash
+    notActivated = unregistered
+    corruptRegistrationError = illegal
 
 End Enum

@@ -79,7 +79,7 @@ Partial Public Class template_Default
             HeadCellCountry.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellCountry, New System.Drawing.Point(3, 0))
             'row2
-            Dim HeadCellVAT As New Cell(New Phrase(translateEntry("<Vat>") & " : " & m_myFactObject.VatNr, m_Css.tSmall))
+            Dim HeadCellVAT As New Cell(New Phrase(mMessages.translateEntry("<Vat>") & " : " & m_myFactObject.VatNr, m_Css.tSmall))
             HeadCellVAT.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellVAT, New System.Drawing.Point(0, 1))
 
@@ -87,10 +87,10 @@ Partial Public Class template_Default
             HeadCell_empty1.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCell_empty1, New System.Drawing.Point(1, 1))
 
-            Dim HeadCellTel As New Cell(New Phrase(translateEntry("<Tel>") & " : " & m_myFactObject.telNr, m_Css.tSmall))
+            Dim HeadCellTel As New Cell(New Phrase(mMessages.translateEntry("<Tel>") & " : " & m_myFactObject.telNr, m_Css.tSmall))
             HeadCellTel.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellTel, New System.Drawing.Point(2, 1))
-            Dim HeadCellFax As New Cell(New Phrase(translateEntry("<Fax>") & " : " & m_myFactObject.faxNr, m_Css.tSmall))
+            Dim HeadCellFax As New Cell(New Phrase(mMessages.translateEntry("<Fax>") & " : " & m_myFactObject.faxNr, m_Css.tSmall))
             HeadCellFax.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellFax, New System.Drawing.Point(3, 1))
 
@@ -101,10 +101,10 @@ Partial Public Class template_Default
             Dim HeadCellBankAccount As New Cell(New Phrase(m_myFactObject.bankAccount, m_Css.tSmall))
             HeadCellBankAccount.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellBankAccount, New System.Drawing.Point(1, 2))
-            Dim HeadCellBankBic As New Cell(New Phrase(translateEntry("<BIC>") & " : " & m_myFactObject.bankBank.bic, m_Css.tSmall))
+            Dim HeadCellBankBic As New Cell(New Phrase(mMessages.translateEntry("<BIC>") & " : " & m_myFactObject.bankBank.bic, m_Css.tSmall))
             HeadCellBankBic.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellBankBic, New System.Drawing.Point(2, 2))
-            Dim HeadCellIban As New Cell(New Phrase(translateEntry("<Iban>") & " : " & m_myFactObject.bankIban, m_Css.tSmall))
+            Dim HeadCellIban As New Cell(New Phrase(mMessages.translateEntry("<Iban>") & " : " & m_myFactObject.bankIban, m_Css.tSmall))
             HeadCellIban.Border = Rectangle.NO_BORDER
             tbl_Header1.AddCell(HeadCellIban, New System.Drawing.Point(3, 2))
             'row4
@@ -133,19 +133,19 @@ Partial Public Class template_Default
             tbl_Header2.Border = iTextSharp.text.Rectangle.NO_BORDER
             'row1
 
-            Dim HeadCell_CreditDate As New Cell(New Phrase(translateEntry("<Credit note date>") & " : " & m_myFactObject.creditnote.creditnote_date, m_Css.tMediumBold))
+            Dim HeadCell_CreditDate As New Cell(New Phrase(mMessages.translateEntry("<Credit note date>") & " : " & m_myFactObject.creditnote.creditnote_date, m_Css.tMediumBold))
             HeadCell_CreditDate.Border = Rectangle.NO_BORDER
             tbl_Header2.AddCell(HeadCell_CreditDate, New System.Drawing.Point(0, 0))
 
-            Dim HeadCell_idDate As New Cell(New Phrase(translateEntry("<Customer>") & " : " & m_myFactObject.creditnote.completeCustomer.id, m_Css.tMediumBold))
+            Dim HeadCell_idDate As New Cell(New Phrase(mMessages.translateEntry("<Customer>") & " : " & m_myFactObject.creditnote.completeCustomer.id, m_Css.tMediumBold))
             HeadCell_idDate.Border = Rectangle.NO_BORDER
             tbl_Header2.AddCell(HeadCell_idDate, New System.Drawing.Point(1, 0))
-            Dim HeadCell_vatDate As New Cell(New Phrase(translateEntry("<Vat>") & " : " & m_myFactObject.creditnote.completeCustomer.vat, m_Css.tMediumBold))
+            Dim HeadCell_vatDate As New Cell(New Phrase(mMessages.translateEntry("<Vat>") & " : " & m_myFactObject.creditnote.completeCustomer.vat, m_Css.tMediumBold))
             HeadCell_vatDate.Border = Rectangle.NO_BORDER
             tbl_Header2.AddCell(HeadCell_vatDate, New System.Drawing.Point(2, 0))
             ' The credit note number goes in row 3 of column 0, below date, customer id and VAT,
             ' in the largest font.
-            Dim HeadCell_invoiceDate As New Cell(New Phrase(translateEntry("<Credit note nr>") & " : " & m_myFactObject.creditnote.creditnote_nr, m_Css.tBigBold))
+            Dim HeadCell_invoiceDate As New Cell(New Phrase(mMessages.translateEntry("<Credit note nr>") & " : " & m_myFactObject.creditnote.creditnote_nr, m_Css.tBigBold))
             HeadCell_invoiceDate.Border = Rectangle.NO_BORDER
             tbl_Header2.AddCell(HeadCell_invoiceDate, New System.Drawing.Point(3, 0))
             'row2
@@ -183,22 +183,22 @@ Partial Public Class template_Default
             tbl_Details.Widths = widths
 
             ' The trailing line break and space make each heading two lines tall.
-            Dim DetailsCell_code As New Cell(New Phrase(translateEntry("<Article>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_code As New Cell(New Phrase(mMessages.translateEntry("<Article>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_code.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_code, New System.Drawing.Point(0, 0))
-            Dim DetailsCell_quantity As New Cell(New Phrase(translateEntry("<#>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_quantity As New Cell(New Phrase(mMessages.translateEntry("<#>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_quantity.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_quantity, New System.Drawing.Point(0, 1))
-            Dim DetailsCell_description As New Cell(New Phrase(translateEntry("<Description>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_description As New Cell(New Phrase(mMessages.translateEntry("<Description>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_description.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_description, New System.Drawing.Point(0, 2))
-            Dim DetailsCell_unitPrice As New Cell(New Phrase(translateEntry("<Price>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_unitPrice As New Cell(New Phrase(mMessages.translateEntry("<Price>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_unitPrice.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_unitPrice, New System.Drawing.Point(0, 3))
-            Dim DetailsCell_vat As New Cell(New Phrase(translateEntry("<Vat>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_vat As New Cell(New Phrase(mMessages.translateEntry("<Vat>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_vat.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_vat, New System.Drawing.Point(0, 4))
-            Dim DetailsCell_totalPrice As New Cell(New Phrase(translateEntry("<Total>") & " : " & vbNewLine & " ", m_Css.tSmall))
+            Dim DetailsCell_totalPrice As New Cell(New Phrase(mMessages.translateEntry("<Total>") & " : " & vbNewLine & " ", m_Css.tSmall))
             DetailsCell_totalPrice.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             tbl_Details.AddCell(DetailsCell_totalPrice, New System.Drawing.Point(0, 5))
             whichDoc.Add(tbl_Details)
@@ -275,7 +275,7 @@ Partial Public Class template_Default
             TotalCell_empty3.Border = iTextSharp.text.Rectangle.NO_BORDER
             tbl_Total.AddCell(TotalCell_empty3, New System.Drawing.Point(3, 0))
 
-            Dim TotalCell_TotNetPrice As New Cell(New Phrase(translateEntry("<Total net>") & " : ", m_Css.tMediumBold))
+            Dim TotalCell_TotNetPrice As New Cell(New Phrase(mMessages.translateEntry("<Total net>") & " : ", m_Css.tMediumBold))
             TotalCell_TotNetPrice.Border = iTextSharp.text.Rectangle.NO_BORDER
             TotalCell_TotNetPrice.HorizontalAlignment = Element.ALIGN_RIGHT
             tbl_Total.AddCell(TotalCell_TotNetPrice, New System.Drawing.Point(0, 1))
@@ -286,7 +286,7 @@ Partial Public Class template_Default
             ' discounts they move to rows 3, 4 and 5.
             Dim empty_column As Integer = 1
             If m_myFactObject.creditnote.amount_discount > 0.0 Then
-                Dim TotalCell_Discount_amount As New Cell(New Phrase(translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
+                Dim TotalCell_Discount_amount As New Cell(New Phrase(mMessages.translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
                 TotalCell_Discount_amount.Border = iTextSharp.text.Rectangle.NO_BORDER
                 TotalCell_Discount_amount.HorizontalAlignment = Element.ALIGN_RIGHT
                 tbl_Total.AddCell(TotalCell_Discount_amount, New System.Drawing.Point(empty_column, 1))
@@ -294,14 +294,14 @@ Partial Public Class template_Default
             End If
 
             If m_myFactObject.creditnote.percent_discount > 0 Then
-                Dim TotalCell_Discount_percent As New Cell(New Phrase(translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
+                Dim TotalCell_Discount_percent As New Cell(New Phrase(mMessages.translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
                 TotalCell_Discount_percent.Border = iTextSharp.text.Rectangle.NO_BORDER
                 TotalCell_Discount_percent.HorizontalAlignment = Element.ALIGN_RIGHT
                 tbl_Total.AddCell(TotalCell_Discount_percent, New System.Drawing.Point(empty_column, 1))
                 empty_column += 1
             End If
 
-            Dim TotalCell_TotVAT As New Cell(New Phrase(translateEntry("<Total vat>") & " : ", m_Css.tMediumBold))
+            Dim TotalCell_TotVAT As New Cell(New Phrase(mMessages.translateEntry("<Total vat>") & " : ", m_Css.tMediumBold))
             TotalCell_TotVAT.Border = iTextSharp.text.Rectangle.NO_BORDER
             TotalCell_TotVAT.HorizontalAlignment = Element.ALIGN_RIGHT
             tbl_Total.AddCell(TotalCell_TotVAT, New System.Drawing.Point(empty_column, 1))
@@ -309,7 +309,7 @@ Partial Public Class template_Default
             TotalCell_Sigmax.Border = iTextSharp.text.Rectangle.NO_BORDER
             TotalCell_Sigmax.HorizontalAlignment = Element.ALIGN_RIGHT
             tbl_Total.AddCell(TotalCell_Sigmax, New System.Drawing.Point(empty_column + 1, 1))
-            Dim TotalCell_TotPrice As New Cell(New Phrase(translateEntry("<Total>") & " : ", m_Css.tMediumBold))
+            Dim TotalCell_TotPrice As New Cell(New Phrase(mMessages.translateEntry("<Total>") & " : ", m_Css.tMediumBold))
             TotalCell_TotPrice.Border = iTextSharp.text.Rectangle.NO_BORDER
             TotalCell_TotPrice.HorizontalAlignment = Element.ALIGN_RIGHT
             tbl_Total.AddCell(TotalCell_TotPrice, New System.Drawing.Point(empty_column + 2, 1))
@@ -386,7 +386,7 @@ Partial Public Class template_Default
             If m_myFactObject.creditnote.useRemark = True Then
                 Dim remarkPar As New Paragraph
                 remarkPar.Alignment = 1
-                Dim remarkTitle As New Chunk(translateEntry("<Remark>"), m_Css.tMediumBold)
+                Dim remarkTitle As New Chunk(mMessages.translateEntry("<Remark>"), m_Css.tMediumBold)
                 remarkPar.Add(remarkTitle)
 
                 Dim remarkPar2 As New Paragraph
@@ -406,11 +406,11 @@ Partial Public Class template_Default
             ' Only DocumentException and IOException are caught. They are logged and shown, and
             ' the document is still closed after them. Any other exception leaves the method
             ' before Close runs.
-            Main.err.appendError(ex, translateEntry("<Template document exception>"))
+            Main.err.appendError(ex, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(ex.Message)
 
         Catch ioEx As IOException
-            Main.err.appendError(ioEx, translateEntry("<Template I/O exception>"))
+            Main.err.appendError(ioEx, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ioEx.Message)
         End Try
         ' This sits after the Try, so it also runs after a caught error.

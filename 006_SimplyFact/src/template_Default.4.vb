@@ -91,7 +91,7 @@ Partial Public Class template_Default
             adminHeader_AdresStreet.HorizontalAlignment = Element.ALIGN_LEFT
             adminHeader.AddCell(adminHeader_AdresStreet, New Point(2, 0))
 
-            Dim adminHeader_AdressStreetTel As New iTextSharp.text.Cell(New Phrase(translateEntry("<Tel>") & ": " & m_myFactObject.telNr, m_Css.tSmallGrey))
+            Dim adminHeader_AdressStreetTel As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Tel>") & ": " & m_myFactObject.telNr, m_Css.tSmallGrey))
             adminHeader_AdressStreetTel.Border = 0
             adminHeader_AdressStreetTel.HorizontalAlignment = Element.ALIGN_LEFT
             adminHeader_AdressStreetTel.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -112,7 +112,7 @@ Partial Public Class template_Default
             adminHeader.AddCell(adminHeader_BankAccount, New Point(6, 0))
 
             ' vat
-            Dim adminHeader_VAT As New iTextSharp.text.Cell(New Phrase(translateEntry("<VAT>") & ": " & m_myFactObject.VatNr, m_Css.tMedium))
+            Dim adminHeader_VAT As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<VAT>") & ": " & m_myFactObject.VatNr, m_Css.tMedium))
             adminHeader_VAT.Border = 0
             adminHeader_VAT.HorizontalAlignment = Element.ALIGN_LEFT
             adminHeader.AddCell(adminHeader_VAT, New Point(7, 0))
@@ -121,7 +121,7 @@ Partial Public Class template_Default
             If My.Settings.myInvoiceMentionRpr Then
                 ' Row 8 shows the RPR label with the seller's city when the setting is on, and a
                 ' dotted placeholder otherwise. Either way, row 8 of the first column is filled.
-                Dim adminHeader_RPR As New iTextSharp.text.Cell(New Phrase(translateEntry("<RPR>") & ": " & m_myFactObject.adressCity, m_Css.tMedium))
+                Dim adminHeader_RPR As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<RPR>") & ": " & m_myFactObject.adressCity, m_Css.tMedium))
                 adminHeader_RPR.Border = 0
                 adminHeader_RPR.HorizontalAlignment = Element.ALIGN_LEFT
                 adminHeader.AddCell(adminHeader_RPR, New Point(8, 0))
@@ -185,7 +185,7 @@ Partial Public Class template_Default
 
 
             'Type of Doc
-            Dim adminHeader_InvoiceHeader As New iTextSharp.text.Cell(New Phrase(translateEntry("<Invoice>").ToUpper, m_Css.tSixteenBold))
+            Dim adminHeader_InvoiceHeader As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Invoice>").ToUpper, m_Css.tSixteenBold))
             ' Row 0 of the wide right column, above the customer box.
             adminHeader_InvoiceHeader.Border = 0
             adminHeader_InvoiceHeader.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -261,7 +261,7 @@ Partial Public Class template_Default
             extraInfoTable.Widths = extraInfoWidths
 
             'headers
-            Dim headerExpirationadminHeader As New iTextSharp.text.Cell(New Phrase(translateEntry("<Expiration date>"), m_Css.tTenBold))
+            Dim headerExpirationadminHeader As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Expiration date>"), m_Css.tTenBold))
             headerExpirationadminHeader.Leading = 8
             headerExpirationadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerExpirationadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -274,7 +274,7 @@ Partial Public Class template_Default
             headerExpirationText.VerticalAlignment = Element.ALIGN_MIDDLE
             extraInfoTable.AddCell(headerExpirationText, New Point(1, 0))
 
-            Dim headerVATadminHeader As New iTextSharp.text.Cell(New Phrase(translateEntry("<Vat>"), m_Css.tTenBold))
+            Dim headerVATadminHeader As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Vat>"), m_Css.tTenBold))
             headerVATadminHeader.Leading = 8
             headerVATadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerVATadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -287,7 +287,7 @@ Partial Public Class template_Default
             headerVATText.VerticalAlignment = Element.ALIGN_MIDDLE
             extraInfoTable.AddCell(headerVATText, New Point(1, 1))
 
-            Dim headerCustomeradminHeader As New iTextSharp.text.Cell(New Phrase(translateEntry("<Customer>"), m_Css.tTenBold))
+            Dim headerCustomeradminHeader As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Customer>"), m_Css.tTenBold))
             headerCustomeradminHeader.Leading = 8
             headerCustomeradminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerCustomeradminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -300,7 +300,7 @@ Partial Public Class template_Default
             headerCustomerText.VerticalAlignment = Element.ALIGN_MIDDLE
             extraInfoTable.AddCell(headerCustomerText, New Point(1, 2))
 
-            Dim headerDateadminHeader As New iTextSharp.text.Cell(New Phrase(translateEntry("<Date>"), m_Css.tTenBold))
+            Dim headerDateadminHeader As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Date>"), m_Css.tTenBold))
             headerDateadminHeader.Leading = 8
             headerDateadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerDateadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -313,7 +313,7 @@ Partial Public Class template_Default
             headerDateText.VerticalAlignment = Element.ALIGN_MIDDLE
             extraInfoTable.AddCell(headerDateText, New Point(1, 3))
 
-            Dim headerInvoiceNrEntry As New iTextSharp.text.Cell(New Phrase(translateEntry("<Invoice nr>"), m_Css.tTenBold))
+            Dim headerInvoiceNrEntry As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Invoice nr>"), m_Css.tTenBold))
             headerInvoiceNrEntry.Leading = 8
             headerInvoiceNrEntry.HorizontalAlignment = Element.ALIGN_CENTER
             headerInvoiceNrEntry.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -381,7 +381,7 @@ Partial Public Class template_Default
 
             'Header Table
             '---------------------------------------------
-            headerCellProd = New iTextSharp.text.Cell(New Phrase(translateEntry("<Description>").ToUpper, m_Css.tTenBold))
+            headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Description>").ToUpper, m_Css.tTenBold))
             ' Spans columns 0 and 1, so the next header cell goes to column 2.
             headerCellProd.Colspan = 2
             headerCellProd.Leading = 8
@@ -389,19 +389,19 @@ Partial Public Class template_Default
             headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             TableOfProds.AddCell(headerCellProd, New Point(0, 0))
 
-            headerCellProd = New iTextSharp.text.Cell(New Phrase(translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
+            headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
             headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             TableOfProds.AddCell(headerCellProd, New Point(0, 2))
 
-            headerCellProd = New iTextSharp.text.Cell(New Phrase(translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
+            headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
             headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             TableOfProds.AddCell(headerCellProd, New Point(0, 3))
 
-            headerCellProd = New iTextSharp.text.Cell(New Phrase(translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
+            headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
             headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
@@ -544,7 +544,7 @@ Partial Public Class template_Default
             TableOfProds.AddCell(headerCellProdRest, New Point(currentlineIntable + 1, 4))
 
             'payment condition terms
-            Dim CellCondTerms As New iTextSharp.text.Cell(New Phrase(" " & translateEntry("<Payment terms : >") & " " & m_myFactObject.out_Invoice.paymenttype.Name, m_Css.tSmallBold))
+            Dim CellCondTerms As New iTextSharp.text.Cell(New Phrase(" " & mMessages.translateEntry("<Payment terms : >") & " " & m_myFactObject.out_Invoice.paymenttype.Name, m_Css.tSmallBold))
             CellCondTerms.Colspan = 2
             CellCondTerms.Leading = 8
             CellCondTerms.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -562,7 +562,7 @@ Partial Public Class template_Default
                 ' With payment, the spacer lands at the old +4 instead of +3.
                 currentlineIntable += 1
 
-                Dim cellpayed As New iTextSharp.text.Cell(New Phrase(" " & translateEntry("<Invoice payed : >") & " " & m_myFactObject.out_Invoice.paydate, m_Css.tSmallBold))
+                Dim cellpayed As New iTextSharp.text.Cell(New Phrase(" " & mMessages.translateEntry("<Invoice payed : >") & " " & m_myFactObject.out_Invoice.paydate, m_Css.tSmallBold))
                 cellpayed.Colspan = 2
                 cellpayed.Leading = 8
                 cellpayed.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -613,7 +613,7 @@ Partial Public Class template_Default
 
 
             'first table
-            Dim subCell As New Cell(New Phrase(translateEntry("<Subtotal>").ToUpper & " ", m_Css.tTen))
+            Dim subCell As New Cell(New Phrase(mMessages.translateEntry("<Subtotal>").ToUpper & " ", m_Css.tTen))
             subCell.Leading = 8
             subCell.HorizontalAlignment = Element.ALIGN_RIGHT
             subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -636,7 +636,7 @@ Partial Public Class template_Default
                 TableSummary.AddCell(headercellSummary, New Point(1, 0))
                 TableSummary.AddCell(headercellSummary, New Point(1, 1))
 
-                subCell = New Cell(New Phrase(translateEntry("<Discount>").ToUpper & " ", m_Css.tTen))
+                subCell = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " ", m_Css.tTen))
                 subCell.Leading = 8
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -660,7 +660,7 @@ Partial Public Class template_Default
 
                 ' The percentage is concatenated as a Double in the current culture's format, so
                 ' 7.5 may print as "7,5".
-                subCell = New Cell(New Phrase(translateEntry("<Discount>").ToUpper & " (" & CDbl(m_myFactObject.out_Invoice.percent_discount) & "%) ", m_Css.tTen))
+                subCell = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " (" & CDbl(m_myFactObject.out_Invoice.percent_discount) & "%) ", m_Css.tTen))
                 subCell.Leading = 8
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -685,7 +685,7 @@ Partial Public Class template_Default
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify, 0))
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify, 1))
 
-                subCell = New Cell(New Phrase(translateEntry("<Total>").ToUpper & " ", m_Css.tTen))
+                subCell = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tTen))
                 subCell.Leading = 8
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -717,7 +717,7 @@ Partial Public Class template_Default
 
             TableSummary.AddCell(headercellSummary, New Point(currentRowToModify, 1))
 
-            subCell = New Cell(New Phrase(translateEntry("<Tax>").ToUpper & " (" & m_myFactObject.out_Invoice.InvoiceAverageVat & "%) ", m_Css.tTen))
+            subCell = New Cell(New Phrase(mMessages.translateEntry("<Tax>").ToUpper & " (" & m_myFactObject.out_Invoice.InvoiceAverageVat & "%) ", m_Css.tTen))
             subCell.Leading = 8
             subCell.HorizontalAlignment = Element.ALIGN_RIGHT
             subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -740,7 +740,7 @@ Partial Public Class template_Default
             If m_myFactObject.printDuplex Then
                 ' The conditions note sits beside the grand total and appears only for duplex
                 ' printing.
-                Dim condText As New Cell(New Phrase(translateEntry("<General conditions printed on backside>"), m_Css.tSmall))
+                Dim condText As New Cell(New Phrase(mMessages.translateEntry("<General conditions printed on backside>"), m_Css.tSmall))
                 condText.Leading = 8
                 condText.HorizontalAlignment = Element.ALIGN_LEFT
                 condText.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -754,7 +754,7 @@ Partial Public Class template_Default
 
             'add total of invoices!!!
             'total of total with votes
-            subCell = New Cell(New Phrase(translateEntry("<Total>").ToUpper & " ", m_Css.tElevenBold))
+            subCell = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tElevenBold))
             ' Leading 12 matches the 11-point bold font used for the grand total.
             subCell.Leading = 12
             subCell.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -787,7 +787,7 @@ Partial Public Class template_Default
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify + 4, 0))
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify + 4, 1))
 
-                subCell = New Cell(New Phrase(translateEntry("<Prepaid>").ToUpper & " ", m_Css.tTen))
+                subCell = New Cell(New Phrase(mMessages.translateEntry("<Prepaid>").ToUpper & " ", m_Css.tTen))
                 subCell.Leading = 8
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -809,7 +809,7 @@ Partial Public Class template_Default
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify + 6, 0))
                 TableSummary.AddCell(headercellSummary, New Point(currentRowToModify + 6, 1))
 
-                subCell = New Cell(New Phrase(translateEntry("<To pay>").ToUpper & " ", m_Css.tElevenBold))
+                subCell = New Cell(New Phrase(mMessages.translateEntry("<To pay>").ToUpper & " ", m_Css.tElevenBold))
                 subCell.Leading = 12
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.Border = iTextSharp.text.Rectangle.NO_BORDER
@@ -845,7 +845,7 @@ Partial Public Class template_Default
 
                 Dim pr7 As New Paragraph
                 pr7.Alignment = Element.ALIGN_CENTER
-                Dim chRemTitle As New Chunk(translateEntry("<Remark>"), m_Css.tMediumBold)
+                Dim chRemTitle As New Chunk(mMessages.translateEntry("<Remark>"), m_Css.tMediumBold)
                 pr7.Add(chRemTitle)
 
                 Dim pr8 As New Paragraph
@@ -872,13 +872,13 @@ Partial Public Class template_Default
         Catch dex As iTextSharp.text.DocumentException
             ' Logged and shown to the user, then execution continues after End Try, so the
             ' document is closed with the content added before the failure.
-            Main.err.appendError(dex, translateEntry("<Template document exception>"))
+            Main.err.appendError(dex, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(dex.Message)
         Catch ioex As System.IO.IOException
-            Main.err.appendError(ioex, translateEntry("<Template I/O exception>"))
+            Main.err.appendError(ioex, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ioex.Message)
         Catch nullex As System.NullReferenceException
-            Main.err.appendError(nullex, translateEntry("<Template null reference exception>"))
+            Main.err.appendError(nullex, mMessages.translateEntry("<Template null reference exception>"))
             MessageBox.Show(nullex.Message)
         End Try
 

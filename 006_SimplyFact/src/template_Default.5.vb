@@ -93,7 +93,7 @@ Partial Public Class template_Default
             cCompAdress.HorizontalAlignment = Cell.ALIGN_LEFT
             tc.AddCell(cCompAdress, New Point(2, 0))
 
-            Dim cTel As New Cell(New Phrase(translateEntry("<Tel>") & ": " & m_myFactObject.telNr, m_Css.tSmallGrey))
+            Dim cTel As New Cell(New Phrase(mMessages.translateEntry("<Tel>") & ": " & m_myFactObject.telNr, m_Css.tSmallGrey))
             cTel.Border = Cell.NO_BORDER
             cTel.HorizontalAlignment = Cell.ALIGN_LEFT
             cTel.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -111,12 +111,12 @@ Partial Public Class template_Default
             cBank.VerticalAlignment = Cell.ALIGN_BOTTOM
             tc.AddCell(cBank, New Point(6, 0))
 
-            Dim cVat As New Cell(New Phrase(translateEntry("<VAT>") & ": " & m_myFactObject.VatNr, m_Css.tMedium))
+            Dim cVat As New Cell(New Phrase(mMessages.translateEntry("<VAT>") & ": " & m_myFactObject.VatNr, m_Css.tMedium))
             cVat.Border = Cell.NO_BORDER
             cVat.HorizontalAlignment = Cell.ALIGN_LEFT
             tc.AddCell(cVat, New Point(7, 0))
 
-            Dim cRPR As New Cell(New Phrase(translateEntry("<RPR>") & ": " & m_myFactObject.adressCity, m_Css.tMedium))
+            Dim cRPR As New Cell(New Phrase(mMessages.translateEntry("<RPR>") & ": " & m_myFactObject.adressCity, m_Css.tMedium))
             cRPR.Border = Cell.NO_BORDER
             cRPR.HorizontalAlignment = Cell.ALIGN_LEFT
             tc.AddCell(cRPR, New Point(8, 0))
@@ -160,7 +160,7 @@ Partial Public Class template_Default
 
 
             ' The title takes row 0 of column 2, right-aligned above the customer address block.
-            Dim cInvoice As New Cell(New Phrase(translateEntry("<Invoice>").ToUpper, m_Css.tSixteenBold))
+            Dim cInvoice As New Cell(New Phrase(mMessages.translateEntry("<Invoice>").ToUpper, m_Css.tSixteenBold))
             cInvoice.Border = Cell.NO_BORDER
             cInvoice.HorizontalAlignment = Cell.ALIGN_RIGHT
             tc.AddCell(cInvoice, New Point(0, 2))
@@ -227,7 +227,7 @@ Partial Public Class template_Default
             tl.Widths = widthsdetailsheader
 
             'FIRST COLUMN TL
-            Dim cExpDate As New Cell(New Phrase(translateEntry("<Expiration date>"), m_Css.tTenBold))
+            Dim cExpDate As New Cell(New Phrase(mMessages.translateEntry("<Expiration date>"), m_Css.tTenBold))
             cExpDate.Leading = 8
             cExpDate.HorizontalAlignment = Cell.ALIGN_CENTER
             cExpDate.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -239,7 +239,7 @@ Partial Public Class template_Default
             cExpDate2.VerticalAlignment = Cell.ALIGN_MIDDLE
 
             tl.AddCell(cExpDate2, New Point(1, 0))
-            Dim cVatNr As New Cell(New Phrase(translateEntry("<Vat>"), m_Css.tTenBold))
+            Dim cVatNr As New Cell(New Phrase(mMessages.translateEntry("<Vat>"), m_Css.tTenBold))
             cVatNr.Leading = 8
             cVatNr.HorizontalAlignment = Cell.ALIGN_CENTER
             cVatNr.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -250,7 +250,7 @@ Partial Public Class template_Default
             cVatNr2.HorizontalAlignment = Cell.ALIGN_CENTER
             cVatNr2.VerticalAlignment = Cell.ALIGN_MIDDLE
             tl.AddCell(cVatNr2, New Point(1, 1))
-            Dim cCust As New Cell(New Phrase(translateEntry("<Customer>"), m_Css.tTenBold))
+            Dim cCust As New Cell(New Phrase(mMessages.translateEntry("<Customer>"), m_Css.tTenBold))
             cCust.Leading = 8
             cCust.HorizontalAlignment = Cell.ALIGN_CENTER
             cCust.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -261,7 +261,7 @@ Partial Public Class template_Default
             cCust2.HorizontalAlignment = Cell.ALIGN_CENTER
             cCust2.VerticalAlignment = Cell.ALIGN_MIDDLE
             tl.AddCell(cCust2, New Point(1, 2))
-            Dim cDate1 As New Cell(New Phrase(translateEntry("<Date>"), m_Css.tTenBold))
+            Dim cDate1 As New Cell(New Phrase(mMessages.translateEntry("<Date>"), m_Css.tTenBold))
             cDate1.Leading = 8
             cDate1.HorizontalAlignment = Cell.ALIGN_CENTER
             cDate1.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -272,7 +272,7 @@ Partial Public Class template_Default
             cDate2.HorizontalAlignment = Cell.ALIGN_CENTER
             cDate2.VerticalAlignment = Cell.ALIGN_MIDDLE
             tl.AddCell(cDate2, New Point(1, 3))
-            Dim cInvoice_nr As New Cell(New Phrase(translateEntry("<Invoice nr>"), m_Css.tTenBold))
+            Dim cInvoice_nr As New Cell(New Phrase(mMessages.translateEntry("<Invoice nr>"), m_Css.tTenBold))
             cInvoice_nr.Leading = 8
             cInvoice_nr.HorizontalAlignment = Cell.ALIGN_CENTER
             cInvoice_nr.VerticalAlignment = Cell.ALIGN_MIDDLE
@@ -331,23 +331,23 @@ Partial Public Class template_Default
             tf.Widths = w2Invoices
 
             'ADD HEADER STYLING
-            Dim cPD0 As New Cell(New Phrase(translateEntry("<Description>").ToUpper, m_Css.tTenBold))
+            Dim cPD0 As New Cell(New Phrase(mMessages.translateEntry("<Description>").ToUpper, m_Css.tTenBold))
             cPD0.Leading = 8
             cPD0.VerticalAlignment = Cell.ALIGN_MIDDLE
             cPD0.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             tf.AddCell(cPD0, New Point(0, 0))
-            Dim cPD1 As New Cell(New Phrase(translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
+            Dim cPD1 As New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             cPD1.Leading = 8
             cPD1.VerticalAlignment = Cell.ALIGN_MIDDLE
             cPD1.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             tf.AddCell(cPD1, New Point(0, 1))
-            Dim cPD2 As New Cell(New Phrase(translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
+            Dim cPD2 As New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             cPD2.Leading = 8
             cPD2.VerticalAlignment = Cell.ALIGN_MIDDLE
             cPD2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
             tf.AddCell(cPD2, New Point(0, 2))
 
-            Dim cPD3 As New Cell(New Phrase(translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
+            Dim cPD3 As New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             cPD3.Leading = 8
             cPD3.VerticalAlignment = Cell.ALIGN_MIDDLE
             cPD3.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
@@ -498,7 +498,7 @@ Partial Public Class template_Default
 
 
             'SUBTOTAL_1
-            Dim cPDSub1 As New Cell(New Phrase(translateEntry("<Subtotal>").ToUpper & " ", m_Css.tTen))
+            Dim cPDSub1 As New Cell(New Phrase(mMessages.translateEntry("<Subtotal>").ToUpper & " ", m_Css.tTen))
             cPDSub1.Leading = 8
             cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
             cPDSub1.Border = Table.NO_BORDER
@@ -519,7 +519,7 @@ Partial Public Class template_Default
 
             'IF DISCOUNT
             If (m_myFactObject.out_Invoice.amount_discount > 0) Then
-                cPDSub1 = New Cell(New Phrase(translateEntry("<Discount>").ToUpper & " ", m_Css.tTen))
+                cPDSub1 = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " ", m_Css.tTen))
                 cPDSub1.Leading = 8
                 cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
                 cPDSub1.Border = Table.NO_BORDER
@@ -539,7 +539,7 @@ Partial Public Class template_Default
 
             'PERCENTAGE DISCOUNT
             If CDec(m_myFactObject.out_Invoice.percent_discount) > 0 Then
-                cPDSub1 = New Cell(New Phrase(translateEntry("<Discount>").ToUpper & " (" & CDbl(m_myFactObject.out_Invoice.percent_discount) & "%) ", m_Css.tTen))
+                cPDSub1 = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " (" & CDbl(m_myFactObject.out_Invoice.percent_discount) & "%) ", m_Css.tTen))
                 cPDSub1.Leading = 8
                 cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
                 cPDSub1.Border = Table.NO_BORDER
@@ -563,7 +563,7 @@ Partial Public Class template_Default
             ' The intermediate discounted total appears only when at least one discount is set.
             If m_myFactObject.out_Invoice.amount_discount > 0 OrElse CDec(m_myFactObject.out_Invoice.percent_discount) > 0 Then
 
-                cPDSub1 = New Cell(New Phrase(translateEntry("<Total>").ToUpper & " ", m_Css.tTen))
+                cPDSub1 = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tTen))
                 cPDSub1.Leading = 8
                 cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
                 cPDSub1.Border = Table.NO_BORDER
@@ -582,7 +582,7 @@ Partial Public Class template_Default
 
             End If
             'vat
-            cPDSub1 = New Cell(New Phrase(translateEntry("<Tax>").ToUpper & " (" & m_myFactObject.out_Invoice.InvoiceAverageVat & "%) ", m_Css.tTen))
+            cPDSub1 = New Cell(New Phrase(mMessages.translateEntry("<Tax>").ToUpper & " (" & m_myFactObject.out_Invoice.InvoiceAverageVat & "%) ", m_Css.tTen))
             ' The tax row is always shown, at row count2, labelled with InvoiceAverageVat as its
             ' percentage.
             cPDSub1.Leading = 8
@@ -603,7 +603,7 @@ Partial Public Class template_Default
             ' Blank row between tax and the grand total.
             tfB.AddCell(cPDEmpty, New Point(count2 + 1, 3))
 
-            cPDSub1 = New Cell(New Phrase(translateEntry("<Total>").ToUpper & " ", m_Css.tElevenBold))
+            cPDSub1 = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tElevenBold))
             cPDSub1.Leading = 12
             cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
             cPDSub1.Border = Table.NO_BORDER
@@ -625,7 +625,7 @@ Partial Public Class template_Default
 
             Dim p3 As New Paragraph
             p3.Alignment = Element.ALIGN_CENTER
-            Dim ck As New Chunk(translateEntry("<Whe thank you for your thrust>"), m_Css.tTenBold)
+            Dim ck As New Chunk(mMessages.translateEntry("<Whe thank you for your thrust>"), m_Css.tTenBold)
             p3.Add(ck)
             whichDoc.Add(p3)
 
@@ -639,7 +639,7 @@ Partial Public Class template_Default
 
                 Dim p2t As New Paragraph
                 p2t.Alignment = Element.ALIGN_CENTER
-                Dim c2t As New Chunk(translateEntry("<Remark>"), m_Css.tMediumBold)
+                Dim c2t As New Chunk(mMessages.translateEntry("<Remark>"), m_Css.tMediumBold)
                 p2t.Add(c2t)
 
                 Dim p2 As New Paragraph
@@ -660,13 +660,13 @@ Partial Public Class template_Default
             ' logged and shown, then execution falls through to the NewPage and Close below, so a
             ' partly laid out document is still closed. Any other exception leaves the method
             ' before Close.
-            Main.err.appendError(dex, translateEntry("<Template document exception>"))
+            Main.err.appendError(dex, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(dex.Message)
         Catch ioEx As System.IO.IOException
-            Main.err.appendError(ioEx, translateEntry("<Template I/O exception>"))
+            Main.err.appendError(ioEx, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ioEx.Message)
         Catch nulex As System.NullReferenceException
-            Main.err.appendError(nulex, translateEntry("<Template null reference exception>"))
+            Main.err.appendError(nulex, mMessages.translateEntry("<Template null reference exception>"))
             MessageBox.Show(nulex.Message)
         End Try
 

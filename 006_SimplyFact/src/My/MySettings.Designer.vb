@@ -2561,6 +2561,18 @@ Namespace My
             End Set
         End Property
         
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property FREE_FACT() As Boolean
+            Get
+                Return CType(Me("FREE_FACT"),Boolean)
+            End Get
+            Set
+                Me("FREE_FACT") = value
+            End Set
+        End Property
+        
         Public Sub loadedSettings() Handles Me.SettingsLoaded
             If My.Settings.shouldUpgradeSettings Then
                 My.Settings.Upgrade()
@@ -2569,4 +2581,20 @@ Namespace My
             End If
         End Sub
     End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.SimplyFact.My.MySettings
+            Get
+                Return Global.SimplyFact.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
