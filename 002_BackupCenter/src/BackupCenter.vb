@@ -75,7 +75,7 @@ Public Class BackupCenter
 
             ' SimplyFact.exe must sit in this application's own folder. If starting it fails, the
             ' exception is caught and the window closes without a restart.
-            System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\SimplyFact.exe")
+            System.Diagnostics.Process.Start(IO.Path.GetFullPath(My.Application.Info.DirectoryPath & "\SimplyFact.exe"))
         Catch ex As Exception
             'als het programma afgesloten wordt dan worden er meerdere instanties gebracht en 2x afgebroken, als ik een afgebroken instantie wil herstarten dan krijg ik deze fout: The Object variable or with block variable is not set.
         End Try

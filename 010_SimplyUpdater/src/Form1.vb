@@ -77,7 +77,7 @@ Public Class Form1
     Private Sub closeUpdater()
         ' launch simplyfact
         Try
-            Process.Start(rootPath & "SimplyFact.exe")
+            Process.Start(IO.Path.GetFullPath(rootPath & "SimplyFact.exe"))
         Catch ex As Exception
             MessageBox.Show("Unable to launch SimplyFact, reason: " & ex.Message)
         End Try
@@ -485,7 +485,7 @@ Public Class Form1
     End Sub
 
     Private Function IsInsideFolder(ByVal sPath As String, ByVal sBaseFolder As String) As Boolean
-        Dim sFullBase As String = IO.Path.GetFullPath(sBaseFolder).TrimEnd("\"c) & "\"
+        Dim sFullBase As String = IO.Path.GetFullPath(sBaseFolder.TrimEnd("\"c) & "\")
         Return IO.Path.GetFullPath(sPath).StartsWith(sFullBase, StringComparison.OrdinalIgnoreCase)
     End Function
 
