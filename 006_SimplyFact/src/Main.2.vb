@@ -25,7 +25,7 @@ Partial Public Class Main
         Dim tmpInstallKey As String
         Dim tmpHash As String
         Try
-            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             tmpInstallKey = regKey.GetValue("installKey", "00000-00000-00000-00000")
             tmpHash = regKey.GetValue("hash", "")
         Catch ex As Exception
@@ -103,7 +103,7 @@ Partial Public Class Main
     Private Function getIndicatedVersion() As String
         Dim VersionInfo As String = ""
         Try
-            Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             VersionInfo = regKey.GetValue("installedVersion", "")
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<Error while getting current installed version>"))
@@ -117,7 +117,7 @@ Partial Public Class Main
     Private Function getInstallDir() As String
         Dim returnVal As String = ""
         Try
-            Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             returnVal = regKey.GetValue("InstallPath", Application.StartupPath)
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<Error while getting current install path>"))

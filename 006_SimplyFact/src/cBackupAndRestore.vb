@@ -129,7 +129,7 @@ Public Class cBackupAndRestore
     Private Sub RecursiveDelete(ByVal Path As String)
         ' Subfolders are emptied first but never removed. Any error is written to debug output and
         ' that entry is skipped.
-        For Each Directory As String In Directory.GetDirectories(Path)
+        For Each Directory As String In IO.Directory.GetDirectories(Path)
             Try
                 RecursiveDelete(Directory)
             Catch ex As Exception
@@ -143,6 +143,70 @@ Public Class cBackupAndRestore
                 System.Diagnostics.Debug.WriteLine("Cannot delete " & fName & " : " & ex.Message)
             End Try
         Next
+    End Sub
+    ''' <summary>
+    ''' Backs the database up to destinationFldr as backupName_NN.bak, NN counting the backups of
+    ''' that name: at most m_maxDayItems of one name and m_maxItems .bak files in all are kept, the
+    ''' oldest going first. The personal settings file goes to xmlDestinationFolder's UserConfig
+    ''' folder, where f_AutoBackupRestore lists it. Both folders must end with a backslash.
+    ''' </summary>
+    Public Sub doBackup(ByVal destinationFldr As String, ByVal backupName As String, ByVal xmlDestinationFolder As String)
+        If checkCurrentBackupFolders(destinationFldr, backupName, xmlDestinationFolder) = False Then
+            Return
+        End If
+        If Not Directory.Exists(destinationFldr) Then
+            Directory.CreateDirectory(destinationFldr)
+        End If
+
+        Dim dayItems As New List(Of String)(Directory.GetFiles(destinationFldr, backupName & "_*.bak"))
+        dayItems.Sort()
+        Dim nextNumber As Integer = 0
+        If dayItems.Count > 0 Then
+            nextNumber = CInt(Path.GetFileNameWithoutExtension(dayItems(dayItems.Count - 1)).Substring(backupName.Length + 1)) + 1
+        End If
+        While dayItems.Count > 0 AndAlso dayItems.Count >= m_maxDayItems
+            File.Delete(dayItems(0))
+            dayItems.RemoveAt(0)
+        End While
+        Dim allItems As New List(Of String)(Directory.GetFiles(destinationFldr, "*.bak"))
+        allItems.Sort(Function(x, y) File.GetLastWriteTime(x).CompareTo(File.GetLastWriteTime(y)))
+        setArrayItems(allItems)
+
+        Dim backupFile As String = destinationFldr & backupName & "_" & setUniNumber(nextNumber) & ".bak"
+        Using conn As New SqlConnection(My.Settings.simplyfactDBConnectionString)
+            cmd = New SqlCommand("BACKUP DATABASE @db TO DISK = @file WITH INIT", conn)
+            cmd.Parameters.AddWithValue("@db", conn.Database)
+            cmd.Parameters.AddWithValue("@file", backupFile)
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+
+        If File.Exists(p_config.FilePath) Then
+            Directory.CreateDirectory(xmlDestinationFolder & "UserConfig")
+            File.Copy(p_config.FilePath, xmlDestinationFolder & "UserConfig\" & backupName & ".config", True)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Replaces the database with a .bak file made by doBackup. The restore runs from the master
+    ''' database, since the database being replaced must not be in use.
+    ''' </summary>
+    Public Sub restoreBackup(ByVal backupFile As String)
+        Try
+            Dim connString As New SqlConnectionStringBuilder(My.Settings.simplyfactDBConnectionString)
+            Dim dbName As String = connString.InitialCatalog
+            connString.InitialCatalog = "master"
+            SqlConnection.ClearAllPools()
+            Using conn As New SqlConnection(connString.ConnectionString)
+                cmd = New SqlCommand("RESTORE DATABASE @db FROM DISK = @file WITH REPLACE", conn)
+                cmd.Parameters.AddWithValue("@db", dbName)
+                cmd.Parameters.AddWithValue("@file", backupFile)
+                conn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Exception
+            Main.err.appendError(ex, "Error while restoring backup")
+            MessageBox.Show(ex.ToString)
+        End Try
     End Sub
     Public Sub restoreBackupSettings(ByVal backupFile As String)
         Dim MyConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
@@ -279,7 +343,7 @@ Public Class cBackupAndRestore
         Try
             ' If the key is missing, OpenSubKey returns Nothing and GetValue throws. If only the
             ' value is missing, the startup path is used.
-            key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             strPath = CType(key.GetValue("InstallPath", Application.StartupPath), String)
 
         Catch ex As Exception

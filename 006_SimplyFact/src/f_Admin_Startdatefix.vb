@@ -7,7 +7,7 @@ Public Class f_Admin_Startdatefix
         Try
 
             Dim key As RegistryKey
-            key = Registry.CurrentUser.CreateSubKey("SOFTWARE\Quateza\SimplyFact")
+            key = Registry.CurrentUser.CreateSubKey("SOFTWARE\Bumper.be\SimplyFact")
             key.SetValue("startdate", datetoset.ToString)
             key.SetValue("startdatecheck", cEncrypt.GenerateRegisterMD5Hash(startdatemd5))
             key.Close()

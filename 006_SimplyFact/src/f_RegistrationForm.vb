@@ -57,7 +57,7 @@ Public Class f_RegistrationForm
 #Region "Methods"
     Public Function readRegKey() As String
         Try
-            Dim theRegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", True)
+            Dim theRegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", True)
             Dim regKey As String = theRegKey.GetValue("installKey", "00000-00000-00000-00000")
             Return regKey
         Catch ex As Exception
@@ -68,7 +68,7 @@ Public Class f_RegistrationForm
 
     Private Sub CheckKeyPresence()
         Try
-            Dim myKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            Dim myKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             Dim registrationKey As String = myKey.GetValue("installKey", "00000-00000-00000-00000")
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while checking key presence>"))
@@ -118,7 +118,7 @@ Public Class f_RegistrationForm
         _sRegPassword = ""
 
         Try
-            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             _domainName = regKey.GetValue("DownloadUrl", "")
             returnKey = _domainName & "registration/"
             If _domainName.StartsWith("http://www.") Then
@@ -368,7 +368,7 @@ Public Class f_RegistrationForm
         hashCode = hash.ExitPass
         If hashCode.Length > 0 Then
             Try
-                Dim theRegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Quateza\SimplyFact")
+                Dim theRegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
                 theRegKey.SetValue("hash", hashCode)
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while setting the registration key>"))

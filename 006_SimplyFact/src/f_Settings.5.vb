@@ -302,6 +302,8 @@ Partial Public Class f_Settings
         Return ps.CanDuplex
     End Function
 
+    Private Const sRegKey As String = "SOFTWARE\Bumper.be\SimplyFact"
+
     Private Sub WriteLanguageRegistry()
         Dim regKey As Microsoft.Win32.RegistryKey
 

@@ -87,7 +87,7 @@ Public Class f_Registration_ds
         Try
             Dim Regkey As RegistryKey
             Dim hashCode As String
-            Regkey = Registry.CurrentUser.OpenSubKey("Software\SampleVendor.example\SimplyFact", True)
+            Regkey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", True)
             hashCode = Regkey.GetValue("installKey", "00000-00000-00000-00000")
             Return hashCode
         Catch ex As Exception
@@ -100,7 +100,7 @@ Public Class f_Registration_ds
         Try
             Dim Regkey As RegistryKey
             Dim hashCode As String
-            Regkey = Registry.CurrentUser.OpenSubKey("Software\SampleVendor.example\SimplyFact", False)
+            Regkey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             hashCode = Regkey.GetValue("installKey", "00000-00000-00000-00000")
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while checking key presence>"))
@@ -149,7 +149,7 @@ Public Class f_Registration_ds
         _sRegPassword = ""
         Try
             Dim Regkey As RegistryKey
-            Regkey = Registry.CurrentUser.OpenSubKey("Software\SampleVendor.example\SimplyFact", False)
+            Regkey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
 
             'retrieve first website to check for registration files
             _domainName = Regkey.GetValue("DownloadUrl", "")
@@ -443,7 +443,7 @@ Public Class f_Registration_ds
         If hashText.Length > 0 Then
             Try
                 Dim Regkey As RegistryKey
-                Regkey = Registry.CurrentUser.CreateSubKey("Software\SampleVendor.example\SimplyFact")
+                Regkey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
                 Regkey.SetValue("hash", hashText)
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while setting the registration key>"))

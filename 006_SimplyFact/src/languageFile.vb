@@ -213,7 +213,7 @@ Public Class languageFile
     Private Function getInstallDir() As String
         Dim property_install_value As String = ""
         Try
-            Dim oRegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\vendor.example\SimplyFact", False)
+            Dim oRegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             ' If the registry key or its InstallPath value is missing, the startup folder is used.
             If oRegistryKey Is Nothing Then Return Application.StartupPath
             property_install_value = oRegistryKey.GetValue("InstallPath", Application.StartupPath)

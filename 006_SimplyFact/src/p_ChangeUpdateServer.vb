@@ -28,7 +28,7 @@ Public Class p_ChangeUpdateServer
         Try
 
             ' fill current server:
-            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Quateza\SimplyFact", False)
+            regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             ' OpenSubKey returns Nothing when the key is absent, so GetValue throws, and the Catch
             ' below leaves the box empty.
             currentDownloadCodeBase = CStr(regKey.GetValue("DownloadUrl", ""))
@@ -52,7 +52,7 @@ Public Class p_ChangeUpdateServer
 
         Try
             ' CreateSubKey opens the key writable, creating it on first use.
-            regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Quateza\SimplyFact")
+            regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
             regKey.SetValue("DownloadUrl", newServerUrl)
             regKey.Close()
         Catch ex As Exception

@@ -71,7 +71,7 @@ Public Class p_TemplateDemo
         Try
             ' If the key is absent, OpenSubKey returns Nothing, GetValue then throws, and the
             ' method returns an empty string.
-            regKey = Registry.CurrentUser.OpenSubKey("Software\ExampleVendor\SimplyFact", False)
+            regKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             sPath = DirectCast(regKey.GetValue("InstallPath", Application.StartupPath), String)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while getting current install path>"))

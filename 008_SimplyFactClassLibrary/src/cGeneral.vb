@@ -4,7 +4,7 @@ Imports SimplyFactClasses
 Public Class cGeneral
     Private Shared m_languageFile As pLanguageFile
     Private Shared m_Messages As pLanguageFile
-    Private Const sRegKey As String = "SOFTWARE\Vendor.example\SimplyFact"
+    Private Const sRegKey As String = "SOFTWARE\Bumper.be\SimplyFact"
     Private m_setLanguage As String
 
     Public Sub New()
@@ -49,7 +49,7 @@ Public Class cGeneral
             m_setLanguage = CType(rKey.GetValue("Language", "English"), String)
             rKey.Close()
         Else
-            MsgBox("Registry is not set for: HKEY_LOCAL_MACHINE\SOFTWARE\Vendor.example\SimplyFact.", MsgBoxStyle.Critical)
+            MsgBox("Registry is not set for: HKEY_LOCAL_MACHINE\SOFTWARE\Bumper.be\SimplyFact.", MsgBoxStyle.Critical)
             Return False
         End If
         Return True
