@@ -19,7 +19,7 @@ End Enum
 
 Public Class RegisterClass
     'includes the application name
-    Const sRegKey As String = "SOFTWARE\Quateza\PritaFen"
+    Const sRegKey As String = "SOFTWARE\Bumper.be\SimplyFact"
 
     'the location of the registration page
     Const sRegLocation As String = "http://www.registration.example/register/registration.php"
