@@ -53,6 +53,15 @@ Partial Class MyApplication
         Me.supplierTableAdapter.Dispose()
     End Sub
 
+    Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+        ' settings of a previous version are taken over once
+        If My.Settings.shouldUpgradeSettings Then
+            My.Settings.Upgrade()
+            My.Settings.shouldUpgradeSettings = False
+        End If
+        checkAutoStartBackup()
+    End Sub
+
     Private Sub MyApplication_Exit(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shutdown
 
 
@@ -80,7 +89,7 @@ Partial Class MyApplication
         End Try
     End Sub
 
-    Private Function IsNetAvail() As Boolean
+    Friend Function IsNetAvail() As Boolean
         Dim server1, server2, server3, server4 As String
         server1 = My.Settings.testServerLocation1.ToString
         server2 = My.Settings.testServerLocation2.ToString
