@@ -8,8 +8,6 @@ Imports System.Data.SqlClient
 Partial Public Class f_CurrentOutgoingInvoices
     Inherits System.Windows.Forms.Form
 
-    Private Delegate Sub SetStatusTextInvoke([text] As String)
-    Private Delegate Sub SetProgressBarInvoke()
 
 
     Private Sub print_invoice_button_Click(sender As Object, e As EventArgs) Handles print_invoice_button.Click

@@ -35,6 +35,18 @@ Public Class er_DirectDebits
         AddHandler Load, AddressOf er_DirectDebits_Load
         AddHandler StartDate_dtp.ValueChanged, AddressOf StartDate_dtp_ValueChanged
     End Sub
+    Private Sub er_DirectDebits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        createExportList_1()
+        deserializeListbox2()
+        StartDate_dtp.Value = Now.Date
+    End Sub
+    ''' <summary>
+    ''' The interval dates of the picked month are those from its first to its last day.
+    ''' </summary>
+    Private Sub StartDate_dtp_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        firstOfMonth = New Date(StartDate_dtp.Value.Year, StartDate_dtp.Value.Month, 1)
+        lastOfMonth = firstOfMonth.AddMonths(1).AddDays(-1)
+    End Sub
     Private Sub initialiseConnections()
         subscriptionproductspausedTableAdapter = New ZensaTo.simplyfactDBDataSetTableAdapters.subscription_products_pausedTableAdapter
     End Sub

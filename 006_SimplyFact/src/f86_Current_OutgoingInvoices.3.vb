@@ -136,7 +136,7 @@ Partial Public Class f86_Current_OutgoingInvoices
         If Not serialisedMarked Is Nothing Then
             Try
                 Dim mySerializer As New mc_serializer("CurrentOutgoing_MarkedItems")
-                mySerializer.SerializeMe(Of s_MarkableItem())(serialisedMarked)
+                mySerializer.SerializeMe(serialisedMarked)
             Catch ex As Exception
                 MessageBox.Show("error while trying to serialize" & vbNewLine & ex.ToString)
             End Try

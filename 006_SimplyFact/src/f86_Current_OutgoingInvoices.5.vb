@@ -15,6 +15,17 @@ Partial Public Class f86_Current_OutgoingInvoices
     Private Sorter As cSortClass(Of cSmallSortObject)
 
     Private foList As List(Of FactObject)
+    Private Printer As printDataGridClass
+    Private helpDataTable As DataTable
+    Private m_subTotalNet As Double
+    Private m_helpSubTotalNet As Double
+    Private m_helpSubTotalNetWithDiscount As Double
+    Private m_selectedCurrencyId As Long
+    Private m_currentMarkedItems As List(Of s_MarkableItem)
+    Private savedMarked() As s_MarkableItem
+    Private serialisedMarked() As s_MarkableItem
+    Private m_myCurrentBookyears As List(Of cBookyear)
+    Private m_currentColumnHeaders As List(Of s_ColumnAndState)
 
     Private ttlPayedNet As Double
     Private payedVat As Double

@@ -190,8 +190,8 @@ Partial Public Class f86_Offert
                     Try
                         Me.Offert_ProductsTableAdapter.UpdateByIdQuery(latestOffertId, CLng(dgvRow.Cells("theId").Value))
                     Catch ex As Exception
-                        main.err.appendError(ex, mMessages.translateEntry("<Error while updating offertproduct id = >") & dgvRow.Cells("id").Value.ToString)
-                        MessageBox.Show(mMessages.translateEntry("<Error while updating offertproduct id = >") & dgvRow.Cells("id").Value.ToString)
+                        main.err.appendError(ex, mMessages.translateEntry("<Error while updating offertproduct id = >") & dgvRow.Cells("theId").Value.ToString)
+                        MessageBox.Show(mMessages.translateEntry("<Error while updating offertproduct id = >") & dgvRow.Cells("theId").Value.ToString)
                     End Try
                 End If
             Next

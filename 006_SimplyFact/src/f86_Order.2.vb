@@ -90,8 +90,8 @@ Partial Public Class f86_Order
                 Try
                     Order_ProductsTableAdapter.UpdateOrderIdByIdQuery(tId, CLng(dr.Cells("theId").Value))
                 Catch ex As Exception
-                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
-                    MessageBox.Show(mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("id").Value.ToString)
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("theId").Value.ToString)
+                    MessageBox.Show(mMessages.translateEntry("<Error while updating orderproduct id = >") & dr.Cells("theId").Value.ToString)
                 End Try
             End If
         Next

@@ -39,6 +39,7 @@ Partial Public Class f86_Order
     Private m_currencyFactor As Double = 1
     Private sTempFN As String = System.IO.Path.GetRandomFileName()
     Private m_changingFactor As Double = 1.0
+    Private m_previousCurrencyId As Long
     Private m_changingOrder As cOrder
     ''' <summary>
     ''' Stays 0 for a new order, so the product view is filled with id 0.

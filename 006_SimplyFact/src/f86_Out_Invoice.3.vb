@@ -12,6 +12,13 @@ Partial Public Class f86_Out_Invoice
     Private sTempFN As String
 
     Private m_selectedBookyear As cBookyear
+    Private mLang As languageFile
+    Private m_CurrentCustomers As List(Of cTinyCustomer)
+    Private m_customerCodeList As AutoCompleteStringCollection
+    Private m_myCurrentBookyears As List(Of cBookyear)
+    Private m_previousCurrencyId As Long
+    Private m_changingFactor As Double = 1
+    Private m_changedCustomer As cCustomer
     ''' <summary>
     ''' This is the id that the product grid is filled by and that the attachment folders are keyed
     ''' on.

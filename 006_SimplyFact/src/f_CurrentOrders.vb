@@ -519,7 +519,7 @@ Public Class f_CurrentOrders
 
         Dim pdfManager As New cToPDF(factuur)
         ' The PDF is generated before either mail path. Only the built-in path attaches it.
-        pdfManager.pdfFunc()
+        pdfManager.pdfFunc(False)
 
         Me.Cursor = Cursors.Default
 

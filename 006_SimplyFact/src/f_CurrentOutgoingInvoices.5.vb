@@ -33,6 +33,14 @@ Partial Public Class f_CurrentOutgoingInvoices
     Private m_totalProductDiscount As Double
     Private m_discountType As String
     Private toPrintArray() As String
+    Private Sorter As cSortClass(Of cSmallSortObject)
+    Private foList As List(Of FactObject)
+    Private helpDataTable As DataTable
+    Private completeProductsTable As DataTable
+    Private m_subTotalNet As Double
+    Private m_helpSubTotalNet As Double
+    Private m_helpSubTotalNetWithDiscount As Double
+    Private m_currentColumnHeaders As List(Of s_ColumnAndState)
 
     ''' <summary>
     ''' The paid and unpaid figures from the last calculation. They are written by the worker and

@@ -177,8 +177,8 @@ Partial Public Class f_Offert
                     Try
                         Offert_ProductsTableAdapter.UpdateByIdQuery(new_created_id, CLng(Row.Cells("theId").Value))
                     Catch ex As Exception
-                        Main.err.appendError(ex, (mMessages.translateEntry("<Error while updating offertproduct id = >") & Row.Cells("id").Value.ToString))
-                        MessageBox.Show(mMessages.translateEntry("<Error while updating offertproduct id = >") & Row.Cells("id").Value.ToString)
+                        Main.err.appendError(ex, (mMessages.translateEntry("<Error while updating offertproduct id = >") & Row.Cells("theId").Value.ToString))
+                        MessageBox.Show(mMessages.translateEntry("<Error while updating offertproduct id = >") & Row.Cells("theId").Value.ToString)
                     End Try
                 End If
             Next  'For every row in the DataGridView that represents a offert row (every product belonging to the offert)

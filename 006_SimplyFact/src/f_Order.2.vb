@@ -122,8 +122,8 @@ Partial Public Class f_Order
                     Try
                         Me.Order_ProductsTableAdapter.UpdateOrderIdByIdQuery(id, CType(myRow.Cells("theId").Value, Long))
                     Catch ex As Exception
-                        Main.err.appendError(ex, mMessages.translateEntry("<Error while updating orderproduct id = >") & myRow.Cells("id").Value.ToString)
-                        MessageBox.Show(mMessages.translateEntry("<Error while updating orderproduct id = >") & myRow.Cells("id").Value.ToString)
+                        Main.err.appendError(ex, mMessages.translateEntry("<Error while updating orderproduct id = >") & myRow.Cells("theId").Value.ToString)
+                        MessageBox.Show(mMessages.translateEntry("<Error while updating orderproduct id = >") & myRow.Cells("theId").Value.ToString)
                     End Try
                 End If
             Next

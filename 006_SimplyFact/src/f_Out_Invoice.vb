@@ -72,6 +72,10 @@ Partial Public Class f_Out_Invoice
     Private m_checkedCustomerAlready As Boolean = False
     Private m_CurrentCustomers As List(Of cTinyCustomer)
     Private m_customerCodeList As AutoCompleteStringCollection
+    Private m_myCurrentBookyears As List(Of cBookyear)
+    Private m_selectedBookyear As cBookyear
+    Private m_previousCurrencyId As Long
+    Private m_changedCustomer As cCustomer
     ''' <summary>
     ''' 1I is an Integer literal widened to 1.0.
     ''' </summary>

@@ -49,6 +49,7 @@ Partial Public Class f_Subscription
     ''' This stays 0 for a new subscription, and Load still fills the products view with this value.
     ''' </summary>
     Dim m_currentSubscriptionId As Long = 0
+    Dim m_previousCurrencyId As Long
     Dim m_checkedCustomerAlready As Boolean = False
     Dim m_listOfIntervalKinds As List(Of cIntervalKind)
     Dim m_listOfIntervalKinds2 As List(Of cIntervalKind)
