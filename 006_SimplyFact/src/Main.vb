@@ -536,6 +536,26 @@ Partial Public Class Main
         showChildForm(New f_Holidays)
     End Sub
 
+    Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangePasswordToolStripMenuItem.Click
+        'the current password first, as at the start
+        Dim login As New LoginForm
+        If login.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim newPassword As String = InputBox(mMessages.translateEntry("<New password>"), mMessages.translateEntry("<Change password>"))
+        If newPassword = "" Then Exit Sub
+        Try
+            Using connection As New SqlConnection(My.Settings.simplyfactDBConnectionString)
+                connection.Open()
+                Dim command As New SqlCommand("UPDATE protection SET user_protection = @user_protection", connection)
+                command.Parameters.AddWithValue("@user_protection", New cEncrypt(newPassword).ExitPass)
+                command.ExecuteNonQuery()
+            End Using
+            MessageBox.Show(mMessages.translateEntry("<Password changed>"))
+        Catch ex As Exception
+            err.appendError(ex, mMessages.translateEntry("<Error while changing the password>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while changing the password>"))
+        End Try
+    End Sub
+
     Private Sub SendSMSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendSMSToolStripMenuItem.Click
         showChildForm(New f_SMS)
     End Sub

@@ -49,6 +49,13 @@ Public Class f_Registration_ds
         ProgressLabel.Text = thetext
     End Sub
 
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            mouseOffset = New Point(-e.X, -e.Y)
+            isMouseDown = True
+        End If
+    End Sub
+
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If isMouseDown Then
             ' Get the new Point according to the global position of the Cursor
