@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports SimplyFactClassLibrary
+Namespace Global.SimplyTemplateInterface
 
 ''' <summary>
 ''' Holds one loaded document of the type given to the constructor, plus the company's own settings.
@@ -628,8 +629,11 @@ Public Class FactObject
     Public Function GetSettingValueFromAppConfigForDLL(ByVal appName As String, ByVal settingName As String) As Object
         ' just a really basic proof-of-concept function
         Try
+            ' Compiled into the program, this reads the program's own settings, values the user
+            ' saved included; a name it does not know falls through to the config file below.
+            If appName = "SimplyFact" AndAlso Global.SimplyFact.My.Settings.Properties(settingName) IsNot Nothing Then Return Global.SimplyFact.My.Settings(settingName)
             ' ConfigurationManager reads the config file of the running executable, not of this
-            ' library. Values saved to a per-user settings file are not seen here.
+            ' library.
             Dim sectionPath As String = "userSettings/" & appName & ".My.MySettings"
             Dim clientSection As System.Configuration.ClientSettingsSection = System.Configuration.ConfigurationManager.GetSection(sectionPath)
             For Each element As System.Configuration.SettingElement In clientSection.Settings
@@ -874,3 +878,4 @@ Public Class FactObject
     End Function
 
 End Class
+End Namespace

@@ -1,4 +1,5 @@
 Imports SimplyFactClassLibrary
+Namespace Global.SimplyTemplateInterface
 
 Public Interface ITemplateBuilder
     Property TemplateName() As String
@@ -20,3 +21,4 @@ Public Enum typeOfDoc
     workfiche
 
 End Enum
+End Namespace

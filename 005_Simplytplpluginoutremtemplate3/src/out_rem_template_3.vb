@@ -236,75 +236,75 @@ Public Class out_rem_template_3
             ' Five relative widths that sum to 100. Row 0 holds the grey headers and row 1 the
             ' matching values.
             Dim _PQRT1 As Single() = {20.0F, 18.0F, 26.0F, 18.0F, 18.0F}
-            Dim Table As Table
-            Table = New Table(5, 2)
-            Table.AutoFillEmptyCells = True
-            Table.BorderColor = iTextSharp.text.Color.BLACK
-            Table.BorderWidth = 0.5F
-            Table.Cellpadding = 1.5F
-            Table.Spacing = 0.0F
-            Table.DefaultVerticalAlignment = Table.ALIGN_MIDDLE
-            Table.Widths = _PQRT1
-            Dim cell As Cell
-            cell = New Cell(New Phrase(mMessages.translateEntry("<Expiration date>"), m_Css.tTenBold))
-            cell.Leading = 8.0F
-            cell.HorizontalAlignment = Cell.ALIGN_CENTER
-            cell.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
-            Table.AddCell(cell, New System.Drawing.Point(0, 0))
+            Dim Table1 As Table
+            Table1 = New Table(5, 2)
+            Table1.AutoFillEmptyCells = True
+            Table1.BorderColor = iTextSharp.text.BaseColor.BLACK
+            Table1.BorderWidth = 0.5F
+            Table1.Cellpadding = 1.5F
+            Table1.Spacing = 0.0F
+            Table1.DefaultVerticalAlignment = Table.ALIGN_MIDDLE
+            Table1.Widths = _PQRT1
+            Dim cell1 As Cell
+            cell1 = New Cell(New Phrase(mMessages.translateEntry("<Expiration date>"), m_Css.tTenBold))
+            cell1.Leading = 8.0F
+            cell1.HorizontalAlignment = Cell.ALIGN_CENTER
+            cell1.VerticalAlignment = Cell.ALIGN_MIDDLE
+            cell1.BackgroundColor = iTextSharp.text.BaseColor.LightGray
+            Table1.AddCell(cell1, New System.Drawing.Point(0, 0))
             Dim cell4 As Cell
             ' CStr formats the due date in the current culture.
             cell4 = New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.exp_date), m_Css.tTenBold))
             cell4.Leading = 8.0F
             cell4.HorizontalAlignment = Cell.ALIGN_CENTER
             cell4.VerticalAlignment = Cell.ALIGN_MIDDLE
-            Table.AddCell(cell4, New System.Drawing.Point(1, 0))
+            Table1.AddCell(cell4, New System.Drawing.Point(1, 0))
             Dim cellA As Cell
             cellA = New Cell(New Phrase(mMessages.translateEntry("<Vat>"), m_Css.tTenBold))
             cellA.Leading = 8.0F
             cellA.HorizontalAlignment = Cell.ALIGN_CENTER
             cellA.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cellA.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
-            Table.AddCell(cellA, New System.Drawing.Point(0, 1))
+            cellA.BackgroundColor = iTextSharp.text.BaseColor.LightGray
+            Table1.AddCell(cellA, New System.Drawing.Point(0, 1))
             Dim cell2 As Cell
             cell2 = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
             cell2.Leading = 8.0F
             cell2.HorizontalAlignment = Cell.ALIGN_CENTER
             cell2.VerticalAlignment = Cell.ALIGN_MIDDLE
-            Table.AddCell(cell2, New System.Drawing.Point(1, 1))
+            Table1.AddCell(cell2, New System.Drawing.Point(1, 1))
             Dim cellB As Cell
             cellB = New Cell(New Phrase(mMessages.translateEntry("<Customer>"), m_Css.tTenBold))
             cellB.Leading = 8.0F
             cellB.HorizontalAlignment = Cell.ALIGN_CENTER
             cellB.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cellB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
-            Table.AddCell(cellB, New System.Drawing.Point(0, 2))
+            cellB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
+            Table1.AddCell(cellB, New System.Drawing.Point(0, 2))
             Dim cell5 As Cell
             cell5 = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
             cell5.Leading = 8.0F
             cell5.HorizontalAlignment = Cell.ALIGN_CENTER
             cell5.VerticalAlignment = Cell.ALIGN_MIDDLE
-            Table.AddCell(cell5, New System.Drawing.Point(1, 2))
+            Table1.AddCell(cell5, New System.Drawing.Point(1, 2))
             Dim cellC As Cell
             cellC = New Cell(New Phrase(mMessages.translateEntry("<Date>"), m_Css.tTenBold))
             cellC.Leading = 8.0F
             cellC.HorizontalAlignment = Cell.ALIGN_CENTER
             cellC.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cellC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
-            Table.AddCell(cellC, New System.Drawing.Point(0, 3))
+            cellC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
+            Table1.AddCell(cellC, New System.Drawing.Point(0, 3))
             Dim cell6 As Cell
             cell6 = New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.invoice_date), m_Css.tTenBold))
             cell6.Leading = 8.0F
             cell6.HorizontalAlignment = Cell.ALIGN_CENTER
             cell6.VerticalAlignment = Cell.ALIGN_MIDDLE
-            Table.AddCell(cell6, New System.Drawing.Point(1, 3))
+            Table1.AddCell(cell6, New System.Drawing.Point(1, 3))
             Dim cellD As Cell
             cellD = New Cell(New Phrase(mMessages.translateEntry("<Invoice nr>"), m_Css.tTenBold))
             cellD.Leading = 8.0F
             cellD.HorizontalAlignment = Cell.ALIGN_CENTER
             cellD.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cellD.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
-            Table.AddCell(cellD, New System.Drawing.Point(0, 4))
+            cellD.BackgroundColor = iTextSharp.text.BaseColor.LightGray
+            Table1.AddCell(cellD, New System.Drawing.Point(0, 4))
             Dim cell7 As Cell
             Dim h As String
             h = m_myFactObject.out_Invoice.invoice_nr.ToString
@@ -326,9 +326,9 @@ Public Class out_rem_template_3
             cell7.Leading = 8.0F
             cell7.HorizontalAlignment = Cell.ALIGN_CENTER
             cell7.VerticalAlignment = Cell.ALIGN_MIDDLE
-            Table.AddCell(cell7, New System.Drawing.Point(1, 4))
+            Table1.AddCell(cell7, New System.Drawing.Point(1, 4))
 
-            whichDoc.Add(Table)
+            whichDoc.Add(Table1)
             whichDoc.Add(myTextimage7)
             Dim myNumb As New iTextSharp.text.Paragraph
             Dim mChunk As New Chunk("_____________________________________", m_Css.tLineFix)
@@ -430,19 +430,19 @@ Public Class out_rem_template_3
     ''' </summary>
     Private Sub setMyCss(ByVal whichDocType As typeOfDoc)
         Select Case whichDocType
-            Case typeOfDoc.factInvoice
+            Case typeOfDoc.incoming
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "InvoicesStylesFont")))
-            Case typeOfDoc.factReminderNote
+            Case typeOfDoc.outgoing
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "InvoicesStylesFont")))
-            Case typeOfDoc.factOffer
+            Case typeOfDoc.offert
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "myStyleFontOffert")))
-            Case typeOfDoc.factOrder
+            Case typeOfDoc.order
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "myStyleFontOrder")))
-            Case typeOfDoc.factDeliverynote
+            Case typeOfDoc.deliverynote
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "myStyleFontDelNote")))
-            Case typeOfDoc.factCreditnote
+            Case typeOfDoc.creditnote
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "myStyleFontCreditNote")))
-            Case typeOfDoc.factWorksheet
+            Case typeOfDoc.workfiche
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "myStyleFontWorkFiche")))
             Case Else
                 m_Css = New css_general(CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "InvoicesStylesFont")))

@@ -606,19 +606,19 @@ Public Class FactObject
         m_typeOfDoc = docType
 
         Select Case m_typeOfDoc
-            Case typeOfDoc.in_invoice
+            Case typeOfDoc.incoming
                 CreateAndFillInInvoice(docid)
-            Case typeOfDoc.out_invoice
+            Case typeOfDoc.outgoing
                 CreateAndFillOutInvoice(docid)
             Case typeOfDoc.offert
                 CreateAndFillOffert(docid)
-            Case typeOfDoc.inorder
+            Case typeOfDoc.order
                 CreateAndFillInOrder(docid)
-            Case typeOfDoc.outorder
+            Case typeOfDoc.deliverynote
 
             Case typeOfDoc.creditnote
                 CreateAndFillInCreditNote(docid)
-            Case typeOfDoc.reminder
+            Case typeOfDoc.workfiche
             ' An unknown type shows a message and returns before the logo and settings load, just
             ' like an invalid id.
             Case Else
@@ -755,7 +755,7 @@ Public Class FactObject
         Select Case Me.m_typeOfDoc
             ' Incoming invoices get no customer keys. Their dates and the payed flag are added as
             ' raw Date and Boolean values, not as strings.
-            Case typeOfDoc.in_invoice
+            Case typeOfDoc.incoming
 
                 returnHash.Add("docId", m_inInvoice.id)
                 returnHash.Add("docNr", m_inInvoice.invoice_nr)
@@ -770,7 +770,7 @@ Public Class FactObject
                 returnHash.Add("payed", m_inInvoice.payed)
                 returnHash.Add("paydate", m_inInvoice.paydate)
 
-            Case typeOfDoc.out_invoice
+            Case typeOfDoc.outgoing
                 ' addCustomerData adds its keys to this same table and returns it, so the
                 ' reassignment keeps the same instance.
                 returnHash = addCustomerData(m_outInvoice.completeCustomer, returnHash)
@@ -810,7 +810,7 @@ Public Class FactObject
                 returnHash.Add("docDiscountPercent", m_offert.percent_discount)
                 returnHash.Add("remark", m_offert.remark)
 
-            Case typeOfDoc.inorder
+            Case typeOfDoc.order
                 returnHash = addCustomerData(m_order.completeCustomer, returnHash)
                 returnHash.Add("docId", m_order.id)
                 returnHash.Add("docDate", m_order.order_date)
@@ -828,7 +828,7 @@ Public Class FactObject
                 returnHash.Add("payeddate", m_order.prepaid_payed_date)
                 returnHash.Add("prepaidmethod", m_order.prepaid_paymentType)
                 returnHash.Add("delivered", m_order.isDelivered)
-            Case typeOfDoc.outorder
+            Case typeOfDoc.deliverynote
 
             Case typeOfDoc.creditnote
                 ' Credit notes have no docExpDate or docDiscount. Their discount amount is under
@@ -844,7 +844,7 @@ Public Class FactObject
                 returnHash.Add("docNetTotal", returnToCurrencyDbl(m_creditnote.TotalNetWithDiscount, 2))
                 returnHash.Add("docDiscountPercent", m_creditnote.percent_discount)
                 returnHash.Add("docNetAmountDiscount", returnToCurrencyDbl(m_creditnote.DiscountAmount, 2))
-            Case typeOfDoc.reminder
+            Case typeOfDoc.workfiche
 
         End Select
 

@@ -70,16 +70,16 @@ Public Class PDFPageEvent
 
 
         Select Case mDocType
-            ' Both workfiche levels use the invoice font, the same as any type not listed.
-            Case typeOfDoc.workfiche_level1
+            ' Incoming and outgoing invoices use the invoice font, the same as any type not listed.
+            Case typeOfDoc.incoming
                 m_css = New css_general(My.Settings.InvoicesStylesFont)
-            Case typeOfDoc.workfiche_level2
+            Case typeOfDoc.outgoing
                 m_css = New css_general(My.Settings.InvoicesStylesFont)
             Case typeOfDoc.offert
                 m_css = New css_general(My.Settings.myStyleFontOffert)
             Case typeOfDoc.order
                 m_css = New css_general(My.Settings.myStyleFontOrder)
-            Case typeOfDoc.delNote
+            Case typeOfDoc.deliverynote
                 m_css = New css_general(My.Settings.myStyleFontDelNote)
             Case typeOfDoc.creditNote
                 m_css = New css_general(My.Settings.myStyleFontCreditNote)
@@ -218,15 +218,15 @@ Public Class PDFPageEvent
         End If
         DocumentTypeText = ""
         Select Case Me.mDocType
-            Case typeOfDoc.workfiche_level1
+            Case typeOfDoc.incoming
                 DocumentTypeText = mMessages.translateEntry("<Invoice>")
-            Case typeOfDoc.workfiche_level2
+            Case typeOfDoc.outgoing
                 DocumentTypeText = mMessages.translateEntry("<Invoice>")
             Case typeOfDoc.offert
                 DocumentTypeText = mMessages.translateEntry("<Offert>")
             Case typeOfDoc.order
                 DocumentTypeText = mMessages.translateEntry("<Order>")
-            Case typeOfDoc.delNote
+            Case typeOfDoc.deliverynote
                 DocumentTypeText = mMessages.translateEntry("<Delivery note>")
             Case typeOfDoc.creditNote
                 DocumentTypeText = mMessages.translateEntry("<Credit note>")
@@ -377,15 +377,15 @@ Public Class PDFPageEvent
         Dim relBold As Boolean = True
         Dim strDocType As String = ""
         Select Case mDocType
-            Case typeOfDoc.workfiche_level1
+            Case typeOfDoc.incoming
                 strDocType = mMessages.translateEntry("<Invoice>")
-            Case typeOfDoc.workfiche_level2
+            Case typeOfDoc.outgoing
                 strDocType = mMessages.translateEntry("<Invoice>")
             Case typeOfDoc.offert
                 strDocType = mMessages.translateEntry("<Offert>")
             Case typeOfDoc.order
                 strDocType = mMessages.translateEntry("<Order>")
-            Case typeOfDoc.delNote
+            Case typeOfDoc.deliverynote
                 strDocType = mMessages.translateEntry("<Delivery note>")
             Case typeOfDoc.creditNote
                 strDocType = mMessages.translateEntry("<Credit note>")

@@ -249,7 +249,7 @@ Partial Public Class template_Default
             ' The customer column is the widest at 34%.
             Dim invoiceTable As New iTextSharp.text.Table(5, 2)
             invoiceTable.AutoFillEmptyCells = True
-            invoiceTable.BorderColor = iTextSharp.text.Color.BLACK
+            invoiceTable.BorderColor = iTextSharp.text.BaseColor.BLACK
             invoiceTable.BorderWidth = 0.5
             invoiceTable.Cellpadding = 1.5
             invoiceTable.Spacing = 0
@@ -261,7 +261,7 @@ Partial Public Class template_Default
             phaseIdentificationtcell.Leading = 8
             phaseIdentificationtcell.HorizontalAlignment = Element.ALIGN_CENTER
             phaseIdentificationtcell.VerticalAlignment = Element.ALIGN_MIDDLE
-            phaseIdentificationtcell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            phaseIdentificationtcell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             invoiceTable.AddCell(phaseIdentificationtcell, New System.Drawing.Point(0, 4))
             '
             Dim paseIDententrycell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(Me.m_myFactObject.out_Invoice.exp_date _
@@ -276,7 +276,7 @@ Partial Public Class template_Default
             vatIdentificationcell.Leading = 8
             vatIdentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
             vatIdentificationcell.VerticalAlignment = Element.ALIGN_MIDDLE
-            vatIdentificationcell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            vatIdentificationcell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             invoiceTable.AddCell(vatIdentificationcell, New System.Drawing.Point(0, 3))
             '
             Dim vatidentificationentrycell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(Me.m_myFactObject.out_Invoice.completeCustomer.vat _
@@ -291,7 +291,7 @@ Partial Public Class template_Default
             customerIdentificationcell.Leading = 8
             customerIdentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
             customerIdentificationcell.VerticalAlignment = Element.ALIGN_MIDDLE
-            customerIdentificationcell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            customerIdentificationcell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             invoiceTable.AddCell(customerIdentificationcell, New System.Drawing.Point(0, 2))
             '
             Dim customerIdentificationEntrycell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(Me.m_myFactObject.out_Invoice.completeCustomer.name _
@@ -306,7 +306,7 @@ Partial Public Class template_Default
             dateldentificationcell.Leading = 8
             dateldentificationcell.HorizontalAlignment = Element.ALIGN_CENTER
             dateldentificationcell.VerticalAlignment = Element.ALIGN_MIDDLE
-            dateldentificationcell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dateldentificationcell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             invoiceTable.AddCell(dateldentificationcell, New System.Drawing.Point(0, 1))
             '
             Dim dateldentificationEntrycellcell As New iTextSharp.text.Cell(New iTextSharp.text.Phrase(Me.m_myFactObject.out_Invoice.invoice_date _
@@ -322,7 +322,7 @@ Partial Public Class template_Default
             invoiceIdentificationCell.Leading = 8
             invoiceIdentificationCell.HorizontalAlignment = Element.ALIGN_CENTER
             invoiceIdentificationCell.VerticalAlignment = Element.ALIGN_MIDDLE
-            invoiceIdentificationCell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            invoiceIdentificationCell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             invoiceTable.AddCell(invoiceIdentificationCell, New System.Drawing.Point(0, 0))
             '
             Dim tmpinvnr As Long = Me.m_myFactObject.out_Invoice.invoice_nr
@@ -383,7 +383,7 @@ Partial Public Class template_Default
             descriptionquantitycell.Colspan = 2
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
-            descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descriptionquantitycell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 0))
 
             '
@@ -391,28 +391,28 @@ Partial Public Class template_Default
                                               , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
-            descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descriptionquantitycell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 2))
             '
             descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
-            descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descriptionquantitycell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 3))
             '
             descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<VAT>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
-            descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descriptionquantitycell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 4))
             '
             descriptionquantitycell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<Amount>").ToUpper _
                                                       , Me.m_Css.tTenBold))
             descriptionquantitycell.Leading = 8
             descriptionquantitycell.VerticalAlignment = Element.ALIGN_MIDDLE
-            descriptionquantitycell.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descriptionquantitycell.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             descriptionTable.AddCell(descriptionquantitycell, New System.Drawing.Point(0, 5))
             '
             Dim mainItr As Integer = 1

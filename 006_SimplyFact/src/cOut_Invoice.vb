@@ -318,6 +318,15 @@ Public Class cOut_Invoice
             Return m_InvoiceTotalToPay
         End Get
     End Property
+    ''' <summary>
+    ''' Read by the Default_2 layout when FREE_FACT is set. No table records complementary
+    ''' activities, so no invoice has any.
+    ''' </summary>
+    Public ReadOnly Property hasComplementaryActivities() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
     '======================================================================================
     Private Sub initialiseConnections()
 

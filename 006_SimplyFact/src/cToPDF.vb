@@ -158,7 +158,7 @@ Public Class cToPDF
                 whatDir = My.Settings.myOrderLogLocation & "\pdf\"
             Case typeOfDoc.workfiche
                 whatDir = My.Settings.myWorkfichesLogLocation & "\pdf\"
-            Case typeOfDoc.delnote
+            Case typeOfDoc.deliverynote
                 whatDir = My.Settings.myDelNotesLogLocation & "\pdf\"
             Case typeOfDoc.creditnote
                 whatDir = My.Settings.myCreditNotesLogLocation & "\pdf\"
@@ -196,19 +196,21 @@ Public Class cToPDF
 
         Select Case m_factuurObject.myTypeOfDoc
             Case typeOfDoc.incoming
-                fName = My.Settings.myInvoiceLogLocation & "in\pdf\in_" & factuurObject.in_Invoice.id & ".pdf"
+                fName = My.Settings.myInvoiceLogLocation & "\in\pdf\in_" & factuurObject.in_Invoice.id & ".pdf"
             Case typeOfDoc.outgoing
                 If isRemind Then
-                    fName = My.Settings.myInvoiceLogLocation & "out\pdf\out_rem_" & factuurObject.out_Invoice.invoice_nr & "_" & factuurObject.out_Invoice.id & ".pdf"
+                    fName = My.Settings.myInvoiceLogLocation & "\out\pdf\out_rem_" & factuurObject.out_Invoice.invoice_nr & "_" & factuurObject.out_Invoice.id & ".pdf"
                 Else
-                    fName = My.Settings.myInvoiceLogLocation & "out\pdf\out_" & factuurObject.out_Invoice.invoice_nr & "_" & factuurObject.out_Invoice.id & ".pdf"
+                    fName = My.Settings.myInvoiceLogLocation & "\out\pdf\out_" & factuurObject.out_Invoice.invoice_nr & "_" & factuurObject.out_Invoice.id & ".pdf"
                 End If
             Case typeOfDoc.offert
-                fName = My.Settings.myOffertLogLocation & "pdf\offert_" & factuurObject.offert.id & ".pdf"
+                fName = My.Settings.myOffertLogLocation & "\pdf\offert_" & factuurObject.offert.id & ".pdf"
             Case typeOfDoc.order
-                fName = My.Settings.myOrderLogLocation & "pdf\order_" & factuurObject.order.id & ".pdf"
+                fName = My.Settings.myOrderLogLocation & "\pdf\order_" & factuurObject.order.id & ".pdf"
             Case typeOfDoc.creditnote
-                fName = My.Settings.myCreditNotesLogLocation & "pdf\creditnote_" & factuurObject.creditnote.id & ".pdf"
+                fName = My.Settings.myCreditNotesLogLocation & "\pdf\creditnote_" & factuurObject.creditnote.id & ".pdf"
+            Case typeOfDoc.deliverynote
+                fName = My.Settings.myDelNotesLogLocation & "\pdf\delnote_" & factuurObject.order.id & ".pdf"
         End Select
 
         Return fName
@@ -247,14 +249,14 @@ Public Class cToPDF
                 ' The FactObject reaches the page event only when one of the Euro form flags is
                 ' set. Without either flag, the event gets only the invoice number and date.
                 If useEuroF Then
-                    thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, m_factuurObject, isReminder:=isReminder, isDuplicate:=isDuplicate, usingAccountantCode:=useAccountantBarcode)
+                    thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, m_factuurObject, isReminder:=isReminder, isDuplicate:=isDuplicate, useAccountantBarcode:=useAccountantBarcode)
                     myWriter.PageEvent = thiseventP
                 Else
                     If useNewEuroF Then
-                        thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, m_factuurObject, isReminder:=isReminder, isDuplicate:=isDuplicate, usingAccountantCode:=useAccountantBarcode)
+                        thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, m_factuurObject, isReminder:=isReminder, isDuplicate:=isDuplicate, useAccountantBarcode:=useAccountantBarcode)
                         myWriter.PageEvent = thiseventP
                     Else
-                        thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, isReminder:=isReminder, isDuplicate:=isDuplicate, usingAccountantCode:=useAccountantBarcode)
+                        thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.out_Invoice.invoice_nr, m_factuurObject.out_Invoice.invoice_date, typeOfDoc.outgoing, useEuroF, useNewEuroF, isReminder:=isReminder, isDuplicate:=isDuplicate, useAccountantBarcode:=useAccountantBarcode)
                         myWriter.PageEvent = thiseventP
                     End If
                 End If
@@ -262,10 +264,10 @@ Public Class cToPDF
                 ' Only the invoice id and the document type cross to the plug-in; it gets no other
                 ' invoice data from here.
                 Dim obj As SimplyTemplateInterface.FactObject
-                obj = New SimplyTemplateInterface.FactObject(m_factuurObject.out_Invoice.id, SimplyTemplateInterface.typeOfDoc.OutgoingInvoice)
+                obj = New SimplyTemplateInterface.FactObject(m_factuurObject.out_Invoice.id, SimplyTemplateInterface.FactObject.typeOfDoc.outinvoice)
 
-                ' Outgoing invoices are laid out by a plug-in, not by template_Default, and the
-                ' result is Nothing when no plug-in is found.
+                ' Outgoing invoices are laid out by the plug-in the setting names, or else by the
+                ' template_Default layout of that name.
                 currentDoc = plugin_outinvoice(obj, currentDoc, useEuroF, useNewEuroF, isReminder)
 
             Case typeOfDoc.offert
@@ -290,8 +292,17 @@ Public Class cToPDF
                 Dim temp As New template_Default(m_factuurObject)
                 currentDoc = temp.generateOrderTemplateDoc(currentDoc, whichTemplate)
 
-            Case typeOfDoc.delnote
+            Case typeOfDoc.deliverynote
                 disclaimer = My.Settings.myDelNoteDisclaimer
+
+                Dim whichTemplate As String = My.Settings.myDelNoteTemplate
+
+                ' A delivery note is printed from its order.
+                thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.order.id, m_factuurObject.order.order_date, typeOfDoc.deliverynote)
+                myWriter.PageEvent = thiseventP
+
+                Dim temp As New template_Default(m_factuurObject)
+                currentDoc = temp.generateDelNoteTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.creditnote
                 disclaimer = My.Settings.myCreditNoteDisclaimer
@@ -363,7 +374,8 @@ Public Class cToPDF
         Dim whichTemplate As SimplyTemplateInterface.ITemplateBuilder
 
         ' Reminders load from templates\rem_outgoing and everything else from templates\outgoing.
-        ' The file name is the configured template name plus ".dll".
+        ' The file name is the configured template name plus ".dll"; without such a file the name
+        ' may be one of template_Default's InvoiceTemplates.
         If Not isReminder Then
             whichTemplate = LoadPlugIn(My.Application.Info.DirectoryPath & "\templates\outgoing\" & _
                                   My.Settings.myOutInvoiceTemplate & ".dll")
@@ -384,6 +396,14 @@ Public Class cToPDF
             End If
 
             Return whichTemplate.GenerateDoc(currentDoc, isEuroF)
+        ElseIf [Enum].IsDefined(GetType(InvoiceTemplates), If(isReminder, My.Settings.myRemOutInvoiceTemplate, My.Settings.myOutInvoiceTemplate)) Then
+            ' No plug-in of that name: the name is one of template_Default's own layouts.
+            Dim temp As New template_Default(m_factuurObject)
+            If Not isReminder Then
+                Return temp.generateOutgoingTemplateDoc(currentDoc, My.Settings.myOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
+            Else
+                Return temp.generateOutgoingReminderTemplateDoc(currentDoc, My.Settings.myRemOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
+            End If
         Else
             ' Logs the program folder and both template settings so a missing or misnamed DLL can
             ' be traced.

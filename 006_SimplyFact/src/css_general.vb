@@ -342,7 +342,7 @@ Public Class css_general
     Private Sub styles_font_selector()
 
         'font style For our table (bold)
-        p_tTiny = FontFactory.GetFont(m_fontfamily, 4, iTextSharp.text.Color.WHITE)
+        p_tTiny = FontFactory.GetFont(m_fontfamily, 4, iTextSharp.text.BaseColor.WHITE)
         p_tSmall = FontFactory.GetFont(m_fontfamily, 8)
         p_tSmallBold = FontFactory.GetFont(m_fontfamily, 8, iTextSharp.text.Font.BOLD)
         p_tMedium = FontFactory.GetFont(m_fontfamily, 9)
@@ -389,10 +389,10 @@ Public Class css_general
         p_tExtraBig = FontFactory.GetFont(m_fontfamily, 18)
         p_tExtraBigBold = FontFactory.GetFont(m_fontfamily, 18, iTextSharp.text.Font.BOLD)
         ' At 20 pt this matches the tLine size, but it is drawn in white.
-        p_tExtraBigWhite = FontFactory.GetFont(m_fontfamily, 20, iTextSharp.text.Color.WHITE)
-        p_tSmallGrey = FontFactory.GetFont(m_fontfamily, 10, iTextSharp.text.Color.GRAY)
+        p_tExtraBigWhite = FontFactory.GetFont(m_fontfamily, 20, iTextSharp.text.BaseColor.WHITE)
+        p_tSmallGrey = FontFactory.GetFont(m_fontfamily, 10, iTextSharp.text.BaseColor.GRAY)
         ' This is the largest style at 32 pt, in light grey.
-        p_tBigBackgroundGrey = FontFactory.GetFont(m_fontfamily, 32, iTextSharp.text.Color.LIGHT_GRAY)
+        p_tBigBackgroundGrey = FontFactory.GetFont(m_fontfamily, 32, iTextSharp.text.BaseColor.LightGray)
 
     End Sub
 
@@ -404,7 +404,7 @@ Public Class css_general
 
         'font style For our table (bold)
 
-        p_tTiny = FontFactory.GetFont("Times", 4, iTextSharp.text.Color.WHITE)
+        p_tTiny = FontFactory.GetFont("Times", 4, iTextSharp.text.BaseColor.WHITE)
         p_tSmall = FontFactory.GetFont("Times", 8)
         p_tSmallBold = FontFactory.GetFont("Times", 8, iTextSharp.text.Font.BOLD)
         p_tMedium = FontFactory.GetFont("Times", 9)
@@ -445,9 +445,9 @@ Public Class css_general
 
         p_tExtraBig = FontFactory.GetFont("Times", 18)
         p_tExtraBigBold = FontFactory.GetFont("Times", 18, iTextSharp.text.Font.BOLD)
-        p_tExtraBigWhite = FontFactory.GetFont("Times", 20, iTextSharp.text.Color.WHITE)
-        p_tSmallGrey = FontFactory.GetFont("Times", 10, iTextSharp.text.Color.GRAY)
-        p_tBigBackgroundGrey = FontFactory.GetFont("Times", 32, iTextSharp.text.Color.LIGHT_GRAY)
+        p_tExtraBigWhite = FontFactory.GetFont("Times", 20, iTextSharp.text.BaseColor.WHITE)
+        p_tSmallGrey = FontFactory.GetFont("Times", 10, iTextSharp.text.BaseColor.GRAY)
+        p_tBigBackgroundGrey = FontFactory.GetFont("Times", 32, iTextSharp.text.BaseColor.LightGray)
 
     End Sub
 

@@ -263,7 +263,7 @@ Partial Public Class f86_Current_OutgoingInvoices
     Private Sub CombineMultiplePDFs(ByVal filesNames As String(), ByVal outFile As String)
         Dim pageOffset As Integer = 0
         Dim f As Integer = 0
-        Dim finalTOC As New ArrayList
+        Dim finalTOC As New List(Of System.util.INullValueDictionary(Of String, Object))
         Dim document As iTextSharp.text.Document = Nothing
 
         'holder for PdfCopy object
@@ -278,7 +278,7 @@ Partial Public Class f86_Current_OutgoingInvoices
 
             'we retrieve the total number of pages
             Dim n As Integer = reader.NumberOfPages
-            Dim bookmarks As ArrayList = SimpleBookmark.GetBookmark(reader)
+            Dim bookmarks As IList(Of System.util.INullValueDictionary(Of String, Object)) = SimpleBookmark.GetBookmark(reader)
             If (Not (bookmarks) Is Nothing) Then
                 If (pageOffset <> 0) Then
                     SimpleBookmark.ShiftPageNumbers(bookmarks, pageOffset, Nothing)

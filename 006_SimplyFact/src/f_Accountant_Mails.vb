@@ -146,8 +146,8 @@ Public Class f_Accountant_Mails
         Dim index As Integer = 0
         Dim pdfReader As iTextSharp.text.pdf.PdfReader = Nothing
         Dim pageOfCurrentReaderPDF As Integer = 0
-        Dim bookmarks As ArrayList
-        Dim bookmarksResult As New ArrayList()
+        Dim bookmarks As IList(Of System.util.INullValueDictionary(Of String, Object))
+        Dim bookmarksResult As New List(Of System.util.INullValueDictionary(Of String, Object))()
         Dim document As iTextSharp.text.Document = Nothing
         Dim pdfWriter As iTextSharp.text.pdf.PdfCopy = Nothing
         Dim form As PRAcroForm

@@ -225,7 +225,7 @@ Partial Public Class f_CurrentOutgoingInvoices
 
         ' step 1: creation of a document-object
         Dim NumberOfPages As Integer = 0
-        Dim listOfBookmarks As New ArrayList()
+        Dim listOfBookmarks As New List(Of System.util.INullValueDictionary(Of String, Object))()
         Dim documentNumber As Integer = 0
         Dim myDocument As iTextSharp.text.Document = Nothing
         Dim writer As pdf.PdfCopy = Nothing
@@ -239,7 +239,7 @@ Partial Public Class f_CurrentOutgoingInvoices
             ' Bookmarks are shifted by the pages already written, so NumberOfPages is raised only
             ' after the shift. For example, files of 2 and 3 pages give the third file's bookmarks
             ' an offset of 5.
-            Dim bookmarks As ArrayList = SimpleBookmark.GetBookmark(reader)
+            Dim bookmarks As IList(Of System.util.INullValueDictionary(Of String, Object)) = SimpleBookmark.GetBookmark(reader)
             If bookmarks IsNot Nothing Then
                 If NumberOfPages <> 0 Then
                     SimpleBookmark.ShiftPageNumbers(bookmarks, NumberOfPages, Nothing)

@@ -562,8 +562,8 @@ Public Class prodsheet
             ' changes on each pass of the loop.
             ProdfeatureIDToFind = 0
             ' The icons are loaded and scaled once, then reused for every feature row.
-            Dim yesPic As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(My.Resources.yes, Drawing.Imaging.ImageFormat.Gif)
-            Dim noPic As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(My.Resources.no, Drawing.Imaging.ImageFormat.Gif)
+            Dim yesPic As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(CType(New ImageConverter().ConvertTo(My.Resources.yes, GetType(Byte())), Byte()))
+            Dim noPic As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(CType(New ImageConverter().ConvertTo(My.Resources.no, GetType(Byte())), Byte()))
             ' 8 by 8 points keeps the icons within a 10-point text line.
             yesPic.ScaleToFit(8, 8)
             noPic.ScaleToFit(8, 8)
@@ -584,7 +584,7 @@ Public Class prodsheet
                         aCell.HorizontalAlignment = 0
                         aCell.VerticalAlignment = 5
                         aCell.Colspan = 4
-                        aCell.BackgroundColor = New iTextSharp.text.Color(238, 241, 250)
+                        aCell.BackgroundColor = New iTextSharp.text.BaseColor(238, 241, 250)
                         featuresTable.AddCell(aCell, New Drawing.Point(pdfcurr, 0))
 
                         For Each prodfeatures As MyIceCat.ProductFeature In retFeatures

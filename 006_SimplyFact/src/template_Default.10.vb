@@ -226,7 +226,7 @@ Partial Public Class template_Default
             ' Here AutoFillEmptyCells is on, so every grid position gets a cell and the bordered
             ' grid stays complete.
             dateTable.AutoFillEmptyCells = True
-            dateTable.BorderColor = iTextSharp.text.Color.BLACK
+            dateTable.BorderColor = iTextSharp.text.BaseColor.BLACK
             dateTable.BorderWidth = 0.5
             dateTable.Cellpadding = 1.5
             dateTable.Spacing = 0
@@ -237,7 +237,7 @@ Partial Public Class template_Default
             mcExpiredate.Leading = 8
             mcExpiredate.HorizontalAlignment = Element.ALIGN_CENTER
             mcExpiredate.VerticalAlignment = Element.ALIGN_MIDDLE
-            mcExpiredate.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mcExpiredate.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             dateTable.AddCell(mcExpiredate, New System.Drawing.Point(0, 4))
 
 
@@ -252,7 +252,7 @@ Partial Public Class template_Default
             mcVATLabel.Leading = 8
             mcVATLabel.HorizontalAlignment = Element.ALIGN_CENTER
             mcVATLabel.VerticalAlignment = Element.ALIGN_MIDDLE
-            mcVATLabel.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mcVATLabel.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             dateTable.AddCell(mcVATLabel, New System.Drawing.Point(0, 3))
 
             Dim mcVatNrCustomer As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -266,7 +266,7 @@ Partial Public Class template_Default
             mcCustomerLabel.Leading = 8
             mcCustomerLabel.HorizontalAlignment = Element.ALIGN_CENTER
             mcCustomerLabel.VerticalAlignment = Element.ALIGN_MIDDLE
-            mcCustomerLabel.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mcCustomerLabel.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             dateTable.AddCell(mcCustomerLabel, New System.Drawing.Point(0, 2))
 
             Dim mcInvCustName As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -279,7 +279,7 @@ Partial Public Class template_Default
             mcDtCell01.Leading = 8
             mcDtCell01.HorizontalAlignment = Element.ALIGN_CENTER
             mcDtCell01.VerticalAlignment = Element.ALIGN_MIDDLE
-            mcDtCell01.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mcDtCell01.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             dateTable.AddCell(mcDtCell01, New System.Drawing.Point(0, 1))
 
             Dim mcDtCell11 As New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.invoice_date), m_Css.tTenBold))
@@ -292,7 +292,7 @@ Partial Public Class template_Default
             mcNrCell01.Leading = 8
             mcNrCell01.HorizontalAlignment = Element.ALIGN_CENTER
             mcNrCell01.VerticalAlignment = Element.ALIGN_MIDDLE
-            mcNrCell01.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mcNrCell01.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             dateTable.AddCell(mcNrCell01, New System.Drawing.Point(0, 0))
 
             Dim FactNumber As String = m_myFactObject.out_Invoice.invoice_nr.ToString
@@ -348,27 +348,27 @@ Partial Public Class template_Default
             mccellDescription.Colspan = 2
             mccellDescription.Leading = 8
             mccellDescription.VerticalAlignment = Element.ALIGN_MIDDLE
-            mccellDescription.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mccellDescription.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(mccellDescription, New System.Drawing.Point(0, 0))
             Dim mccellQuantity As New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             mccellQuantity.Leading = 8
             mccellQuantity.VerticalAlignment = Element.ALIGN_MIDDLE
-            mccellQuantity.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mccellQuantity.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(mccellQuantity, New System.Drawing.Point(0, 2))
             Dim mccellPrice As New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             mccellPrice.Leading = 8
             mccellPrice.VerticalAlignment = Element.ALIGN_MIDDLE
-            mccellPrice.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mccellPrice.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(mccellPrice, New System.Drawing.Point(0, 3))
             Dim mccellVAT As New Cell(New Phrase(mMessages.translateEntry("<VAT>").ToUpper, m_Css.tTenBold))
             mccellVAT.Leading = 8
             mccellVAT.VerticalAlignment = Element.ALIGN_MIDDLE
-            mccellVAT.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mccellVAT.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(mccellVAT, New System.Drawing.Point(0, 4))
             Dim mccellAmount As New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             mccellAmount.Leading = 8
             mccellAmount.VerticalAlignment = Element.ALIGN_MIDDLE
-            mccellAmount.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            mccellAmount.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(mccellAmount, New System.Drawing.Point(0, 5))
 
             ' Row 0 holds the column headings, so product rows start at 1, and myli always points

@@ -62,17 +62,17 @@ Partial Public Class template_Default
             ' column 50.
             Dim widths As Single() = New Single(2) {42, 8, 50}
             'Een table dat de pdf output definieert
-            Dim headerTable As New Table(3, 9)
+            Dim headerTable As New iTextSharp.text.Table(3, 9)
             ' Positions that get no cell stay empty, for example row 5 of column 0. In AddCell,
             ' Point.X is the row and Point.Y is the column, in a 3 column by 9 row grid.
             headerTable.AutoFillEmptyCells = False
-            headerTable.Border = Table.NO_BORDER
+            headerTable.Border = iTextSharp.text.Table.NO_BORDER
             headerTable.Widths = widths
 
             headerTable.Alignment = Element.ALIGN_MIDDLE
 
             Dim cellOne As New Cell(New Phrase(m_myFactObject.compName, m_Css.tElevenBold))
-            cellOne.Border = Table.NO_BORDER
+            cellOne.Border = iTextSharp.text.Table.NO_BORDER
             cellOne.HorizontalAlignment = Element.ALIGN_LEFT
             cellOne.VerticalAlignment = Element.ALIGN_BOTTOM
             ' Column 0 holds the company letterhead: name, address, phone, email, bank, VAT and
@@ -80,30 +80,30 @@ Partial Public Class template_Default
             headerTable.AddCell(cellOne, New System.Drawing.Point(0, 0))
 
             Dim vdr As New Cell(New Phrase(" ", m_Css.tTiny))
-            vdr.Border = Table.NO_BORDER
+            vdr.Border = iTextSharp.text.Table.NO_BORDER
             vdr.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(vdr, New System.Drawing.Point(1, 0))
 
             Dim cellTwo As New Cell(New Phrase(m_myFactObject.adressStreet & " - " & m_myFactObject.adressZip & " " & m_myFactObject.adressCity, m_Css.tTen))
-            cellTwo.Border = Table.NO_BORDER
+            cellTwo.Border = iTextSharp.text.Table.NO_BORDER
             cellTwo.VerticalAlignment = Element.ALIGN_MIDDLE
             cellTwo.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cellTwo, New System.Drawing.Point(2, 0))
 
             Dim cellThree As New Cell(New Phrase(mMessages.translateEntry("<Tel>") & ": " & m_myFactObject.telNr, m_Css.tSmallGrey))
-            cellThree.Border = Table.NO_BORDER
+            cellThree.Border = iTextSharp.text.Table.NO_BORDER
             cellThree.HorizontalAlignment = Element.ALIGN_LEFT
             cellThree.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cellThree, New System.Drawing.Point(3, 0))
 
             Dim cellFour As New Cell(New Phrase(m_myFactObject.emailAdress, m_Css.tSmallGrey))
-            cellFour.Border = Table.NO_BORDER
+            cellFour.Border = iTextSharp.text.Table.NO_BORDER
             cellFour.HorizontalAlignment = Element.ALIGN_LEFT
             cellFour.VerticalAlignment = Element.ALIGN_TOP
             headerTable.AddCell(cellFour, New System.Drawing.Point(4, 0))
 
             Dim cellSix As New Cell(New Phrase(m_myFactObject.bankBank.name & " " & m_myFactObject.bankAccount, m_Css.tMedium))
-            cellSix.Border = Table.NO_BORDER
+            cellSix.Border = iTextSharp.text.Table.NO_BORDER
             cellSix.HorizontalAlignment = Element.ALIGN_LEFT
             cellSix.VerticalAlignment = Element.ALIGN_BOTTOM
             headerTable.AddCell(cellSix, New System.Drawing.Point(6, 0))
@@ -111,12 +111,12 @@ Partial Public Class template_Default
             ' This is the company's own VAT number. The customer's VAT number goes in the payment
             ' table.
             Dim cellSeven As New Cell(New Phrase(mMessages.translateEntry("<VAT>") & ": " & m_myFactObject.VatNr, m_Css.tMedium))
-            cellSeven.Border = Table.NO_BORDER
+            cellSeven.Border = iTextSharp.text.Table.NO_BORDER
             cellSeven.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cellSeven, New System.Drawing.Point(7, 0))
 
             Dim cellNine As New Cell(New Phrase(mMessages.translateEntry("<RPR>") & ": " & m_myFactObject.adressCity, m_Css.tMedium))
-            cellNine.Border = Table.NO_BORDER
+            cellNine.Border = iTextSharp.text.Table.NO_BORDER
             cellNine.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cellNine, New System.Drawing.Point(8, 0))
 
@@ -125,94 +125,94 @@ Partial Public Class template_Default
             ' 2 to 7, and the top borders of row 8 together draw a box around the customer
             ' address.
             Dim vdr_section As New Cell(New Phrase(" ", m_Css.tTiny))
-            vdr_section.Border = Table.BOTTOM_BORDER
+            vdr_section.Border = iTextSharp.text.Table.BOTTOM_BORDER
             vdr_section.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(vdr_section, New System.Drawing.Point(1, 1))
 
             Dim cell_section_One As New Cell(New Phrase(" ", m_Css.tTen))
-            cell_section_One.Border = Table.LEFT_BORDER
+            cell_section_One.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_One.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_One.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_One, New System.Drawing.Point(2, 1))
 
             Dim cell_section_Two As New Cell(New Phrase(" ", m_Css.tTen))
-            cell_section_Two.Border = Table.LEFT_BORDER
+            cell_section_Two.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_Two.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_Two.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_Two, New System.Drawing.Point(3, 1))
 
             Dim cell_section_Three As New Cell(New Phrase(" ", m_Css.tTen))
-            cell_section_Three.Border = Table.LEFT_BORDER
+            cell_section_Three.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_Three.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_Three.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_Three, New System.Drawing.Point(4, 1))
 
             Dim cell_section_Four As New Cell(New Phrase(" ", m_Css.tTen))
-            cell_section_Four.Border = Table.LEFT_BORDER
+            cell_section_Four.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_Four.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_Four, New System.Drawing.Point(5, 1))
 
             Dim cell_section_Five As New Cell(New Phrase(" ", m_Css.tTen))
-            cell_section_Five.Border = Table.LEFT_BORDER
+            cell_section_Five.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_Five.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_Five, New System.Drawing.Point(6, 1))
 
             Dim cell_section_Six As New Cell(New Phrase("", m_Css.tTen))
-            cell_section_Six.Border = Table.LEFT_BORDER
+            cell_section_Six.Border = iTextSharp.text.Table.LEFT_BORDER
             cell_section_Six.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_Six, New System.Drawing.Point(7, 1))
 
             Dim cell_section_Seven As New Cell(New Phrase("", m_Css.tTen))
-            cell_section_Seven.Border = Table.TOP_BORDER
+            cell_section_Seven.Border = iTextSharp.text.Table.TOP_BORDER
             cell_section_Seven.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_Seven, New System.Drawing.Point(8, 1))
 
             ' The title sits in row 0 of the right column, above the customer address box.
             Dim cell_title As New Cell(New Phrase(mMessages.translateEntry("<Reminder>").ToUpper, m_Css.tSixteenBold))
-            cell_title.Border = Table.NO_BORDER
+            cell_title.Border = iTextSharp.text.Table.NO_BORDER
             cell_title.HorizontalAlignment = Element.ALIGN_RIGHT
             headerTable.AddCell(cell_title, New System.Drawing.Point(0, 2))
 
             Dim vdr_cm As New Cell(New Phrase("-", m_Css.tTiny))
-            vdr_cm.Border = Table.BOTTOM_BORDER
+            vdr_cm.Border = iTextSharp.text.Table.BOTTOM_BORDER
             vdr_cm.HorizontalAlignment = Element.ALIGN_RIGHT
             headerTable.AddCell(vdr_cm, New System.Drawing.Point(1, 2))
 
             Dim cell_section_empty As New Cell(New Phrase(" ", m_Css.tTiny))
-            cell_section_empty.Border = Table.RIGHT_BORDER
+            cell_section_empty.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_empty.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_empty, New System.Drawing.Point(2, 2))
 
             Dim cell_section_empty_2 As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTwelve))
-            cell_section_empty_2.Border = Table.RIGHT_BORDER
+            cell_section_empty_2.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty_2.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_empty_2.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_empty_2, New System.Drawing.Point(3, 2))
 
             Dim cell_section_empty_3 As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.adressStreet, m_Css.tTwelve))
-            cell_section_empty_3.Border = Table.RIGHT_BORDER
+            cell_section_empty_3.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty_3.HorizontalAlignment = Element.ALIGN_LEFT
             cell_section_empty_3.VerticalAlignment = Element.ALIGN_MIDDLE
             headerTable.AddCell(cell_section_empty_3, New System.Drawing.Point(4, 2))
 
             Dim cell_section_empty_4 As New Cell(New Phrase("", m_Css.tTen))
-            cell_section_empty_4.Border = Table.RIGHT_BORDER
+            cell_section_empty_4.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty_4.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_empty_4, New System.Drawing.Point(5, 2))
 
             Dim cell_section_empty_5 As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.adressZip & " " & m_myFactObject.out_Invoice.completeCustomer.adressCity, m_Css.tTwelve))
-            cell_section_empty_5.Border = Table.RIGHT_BORDER
+            cell_section_empty_5.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty_5.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_empty_5, New System.Drawing.Point(6, 2))
 
             Dim cell_section_empty_6 As New Cell(New Phrase("", m_Css.tTen))
-            cell_section_empty_6.Border = Table.RIGHT_BORDER
+            cell_section_empty_6.Border = iTextSharp.text.Table.RIGHT_BORDER
             cell_section_empty_6.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_empty_6, New System.Drawing.Point(7, 2))
 
             Dim cell_section_empty_7 As New Cell(New Phrase("", m_Css.tTen))
-            cell_section_empty_7.Border = Table.TOP_BORDER
+            cell_section_empty_7.Border = iTextSharp.text.Table.TOP_BORDER
             cell_section_empty_7.HorizontalAlignment = Element.ALIGN_LEFT
             headerTable.AddCell(cell_section_empty_7, New System.Drawing.Point(8, 2))
 
@@ -227,11 +227,11 @@ Partial Public Class template_Default
             ' table width.
             Dim widths_pay As Single() = New Single(4) {20, 18, 26, 18, 18}
             'Een table dat de pdf output definieert
-            Dim tblElement_pay As New Table(5, 2)
+            Dim tblElement_pay As New iTextSharp.text.Table(5, 2)
             ' Any unfilled position gets an empty cell so the bordered grid stays closed. Row 0
             ' holds the grey labels and row 1 the values under them.
             tblElement_pay.AutoFillEmptyCells = True
-            tblElement_pay.BorderColor = Color.BLACK
+            tblElement_pay.BorderColor = BaseColor.BLACK
             tblElement_pay.BorderWidth = 0.5F
             tblElement_pay.Cellpadding = 1.5
             tblElement_pay.Spacing = 0
@@ -242,7 +242,7 @@ Partial Public Class template_Default
             c_1.Leading = 8
             c_1.HorizontalAlignment = ALIGN_CENTER
             c_1.VerticalAlignment = ALIGN_MIDDLE
-            c_1.BackgroundColor = Color.LIGHT_GRAY
+            c_1.BackgroundColor = BaseColor.LightGray
             tblElement_pay.AddCell(c_1, New Point(0, 0))
 
             Dim c_1_1 As iTextSharp.text.Cell = New Cell(New Phrase(m_myFactObject.out_Invoice.exp_date, m_Css.tTenBold))
@@ -255,7 +255,7 @@ Partial Public Class template_Default
             c_2.Leading = 8
             c_2.HorizontalAlignment = ALIGN_CENTER
             c_2.VerticalAlignment = ALIGN_MIDDLE
-            c_2.BackgroundColor = Color.LIGHT_GRAY
+            c_2.BackgroundColor = BaseColor.LightGray
             tblElement_pay.AddCell(c_2, New Point(0, 1))
 
             Dim c_2_1 As iTextSharp.text.Cell = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -268,7 +268,7 @@ Partial Public Class template_Default
             c_5.Leading = 8
             c_5.HorizontalAlignment = ALIGN_CENTER
             c_5.VerticalAlignment = ALIGN_MIDDLE
-            c_5.BackgroundColor = Color.LIGHT_GRAY
+            c_5.BackgroundColor = BaseColor.LightGray
             tblElement_pay.AddCell(c_5, New Point(0, 2))
 
             Dim c_5_2 As iTextSharp.text.Cell = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -281,7 +281,7 @@ Partial Public Class template_Default
             c_6.Leading = 8
             c_6.HorizontalAlignment = ALIGN_CENTER
             c_6.VerticalAlignment = ALIGN_MIDDLE
-            c_6.BackgroundColor = Color.LIGHT_GRAY
+            c_6.BackgroundColor = BaseColor.LightGray
             tblElement_pay.AddCell(c_6, New Point(0, 3))
 
             Dim c_7_1 As iTextSharp.text.Cell = New Cell(New Phrase(m_myFactObject.out_Invoice.invoice_date, m_Css.tTenBold))
@@ -294,7 +294,7 @@ Partial Public Class template_Default
             c_4.Leading = 8
             c_4.HorizontalAlignment = ALIGN_CENTER
             c_4.VerticalAlignment = ALIGN_MIDDLE
-            c_4.BackgroundColor = Color.LIGHT_GRAY
+            c_4.BackgroundColor = BaseColor.LightGray
             tblElement_pay.AddCell(c_4, New Point(0, 4))
 
             Dim invoiceNumberValue As String = m_myFactObject.out_Invoice.invoice_nr.ToString

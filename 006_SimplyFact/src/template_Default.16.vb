@@ -292,7 +292,7 @@ Partial Public Class template_Default
             ' cell.
             reminderTable.AutoFillEmptyCells = True
 
-            reminderTable.BorderColor = Color.BLACK
+            reminderTable.BorderColor = BaseColor.BLACK
             reminderTable.BorderWidth = 0.5F
             reminderTable.Cellpadding = 1.5F
             reminderTable.Spacing = 0
@@ -308,7 +308,7 @@ Partial Public Class template_Default
             cleftcell.Leading = 8
             cleftcell.HorizontalAlignment = Element.ALIGN_CENTER
             cleftcell.VerticalAlignment = Element.ALIGN_MIDDLE
-            cleftcell.BackgroundColor = Color.LIGHT_GRAY
+            cleftcell.BackgroundColor = BaseColor.LightGray
             reminderTable.AddCell(cleftcell, New System.Drawing.Point(0, 0))
 
             ' CStr formats the date using the current culture, as does the invoice date below.
@@ -322,7 +322,7 @@ Partial Public Class template_Default
             cleftcellvat.Leading = 8
             cleftcellvat.HorizontalAlignment = Element.ALIGN_CENTER
             cleftcellvat.VerticalAlignment = Element.ALIGN_MIDDLE
-            cleftcellvat.BackgroundColor = Color.LIGHT_GRAY
+            cleftcellvat.BackgroundColor = BaseColor.LightGray
             reminderTable.AddCell(cleftcellvat, New System.Drawing.Point(0, 1))
 
             Dim crightcellvat As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -335,7 +335,7 @@ Partial Public Class template_Default
             cleftcellcustomer.Leading = 8
             cleftcellcustomer.HorizontalAlignment = Element.ALIGN_CENTER
             cleftcellcustomer.VerticalAlignment = Element.ALIGN_MIDDLE
-            cleftcellcustomer.BackgroundColor = Color.LIGHT_GRAY
+            cleftcellcustomer.BackgroundColor = BaseColor.LightGray
             reminderTable.AddCell(cleftcellcustomer, New System.Drawing.Point(0, 2))
 
             Dim crightcellcustomer As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -348,7 +348,7 @@ Partial Public Class template_Default
             cleftcellinvdate.Leading = 8
             cleftcellinvdate.HorizontalAlignment = Element.ALIGN_CENTER
             cleftcellinvdate.VerticalAlignment = Element.ALIGN_MIDDLE
-            cleftcellinvdate.BackgroundColor = Color.LIGHT_GRAY
+            cleftcellinvdate.BackgroundColor = BaseColor.LightGray
             reminderTable.AddCell(cleftcellinvdate, New System.Drawing.Point(0, 3))
 
             Dim crightcellinvdate As New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.invoice_date), m_Css.tTenBold))
@@ -362,7 +362,7 @@ Partial Public Class template_Default
             cleftcellinvnr.Leading = 8
             cleftcellinvnr.HorizontalAlignment = Element.ALIGN_CENTER
             cleftcellinvnr.VerticalAlignment = Element.ALIGN_MIDDLE
-            cleftcellinvnr.BackgroundColor = Color.LIGHT_GRAY
+            cleftcellinvnr.BackgroundColor = BaseColor.LightGray
             reminderTable.AddCell(cleftcellinvnr, New System.Drawing.Point(0, 4))
 
 

@@ -302,7 +302,7 @@ Partial Public Class template_Default
             ' values, and the five widths match the five columns.
             Dim tblOffertProductInfoHeader As New Table(5, 2)
             tblOffertProductInfoHeader.AutoFillEmptyCells = True
-            tblOffertProductInfoHeader.BorderColor = Color.BLACK
+            tblOffertProductInfoHeader.BorderColor = BaseColor.BLACK
             tblOffertProductInfoHeader.BorderWidth = 0.5
             tblOffertProductInfoHeader.Cellpadding = 1.5
             tblOffertProductInfoHeader.Spacing = 0
@@ -314,7 +314,7 @@ Partial Public Class template_Default
                 .Leading = 8
                 .HorizontalAlignment = Cell.ALIGN_CENTER
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfoHeader.AddCell(cellTotalHeader, New Drawing.Point(0, 0))
 
@@ -331,7 +331,7 @@ Partial Public Class template_Default
                 .Leading = 8
                 .HorizontalAlignment = Cell.ALIGN_CENTER
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfoHeader.AddCell(cellVatHeader, New Drawing.Point(0, 1))
 
@@ -348,7 +348,7 @@ Partial Public Class template_Default
                 .Leading = 8
                 .HorizontalAlignment = Cell.ALIGN_CENTER
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfoHeader.AddCell(cellCustomerHeader, New Drawing.Point(0, 2))
 
@@ -365,7 +365,7 @@ Partial Public Class template_Default
                 .Leading = 8
                 .HorizontalAlignment = Cell.ALIGN_CENTER
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfoHeader.AddCell(cellDateHeader, New Drawing.Point(0, 3))
 
@@ -382,7 +382,7 @@ Partial Public Class template_Default
                 .Leading = 8
                 .HorizontalAlignment = Cell.ALIGN_CENTER
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfoHeader.AddCell(cellOrderNrHeader, New Drawing.Point(0, 4))
 
@@ -434,7 +434,7 @@ Partial Public Class template_Default
             With cellDescrHead
                 .Leading = 8
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfo.AddCell(cellDescrHead, New Drawing.Point(0, 0))
 
@@ -442,7 +442,7 @@ Partial Public Class template_Default
             With cellDescrHead
                 .Leading = 8
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfo.AddCell(cellDescrHead, New Drawing.Point(0, 2))
 
@@ -451,7 +451,7 @@ Partial Public Class template_Default
             With cellDescrHead
                 .Leading = 8
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfo.AddCell(cellDescrHead, New Drawing.Point(0, 3))
 
@@ -460,7 +460,7 @@ Partial Public Class template_Default
             With cellDescrHead
                 .Leading = 8
                 .VerticalAlignment = Cell.ALIGN_MIDDLE
-                .BackgroundColor = Color.LIGHT_GRAY
+                .BackgroundColor = BaseColor.LightGray
             End With
             tblOffertProductInfo.AddCell(cellDescrHead, New Drawing.Point(0, 4))
 

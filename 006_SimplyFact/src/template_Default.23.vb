@@ -394,7 +394,7 @@ Partial Public Class template_Default
             ' Unlike the other tables, empty cells are filled here, so the grid of borders stays
             ' complete.
             mainTable1.AutoFillEmptyCells = True
-            mainTable1.BorderColor = Color.BLACK
+            mainTable1.BorderColor = BaseColor.BLACK
             mainTable1.BorderWidth = 0.5
 
             mainTable1.Cellpadding = 1.5
@@ -411,7 +411,7 @@ Partial Public Class template_Default
             cellX.HorizontalAlignment = Element.ALIGN_CENTER
             cellX.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cellX.BackgroundColor = Color.LIGHT_GRAY
+            cellX.BackgroundColor = BaseColor.LightGray
             ' Labels go in row 0 with a grey background, and values go in row 1 of the same
             ' column.
             mainTable1.AddCell(cellX, New System.Drawing.Point(0, 0))
@@ -429,7 +429,7 @@ Partial Public Class template_Default
             cellX.HorizontalAlignment = Element.ALIGN_CENTER
             cellX.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cellX.BackgroundColor = Color.LIGHT_GRAY
+            cellX.BackgroundColor = BaseColor.LightGray
             mainTable1.AddCell(cellX, New System.Drawing.Point(0, 1))
 
             cellX = New Cell(New Phrase(m_myFactObject.offert.completeCustomer.vat, m_Css.tTenBold))
@@ -444,7 +444,7 @@ Partial Public Class template_Default
             cellX.HorizontalAlignment = Element.ALIGN_CENTER
             cellX.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cellX.BackgroundColor = Color.LIGHT_GRAY
+            cellX.BackgroundColor = BaseColor.LightGray
             mainTable1.AddCell(cellX, New System.Drawing.Point(0, 2))
 
             cellX = New Cell(New Phrase(m_myFactObject.offert.completeCustomer.name, m_Css.tTenBold))
@@ -459,7 +459,7 @@ Partial Public Class template_Default
             cellX.HorizontalAlignment = Element.ALIGN_CENTER
             cellX.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cellX.BackgroundColor = Color.LIGHT_GRAY
+            cellX.BackgroundColor = BaseColor.LightGray
             mainTable1.AddCell(cellX, New System.Drawing.Point(0, 3))
 
             cellX = New Cell(New Phrase(m_myFactObject.offert.offert_date, m_Css.tTenBold))
@@ -474,7 +474,7 @@ Partial Public Class template_Default
             cellX.HorizontalAlignment = Element.ALIGN_CENTER
             cellX.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cellX.BackgroundColor = Color.LIGHT_GRAY
+            cellX.BackgroundColor = BaseColor.LightGray
             mainTable1.AddCell(cellX, New System.Drawing.Point(0, 4))
 
             Dim febR As String = m_myFactObject.offert.id.ToString
@@ -528,26 +528,26 @@ Partial Public Class template_Default
             cell2.Colspan = 2
             cell2.Leading = 8.0F
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = Color.LIGHT_GRAY
+            cell2.BackgroundColor = BaseColor.LightGray
             mainTable2.AddCell(cell2, New System.Drawing.Point(0, 0))
             cell2 = New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
 
             cell2.Leading = 8.0F
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = Color.LIGHT_GRAY
+            cell2.BackgroundColor = BaseColor.LightGray
             mainTable2.AddCell(cell2, New System.Drawing.Point(0, 2))
 
             cell2 = New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             cell2.Leading = 8.0F
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
 
-            cell2.BackgroundColor = Color.LIGHT_GRAY
+            cell2.BackgroundColor = BaseColor.LightGray
             mainTable2.AddCell(cell2, New System.Drawing.Point(0, 3))
 
             cell2 = New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             cell2.Leading = 8.0F
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = Color.LIGHT_GRAY
+            cell2.BackgroundColor = BaseColor.LightGray
             mainTable2.AddCell(cell2, New System.Drawing.Point(0, 4))
 
             Dim ix2 As Integer = 1

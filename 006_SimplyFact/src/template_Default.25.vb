@@ -160,54 +160,54 @@ Partial Public Class template_Default
             ' borders on column 2, for rows 2 to 7, form its sides. The TOP borders on row 8 close
             ' it. Changing one border constant in this group opens a side of that frame.
             Dim cellB1 As New iTextSharp.text.Cell(celB1c2)
-            cellB1.Border = iTextSharp.text.Cell.BOTTOM
+            cellB1.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             cellB1.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellB1, New Point(1, 1))
 
 
             Dim celB2c2 As New iTextSharp.text.Phrase(" ", m_Css.tTen)
             Dim cellB2 As New iTextSharp.text.Cell(celB2c2)
-            cellB2.Border = iTextSharp.text.Cell.LEFT
+            cellB2.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB2.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellB2.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellB2, New Point(2, 1))
 
             Dim celB3c2 As New iTextSharp.text.Phrase(" ", m_Css.tTen)
             Dim cellB3 As New iTextSharp.text.Cell(celB3c2)
-            cellB3.Border = iTextSharp.text.Cell.LEFT
+            cellB3.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB3.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellB3.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellB3, New Point(3, 1))
 
             Dim celB4c2 As New iTextSharp.text.Phrase(" ", m_Css.tTen)
             Dim cellB4 As New iTextSharp.text.Cell(celB4c2)
-            cellB4.Border = iTextSharp.text.Cell.LEFT
+            cellB4.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB4.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellB4.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellB4, New Point(4, 1))
 
             Dim celB5c2 As New iTextSharp.text.Phrase(" ", m_Css.tTen)
             Dim cellB5 As New iTextSharp.text.Cell(celB5c2)
-            cellB5.Border = iTextSharp.text.Cell.LEFT
+            cellB5.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB5.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellB5, New Point(5, 1))
 
 
             Dim celB7c2 As New iTextSharp.text.Phrase(" ", m_Css.tTen)
             Dim cellB7 As New iTextSharp.text.Cell(celB7c2)
-            cellB7.Border = iTextSharp.text.Cell.LEFT
+            cellB7.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB7.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellB7, New Point(6, 1))
 
             Dim celB8c2 As New iTextSharp.text.Phrase("", m_Css.tTen)
             Dim cellB8 As New iTextSharp.text.Cell(celB8c2)
-            cellB8.Border = iTextSharp.text.Cell.LEFT
+            cellB8.Border = iTextSharp.text.Rectangle.LEFT_BORDER
             cellB8.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellB8, New Point(7, 1))
 
             Dim celB9c2 As New iTextSharp.text.Phrase("", m_Css.tTen)
             Dim cellB9 As New iTextSharp.text.Cell(celB9c2)
-            cellB9.Border = iTextSharp.text.Cell.TOP
+            cellB9.Border = iTextSharp.text.Rectangle.TOP_BORDER
             cellB9.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellB9, New Point(8, 1))
 
@@ -220,52 +220,52 @@ Partial Public Class template_Default
 
             Dim celC2c3 As New iTextSharp.text.Phrase("-", m_Css.tTiny)
             Dim cellC2 As New iTextSharp.text.Cell(celC2c3)
-            cellC2.Border = iTextSharp.text.Cell.BOTTOM
+            cellC2.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
             cellC2.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_RIGHT
             headerTable.AddCell(cellC2, New Point(1, 2))
 
             Dim celC3c3 As New iTextSharp.text.Phrase(" ", m_Css.tTiny)
             Dim cellC3 As New iTextSharp.text.Cell(celC3c3)
-            cellC3.Border = iTextSharp.text.Cell.RIGHT
+            cellC3.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC3.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellC3.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellC3, New Point(2, 2))
 
             Dim celC4c3 As New iTextSharp.text.Phrase(m_myFactObject.order.completeCustomer.name, m_Css.tTwelve)
             Dim cellC4 As New iTextSharp.text.Cell(celC4c3)
-            cellC4.Border = iTextSharp.text.Cell.RIGHT
+            cellC4.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC4.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellC4.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellC4, New Point(3, 2))
 
             Dim celC5c3 As New iTextSharp.text.Phrase(m_myFactObject.order.completeCustomer.adressStreet, m_Css.tTwelve)
             Dim cellC5 As New iTextSharp.text.Cell(celC5c3)
-            cellC5.Border = iTextSharp.text.Cell.RIGHT
+            cellC5.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC5.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             cellC5.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             headerTable.AddCell(cellC5, New Point(4, 2))
 
             Dim celC6c3 As New iTextSharp.text.Phrase("", m_Css.tTen)
             Dim cellC6 As New iTextSharp.text.Cell(celC6c3)
-            cellC6.Border = iTextSharp.text.Cell.RIGHT
+            cellC6.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC6.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellC6, New Point(5, 2))
 
             Dim celC7c3 As New iTextSharp.text.Phrase(m_myFactObject.order.completeCustomer.adressZip & " " & m_myFactObject.order.completeCustomer.adressCity, m_Css.tTwelve)
             Dim cellC7 As New iTextSharp.text.Cell(celC7c3)
-            cellC7.Border = iTextSharp.text.Cell.RIGHT
+            cellC7.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC7.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellC7, New Point(6, 2))
 
             Dim celC8c3 As New iTextSharp.text.Phrase("", m_Css.tTen)
             Dim cellC8 As New iTextSharp.text.Cell(celC8c3)
-            cellC8.Border = iTextSharp.text.Cell.RIGHT
+            cellC8.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
             cellC8.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellC8, New Point(7, 2))
 
             Dim celC9c3 As New iTextSharp.text.Phrase("", m_Css.tTen)
             Dim cellC9 As New iTextSharp.text.Cell(celC9c3)
-            cellC9.Border = iTextSharp.text.Cell.TOP
+            cellC9.Border = iTextSharp.text.Rectangle.TOP_BORDER
             cellC9.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
             headerTable.AddCell(cellC9, New Point(8, 2))
 
@@ -281,7 +281,7 @@ Partial Public Class template_Default
             ' number. Each label and its value share the same column index.
             Dim detailTable As New iTextSharp.text.Table(5, 2)
             detailTable.AutoFillEmptyCells = True
-            detailTable.BorderColor = iTextSharp.text.Color.BLACK
+            detailTable.BorderColor = iTextSharp.text.BaseColor.BLACK
             detailTable.BorderWidth = 0.5
 
             detailTable.Cellpadding = 1.5
@@ -297,7 +297,7 @@ Partial Public Class template_Default
             dCel1.Leading = 8
             dCel1.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
             dCel1.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            dCel1.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dCel1.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             detailTable.AddCell(dCel1, New Point(0, 0))
 
 
@@ -323,7 +323,7 @@ Partial Public Class template_Default
             dCel4.Leading = 8
             dCel4.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
             dCel4.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            dCel4.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dCel4.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             detailTable.AddCell(dCel4, New Point(0, 1))
 
             Dim tCel4b As New iTextSharp.text.Phrase(m_myFactObject.order.completeCustomer.vat, m_Css.tTenBold)
@@ -339,7 +339,7 @@ Partial Public Class template_Default
             dCel6.Leading = 8
             dCel6.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
             dCel6.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            dCel6.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dCel6.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             detailTable.AddCell(dCel6, New Point(0, 2))
 
             Dim tCel6b As New iTextSharp.text.Phrase(m_myFactObject.order.completeCustomer.name, m_Css.tTenBold)
@@ -356,7 +356,7 @@ Partial Public Class template_Default
             dCel5.Leading = 8
             dCel5.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
             dCel5.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            dCel5.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dCel5.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             detailTable.AddCell(dCel5, New Point(0, 3))
 
             Dim tCel5b As New iTextSharp.text.Phrase(CStr(m_myFactObject.order.order_date), m_Css.tTenBold)
@@ -373,7 +373,7 @@ Partial Public Class template_Default
             dCel7.Leading = 8
             dCel7.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
             dCel7.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            dCel7.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            dCel7.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             detailTable.AddCell(dCel7, New Point(0, 4))
 
 
@@ -423,7 +423,7 @@ Partial Public Class template_Default
             descript.Colspan = 2
             descript.Leading = 8
             descript.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            descript.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            descript.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(descript, New Point(0, 0))
 
             'quantity & price
@@ -433,14 +433,14 @@ Partial Public Class template_Default
             cSize.Leading = 8
             cSize.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
 
-            cSize.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cSize.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(cSize, New Point(0, 2))
 
             Dim tPrice As New iTextSharp.text.Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold)
             Dim cPrice As New iTextSharp.text.Cell(tPrice)
             cPrice.Leading = 8
             cPrice.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            cPrice.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cPrice.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(cPrice, New Point(0, 3))
 
 
@@ -448,7 +448,7 @@ Partial Public Class template_Default
             Dim cLineTotal As New iTextSharp.text.Cell(tLineTotal)
             cLineTotal.Leading = 8
             cLineTotal.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
-            cLineTotal.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cLineTotal.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             productTable.AddCell(cLineTotal, New Point(0, 4))
 
             ' productDupes holds the product ids already printed. Each distinct id gets one name
@@ -471,23 +471,23 @@ Partial Public Class template_Default
                     Dim cPrName As New iTextSharp.text.Cell(I_cPrName)
                     cPrName.Colspan = 2
                     cPrName.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
-                    cPrName.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                    cPrName.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(cPrName, New Point(counterPos, 0))
 
                     ' Blank cells with side borders keep the vertical lines of the quantity, price
                     ' and amount columns continuous through the product name row.
                     cPrName = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
-                    cPrName.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                    cPrName.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(cPrName, New Point(counterPos, 2))
 
                     cPrName = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
-                    cPrName.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                    cPrName.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(cPrName, New Point(counterPos, 3))
 
 
                     cPrName = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
                     cPrName.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_RIGHT
-                    cPrName.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                    cPrName.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(cPrName, New Point(counterPos, 4))
 
 
@@ -520,26 +520,26 @@ Partial Public Class template_Default
                             cPrDetq.Leading = 8
                             cPrDetq.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
 
-                            cPrDetq.Border = iTextSharp.text.Cell.LEFT
+                            cPrDetq.Border = iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(cPrDetq, New Point(counterPos, 0))
 
 
                             cPrDetq = New iTextSharp.text.Cell(cPr2Descr)
                             cPrDetq.Leading = 8
                             cPrDetq.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
-                            cPrDetq.Border = iTextSharp.text.Cell.RIGHT
+                            cPrDetq.Border = iTextSharp.text.Rectangle.RIGHT_BORDER
                             productTable.AddCell(cPrDetq, New Point(counterPos, 1))
 
 
                             cPrDetq = New iTextSharp.text.Cell(New Phrase(CStr(tOrderProductDetails.quantity), m_Css.tTen))
                             cPrDetq.Leading = 8
-                            cPrDetq.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                            cPrDetq.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(cPrDetq, New Point(counterPos, 2))
 
 
                             cPrDetq = New iTextSharp.text.Cell(New Phrase(returnToCurrencyDbl(tOrderProductDetails.netprice, 2), m_Css.tTen))
                             cPrDetq.Leading = 8
-                            cPrDetq.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                            cPrDetq.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(cPrDetq, New Point(counterPos, 3))
 
                             ' The trailing space keeps the right-aligned amount clear of the
@@ -547,7 +547,7 @@ Partial Public Class template_Default
                             cPrDetq = New iTextSharp.text.Cell(New Phrase(pd_u_pLineTotal & " ", m_Css.tTen))
                             cPrDetq.Leading = 8
                             cPrDetq.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_RIGHT
-                            cPrDetq.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+                            cPrDetq.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(cPrDetq, New Point(counterPos, 4))
                             counterPos += 1
                         End If
@@ -565,14 +565,14 @@ Partial Public Class template_Default
             cCel1.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             cCel1.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
 
-            cCel1.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+            cCel1.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
 
             Dim cCel1_m_l As New iTextSharp.text.Cell(New Phrase("  ", m_Css.tTen))
             cCel1_m_l.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             cCel1_m_l.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
 
-            cCel1_m_l.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+            cCel1_m_l.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
             ' Three blank rows close the product table below the last line while keeping the side
             ' borders of every column.
@@ -588,7 +588,7 @@ Partial Public Class template_Default
             cCel2.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
             cCel2.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
 
-            cCel2.Border = iTextSharp.text.Cell.RIGHT Or iTextSharp.text.Cell.LEFT
+            cCel2.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
 
             productTable.AddCell(cCel2, New Point(counterPos + 2, 0))

@@ -6,7 +6,6 @@ Imports System.Drawing.Printing
 
 
 Partial Public Class template_Default
-    Inherits template_Generic
 
 
     ''' <summary>

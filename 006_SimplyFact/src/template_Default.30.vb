@@ -253,7 +253,7 @@ Partial Public Class template_Default
             ' calls does not matter.
             Dim tableInvDetails As New iTextSharp.text.Table(4, 2)
             tableInvDetails.AutoFillEmptyCells = True
-            tableInvDetails.BorderColor = iTextSharp.text.Color.BLACK
+            tableInvDetails.BorderColor = iTextSharp.text.BaseColor.BLACK
             tableInvDetails.BorderWidth = 0.5
             tableInvDetails.Cellpadding = 1.5
             tableInvDetails.Spacing = 0
@@ -267,7 +267,7 @@ Partial Public Class template_Default
             created.Leading = 8
             created.HorizontalAlignment = Element.ALIGN_CENTER
             created.VerticalAlignment = 5
-            created.BackgroundColor = Color.LIGHT_GRAY
+            created.BackgroundColor = BaseColor.LightGray
             tableInvDetails.AddCell(created, New System.Drawing.Point(0, 3))
 
             Dim creadate As New Cell(New Phrase(m_myFactObject.creditnote.completeCustomer.vat, m_Css.tTenBold))
@@ -280,7 +280,7 @@ Partial Public Class template_Default
             imageText5.Leading = 8
             imageText5.HorizontalAlignment = Element.ALIGN_CENTER
             imageText5.VerticalAlignment = 5
-            imageText5.BackgroundColor = Color.LIGHT_GRAY
+            imageText5.BackgroundColor = BaseColor.LightGray
             tableInvDetails.AddCell(imageText5, New System.Drawing.Point(0, 2))
 
             Dim customerName As New Cell(New Phrase(m_myFactObject.creditnote.completeCustomer.name, m_Css.tTenBold))
@@ -294,7 +294,7 @@ Partial Public Class template_Default
             text3.Leading = 8
             text3.HorizontalAlignment = Element.ALIGN_CENTER
             text3.VerticalAlignment = Element.ALIGN_MIDDLE
-            text3.BackgroundColor = Color.LIGHT_GRAY
+            text3.BackgroundColor = BaseColor.LightGray
             tableInvDetails.AddCell(text3, New System.Drawing.Point(0, 1))
 
             ' CStr formats the date with the current culture, so its printed form depends on the
@@ -309,7 +309,7 @@ Partial Public Class template_Default
             text4.Leading = 8
             text4.HorizontalAlignment = Element.ALIGN_CENTER
             text4.VerticalAlignment = Element.ALIGN_MIDDLE
-            text4.BackgroundColor = Color.LIGHT_GRAY
+            text4.BackgroundColor = BaseColor.LightGray
             tableInvDetails.AddCell(text4, New System.Drawing.Point(0, 0))
 
             Dim creditnoteNr As String = m_myFactObject.creditnote.creditnote_nr.ToString
@@ -361,33 +361,33 @@ Partial Public Class template_Default
             textDescription.Colspan = 2
             textDescription.Leading = 8
             textDescription.VerticalAlignment = 5
-            textDescription.BackgroundColor = Color.LIGHT_GRAY
+            textDescription.BackgroundColor = BaseColor.LightGray
             tableProducts.AddCell(textDescription, New System.Drawing.Point(0, 0))
 
             Dim textQuantity As New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             textQuantity.Leading = 8
             textQuantity.VerticalAlignment = 5
-            textQuantity.BackgroundColor = Color.LIGHT_GRAY
+            textQuantity.BackgroundColor = BaseColor.LightGray
             tableProducts.AddCell(textQuantity, New System.Drawing.Point(0, 2))
 
             Dim textTotalNet As New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             textTotalNet.Leading = 8
             textTotalNet.VerticalAlignment = 5
-            textTotalNet.BackgroundColor = Color.LIGHT_GRAY
+            textTotalNet.BackgroundColor = BaseColor.LightGray
             tableProducts.AddCell(textTotalNet, New System.Drawing.Point(0, 3))
 
 
             Dim textVATt As New Cell(New Phrase(mMessages.translateEntry("<VAT>").ToUpper, m_Css.tTenBold))
             textVATt.Leading = 8
             textVATt.VerticalAlignment = 5
-            textVATt.BackgroundColor = Color.LIGHT_GRAY
+            textVATt.BackgroundColor = BaseColor.LightGray
             tableProducts.AddCell(textVATt, New System.Drawing.Point(0, 4))
 
 
             Dim textTotal As New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             textTotal.Leading = 8
             textTotal.VerticalAlignment = 5
-            textTotal.BackgroundColor = Color.LIGHT_GRAY
+            textTotal.BackgroundColor = BaseColor.LightGray
             tableProducts.AddCell(textTotal, New System.Drawing.Point(0, 5))
 
             ' Row 0 is the column header, so data rows start at 1. rowCounter must rise after

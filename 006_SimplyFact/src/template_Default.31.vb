@@ -331,7 +331,7 @@ Partial Public Class template_Default
             bodyinfo_widths = New Single() {16.0, 16.0, 50.0, 18.0}
             Dim tbodyinfo As New Table(4, 2)    '  Create a table with 4 columns 
             tbodyinfo.AutoFillEmptyCells = True    '  With autofillemptycells true
-            tbodyinfo.BorderColor = iTextSharp.text.Color.BLACK
+            tbodyinfo.BorderColor = iTextSharp.text.BaseColor.BLACK
             tbodyinfo.BorderWidth = 0.5
             tbodyinfo.Cellpadding = 1.5
             tbodyinfo.Spacing = 0
@@ -346,7 +346,7 @@ Partial Public Class template_Default
             cell2.Leading = 8
             cell2.HorizontalAlignment = Element.ALIGN_CENTER
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cell2.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tbodyinfo.AddCell(cell2, New System.Drawing.Point(0, 3)) 'rowpos, colpos
 
             cell2 = New Cell(New Phrase(m_myFactObject.creditnote.completeCustomer.vat, m_Css.tTenBold))
@@ -359,7 +359,7 @@ Partial Public Class template_Default
             cell2.Leading = 8
             cell2.HorizontalAlignment = Element.ALIGN_CENTER
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cell2.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tbodyinfo.AddCell(cell2, New System.Drawing.Point(0, 2)) 'rowpos, colpos
 
             cell2 = New Cell(New Phrase(m_myFactObject.creditnote.completeCustomer.name, m_Css.tTenBold))
@@ -372,7 +372,7 @@ Partial Public Class template_Default
             cell2.Leading = 8
             cell2.HorizontalAlignment = Element.ALIGN_CENTER
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cell2.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tbodyinfo.AddCell(cell2, New System.Drawing.Point(0, 1)) 'rowpos, colpos
 
             cell2 = New Cell(New Phrase(m_myFactObject.creditnote.creditnote_date, m_Css.tTenBold))
@@ -385,7 +385,7 @@ Partial Public Class template_Default
             cell2.Leading = 8
             cell2.HorizontalAlignment = Element.ALIGN_CENTER
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
-            cell2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cell2.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tbodyinfo.AddCell(cell2, New System.Drawing.Point(0, 0)) 'rowpos, colpos
 
             Dim invoice_nr As String = m_myFactObject.creditnote.creditnote_nr.ToString
@@ -444,31 +444,31 @@ Partial Public Class template_Default
             cellso.Colspan = 2 '2 coll
             cellso.Leading = 8
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellso.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellso.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             torder_sell.AddCell(cellso, New System.Drawing.Point(0, 0)) 'rowpos, colpos
 
             cellso = New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             cellso.Leading = 8
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellso.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellso.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             torder_sell.AddCell(cellso, New System.Drawing.Point(0, 2)) 'rowpos, colpos
 
             cellso = New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             cellso.Leading = 8
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellso.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellso.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             torder_sell.AddCell(cellso, New System.Drawing.Point(0, 3)) 'rowpos, colpos
 
             cellso = New Cell(New Phrase(mMessages.translateEntry("<VAT>").ToUpper, m_Css.tTenBold))
             cellso.Leading = 8
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellso.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellso.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             torder_sell.AddCell(cellso, New System.Drawing.Point(0, 4)) 'rowpos, colpos
 
             cellso = New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             cellso.Leading = 8
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellso.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellso.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             torder_sell.AddCell(cellso, New System.Drawing.Point(0, 5)) 'rowpos, colpos
 
             'Loop through products

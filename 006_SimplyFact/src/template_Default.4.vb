@@ -253,7 +253,7 @@ Partial Public Class template_Default
             ' left without a cell.
             Dim extraInfoTable As iTextSharp.text.Table = New iTextSharp.text.Table(5, 2)
             extraInfoTable.AutoFillEmptyCells = True
-            extraInfoTable.BorderColor = iTextSharp.text.Color.BLACK
+            extraInfoTable.BorderColor = iTextSharp.text.BaseColor.BLACK
             extraInfoTable.BorderWidth = 0.5F
             extraInfoTable.Cellpadding = 1.5F
             extraInfoTable.Spacing = 0
@@ -265,7 +265,7 @@ Partial Public Class template_Default
             headerExpirationadminHeader.Leading = 8
             headerExpirationadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerExpirationadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerExpirationadminHeader.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerExpirationadminHeader.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             extraInfoTable.AddCell(headerExpirationadminHeader, New Point(0, 0))
 
             Dim headerExpirationText As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.exp_date, m_Css.tTenBold))
@@ -278,7 +278,7 @@ Partial Public Class template_Default
             headerVATadminHeader.Leading = 8
             headerVATadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerVATadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerVATadminHeader.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerVATadminHeader.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             extraInfoTable.AddCell(headerVATadminHeader, New Point(0, 1))
 
             Dim headerVATText As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -291,7 +291,7 @@ Partial Public Class template_Default
             headerCustomeradminHeader.Leading = 8
             headerCustomeradminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerCustomeradminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerCustomeradminHeader.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerCustomeradminHeader.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             extraInfoTable.AddCell(headerCustomeradminHeader, New Point(0, 2))
 
             Dim headerCustomerText As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -304,7 +304,7 @@ Partial Public Class template_Default
             headerDateadminHeader.Leading = 8
             headerDateadminHeader.HorizontalAlignment = Element.ALIGN_CENTER
             headerDateadminHeader.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerDateadminHeader.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerDateadminHeader.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             extraInfoTable.AddCell(headerDateadminHeader, New Point(0, 3))
 
             Dim headerDateText As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.invoice_date, m_Css.tTenBold))
@@ -317,7 +317,7 @@ Partial Public Class template_Default
             headerInvoiceNrEntry.Leading = 8
             headerInvoiceNrEntry.HorizontalAlignment = Element.ALIGN_CENTER
             headerInvoiceNrEntry.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerInvoiceNrEntry.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerInvoiceNrEntry.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             extraInfoTable.AddCell(headerInvoiceNrEntry, New Point(0, 4))
 
             '--> outputting Nr!!!
@@ -386,25 +386,25 @@ Partial Public Class template_Default
             headerCellProd.Colspan = 2
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerCellProd.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             TableOfProds.AddCell(headerCellProd, New Point(0, 0))
 
             headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerCellProd.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             TableOfProds.AddCell(headerCellProd, New Point(0, 2))
 
             headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerCellProd.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             TableOfProds.AddCell(headerCellProd, New Point(0, 3))
 
             headerCellProd = New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             headerCellProd.Leading = 8
             headerCellProd.VerticalAlignment = Element.ALIGN_MIDDLE
-            headerCellProd.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            headerCellProd.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             TableOfProds.AddCell(headerCellProd, New Point(0, 4))
 
             'separate header of body!!!

@@ -219,7 +219,7 @@ Partial Public Class template_Default
             ' one pair per column.
             Dim tl As New Table(5, 2)
             tl.AutoFillEmptyCells = True
-            tl.BorderColor = iTextSharp.text.Color.BLACK
+            tl.BorderColor = iTextSharp.text.BaseColor.BLACK
             tl.BorderWidth = 0.5
             tl.Cellpadding = 1.5!
             tl.Spacing = 0
@@ -231,7 +231,7 @@ Partial Public Class template_Default
             cExpDate.Leading = 8
             cExpDate.HorizontalAlignment = Cell.ALIGN_CENTER
             cExpDate.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cExpDate.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cExpDate.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tl.AddCell(cExpDate, New Point(0, 0))
             Dim cExpDate2 As New Cell(New Phrase(m_myFactObject.out_Invoice.exp_date, m_Css.tTenBold))
             cExpDate2.Leading = 8
@@ -243,7 +243,7 @@ Partial Public Class template_Default
             cVatNr.Leading = 8
             cVatNr.HorizontalAlignment = Cell.ALIGN_CENTER
             cVatNr.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cVatNr.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cVatNr.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tl.AddCell(cVatNr, New Point(0, 1))
             Dim cVatNr2 As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
             cVatNr2.Leading = 8
@@ -254,7 +254,7 @@ Partial Public Class template_Default
             cCust.Leading = 8
             cCust.HorizontalAlignment = Cell.ALIGN_CENTER
             cCust.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cCust.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cCust.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tl.AddCell(cCust, New Point(0, 2))
             Dim cCust2 As New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
             cCust2.Leading = 8
@@ -265,7 +265,7 @@ Partial Public Class template_Default
             cDate1.Leading = 8
             cDate1.HorizontalAlignment = Cell.ALIGN_CENTER
             cDate1.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cDate1.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cDate1.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tl.AddCell(cDate1, New Point(0, 3))
             Dim cDate2 As New Cell(New Phrase(m_myFactObject.out_Invoice.invoice_date, m_Css.tTenBold))
             cDate2.Leading = 8
@@ -276,7 +276,7 @@ Partial Public Class template_Default
             cInvoice_nr.Leading = 8
             cInvoice_nr.HorizontalAlignment = Cell.ALIGN_CENTER
             cInvoice_nr.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cInvoice_nr.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cInvoice_nr.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tl.AddCell(cInvoice_nr, New Point(0, 4))
 
             'GET INVOICE NR
@@ -334,23 +334,23 @@ Partial Public Class template_Default
             Dim cPD0 As New Cell(New Phrase(mMessages.translateEntry("<Description>").ToUpper, m_Css.tTenBold))
             cPD0.Leading = 8
             cPD0.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cPD0.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cPD0.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tf.AddCell(cPD0, New Point(0, 0))
             Dim cPD1 As New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             cPD1.Leading = 8
             cPD1.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cPD1.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cPD1.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tf.AddCell(cPD1, New Point(0, 1))
             Dim cPD2 As New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             cPD2.Leading = 8
             cPD2.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cPD2.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cPD2.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tf.AddCell(cPD2, New Point(0, 2))
 
             Dim cPD3 As New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             cPD3.Leading = 8
             cPD3.VerticalAlignment = Cell.ALIGN_MIDDLE
-            cPD3.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cPD3.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tf.AddCell(cPD3, New Point(0, 3))
 
             'loop though all products and show the detailed information

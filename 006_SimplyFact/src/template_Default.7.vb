@@ -236,7 +236,7 @@ Partial Public Class template_Default
             Dim t3 As New iTextSharp.text.Table(5, 2)
             ' Unlike the main frame table, empty positions are auto-filled here.
             t3.AutoFillEmptyCells = True
-            t3.BorderColor = iTextSharp.text.Color.BLACK
+            t3.BorderColor = iTextSharp.text.BaseColor.BLACK
             t3.BorderWidth = 0.5
             t3.Cellpadding = 1.5
             t3.Spacing = 0
@@ -248,7 +248,7 @@ Partial Public Class template_Default
             c3a_0.Leading = 8
             c3a_0.HorizontalAlignment = 1
             c3a_0.VerticalAlignment = 5
-            c3a_0.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c3a_0.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t3.AddCell(c3a_0, New Drawing.Point(0, 4))
 
             Dim c3a_1_ As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.exp_date, m_Css.tTenBold))
@@ -262,7 +262,7 @@ Partial Public Class template_Default
             c_0_.Leading = 8
             c_0_.HorizontalAlignment = 1
             c_0_.VerticalAlignment = 5
-            c_0_.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c_0_.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t3.AddCell(c_0_, New Drawing.Point(0, 3))
 
             Dim c_1_ As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -276,7 +276,7 @@ Partial Public Class template_Default
             c2__0.Leading = 8
             c2__0.HorizontalAlignment = 1
             c2__0.VerticalAlignment = 5
-            c2__0.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2__0.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t3.AddCell(c2__0, New Drawing.Point(0, 2))
 
             Dim c2_1 As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -291,7 +291,7 @@ Partial Public Class template_Default
             c3a_0_.Leading = 8
             c3a_0_.HorizontalAlignment = 1
             c3a_0_.VerticalAlignment = 5
-            c3a_0_.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c3a_0_.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t3.AddCell(c3a_0_, New Drawing.Point(0, 1))
 
             Dim c3a_1 As New iTextSharp.text.Cell(New Phrase(m_myFactObject.out_Invoice.invoice_date, m_Css.tTenBold))
@@ -304,7 +304,7 @@ Partial Public Class template_Default
             c2a_0.Leading = 8
             c2a_0.HorizontalAlignment = 1
             c2a_0.VerticalAlignment = 5
-            c2a_0.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_0.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t3.AddCell(c2a_0, New Drawing.Point(0, 0))
 
             ' With fixed numbering on, numbers shorter than myNumFixCount get leading zeros. For
@@ -362,37 +362,37 @@ Partial Public Class template_Default
             c2a_00.Colspan = 2
             c2a_00.Leading = 8
             c2a_00.VerticalAlignment = 5
-            c2a_00.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_00.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_00, New Drawing.Point(0, 0))
 
             Dim c2a_20 As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             c2a_20.Leading = 8
             c2a_20.VerticalAlignment = 5
-            c2a_20.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_20.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_20, New Drawing.Point(0, 2))
 
             Dim c2a_30 As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             c2a_30.Leading = 8
             c2a_30.VerticalAlignment = 5
-            c2a_30.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_30.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_30, New Drawing.Point(0, 3))
 
             Dim c2a_40 As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<VAT>").ToUpper, m_Css.tTenBold))
             c2a_40.Leading = 8
             c2a_40.VerticalAlignment = 5
-            c2a_40.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_40.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_40, New Drawing.Point(0, 4))
 
             Dim c2a_50 As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<War.>").ToUpper, m_Css.tTenBold))
             c2a_50.Leading = 8
             c2a_50.VerticalAlignment = 5
-            c2a_50.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_50.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_50, New Drawing.Point(0, 5))
 
             Dim c2a_60 As New iTextSharp.text.Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             c2a_60.Leading = 8
             c2a_60.VerticalAlignment = 5
-            c2a_60.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            c2a_60.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             t2.AddCell(c2a_60, New Drawing.Point(0, 6))
 
             ' **** Start listing products

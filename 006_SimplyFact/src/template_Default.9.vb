@@ -241,7 +241,7 @@ Partial Public Class template_Default
             ' address table.
             Dim tabTestA As New Table(5, 2)
             tabTestA.AutoFillEmptyCells = True
-            tabTestA.BorderColor = iTextSharp.text.Color.BLACK
+            tabTestA.BorderColor = iTextSharp.text.BaseColor.BLACK
             tabTestA.BorderWidth = 0.5
             tabTestA.Cellpadding = 1.5
             tabTestA.Spacing = 0
@@ -255,7 +255,7 @@ Partial Public Class template_Default
             cellTestB.Leading = 8
             cellTestB.HorizontalAlignment = Element.ALIGN_CENTER
             cellTestB.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestA.AddCell(cellTestB, 0, 4)
 
             cellTestB = New Cell(New Phrase(m_myFactObject.out_Invoice.exp_date, m_Css.tTenBold))
@@ -268,7 +268,7 @@ Partial Public Class template_Default
             cellTestB.Leading = 8
             cellTestB.HorizontalAlignment = Element.ALIGN_CENTER
             cellTestB.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestA.AddCell(cellTestB, 0, 3)
 
             cellTestB = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.vat, m_Css.tTenBold))
@@ -281,7 +281,7 @@ Partial Public Class template_Default
             cellTestB.Leading = 8
             cellTestB.HorizontalAlignment = Element.ALIGN_CENTER
             cellTestB.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestA.AddCell(cellTestB, 0, 2)
 
             cellTestB = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -294,7 +294,7 @@ Partial Public Class template_Default
             cellTestB.Leading = 8
             cellTestB.HorizontalAlignment = Element.ALIGN_CENTER
             cellTestB.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestA.AddCell(cellTestB, 0, 1)
 
             cellTestB = New Cell(New Phrase(m_myFactObject.out_Invoice.invoice_date, m_Css.tTenBold))
@@ -307,7 +307,7 @@ Partial Public Class template_Default
             cellTestB.Leading = 8
             cellTestB.HorizontalAlignment = Element.ALIGN_CENTER
             cellTestB.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestB.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestB.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestA.AddCell(cellTestB, 0, 0)
 
             Dim tmpNumStrLocalFact As String
@@ -391,32 +391,32 @@ Partial Public Class template_Default
             cellTestC.Colspan = 2
             cellTestC.Leading = 8
             cellTestC.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestB.AddCell(cellTestC, 0, 0)
 
             cellTestC = New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             cellTestC.Leading = 8
             cellTestC.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestB.AddCell(cellTestC, 0, 2)
 
             cellTestC = New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             cellTestC.Leading = 8
             cellTestC.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestB.AddCell(cellTestC, 0, 3)
 
             cellTestC = New Cell(New Phrase(mMessages.translateEntry("<VAT>").ToUpper, m_Css.tTenBold))
             cellTestC.Leading = 8
             cellTestC.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestB.AddCell(cellTestC, 0, 4)
 
 
             cellTestC = New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             cellTestC.Leading = 8
             cellTestC.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellTestC.BackgroundColor = iTextSharp.text.Color.LIGHT_GRAY
+            cellTestC.BackgroundColor = iTextSharp.text.BaseColor.LightGray
             tabTestB.AddCell(cellTestC, 0, 5)
 
             'Products
@@ -888,9 +888,10 @@ Partial Public Class template_Default
                 ptComplementaryActivities.Add(chfreeTxt)
             Else
                 'Display Complementary activities
-                ptComplementaryActivities.Add("Example Association - 1 Example Street - Example City - France - association.example" & ControlChars.NewLine & "Registration 000-000-000 - TVA FR00000000000 - Association 1901 fiscalement reconnue par arrêté préfectoral" & ControlChars.NewLine & "Responsable de publication: Jane Doe - Département formation (non assujetti à la TVA)")
+                ptComplementaryActivities.Add(New Chunk("Example Association - 1 Example Street - Example City - France - association.example" & ControlChars.NewLine & "Registration 000-000-000 - TVA FR00000000000 - Association 1901 fiscalement reconnue par arrêté préfectoral" & ControlChars.NewLine & "Responsable de publication: Jane Doe - Département formation (non assujetti à la TVA)", ptComplementaryActivities.Font))
             End If
 
+            Dim invoiceFootNote As String = ""
             Dim invoiceRemarks As New Chunk(invoiceFootNote, m_Css.tTenBold)
             ptComplementaryActivities.Add(invoiceRemarks)
 

@@ -154,13 +154,14 @@ Partial Public Class template_Default
                 Return generateOutReminderDoc_Custom_2(whichDoc, useEuroForm)
             Case "Custom_3"
                 Return generateOutReminderDoc_Custom_3(whichDoc, useEuroForm)
-            ' Default_1 and Subscriptions_1 have no reminder layout of their own and reuse
-            ' Template_3.
+            ' Default_1, Default_2 and Subscriptions_1 have no reminder layout of their own and
+            ' reuse Template_3.
             Case "Default_1"
+                Return generateOutReminderDoc_Template_3(whichDoc, useEuroForm)
+            Case "Default_2"
                 Return generateOutReminderDoc_Template_3(whichDoc, useEuroForm)
             Case "Subscriptions_1"
                 Return generateOutReminderDoc_Template_3(whichDoc, useEuroForm)
-            ' Default_2 has no reminder entry, so it ends up here and shows the warning.
             Case Else
                 MessageBox.Show(mMessages.translateEntry("<Template not found>"))
                 Return Nothing

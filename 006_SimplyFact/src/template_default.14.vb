@@ -237,7 +237,7 @@ Partial Public Class template_Default
             Dim width As Single() = {25, 21, 15, 18, 21}
             dataTable_FactBody = New iTextSharp.text.Table(5, 2)
             dataTable_FactBody.AutoFillEmptyCells = True
-            dataTable_FactBody.BorderColor = Color.BLACK
+            dataTable_FactBody.BorderColor = BaseColor.BLACK
             dataTable_FactBody.BorderWidth = 0.5
             dataTable_FactBody.Cellpadding = 1.5
 
@@ -253,7 +253,7 @@ Partial Public Class template_Default
             cellBody_Default_Top.Leading = 8
             cellBody_Default_Top.HorizontalAlignment = Element.ALIGN_CENTER
             cellBody_Default_Top.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellBody_Default_Top.BackgroundColor = Color.LIGHT_GRAY
+            cellBody_Default_Top.BackgroundColor = BaseColor.LightGray
             dataTable_FactBody.AddCell(cellBody_Default_Top, New System.Drawing.Point(0, 0))
 
             cellBody_Default_Top = New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.exp_date), m_Css.tTenBold))
@@ -267,7 +267,7 @@ Partial Public Class template_Default
             cellBody_Default_Top.Leading = 8
             cellBody_Default_Top.HorizontalAlignment = Element.ALIGN_CENTER
             cellBody_Default_Top.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellBody_Default_Top.BackgroundColor = Color.LIGHT_GRAY
+            cellBody_Default_Top.BackgroundColor = BaseColor.LightGray
             dataTable_FactBody.AddCell(cellBody_Default_Top, New System.Drawing.Point(0, 1))
 
             ' This is the customer's VAT number, not the company VatNr shown in the letterhead.
@@ -281,7 +281,7 @@ Partial Public Class template_Default
             cellBody_Default_Top.Leading = 8
             cellBody_Default_Top.HorizontalAlignment = Element.ALIGN_CENTER
             cellBody_Default_Top.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellBody_Default_Top.BackgroundColor = Color.LIGHT_GRAY
+            cellBody_Default_Top.BackgroundColor = BaseColor.LightGray
             dataTable_FactBody.AddCell(cellBody_Default_Top, New System.Drawing.Point(0, 2))
 
             cellBody_Default_Top = New Cell(New Phrase(m_myFactObject.out_Invoice.completeCustomer.name, m_Css.tTenBold))
@@ -294,7 +294,7 @@ Partial Public Class template_Default
             cellBody_Default_Top.Leading = 8
             cellBody_Default_Top.HorizontalAlignment = Element.ALIGN_CENTER
             cellBody_Default_Top.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellBody_Default_Top.BackgroundColor = Color.LIGHT_GRAY
+            cellBody_Default_Top.BackgroundColor = BaseColor.LightGray
             dataTable_FactBody.AddCell(cellBody_Default_Top, New System.Drawing.Point(0, 3))
 
             cellBody_Default_Top = New Cell(New Phrase(CStr(m_myFactObject.out_Invoice.invoice_date), m_Css.tTenBold))
@@ -307,7 +307,7 @@ Partial Public Class template_Default
             cellBody_Default_Top.Leading = 8
             cellBody_Default_Top.HorizontalAlignment = Element.ALIGN_CENTER
             cellBody_Default_Top.VerticalAlignment = Element.ALIGN_MIDDLE
-            cellBody_Default_Top.BackgroundColor = Color.LIGHT_GRAY
+            cellBody_Default_Top.BackgroundColor = BaseColor.LightGray
             dataTable_FactBody.AddCell(cellBody_Default_Top, New System.Drawing.Point(0, 4))
 
 
@@ -382,22 +382,22 @@ Partial Public Class template_Default
             Cell_out_invoice = New Cell(New Phrase(mMessages.translateEntry("<Description>").ToUpper, m_Css.tTenBold))
             Cell_out_invoice.Leading = 8
             Cell_out_invoice.VerticalAlignment = Element.ALIGN_MIDDLE
-            Cell_out_invoice.BackgroundColor = Color.LIGHT_GRAY
+            Cell_out_invoice.BackgroundColor = BaseColor.LightGray
             table_out_invoice.AddCell(Cell_out_invoice, New System.Drawing.Point(0, 0))
             Cell_out_invoice = New Cell(New Phrase(mMessages.translateEntry("<Quantity>").ToUpper, m_Css.tTenBold))
             Cell_out_invoice.Leading = 8
             Cell_out_invoice.VerticalAlignment = Element.ALIGN_MIDDLE
-            Cell_out_invoice.BackgroundColor = Color.LIGHT_GRAY
+            Cell_out_invoice.BackgroundColor = BaseColor.LightGray
             table_out_invoice.AddCell(Cell_out_invoice, New System.Drawing.Point(0, 1))
             Cell_out_invoice = New Cell(New Phrase(mMessages.translateEntry("<Tarif/Price>").ToUpper, m_Css.tTenBold))
             Cell_out_invoice.Leading = 8
             Cell_out_invoice.VerticalAlignment = Element.ALIGN_MIDDLE
-            Cell_out_invoice.BackgroundColor = Color.LIGHT_GRAY
+            Cell_out_invoice.BackgroundColor = BaseColor.LightGray
             table_out_invoice.AddCell(Cell_out_invoice, New System.Drawing.Point(0, 2))
             Cell_out_invoice = New Cell(New Phrase(mMessages.translateEntry("<Amount>").ToUpper, m_Css.tTenBold))
             Cell_out_invoice.Leading = 8
             Cell_out_invoice.VerticalAlignment = Element.ALIGN_MIDDLE
-            Cell_out_invoice.BackgroundColor = Color.LIGHT_GRAY
+            Cell_out_invoice.BackgroundColor = BaseColor.LightGray
             table_out_invoice.AddCell(Cell_out_invoice, New System.Drawing.Point(0, 3))
             ' Next free row of the product table, since row 0 holds the column headings. Each
             ' distinct product advances it by one for its header row plus one for each matching
