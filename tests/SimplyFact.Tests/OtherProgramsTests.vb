@@ -11,17 +11,38 @@ Imports Xunit
 <Collection("registry")>
 Public Class OtherProgramsTests
 
+    ' Every form of these tests runs on this one thread: Mono's WinForms keeps state of the first
+    ' thread that showed a window.
+    Private Shared ReadOnly UiWork As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private Shared ReadOnly UiThread As Thread = StartUiThread()
+
+    Private Shared Function StartUiThread() As Thread
+        Dim t As New Thread(Sub()
+                                For Each work As Action In UiWork.GetConsumingEnumerable()
+                                    work()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
     ''' <summary>
-    ''' Runs a form's message loop on its own thread and answers every message box it raises with
+    ''' Runs a form's message loop on the UI thread and answers every message box it raises with
     ''' answer; returns the texts of the message boxes in order.
     ''' </summary>
     Private Shared Function RunForm(ByVal makeForm As Func(Of Form), ByVal answer As DialogResult, ByVal timeoutMs As Integer) As List(Of String)
         Dim texts As New List(Of String)
         Dim failure As Exception = Nothing
-        Dim t As New Thread(
+        Dim done As New ManualResetEventSlim()
+        UiWork.Add(
             Sub()
                 Try
                     Dim frm As Form = makeForm()
+                    ' Mono posts WinForms async work (BackgroundWorker events) to the first thread
+                    ' that made a window in this process; here it goes to this form's thread.
+                    AddHandler frm.HandleCreated, Sub() SynchronizationContext.SetSynchronizationContext(New FormContext(frm))
                     Dim clicker As New System.Windows.Forms.Timer() With {.Interval = 200}
                     AddHandler clicker.Tick,
                         Sub()
@@ -35,16 +56,34 @@ Public Class OtherProgramsTests
                     clicker.Start()
                     Application.Run(frm)
                     clicker.Stop()
+                    clicker.Dispose()
                 Catch ex As Exception
                     failure = ex
+                Finally
+                    done.Set()
                 End Try
             End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        Assert.True(t.Join(timeoutMs), "the form did not close; message boxes: " & String.Join(" | ", texts))
+        Assert.True(done.Wait(timeoutMs), "the form did not close; message boxes: " & String.Join(" | ", texts))
         If failure IsNot Nothing Then Throw New Exception("form failed", failure)
         Return texts
     End Function
+
+    Private Class FormContext
+        Inherits SynchronizationContext
+        Private ReadOnly m_Form As Form
+        Public Sub New(ByVal frm As Form)
+            m_Form = frm
+        End Sub
+        Public Overrides Sub Post(ByVal d As SendOrPostCallback, ByVal state As Object)
+            m_Form.BeginInvoke(d, state)
+        End Sub
+        Public Overrides Sub Send(ByVal d As SendOrPostCallback, ByVal state As Object)
+            m_Form.Invoke(d, state)
+        End Sub
+        Public Overrides Function CreateCopy() As SynchronizationContext
+            Return New FormContext(m_Form)
+        End Function
+    End Class
 
     ' Mono's message box keeps its text in a private field.
     Private Shared Function MessageText(ByVal box As Form) As String
@@ -128,6 +167,50 @@ Public Class OtherProgramsTests
             Assert.ThrowsAny(Of Exception)(Sub() client.Connect(5000, False))
             serve.Wait()
         End Using
+    End Sub
+
+    ''' <summary>Opens a BackupCenter dialog with its file chosen (as its Select button does) and clicks OK.</summary>
+    Private Shared Function RunBackupDialog(ByVal makeDialog As Func(Of Form), ByVal fileField As String, ByVal fileName As String) As List(Of String)
+        Return RunForm(
+            Function()
+                Dim dialog As Form = makeDialog()
+                dialog.GetType().GetField(fileField, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(dialog, fileName)
+                Dim okButton As Button = CType(dialog.Controls.Find("OK_Button", True)(0), Button)
+                AddHandler dialog.Shown, Sub() dialog.BeginInvoke(New Action(AddressOf okButton.PerformClick))
+                Return dialog
+            End Function, DialogResult.OK, 30000)
+    End Function
+
+    <Fact>
+    Public Sub BackupCenterCreatesAndRestoresABackup()
+        Dim installPath As String = InstallDir.Create()
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            key.SetValue("Language", "English")
+        End Using
+        InstallDir.WriteLanguageFile(installPath, "English", "English.txt", "<Create a backup>;Create a backup")
+        InstallDir.WriteLanguageFile(installPath, "English", "messages.txt",
+            "<Backup created successfully>;Backup created", "<Backup restored successfully>;Backup restored")
+        Directory.CreateDirectory(Path.Combine(installPath, "connection"))
+        Dim database As String = Path.Combine(installPath, "connection", "simplyfactDB.mdf")
+        File.WriteAllText(database, "the data of Monday")
+        Dim backup As String = Path.Combine(installPath, "monday.mdf")
+
+        ' The language tables BackupCenter's main window loads before its dialogs open.
+        Dim languages As New SimplyFactClasses.pAllLanguages()
+        Dim currentDir As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = installPath
+        Try
+            Dim texts As List(Of String) = RunBackupDialog(Function() New BackupCenter.CreateBackup(), "mSaveLoc", backup)
+            Assert.Equal({"Backup created"}, texts)
+            Assert.Equal("the data of Monday", File.ReadAllText(backup))
+
+            File.WriteAllText(database, "the data of Tuesday")
+            texts = RunBackupDialog(Function() New BackupCenter.RestoreBackup(), "mOpenLoc", backup)
+            Assert.Equal({"Backup restored"}, texts)
+            Assert.Equal("the data of Monday", File.ReadAllText(database))
+        Finally
+            Environment.CurrentDirectory = currentDir
+        End Try
     End Sub
 
 End Class
