@@ -395,7 +395,7 @@ Partial Public Class f86_Current_OutgoingInvoices
 #End Region
 
 #Region "sort and serialize sortings"
-    Private Sub reminder_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reminder_btn.Click
+    Private Sub reminder_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reminder_btn.Click, Button1.Click, Button2.Click
         Dim invoiceRowId As Long = 0
         ' This needs a selected row in DataGridView1.
         invoiceRowId = DataGridView1.SelectedRows(0).Cells("inv_id").Value

@@ -190,4 +190,8 @@ Partial Public Class f86_Offert
     End Sub
 
 
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

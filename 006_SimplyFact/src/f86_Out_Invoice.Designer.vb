@@ -88,6 +88,11 @@ Partial Class f86_Out_Invoice
         Me.nostockcount = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.OutProd_discount_amount = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.OutProd_discount_percent = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.remark = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.InProd_InvId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.InProd_netinprice = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.InProd_intax = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.manual = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.OutCompleteProductsViewBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DeleteItem_btn = New System.Windows.Forms.Button()
         Me.totalInclVat_tb = New System.Windows.Forms.TextBox()
@@ -713,7 +718,7 @@ Partial Class f86_Out_Invoice
         Me.DataGridView1.AutoGenerateColumns = False
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.LightCyan
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.code, Me.eancode, Me.thename, Me.quantity, Me.serial, Me.out_price, Me.netoutprice, Me.out_tax, Me.outtaxrate, Me.id, Me.In_Quantity, Me.OutProd_remark, Me.inv_id, Me.in_prod_id, Me.InProd_id, Me.Prod_id, Me.description, Me.netinprice, Me.intaxrate, Me.war_years, Me.war_months, Me.war_days, Me.nostockcount, Me.OutProd_discount_amount, Me.OutProd_discount_percent})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.code, Me.eancode, Me.thename, Me.quantity, Me.serial, Me.out_price, Me.netoutprice, Me.out_tax, Me.outtaxrate, Me.id, Me.In_Quantity, Me.OutProd_remark, Me.inv_id, Me.in_prod_id, Me.InProd_id, Me.Prod_id, Me.description, Me.netinprice, Me.intaxrate, Me.war_years, Me.war_months, Me.war_days, Me.nostockcount, Me.OutProd_discount_amount, Me.OutProd_discount_percent, Me.remark, Me.InProd_InvId, Me.InProd_netinprice, Me.InProd_intax, Me.manual})
         Me.DataGridView1.DataSource = Me.OutCompleteProductsViewBindingSource
         Me.DataGridView1.Location = New System.Drawing.Point(3, 3)
         Me.DataGridView1.MinimumSize = New System.Drawing.Size(0, 100)
@@ -937,6 +942,47 @@ Partial Class f86_Out_Invoice
         Me.OutProd_discount_percent.HeaderText = "discount %"
         Me.OutProd_discount_percent.Name = "OutProd_discount_percent"
         Me.OutProd_discount_percent.ReadOnly = True
+        '
+        'remark
+        '
+        Me.remark.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.remark.DataPropertyName = "remark"
+        Me.remark.HeaderText = "remark"
+        Me.remark.Name = "remark"
+        Me.remark.ReadOnly = True
+        Me.remark.Visible = False
+        '
+        'InProd_InvId
+        '
+        Me.InProd_InvId.DataPropertyName = "InProd_InvId"
+        Me.InProd_InvId.HeaderText = "InProd_InvId"
+        Me.InProd_InvId.Name = "InProd_InvId"
+        Me.InProd_InvId.ReadOnly = True
+        Me.InProd_InvId.Visible = False
+        '
+        'InProd_netinprice
+        '
+        Me.InProd_netinprice.DataPropertyName = "InProd_netinprice"
+        Me.InProd_netinprice.HeaderText = "InProd_netinprice"
+        Me.InProd_netinprice.Name = "InProd_netinprice"
+        Me.InProd_netinprice.ReadOnly = True
+        Me.InProd_netinprice.Visible = False
+        '
+        'InProd_intax
+        '
+        Me.InProd_intax.DataPropertyName = "InProd_intax"
+        Me.InProd_intax.HeaderText = "InProd_intax"
+        Me.InProd_intax.Name = "InProd_intax"
+        Me.InProd_intax.ReadOnly = True
+        Me.InProd_intax.Visible = False
+        '
+        'manual
+        '
+        Me.manual.DataPropertyName = "manual"
+        Me.manual.HeaderText = "manual"
+        Me.manual.Name = "manual"
+        Me.manual.ReadOnly = True
+        Me.manual.Visible = False
         '
         'OutCompleteProductsViewBindingSource
         '

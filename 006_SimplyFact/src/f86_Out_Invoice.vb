@@ -8,6 +8,11 @@ Partial Public Class f86_Out_Invoice
     Friend WithEvents nostockcount As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents OutProd_discount_amount As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents OutProd_discount_percent As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents remark As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InProd_InvId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InProd_netinprice As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InProd_intax As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents manual As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents InvoicePaymentDate_dtp As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label

@@ -495,4 +495,8 @@ Public Class f_CurrentCreditnotes
         filterCurrentView()
     End Sub
 
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -683,4 +683,8 @@ Public Class f_CurrentIncomingInvoices
     Private Sub calculateTotalsVisibleRows(ByVal pWorker As BackgroundWorker, ByVal e As System.ComponentModel.DoWorkEventArgs)
 
     End Sub
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -622,4 +622,8 @@ Public Class f_CurrentOfferts
         filterCurrentView()
     End Sub
 
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -732,4 +732,8 @@ Public Class f_CurrentOrders
 
     End Sub
 #End Region
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

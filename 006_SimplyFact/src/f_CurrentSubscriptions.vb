@@ -412,4 +412,8 @@ Public Class f_CurrentSubscriptions
 
         filterThisTableOn(filter_in.Text)
     End Sub
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -197,4 +197,8 @@ Partial Public Class f_Offert
         Me.setChangingFactor()
     End Sub
 
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -90,4 +90,8 @@ Partial Public Class f_Order
         ListBox1.Items.Remove(ListBox1.SelectedItem)
     End Sub
 
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
+
 End Class

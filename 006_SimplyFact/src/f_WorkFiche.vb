@@ -73,4 +73,63 @@ Public Class f_WorkFiche
     Private Sub AddExistingItem_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddExistingItem_btn.Click
 
     End Sub
+
+    ''' <summary>
+    ''' The work times are stored only for an executed fiche, as their pickers are only enabled
+    ''' then. After the first save the fiche is changed rather than saved again.
+    ''' </summary>
+    Private Sub Save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_btn.Click
+        If Customer_combo.SelectedIndex < 0 Then
+            MessageBox.Show(mMessages.translateEntry("<No customer selected>"))
+            Exit Sub
+        End If
+        Try
+            WorkficheTableAdapter.InsertAndReturnIdQuery(CLng(Customer_combo.SelectedValue), RegistrationDate_dtp.Value, isExecuted_cb.Checked, isSigned_cb.Checked, Employee_combo.SelectedValue, InterventionDateTime_dtp.Value, workTime(StartTime_dtp), workTime(EndTime_dtp), ProblemDescription_tb.Text, ProvidedSolution_tb.Text)
+            m_currentWorkficheId = mc_lng(WorkficheTableAdapter.SelectLatestIdQuery())
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while saving work fiche>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while saving work fiche>"))
+            Exit Sub
+        End Try
+        Save_btn.Enabled = False
+        Change_Button.Visible = True
+        Change_Button.Enabled = True
+        MessageBox.Show(mMessages.translateEntry("<Successfully saved>"))
+    End Sub
+
+    Private Sub Change_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_Button.Click
+        If Customer_combo.SelectedIndex < 0 Then
+            MessageBox.Show(mMessages.translateEntry("<No customer selected>"))
+            Exit Sub
+        End If
+        Try
+            WorkficheTableAdapter.UpdateByIdQuery(CLng(Customer_combo.SelectedValue), RegistrationDate_dtp.Value, isExecuted_cb.Checked, isSigned_cb.Checked, Employee_combo.SelectedValue, InterventionDateTime_dtp.Value, workTime(StartTime_dtp), workTime(EndTime_dtp), ProblemDescription_tb.Text, ProvidedSolution_tb.Text, m_currentWorkficheId)
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while saving work fiche>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while saving work fiche>"))
+            Exit Sub
+        End Try
+        MessageBox.Show(mMessages.translateEntry("<Successfully updated>"))
+    End Sub
+
+    Private Function workTime(ByVal whichPicker As DateTimePicker) As Nullable(Of Date)
+        If isExecuted_cb.Checked Then Return whichPicker.Value
+        Return Nothing
+    End Function
+
+    Private Sub DeleteItem_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteItem_btn.Click
+        If DataGridView1.SelectedRows.Count < 1 Then Exit Sub
+        Try
+            Workfiche_ProductsTableAdapter.DeleteByIdQuery(CLng(DataGridView1.SelectedRows(0).Cells("id").Value))
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while deleting product>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while deleting product>"))
+            Exit Sub
+        End Try
+        Me.Workfiche_CompleteProductsViewTableAdapter.Fill(Me.SimplyfactDBDataSet.Workfiche_CompleteProductsView)
+    End Sub
+
+    Private Sub Cancel_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_btn.Click
+        Me.Close()
+    End Sub
 End Class
