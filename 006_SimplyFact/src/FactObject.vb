@@ -54,6 +54,7 @@ Public Class FactObject
     Private m_offert As cOffert
     Private m_order As cOrder
     Private m_creditnote As cCreditnote
+    Private m_workfiche As cWorkfiche
     Private m_disclaimer As String
 
 #Region "Properties"
@@ -187,6 +188,12 @@ Public Class FactObject
     ReadOnly Property creditnote() As cCreditnote
         Get
             Return m_creditnote
+        End Get
+    End Property
+
+    ReadOnly Property workfiche() As cWorkfiche
+        Get
+            Return m_workfiche
         End Get
     End Property
 
@@ -615,10 +622,12 @@ Public Class FactObject
             Case typeOfDoc.order
                 CreateAndFillInOrder(docid)
             Case typeOfDoc.deliverynote
-
+                ' A delivery note is printed from its order.
+                CreateAndFillInOrder(docid)
             Case typeOfDoc.creditnote
                 CreateAndFillInCreditNote(docid)
             Case typeOfDoc.workfiche
+                CreateAndFillWorkfiche(docid)
             ' An unknown type shows a message and returns before the logo and settings load, just
             ' like an invalid id.
             Case Else
@@ -665,6 +674,11 @@ Public Class FactObject
     Private Sub CreateAndFillInCreditNote(ByVal whichCreditNoteId As Int64)
         m_creditnote = New cCreditnote(whichCreditNoteId)
         m_creditnote.loadPropertiesById()
+    End Sub
+
+    Private Sub CreateAndFillWorkfiche(ByVal whichWorkficheId As Int64)
+        m_workfiche = New cWorkfiche(whichWorkficheId)
+        m_workfiche.loadPropertiesById()
     End Sub
 
     Private Sub getTotals()

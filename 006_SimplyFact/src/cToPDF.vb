@@ -186,10 +186,10 @@ Public Class cToPDF
     End Function
 
     ''' <summary>
-    ''' Example: an outgoing invoice with invoice_nr 15 and id 42 becomes "out\pdf\out_15_42.pdf"
+    ''' Example: an outgoing invoice with invoice_nr 15 and id 42 becomes "\out\pdf\out_15_42.pdf"
     ''' under the invoice log location. As a reminder it becomes "out_rem_15_42.pdf", so a reminder
-    ''' never overwrites the invoice's PDF. Other documents are named by id only, and delivery notes
-    ''' and work fiches get no file name.
+    ''' never overwrites the invoice's PDF. Other documents are named by id only; a delivery note
+    ''' by its order's id.
     ''' </summary>
     Private Function createPdfLocation(Optional ByVal isRemind As Boolean = False) As String
         Dim fName As String = ""
@@ -211,6 +211,8 @@ Public Class cToPDF
                 fName = My.Settings.myCreditNotesLogLocation & "\pdf\creditnote_" & factuurObject.creditnote.id & ".pdf"
             Case typeOfDoc.deliverynote
                 fName = My.Settings.myDelNotesLogLocation & "\pdf\delnote_" & factuurObject.order.id & ".pdf"
+            Case typeOfDoc.workfiche
+                fName = My.Settings.myWorkfichesLogLocation & "\pdf\workfiche_" & factuurObject.workfiche.id & ".pdf"
         End Select
 
         Return fName
@@ -218,8 +220,7 @@ Public Class cToPDF
 
     ''' <summary>
     ''' Attaches a PDFPageEvent to the writer before the template fills the document, so the event
-    ''' applies to every page written. Delivery notes and work fiches only read their disclaimer: no
-    ''' event is attached and the document comes back unchanged.
+    ''' applies to every page written.
     ''' </summary>
     Private Function generateDoc(ByVal currentDoc As Document, ByVal useEuroF As Boolean, ByVal useNewEuroF As Boolean, ByVal isReminder As Boolean, Optional ByVal isDuplicate As Boolean = False, Optional ByVal useAccountantBarcode As Boolean = False) As Document
         'create event
@@ -318,6 +319,14 @@ Public Class cToPDF
 
             Case typeOfDoc.workfiche
                 disclaimer = My.Settings.myWorkficheDisclaimer
+
+                Dim whichTemplate As String = My.Settings.myWorkficheTemplate
+
+                thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.workfiche.id, m_factuurObject.workfiche.reg_date, typeOfDoc.workfiche)
+                myWriter.PageEvent = thiseventP
+
+                Dim temp As New template_Default(m_factuurObject)
+                currentDoc = temp.generateWorkficheTemplateDoc(currentDoc, whichTemplate)
 
         End Select
 
