@@ -22,6 +22,11 @@ Public Class InstallerHelper
         InitializeComponent()
 
         'Add initialization code after the call to InitializeComponent
+        ' The install context a host gives when it runs this custom action; the setup passes
+        ' /DP_TargetDir="[TARGETDIR]\", the folder this assembly is installed in. A host that sets
+        ' no context (Mono's installutil) runs with this one.
+        Dim assemblyPath As String = Me.GetType().Assembly.Location
+        Me.Context = New InstallContext(Nothing, New String() {"DP_TargetDir=" & Path.GetDirectoryName(assemblyPath) & Path.DirectorySeparatorChar, "assemblypath=" & assemblyPath})
 
     End Sub
 
@@ -59,7 +64,7 @@ Public Class InstallerHelper
             folderACL.SetAccessRule(cowboyUserSID)
             Directory.SetAccessControl(savedState("TargetDir").ToString, folderACL)
 
-            Using registrykey = Registry.LocalMachine.OpenSubKey("Software\Britezo.be", True)
+            Using registrykey = Registry.LocalMachine.OpenSubKey("Software\Bumper.be", True)
                 Dim acl As RegistrySecurity = registrykey.GetAccessControl(AccessControlSections.All)
 
                 Dim rule As New RegistryAccessRule(everyoneName, RegistryRights.FullControl, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, _

@@ -213,4 +213,36 @@ Public Class OtherProgramsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub InstallutilInstallsAndUninstallsInstallHelper()
+        ' The installed folder: the custom action beside the programs.
+        Dim target As String = Path.Combine(Path.GetTempPath(), "sfsetup_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(target)
+        Dim helper As String = Path.Combine(target, "InstallHelper.dll")
+        File.Copy(GetType(InstallHelper.InstallerHelper).Assembly.Location, helper)
+        Dim installutil As String = Path.Combine(Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory(), "installutil.exe")
+
+        Dim run = Function(args As String) As String
+                      ' installutil takes every argument that starts with "/" for an option: the name is given relative.
+                      Dim info As New ProcessStartInfo("mono", """" & installutil & """ " & args & "InstallHelper.dll") With {
+                          .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = target}
+                      Using p As Process = Process.Start(info)
+                          Dim output As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+                          p.WaitForExit()
+                          Return output
+                      End Using
+                  End Function
+
+        ' Install reads DP_TargetDir; Commit's folder and registry rights are refused by Mono and the
+        ' installation goes on.
+        Dim installed As String = run("")
+        Assert.DoesNotContain("Can not create installer", installed)
+        Assert.Contains("OnAfterInstall", installed)
+        Assert.Contains("OnCommitted", installed)
+
+        Dim uninstalled As String = run("/u ")
+        Assert.DoesNotContain("Can not create installer", uninstalled)
+        Assert.Contains("OnAfterUninstall", uninstalled)
+    End Sub
+
 End Class
