@@ -54,11 +54,6 @@ Partial Class MyApplication
     End Sub
 
     Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
-        ' settings of a previous version are taken over once
-        If My.Settings.shouldUpgradeSettings Then
-            My.Settings.Upgrade()
-            My.Settings.shouldUpgradeSettings = False
-        End If
         checkAutoStartBackup()
     End Sub
 

@@ -2573,11 +2573,17 @@ Namespace My
             End Set
         End Property
         
+        'Upgrade reloads the settings, so the next access raises SettingsLoaded again while upgrading
+        Private Shared m_upgrading As Boolean
+
         Public Sub loadedSettings() Handles Me.SettingsLoaded
+            If m_upgrading Then Exit Sub
             If My.Settings.shouldUpgradeSettings Then
+                m_upgrading = True
                 My.Settings.Upgrade()
                 My.Settings.shouldUpgradeSettings = False
                 My.Settings.Save()
+                m_upgrading = False
             End If
         End Sub
     End Class
