@@ -82,7 +82,7 @@ Public Class Main
     Private Sub checkContacts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Contacts")
-        Dim itemlist As List(Of Long) = m_Connection.Contacts_customers
+        Dim itemlist As List(Of Long) = m_Connection.get_Contacts_customers()
         ' Maximum equals the list length, so after the loop the bar is full. For example, 40 ids
         ' give Maximum 40 and forty steps of 1. An empty list sets Maximum 0 and the loop does
         ' nothing.
@@ -104,7 +104,7 @@ Public Class Main
 
         ' This is the second key of the same table. It is scanned independently of the first pass,
         ' against its own parent table.
-        itemlist = m_Connection.Contacts_contacttypes
+        itemlist = m_Connection.get_Contacts_contacttypes()
         ' The value is reset before the new Maximum is set, so each pass starts with an empty bar
         ' whatever the previous pass reached.
         Me.Invoke(rs)
@@ -128,7 +128,7 @@ Public Class Main
     Private Sub checkCreditNoteProducts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Creditnote Products")
-        Dim itemlist As List(Of Long) = m_Connection.CreditnoteProducts_creditnoteId
+        Dim itemlist As List(Of Long) = m_Connection.get_CreditnoteProducts_creditnoteId()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -142,7 +142,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.CreditnoteProducts_OutProdId
+        itemlist = m_Connection.get_CreditnoteProducts_OutProdId()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -160,7 +160,7 @@ Public Class Main
     Private Sub checkCreditNotes()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Creditnotes")
-        Dim itemlist As List(Of Long) = m_Connection.Creditnotes_customers
+        Dim itemlist As List(Of Long) = m_Connection.get_Creditnotes_customers()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -181,7 +181,7 @@ Public Class Main
     Private Sub checkCustomers()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Customers")
-        Dim itemlist As List(Of Long) = m_Connection.Customers_bank
+        Dim itemlist As List(Of Long) = m_Connection.get_Customers_bank()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -195,7 +195,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.Customers_paymenttype
+        itemlist = m_Connection.get_Customers_paymenttype()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -210,7 +210,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.Customers_sector
+        itemlist = m_Connection.get_Customers_sector()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -228,7 +228,7 @@ Public Class Main
     Private Sub checkInInvoice()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Incoming Invoices")
-        Dim itemlist As List(Of Long) = m_Connection.InInvoice_paytype
+        Dim itemlist As List(Of Long) = m_Connection.get_InInvoice_paytype()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -242,7 +242,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.InInvoice_supplier
+        itemlist = m_Connection.get_InInvoice_supplier()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -260,7 +260,7 @@ Public Class Main
     Private Sub checkInProducts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Incoming Products")
-        Dim itemlist As List(Of Long) = m_Connection.InProducts_invid
+        Dim itemlist As List(Of Long) = m_Connection.get_InProducts_invid()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -274,7 +274,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.InProducts_prodid
+        itemlist = m_Connection.get_InProducts_prodid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -292,7 +292,7 @@ Public Class Main
     Private Sub checkOfferts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Offerts")
-        Dim itemlist As List(Of Long) = m_Connection.Offert_customer
+        Dim itemlist As List(Of Long) = m_Connection.get_Offert_customer()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -306,7 +306,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.Offert_orderid
+        itemlist = m_Connection.get_Offert_orderid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -328,7 +328,7 @@ Public Class Main
     Private Sub checkOffertProducts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Offert Products")
-        Dim itemlist As List(Of Long) = m_Connection.OffertProducts_inprodid
+        Dim itemlist As List(Of Long) = m_Connection.get_OffertProducts_inprodid()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -342,7 +342,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.OffertProducts_offertid
+        itemlist = m_Connection.get_OffertProducts_offertid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -357,7 +357,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.OffertProducts_prodid
+        itemlist = m_Connection.get_OffertProducts_prodid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -375,7 +375,7 @@ Public Class Main
     Private Sub checkOutInvoices()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Outgoing Invoices")
-        Dim itemlist As List(Of Long) = m_Connection.OutInvoice_customers
+        Dim itemlist As List(Of Long) = m_Connection.get_OutInvoice_customers()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -389,7 +389,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.OutInvoice_paytype
+        itemlist = m_Connection.get_OutInvoice_paytype()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -408,7 +408,7 @@ Public Class Main
     Private Sub checkOutProducts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Outgoing Products")
-        Dim itemlist As List(Of Long) = m_Connection.OutProducts_inprodid
+        Dim itemlist As List(Of Long) = m_Connection.get_OutProducts_inprodid()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -422,7 +422,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.OutProducts_outinvid
+        itemlist = m_Connection.get_OutProducts_outinvid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -445,7 +445,7 @@ Public Class Main
     Private Sub checkSubsExceptions()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Subscription Exceptions")
-        Dim itemlist As List(Of Long) = m_Connection.SubsExcept_subid
+        Dim itemlist As List(Of Long) = m_Connection.get_SubsExcept_subid()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -462,7 +462,7 @@ Public Class Main
     Private Sub checkSubsProducts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Subscription Products")
-        Dim itemlist As List(Of Long) = m_Connection.SubsProducts_products
+        Dim itemlist As List(Of Long) = m_Connection.get_SubsProducts_products()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -476,7 +476,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.SubsProducts_subid
+        itemlist = m_Connection.get_SubsProducts_subid()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -494,7 +494,7 @@ Public Class Main
     Private Sub checkSubscriptions()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Subscriptions")
-        Dim itemlist As List(Of Long) = m_Connection.Subs_customers
+        Dim itemlist As List(Of Long) = m_Connection.get_Subs_customers()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -508,7 +508,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.Subs_paytypes
+        itemlist = m_Connection.get_Subs_paytypes()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -526,7 +526,7 @@ Public Class Main
     Private Sub checkSupplierContacts()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Supplier Contacts")
-        Dim itemlist As List(Of Long) = m_Connection.SupplierContacts_contacttype
+        Dim itemlist As List(Of Long) = m_Connection.get_SupplierContacts_contacttype()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)
@@ -540,7 +540,7 @@ Public Class Main
         Next
         itemlist.Clear()
 
-        itemlist = m_Connection.SupplierContacts_supplier
+        itemlist = m_Connection.get_SupplierContacts_supplier()
         Me.Invoke(rs)
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
@@ -561,7 +561,7 @@ Public Class Main
     Private Sub checkSuppliers()
         Me.Invoke(rs)
         Me.Invoke(tt, "Checking Suppliers")
-        Dim itemlist As List(Of Long) = m_Connection.Suppliers_bankbank
+        Dim itemlist As List(Of Long) = m_Connection.get_Suppliers_bankbank()
         Me.Invoke(ms, itemlist.Count)
         For Each item As Long In itemlist
             Me.Invoke(ss, 1)

@@ -23,11 +23,17 @@ Public Class cConnector
         End Set
     End Property
     ''' <summary>
-    ''' This is the single connection every command in this class uses. Whether it is open after a
-    ''' call depends on which method ran last.
+    ''' This is the single connection every command in this class uses. Once openCon succeeded, it
+    ''' is handed out open and free: a reader the last query left open is closed (with
+    ''' CommandBehavior.CloseConnection that closes the connection too) and a closed connection is
+    ''' opened again.
     ''' </summary>
     Public Property verBinding() As SqlConnection
         Get
+            If m_isConnected Then
+                If m_dataLezer IsNot Nothing AndAlso Not m_dataLezer.IsClosed Then m_dataLezer.Close()
+                If m_verBinding.State = ConnectionState.Closed Then m_verBinding.Open()
+            End If
             Return m_verBinding
         End Get
         Set(ByVal value As SqlConnection)
@@ -142,8 +148,7 @@ Public Class cConnector
         Try
             Dim SelectCom As New SqlCommand("SELECT customer from Contacts", verBinding)
             ' CommandBehavior.CloseConnection ties verBinding to this reader. The Close in Finally
-            ' also closes the shared connection, so after any get_ method verBinding is closed and
-            ' the next command has to open it again.
+            ' also closes the shared connection; verBinding opens it again for the next command.
             dataLezer = SelectCom.ExecuteReader(CommandBehavior.CloseConnection)
             ' Any error ends the read without a message, including a NULL value that makes CLng
             ' throw. The list then holds only the rows read before it, so an empty or short list
@@ -554,12 +559,9 @@ Public Class cConnector
     '---idCount----------------------------------------------------------------------------------------------------
     Public Function exists_Customer(ByVal whichId As Long) As Boolean
         Try
-            ' Closing and reopening first ends any reader a previous call left open, since closing
-            ' a connection also closes its reader. It also undoes the close that
-            ' CommandBehavior.CloseConnection did after a get_ method, so the count runs on an
-            ' open connection with no active reader.
+            ' Closing first ends any reader a previous call left open, since closing a connection
+            ' also closes its reader; verBinding opens it again for the count.
             verBinding.Close()
-            verBinding.Open()
             Dim SelectCom As New SqlCommand("SELECT COUNT(*) as FoundItems from Customers WHERE id = @id", verBinding)
             ' AddWithValue with a Long sends the id as a bigint parameter. The query text stays
             ' fixed and the id is never pasted into the SQL.
@@ -586,16 +588,14 @@ Public Class cConnector
     End Function
     Public Function exists_ContactType(ByVal whichId As Long) As Boolean
         Try
-            ' Unlike exists_Customer, this runs on verBinding as it stands. The connection must
-            ' already be open and hold no open reader, or ExecuteReader throws and the function
-            ' shows a message and returns False. The same holds for every exists_ method below.
+            ' verBinding closes the reader a previous call left open and opens the connection, as
+            ' for every exists_ method below. If the query fails, the function shows a message and
+            ' returns False.
             Dim SelectCom As New SqlCommand("SELECT COUNT(*) as FoundItems from ContactTypes WHERE id = @id", verBinding)
             SelectCom.Parameters.AddWithValue("@id", whichId)
             dataLezer = SelectCom.ExecuteReader(CommandBehavior.CloseConnection)
             dataLezer.Read()
-            ' The function returns without closing dataLezer. Because of CloseConnection,
-            ' verBinding stays open and busy with this reader until the reader or the connection
-            ' is closed.
+            ' The function returns without closing dataLezer; the next use of verBinding closes it.
             If dataLezer("FoundItems") > 0 Then
                 Return True
             Else
@@ -736,7 +736,7 @@ Public Class cConnector
     End Function
     Public Function exists_Order(ByVal whichId As Long) As Boolean
         Try
-            Dim SelectCom As New SqlCommand("SELECT COUNT(*) as FoundItems from Orders WHERE id = @id", verBinding)
+            Dim SelectCom As New SqlCommand("SELECT COUNT(*) as FoundItems from [Order] WHERE id = @id", verBinding)
             SelectCom.Parameters.AddWithValue("@id", whichId)
             dataLezer = SelectCom.ExecuteReader(CommandBehavior.CloseConnection)
             dataLezer.Read()
