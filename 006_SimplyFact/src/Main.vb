@@ -281,7 +281,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub closeGeneralApplication()
-        Me.Close()
+        'closes once the form is shown, so it also serves a call from Load
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub closeApplication()
