@@ -1,0 +1,924 @@
+' SQL Server stand-in: runs T-SQL batches, stored procedures and BULK INSERT on the SQLite file that
+' holds the database, with SQL Server's results (row counts, identities, typed result sets, errors).
+Imports System.Globalization
+Imports System.IO
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports System.Threading
+Imports Mono.Data.Sqlite
+
+''' <summary>The state SQL Server keeps per connection.</summary>
+Friend Class Session
+    Public NoCount As Boolean
+    Public LastIdentity As Object = DBNull.Value
+    Public InTransaction As Boolean
+End Class
+
+Friend Enum ResultKind
+    Rows
+    Count
+    Plain
+    ProcEnd
+End Enum
+
+Friend Class ResultColumn
+    Public Name As String
+    Public Type As SqlType
+    Public Nullable As Boolean = True
+End Class
+
+''' <summary>What one statement answers: a result set, a row count, nothing, or the end of a procedure.</summary>
+Friend Class StmtResult
+    Public Kind As ResultKind
+    Public Columns As List(Of ResultColumn)
+    Public Rows As List(Of Object())
+    Public Count As Long
+    Public CurCmd As UShort
+    Public InProc As Boolean
+    Public NoCount As Boolean
+    Public ReturnStatus As Integer
+End Class
+
+''' <summary>The variables and identity of one batch, sp_executesql call or procedure call.</summary>
+Friend Class Scope
+    Public Session As Session
+    Public InProc As Boolean
+    Public ReadOnly Vars As New Dictionary(Of String, Object)
+    Public ReadOnly VarTypes As New Dictionary(Of String, SqlType)
+    Public ScopeIdentity As Object = DBNull.Value
+    Public RowCount As Long
+    Public Returned As Boolean
+    Public ReturnStatus As Integer
+
+    Public Sub SetVar(name As String, type As SqlType, sqliteValue As Object)
+        name = name.ToLowerInvariant()
+        Vars(name) = sqliteValue
+        VarTypes(name) = type
+    End Sub
+End Class
+
+''' <summary>A parameter as SqlClient sends it: name, type and .NET value.</summary>
+Friend Class Param
+    Public Name As String
+    Public Type As SqlType
+    Public Value As Object
+End Class
+
+Friend Class Engine
+    Private Const SelectCmd As UShort = &HC1
+    Private ReadOnly m_Path As String
+    Private ReadOnly m_Lock As New Object()
+    Private m_Conn As SqliteConnection
+    Private m_Schema As Schema
+    Private m_SchemaVersion As Long = -1
+
+    Shared Sub New()
+        SqliteFunctions.Register()
+    End Sub
+
+    ''' <summary>Opens the database file; when it is missing, makes it from the schema script.</summary>
+    Public Sub New(path As String, schemaScript As String)
+        m_Path = System.IO.Path.GetFullPath(path)
+        If Not File.Exists(m_Path) Then Create(schemaScript)
+    End Sub
+
+    Private Sub Create(schemaScript As String)
+        If Not File.Exists(schemaScript) Then Throw New FileNotFoundException("The database " & m_Path & " is missing and so is the schema script to make it.", schemaScript)
+        Dim dir As String = System.IO.Path.GetDirectoryName(m_Path)
+        If dir <> "" Then Directory.CreateDirectory(dir)
+        Dim finalPath As String = m_Path
+        Dim temp As String = m_Path & ".new"
+        If File.Exists(temp) Then File.Delete(temp)
+        Dim engine As New Engine(temp)
+        Dim session As New Session()
+        Dim n As Integer = 0
+        For Each batch As String In Regex.Split(File.ReadAllText(schemaScript), "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase)
+            n += 1
+            If batch.Trim() = "" Then Continue For
+            Try
+                engine.RunBatch(session, batch, New List(Of Param), New List(Of StmtResult), False)
+            Catch ex As SqlError
+                File.Delete(temp)
+                Throw New InvalidOperationException("The schema script " & schemaScript & " fails in batch " & n & ": " & ex.Message & vbLf & batch.Trim(), ex)
+            End Try
+        Next
+        File.Move(temp, finalPath)
+    End Sub
+
+    Private Sub New(path As String)
+        m_Path = path
+    End Sub
+
+    ' ---- connection and locking ----------------------------------------------------------------
+
+    ''' <summary>Every request runs alone (SQLite has one writer); a transaction keeps the database for
+    ''' its session until it ends. The file is opened per request so that a copied-over file (a restored
+    ''' backup) is what the next request reads.</summary>
+    Private Sub Enter(session As Session)
+        Monitor.Enter(m_Lock)
+        If m_Conn Is Nothing Then
+            m_Conn = New SqliteConnection("Data Source=" & m_Path & ";Version=3;Pooling=False")
+            m_Conn.Open()
+            Exec("PRAGMA foreign_keys = ON")
+            Exec("CREATE TABLE IF NOT EXISTS __procedures (name TEXT PRIMARY KEY COLLATE NOCASE, definition TEXT NOT NULL)")
+        End If
+    End Sub
+
+    Private Sub Leave(session As Session)
+        If Not session.InTransaction AndAlso m_Conn IsNot Nothing AndAlso Monitor.IsEntered(m_Lock) Then
+            m_Conn.Close()
+            m_Conn.Dispose()
+            m_Conn = Nothing
+        End If
+        Monitor.Exit(m_Lock)
+    End Sub
+
+    Private Function Exec(sql As String) As Integer
+        Using cmd As New SqliteCommand(sql, m_Conn)
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    ''' <summary>The tables and views, read again when the file's schema changed.</summary>
+    Private ReadOnly Property CurrentSchema As Schema
+        Get
+            Dim version As Long
+            Using cmd As New SqliteCommand("PRAGMA schema_version", m_Conn)
+                version = Convert.ToInt64(cmd.ExecuteScalar())
+            End Using
+            If m_Schema Is Nothing OrElse version <> m_SchemaVersion Then
+                m_Schema = Schema.Load(m_Conn)
+                m_SchemaVersion = version
+            End If
+            Return m_Schema
+        End Get
+    End Property
+
+    ' ---- transactions (TM requests and BEGIN TRAN / COMMIT / ROLLBACK) --------------------------
+
+    Public Sub BeginTransaction(session As Session)
+        Enter(session)
+        If session.InTransaction Then Leave(session) : Throw New SqlError(3902, "Nested transactions are not supported by this server.")
+        Exec("BEGIN")
+        session.InTransaction = True
+        ' the lock stays taken until the transaction ends
+    End Sub
+
+    Public Sub EndTransaction(session As Session, commit As Boolean)
+        If Not session.InTransaction Then Throw New SqlError(3902, "The " & If(commit, "COMMIT", "ROLLBACK") & " TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        Try
+            Exec(If(commit, "COMMIT", "ROLLBACK"))
+        Finally
+            session.InTransaction = False
+            Leave(session) ' the lock taken when the transaction began
+        End Try
+    End Sub
+
+    ''' <summary>A connection that ends inside a transaction rolls it back.</summary>
+    Public Sub Disconnect(session As Session)
+        If session.InTransaction Then
+            Try
+                EndTransaction(session, False)
+            Catch
+            End Try
+        End If
+    End Sub
+
+    ' ---- batches ------------------------------------------------------------------------------
+
+    ''' <summary>Runs a batch (SQL batch or sp_executesql) and adds its results; an error is thrown
+    ''' as SqlError after the results of the statements before it.</summary>
+    Public Sub RunBatch(session As Session, sql As String, params As List(Of Param), results As List(Of StmtResult), inProc As Boolean)
+        Enter(session)
+        Try
+            Dim scope As New Scope With {.Session = session, .InProc = inProc}
+            For Each p As Param In params
+                If p.Name <> "" Then scope.SetVar(p.Name, p.Type, p.Type.ToSqlite(p.Value))
+            Next
+            RunStatements(SplitStatements(Tokenize(sql)), scope, results)
+        Finally
+            Leave(session)
+        End Try
+    End Sub
+
+    ''' <summary>Calls a stored procedure by name with the parameters of an RPC request.</summary>
+    Public Function CallProcedure(session As Session, name As String, params As List(Of Param), results As List(Of StmtResult)) As Integer
+        Enter(session)
+        Try
+            Return RunProcedure(session, name, params, results)
+        Finally
+            Leave(session)
+        End Try
+    End Function
+
+    Private Sub RunStatements(stmts As List(Of List(Of Tok)), scope As Scope, results As List(Of StmtResult))
+        For Each stmt As List(Of Tok) In stmts
+            If scope.Returned Then Exit For
+            RunStatement(stmt, scope, results)
+        Next
+    End Sub
+
+    Private Sub Add(results As List(Of StmtResult), scope As Scope, kind As ResultKind, Optional count As Long = 0, Optional curCmd As UShort = 0)
+        results.Add(New StmtResult With {.Kind = kind, .Count = count, .CurCmd = curCmd, .InProc = scope.InProc, .NoCount = scope.Session.NoCount})
+    End Sub
+
+    Private Sub RunStatement(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        Dim first As Tok = t(0)
+        If first.Kind <> TokKind.Word Then Throw New SqlError(102, "Incorrect syntax near '" & first.Text & "'.")
+        Select Case first.Text.ToUpperInvariant()
+            Case "SELECT", "WITH"
+                Query(t, scope, results)
+            Case "INSERT", "UPDATE", "DELETE"
+                Modify(t, scope, results)
+            Case "TRUNCATE"
+                Truncate(t, scope, results)
+            Case "CREATE", "ALTER", "DROP"
+                Ddl(t, scope)
+                Add(results, scope, ResultKind.Plain)
+            Case "EXEC", "EXECUTE"
+                ExecStatement(t, scope, results)
+            Case "SET"
+                SetStatement(t, scope)
+            Case "DECLARE"
+                DeclareStatement(t, scope)
+            Case "BULK"
+                BulkInsert(t, scope, results)
+            Case "BEGIN"
+                If t.Count > 1 AndAlso t(1).IsWord("TRAN", "TRANSACTION") Then
+                    Exec("BEGIN")
+                    scope.Session.InTransaction = True
+                    Monitor.Enter(m_Lock)
+                ElseIf t.Count > 1 Then
+                    Throw New SqlError(102, "Incorrect syntax near '" & t(1).Text & "'.")
+                End If
+            Case "END", "PRINT"
+            Case "COMMIT", "ROLLBACK"
+                If Not scope.Session.InTransaction Then Throw New SqlError(3902, "The " & first.Text.ToUpperInvariant() & " TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+                Exec(first.Text.ToUpperInvariant())
+                scope.Session.InTransaction = False
+                Monitor.Exit(m_Lock)
+            Case "RETURN"
+                If t.Count > 1 Then scope.ReturnStatus = CInt(Evaluate(t.GetRange(1, t.Count - 1), scope, New SqlType(SqlKind.Int)))
+                scope.Returned = True
+            Case "USE"
+                If t.Count <> 2 OrElse Not t(1).Text.Equals("simplyfactDB", StringComparison.OrdinalIgnoreCase) Then
+                    Throw New SqlError(911, "Database '" & If(t.Count > 1, t(1).Text, "") & "' does not exist. Make sure that the name is entered correctly.")
+                End If
+            Case "IF", "ELSE", "WHILE", "GO"
+                Throw New SqlError(40000, "'" & first.Text & "' is not supported by this server.")
+            Case Else
+                Throw New SqlError(102, "Incorrect syntax near '" & first.Text & "'.")
+        End Select
+    End Sub
+
+    ' ---- SELECT / INSERT / UPDATE / DELETE ----------------------------------------------------------
+
+    Private Function Prepare(t As List(Of Tok), scope As Scope, ByRef ctx As TypeContext) As SqliteCommand
+        StripSchema(t)
+        ctx = New TypeContext(CurrentSchema, scope.VarTypes, t)
+        Rewrite(t, ctx)
+        Dim cmd As New SqliteCommand(Render(t), m_Conn)
+        Dim bound As New HashSet(Of String)
+        For Each k As Tok In t
+            If k.Kind <> TokKind.Var Then Continue For
+            Dim name As String = k.Text.ToLowerInvariant()
+            If Not bound.Add(name) Then Continue For
+            Dim value As Object = Nothing
+            Select Case name
+                Case "@__scope_identity" : value = scope.ScopeIdentity
+                Case "@__identity" : value = scope.Session.LastIdentity
+                Case "@__rowcount" : value = scope.RowCount
+                Case Else
+                    If name.StartsWith("@@") Then Throw New SqlError(40000, "'" & k.Text & "' is not supported by this server.")
+                    If Not scope.Vars.TryGetValue(name, value) Then Throw New SqlError(137, "Must declare the scalar variable """ & k.Text & """.")
+            End Select
+            cmd.Parameters.Add(New SqliteParameter(name, value))
+        Next
+        Return cmd
+    End Function
+
+    Private Sub Query(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        Dim ctx As TypeContext = Nothing
+        Dim items As List(Of SelectItem)
+        Using cmd As SqliteCommand = Prepare(t, scope, ctx)
+            items = SelectItems(t, 0)
+            For Each item As SelectItem In items
+                If item.Tokens.Count > 0 AndAlso item.Tokens(0).Kind = TokKind.Var AndAlso item.Name = "" AndAlso item.Tokens.Count > 2 AndAlso item.Tokens(1).IsOp("=") Then
+                    Throw New SqlError(40000, "SELECT @variable = ... is not supported by this server.")
+                End If
+            Next
+            Dim cols As New List(Of ResultColumn)
+            Dim rows As New List(Of Object())
+            Using r As SqliteDataReader = Run(Function() cmd.ExecuteReader())
+                Dim n As Integer = r.FieldCount
+                Dim positional As Boolean = items.Count = n
+                For i As Integer = 0 To n - 1
+                    Dim col As New ResultColumn With {.Name = r.GetName(i), .Type = SqlType.Parse(r.GetDataTypeName(i))}
+                    Dim outer As Boolean = t.Exists(Function(x) x.IsWord("LEFT", "RIGHT", "FULL", "OUTER"))
+                    If positional Then
+                        Dim item As SelectItem = items(i)
+                        If col.Type Is Nothing Then col.Type = ctx.Infer(item.Tokens)
+                        col.Name = item.Name
+                        If item.Name <> "" AndAlso item.Tokens.Count > 0 AndAlso item.Tokens(item.Tokens.Count - 1).IsIdent Then
+                            Dim c As ColumnDef = ctx.ResolveColumn(item.Tokens)
+                            If c IsNot Nothing Then col.Nullable = outer OrElse Not c.NotNull
+                        End If
+                    ElseIf col.Type Is Nothing Then
+                        col.Type = ctx.Resolve(Nothing, col.Name)
+                    End If
+                    cols.Add(col)
+                Next
+                While Run(Function() r.Read())
+                    Dim row(n - 1) As Object
+                    For i As Integer = 0 To n - 1
+                        row(i) = Run(Function() r.GetValue(i))
+                    Next
+                    rows.Add(row)
+                End While
+            End Using
+            For i As Integer = 0 To cols.Count - 1
+                If cols(i).Type Is Nothing Then cols(i).Type = TypeOfValues(rows, i)
+                For Each row As Object() In rows
+                    row(i) = ConvertValue(cols(i).Type, row(i))
+                    If TypeOf row(i) Is DBNull Then cols(i).Nullable = True
+                Next
+            Next
+            results.Add(New StmtResult With {.Kind = ResultKind.Rows, .Columns = cols, .Rows = rows, .Count = rows.Count, .CurCmd = SelectCmd, .InProc = scope.InProc, .NoCount = scope.Session.NoCount})
+            scope.RowCount = rows.Count
+        End Using
+    End Sub
+
+    Private Shared Function ConvertValue(type As SqlType, v As Object) As Object
+        Try
+            Return type.FromSqlite(v)
+        Catch ex As SqlError
+            Throw
+        Catch ex As Exception
+            Throw New SqlError(8114, "Error converting data type to " & type.TypeName() & ": " & Convert.ToString(v, CultureInfo.InvariantCulture))
+        End Try
+    End Function
+
+    ''' <summary>The type of a column no declaration types, from its values.</summary>
+    Private Shared Function TypeOfValues(rows As List(Of Object()), i As Integer) As SqlType
+        For Each row As Object() In rows
+            Dim v As Object = row(i)
+            If TypeOf v Is Long OrElse TypeOf v Is Integer Then Return New SqlType(SqlKind.BigInt)
+            If TypeOf v Is Double Then Return New SqlType(SqlKind.Float)
+            If TypeOf v Is Decimal Then Return SqlType.Dec(38, 10)
+            If TypeOf v Is Boolean Then Return New SqlType(SqlKind.Bit)
+            If TypeOf v Is DateTime Then Return New SqlType(SqlKind.DateTime)
+            If TypeOf v Is String Then Return New SqlType(SqlKind.NVarChar, -1)
+            If TypeOf v Is Byte() Then Return New SqlType(SqlKind.VarBinary, -1)
+        Next
+        Return New SqlType(SqlKind.Int)
+    End Function
+
+    Private Sub Modify(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        Dim verb As String = t(0).Text.ToUpperInvariant()
+        Dim target As TableDef = Nothing
+        Dim k As Integer = 1
+        If verb = "INSERT" AndAlso k < t.Count AndAlso t(k).IsWord("INTO") Then k += 1
+        If verb = "DELETE" AndAlso k < t.Count AndAlso t(k).IsWord("FROM") Then k += 1
+        If k + 2 < t.Count AndAlso t(k + 1).Kind = TokKind.Dot Then k += 2
+        If k < t.Count AndAlso t(k).IsIdent Then target = CurrentSchema.Find(t(k).Text)
+        If verb = "INSERT" AndAlso t.Exists(Function(x) x.IsWord("EXEC", "EXECUTE")) Then Throw New SqlError(40000, "INSERT ... EXEC is not supported by this server.")
+        Dim ctx As TypeContext = Nothing
+        Dim count As Long
+        Using cmd As SqliteCommand = Prepare(t, scope, ctx)
+            count = Run(Function() cmd.ExecuteNonQuery())
+        End Using
+        If verb = "INSERT" AndAlso count > 0 AndAlso target IsNot Nothing AndAlso target.Identity Then
+            Using cmd As New SqliteCommand("SELECT last_insert_rowid()", m_Conn)
+                scope.ScopeIdentity = cmd.ExecuteScalar()
+            End Using
+            scope.Session.LastIdentity = scope.ScopeIdentity
+        End If
+        scope.RowCount = count
+        Add(results, scope, ResultKind.Count, count, If(verb = "INSERT", &HC3US, If(verb = "DELETE", &HC4US, &HC5US)))
+    End Sub
+
+    Private Sub Truncate(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        StripSchema(t)
+        If t.Count <> 3 OrElse Not t(1).IsWord("TABLE") OrElse Not t(2).IsIdent Then Throw New SqlError(102, "Incorrect syntax near 'TRUNCATE'.")
+        Dim def As TableDef = CurrentSchema.Find(t(2).Text)
+        If def Is Nothing OrElse def.IsView Then Throw New SqlError(4701, "Cannot find the object """ & t(2).Text & """ because it does not exist or you do not have permissions.")
+        Run(Function() Exec("DELETE FROM [" & def.Name & "]"))
+        If def.Identity Then
+            Using cmd As New SqliteCommand("DELETE FROM sqlite_sequence WHERE name = @n", m_Conn)
+                cmd.Parameters.Add(New SqliteParameter("@n", def.Name))
+                cmd.ExecuteNonQuery()
+            End Using
+        End If
+        Add(results, scope, ResultKind.Plain)
+    End Sub
+
+    ''' <summary>The value of an expression (a literal, a variable, an expression of them).</summary>
+    Private Function Evaluate(expr As List(Of Tok), scope As Scope, type As SqlType) As Object
+        Dim t As New List(Of Tok) From {New Tok(TokKind.Word, "SELECT")}
+        t.AddRange(expr)
+        Dim ctx As TypeContext = Nothing
+        Using cmd As SqliteCommand = Prepare(t, scope, ctx)
+            Dim v As Object = Run(Function() cmd.ExecuteScalar())
+            If type Is Nothing Then Return If(v, DBNull.Value)
+            Return type.ToSqlite(ConvertValue(type, v))
+        End Using
+    End Function
+
+    ' ---- SET, DECLARE, EXEC --------------------------------------------------------------------
+
+    Private Sub SetStatement(t As List(Of Tok), scope As Scope)
+        If t.Count >= 3 AndAlso t(1).Kind = TokKind.Var AndAlso t(2).IsOp("=") Then
+            Dim name As String = t(1).Text.ToLowerInvariant()
+            Dim type As SqlType = Nothing
+            If Not scope.VarTypes.TryGetValue(name, type) Then Throw New SqlError(137, "Must declare the scalar variable """ & t(1).Text & """.")
+            scope.SetVar(name, type, Evaluate(t.GetRange(3, t.Count - 3), scope, type))
+            Return
+        End If
+        If t.Count = 3 AndAlso t(2).IsWord("ON", "OFF") Then
+            Select Case t(1).Text.ToUpperInvariant()
+                Case "NOCOUNT" : scope.Session.NoCount = t(2).IsWord("ON") : Return
+                Case "ANSI_NULLS", "QUOTED_IDENTIFIER", "ANSI_PADDING", "ANSI_WARNINGS", "ARITHABORT", "CONCAT_NULL_YIELDS_NULL" : Return
+            End Select
+        End If
+        Throw New SqlError(40000, "'" & Render(t) & "' is not supported by this server.")
+    End Sub
+
+    Private Sub DeclareStatement(t As List(Of Tok), scope As Scope)
+        For Each part As List(Of Tok) In SplitCommas(t, 1, t.Count)
+            If part.Count < 2 OrElse part(0).Kind <> TokKind.Var Then Throw New SqlError(102, "Incorrect syntax near 'DECLARE'.")
+            Dim eq As Integer = part.FindIndex(Function(x) x.IsOp("="))
+            Dim typeToks As List(Of Tok) = part.GetRange(1, If(eq < 0, part.Count, eq) - 1)
+            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("AS") Then typeToks.RemoveAt(0)
+            Dim type As SqlType = SqlType.Parse(Render(typeToks))
+            If type Is Nothing Then Throw New SqlError(2715, "Column, parameter, or variable: cannot find data type " & Render(typeToks) & ".")
+            scope.SetVar(part(0).Text, type, If(eq < 0, DBNull.Value, Evaluate(part.GetRange(eq + 1, part.Count - eq - 1), scope, type)))
+        Next
+    End Sub
+
+    Private Sub ExecStatement(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        StripSchema(t)
+        Dim k As Integer = 1
+        Dim retVar As String = Nothing
+        If k + 1 < t.Count AndAlso t(k).Kind = TokKind.Var AndAlso t(k + 1).IsOp("=") Then retVar = t(k).Text : k += 2
+        If k >= t.Count OrElse Not t(k).IsIdent Then Throw New SqlError(102, "Incorrect syntax near 'EXEC'.")
+        Dim name As String = t(k).Text
+        Dim params As New List(Of Param)
+        For Each part As List(Of Tok) In SplitCommas(t, k + 1, t.Count)
+            Dim p As New Param With {.Name = ""}
+            If part.Count >= 3 AndAlso part(0).Kind = TokKind.Var AndAlso part(1).IsOp("=") Then
+                p.Name = part(0).Text
+                part = part.GetRange(2, part.Count - 2)
+            End If
+            If part.Count > 1 AndAlso part(part.Count - 1).IsWord("OUTPUT", "OUT") Then Throw New SqlError(40000, "OUTPUT parameters are not supported by this server.")
+            If part.Count = 1 AndAlso part(0).IsWord("DEFAULT") Then Continue For
+            Dim v As Object = Evaluate(part, scope, Nothing)
+            p.Value = v
+            p.Type = If(TypeOf v Is Long, New SqlType(SqlKind.BigInt), If(TypeOf v Is Double, New SqlType(SqlKind.Float), New SqlType(SqlKind.NVarChar, -1)))
+            params.Add(p)
+        Next
+        Dim status As Integer = RunProcedure(scope.Session, name, params, results)
+        If retVar IsNot Nothing Then scope.SetVar(retVar, New SqlType(SqlKind.Int), CLng(status))
+        results.Add(New StmtResult With {.Kind = ResultKind.ProcEnd, .ReturnStatus = status, .InProc = scope.InProc, .CurCmd = &HE0US})
+    End Sub
+
+    Private Function ProcedureDefinition(name As String) As String
+        Using cmd As New SqliteCommand("SELECT definition FROM __procedures WHERE name = @n", m_Conn)
+            cmd.Parameters.Add(New SqliteParameter("@n", name))
+            Return TryCast(cmd.ExecuteScalar(), String)
+        End Using
+    End Function
+
+    Private Function RunProcedure(session As Session, name As String, params As List(Of Param), results As List(Of StmtResult)) As Integer
+        Dim def As String = ProcedureDefinition(name)
+        If def Is Nothing Then Throw New SqlError(2812, "Could not find stored procedure '" & name & "'.")
+        Dim t As List(Of Tok) = Tokenize(def)
+        StripSchema(t)
+        Dim k As Integer = 3
+        Dim asAt As Integer = -1
+        Dim depth As Integer = 0
+        For j As Integer = k To t.Count - 1
+            If t(j).Kind = TokKind.LParen Then depth += 1
+            If t(j).Kind = TokKind.RParen Then depth -= 1
+            If depth = 0 AndAlso t(j).IsWord("AS") AndAlso (j + 1 >= t.Count OrElse t(j - 1).Kind <> TokKind.Var) Then asAt = j : Exit For
+        Next
+        If asAt < 0 Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
+        Dim decl As List(Of Tok) = t.GetRange(k, asAt - k)
+        If decl.Count > 0 AndAlso decl(0).Kind = TokKind.LParen Then decl = decl.GetRange(1, decl.Count - 2)
+        Dim scope As New Scope With {.Session = session, .InProc = True}
+        Dim positional As Integer = 0
+        For Each part As List(Of Tok) In SplitCommas(decl, 0, decl.Count)
+            If part.Count = 0 Then Continue For
+            Dim pname As String = part(0).Text
+            Dim eq As Integer = part.FindIndex(Function(x) x.IsOp("="))
+            Dim typeEnd As Integer = If(eq < 0, part.Count, eq)
+            While typeEnd > 1 AndAlso part(typeEnd - 1).IsWord("OUTPUT", "OUT", "READONLY")
+                typeEnd -= 1
+            End While
+            Dim typeToks As List(Of Tok) = part.GetRange(1, typeEnd - 1)
+            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("AS") Then typeToks.RemoveAt(0)
+            Dim ptype As SqlType = SqlType.Parse(Render(typeToks))
+            Dim arg As Param = params.Find(Function(x) x.Name.Equals(pname, StringComparison.OrdinalIgnoreCase))
+            If arg Is Nothing AndAlso positional < params.Count AndAlso params(positional).Name = "" Then arg = params(positional)
+            positional += 1
+            If arg IsNot Nothing Then
+                scope.SetVar(pname, ptype, ptype.ToSqlite(ConvertValue(ptype, SqliteForm(arg))))
+            ElseIf eq >= 0 Then
+                scope.SetVar(pname, ptype, Evaluate(part.GetRange(eq + 1, part.Count - eq - 1), scope, ptype))
+            Else
+                Throw New SqlError(201, "Procedure or function '" & name & "' expects parameter '" & pname & "', which was not supplied.")
+            End If
+        Next
+        For Each p As Param In params
+            If p.Name <> "" AndAlso Not scope.Vars.ContainsKey(p.Name.ToLowerInvariant()) Then Throw New SqlError(8145, p.Name & " is not a parameter for procedure " & name & ".")
+        Next
+        RunStatements(SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1)), scope, results)
+        Return scope.ReturnStatus
+    End Function
+
+    Private Shared Function SqliteForm(p As Param) As Object
+        If p.Type Is Nothing Then Return p.Value
+        If p.Value Is Nothing OrElse TypeOf p.Value Is DBNull Then Return DBNull.Value
+        If p.Type.Kind = SqlKind.DateTime AndAlso TypeOf p.Value Is DateTime Then Return p.Value
+        Return p.Type.ToSqlite(p.Value)
+    End Function
+
+    ' ---- CREATE / ALTER / DROP ----------------------------------------------------------------
+
+    Private Sub Ddl(t As List(Of Tok), scope As Scope)
+        Dim verb As String = t(0).Text.ToUpperInvariant()
+        Dim original As List(Of Tok) = New List(Of Tok)(t)
+        StripSchema(t)
+        If t.Count < 3 Then Throw New SqlError(102, "Incorrect syntax near '" & t(t.Count - 1).Text & "'.")
+        Dim what As String = t(1).Text.ToUpperInvariant()
+        If verb = "CREATE" AndAlso t(1).IsWord("UNIQUE", "CLUSTERED", "NONCLUSTERED") Then what = "INDEX"
+        m_Schema = Nothing
+        Select Case verb & " " & what
+            Case "CREATE TABLE"
+                Run(Function() Exec(CreateTable(t)))
+            Case "CREATE VIEW"
+                Dim asAt As Integer = t.FindIndex(Function(x) x.IsWord("AS"))
+                If asAt < 0 Then Throw New SqlError(102, "Incorrect syntax near '" & t(2).Text & "'.")
+                Dim body As List(Of Tok) = t.GetRange(asAt + 1, t.Count - asAt - 1)
+                Dim ctx As New TypeContext(CurrentSchema, scope.VarTypes, body)
+                Rewrite(body, ctx)
+                Run(Function() Exec("CREATE VIEW " & Render(t.GetRange(2, asAt - 2)) & " AS " & Render(body)))
+            Case "CREATE INDEX"
+                Dim kept As List(Of Tok) = t.FindAll(Function(x) Not x.IsWord("CLUSTERED", "NONCLUSTERED"))
+                Dim close As Integer = MatchParen(kept, kept.FindIndex(Function(x) x.Kind = TokKind.LParen))
+                Run(Function() Exec(Render(kept.GetRange(0, close + 1))))
+            Case "CREATE TRIGGER"
+                For Each sql As String In CreateTrigger(t, scope)
+                    Run(Function() Exec(sql))
+                Next
+            Case "CREATE PROCEDURE", "CREATE PROC", "ALTER PROCEDURE", "ALTER PROC"
+                Dim name As String = t(2).Text
+                Dim exists As Boolean = ProcedureDefinition(name) IsNot Nothing
+                If verb = "CREATE" AndAlso exists Then Throw New SqlError(2714, "There is already an object named '" & name & "' in the database.")
+                If verb = "ALTER" AndAlso Not exists Then Throw New SqlError(208, "Invalid object name '" & name & "'.")
+                Using cmd As New SqliteCommand("INSERT OR REPLACE INTO __procedures (name, definition) VALUES (@n, @d)", m_Conn)
+                    cmd.Parameters.Add(New SqliteParameter("@n", name))
+                    cmd.Parameters.Add(New SqliteParameter("@d", Render(original)))
+                    cmd.ExecuteNonQuery()
+                End Using
+            Case "DROP TABLE", "DROP VIEW", "DROP PROCEDURE", "DROP PROC", "DROP TRIGGER"
+                Dim k As Integer = 2
+                Dim ifExists As Boolean = t.Count > 4 AndAlso t(2).IsWord("IF") AndAlso t(3).IsWord("EXISTS")
+                If ifExists Then k = 4
+                For Each part As List(Of Tok) In SplitCommas(t, k, t.Count)
+                    Dim name As String = part(part.Count - 1).Text
+                    Dim n As Integer
+                    If what.StartsWith("PROC") Then
+                        Using cmd As New SqliteCommand("DELETE FROM __procedures WHERE name = @n", m_Conn)
+                            cmd.Parameters.Add(New SqliteParameter("@n", name))
+                            n = cmd.ExecuteNonQuery()
+                        End Using
+                    ElseIf what = "TRIGGER" Then
+                        n = CInt(ScalarOf("SELECT COUNT(*) FROM sqlite_master WHERE type = 'trigger' AND (name = @n OR name LIKE @n || '\_\_%' ESCAPE '\')", name))
+                        Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type = 'trigger' AND (name = @n OR name LIKE @n || '\_\_%' ESCAPE '\')", m_Conn)
+                            cmd.Parameters.Add(New SqliteParameter("@n", name))
+                            Dim names As New List(Of String)
+                            Using r As SqliteDataReader = cmd.ExecuteReader()
+                                While r.Read()
+                                    names.Add(r.GetString(0))
+                                End While
+                            End Using
+                            For Each tn As String In names
+                                Exec("DROP TRIGGER [" & tn & "]")
+                            Next
+                        End Using
+                    Else
+                        Dim def As TableDef = CurrentSchema.Find(name)
+                        n = If(def IsNot Nothing AndAlso def.IsView = (what = "VIEW"), 1, 0)
+                        If n = 1 Then Run(Function() Exec("DROP " & what & " [" & def.Name & "]"))
+                    End If
+                    If n = 0 AndAlso Not ifExists Then Throw New SqlError(3701, "Cannot drop the " & If(what.StartsWith("PROC"), "procedure", what.ToLowerInvariant()) & " '" & name & "', because it does not exist or you do not have permission.")
+                Next
+            Case "ALTER TABLE"
+                AlterTable(t)
+            Case Else
+                Throw New SqlError(40000, "'" & verb & " " & t(1).Text & "' is not supported by this server.")
+        End Select
+        m_Schema = Nothing
+    End Sub
+
+    Private Function ScalarOf(sql As String, name As String) As Object
+        Using cmd As New SqliteCommand(sql, m_Conn)
+            cmd.Parameters.Add(New SqliteParameter("@n", name))
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Sub AlterTable(t As List(Of Tok))
+        Dim def As TableDef = CurrentSchema.Find(t(2).Text)
+        If def Is Nothing OrElse def.IsView Then Throw New SqlError(4902, "Cannot find the object """ & t(2).Text & """ because it does not exist or you do not have permissions.")
+        If t.Count > 5 AndAlso t(3).IsWord("DROP") AndAlso t(4).IsWord("CONSTRAINT") Then
+            Dim name As String = t(5).Text
+            If Not Regex.IsMatch(def.Sql, "CONSTRAINT\s+\[?" & Regex.Escape(name) & "\]?\s", RegexOptions.IgnoreCase) Then
+                Throw New SqlError(3728, "'" & name & "' is not a constraint.")
+            End If
+            Throw New SqlError(40000, "ALTER TABLE ... DROP CONSTRAINT is not supported by this server.")
+        End If
+        If t.Count > 4 AndAlso t(3).IsWord("ADD") Then
+            Dim k As Integer = If(t(4).IsWord("COLUMN"), 5, 4)
+            For Each part As List(Of Tok) In SplitCommas(t, k, t.Count)
+                Dim table As New TableSql()
+                Run(Function() Exec("ALTER TABLE [" & def.Name & "] ADD COLUMN " & ColumnSql(part, table)))
+            Next
+            Return
+        End If
+        Throw New SqlError(40000, "'" & Render(t.GetRange(0, Math.Min(5, t.Count))) & "' is not supported by this server.")
+    End Sub
+
+    Private Class TableSql
+        Public IdentityColumn As String
+        Public Seed As Long = 1
+    End Class
+
+    ''' <summary>CREATE TABLE in SQLite's words: identity = INTEGER PRIMARY KEY AUTOINCREMENT (never
+    ''' reused), strings compare like SQL Server (SQLCI), money / decimal / datetime kept exact.</summary>
+    Private Function CreateTable(t As List(Of Tok)) As String
+        Dim name As String = t(2).Text
+        Dim open As Integer = 3
+        If open >= t.Count OrElse t(open).Kind <> TokKind.LParen Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
+        Dim close As Integer = MatchParen(t, open)
+        Dim table As New TableSql()
+        Dim parts As New List(Of String)
+        Dim constraints As New List(Of List(Of Tok))
+        For Each part As List(Of Tok) In SplitCommas(t, open + 1, close)
+            If part(0).IsWord("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK") Then
+                constraints.Add(part)
+            Else
+                parts.Add(ColumnSql(part, table))
+            End If
+        Next
+        For Each c As List(Of Tok) In constraints
+            Dim kept As List(Of Tok) = c.FindAll(Function(x) Not x.IsWord("CLUSTERED", "NONCLUSTERED"))
+            Dim pk As Integer = kept.FindIndex(Function(x) x.IsWord("PRIMARY"))
+            If pk >= 0 AndAlso table.IdentityColumn IsNot Nothing Then
+                Dim cols As List(Of Tok) = kept.FindAll(Function(x) x.IsIdent AndAlso Not x.IsWord("PRIMARY", "KEY", "ASC", "DESC", "CONSTRAINT"))
+                If cols.Count >= 1 AndAlso cols(cols.Count - 1).Text.Equals(table.IdentityColumn, StringComparison.OrdinalIgnoreCase) Then Continue For
+            End If
+            Dim withAt As Integer = kept.FindIndex(Function(x) x.IsWord("WITH"))
+            If withAt > 0 Then kept = kept.GetRange(0, withAt)
+            parts.Add(Render(kept))
+        Next
+        Dim sql As String = "CREATE TABLE [" & name & "] (" & String.Join(", ", parts) & ")"
+        If table.IdentityColumn IsNot Nothing AndAlso table.Seed <> 1 Then
+            sql &= "; INSERT INTO sqlite_sequence (name, seq) VALUES ('" & name.Replace("'", "''") & "', " & (table.Seed - 1) & ")"
+        End If
+        Return sql
+    End Function
+
+    Private Function ColumnSql(part As List(Of Tok), table As TableSql) As String
+        Dim name As String = part(0).Text
+        Dim k As Integer = 1
+        Dim typeStart As Integer = k
+        While k < part.Count AndAlso part(k).IsIdent AndAlso Not IsColumnKeyword(part(k))
+            k += 1
+        End While
+        If k < part.Count AndAlso part(k).Kind = TokKind.LParen Then k = MatchParen(part, k) + 1
+        Dim typeName As String = If(k > typeStart, part(typeStart).Text, "")
+        Dim type As SqlType = SqlType.Parse(Render(part.GetRange(typeStart, k - typeStart)))
+        If type Is Nothing Then Throw New SqlError(2715, "Column, parameter, or variable #" & name & ": Cannot find data type " & typeName & ".")
+        Dim identity As Boolean = False, primary As Boolean = False, notNull As Boolean = False, unique As Boolean = False
+        Dim extra As New StringBuilder()
+        While k < part.Count
+            Dim x As Tok = part(k)
+            If x.IsWord("IDENTITY") Then
+                identity = True
+                If k + 1 < part.Count AndAlso part(k + 1).Kind = TokKind.LParen Then
+                    Dim e As Integer = MatchParen(part, k + 1)
+                    Dim args As List(Of List(Of Tok)) = SplitCommas(part, k + 2, e)
+                    table.Seed = CLng(Render(args(0)))
+                    If args.Count > 1 AndAlso Render(args(1)) <> "1" Then Throw New SqlError(40000, "IDENTITY with an increment other than 1 is not supported by this server.")
+                    k = e
+                End If
+            ElseIf x.IsWord("NOT") AndAlso k + 1 < part.Count AndAlso part(k + 1).IsWord("NULL") Then
+                notNull = True : k += 1
+            ElseIf x.IsWord("NULL", "CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL", "SPARSE", "ASC", "DESC") Then
+            ElseIf x.IsWord("PRIMARY") Then
+                primary = True : k += 1
+            ElseIf x.IsWord("UNIQUE") Then
+                unique = True
+            ElseIf x.IsWord("CONSTRAINT") Then
+                k += 1
+            ElseIf x.IsWord("COLLATE") Then
+                k += 1
+            ElseIf x.IsWord("DEFAULT") Then
+                Dim e As Integer = k + 1
+                If part(e).Kind = TokKind.LParen Then
+                    e = MatchParen(part, e)
+                ElseIf part(e).IsOp("-") Then
+                    e += 1
+                ElseIf e + 1 < part.Count AndAlso part(e + 1).Kind = TokKind.LParen Then
+                    e = MatchParen(part, e + 1)
+                End If
+                Dim expr As List(Of Tok) = part.GetRange(k + 1, e - k)
+                Rewrite(expr, New TypeContext(New Schema(), New Dictionary(Of String, SqlType), expr))
+                extra.Append(" DEFAULT (" & Render(expr) & ")")
+                k = e
+            ElseIf x.IsWord("REFERENCES", "CHECK") Then
+                Dim e As Integer = k + 1
+                If x.IsWord("REFERENCES") Then e += 1
+                If e < part.Count AndAlso part(e).Kind = TokKind.LParen Then e = MatchParen(part, e)
+                While e + 2 < part.Count AndAlso part(e + 1).IsWord("ON") AndAlso part(e + 2).IsWord("DELETE", "UPDATE")
+                    e += If(e + 4 < part.Count AndAlso part(e + 3).IsWord("NO", "SET"), 4, 3)
+                End While
+                extra.Append(" " & Render(part.GetRange(k, e - k + 1)))
+                k = e
+            Else
+                Throw New SqlError(102, "Incorrect syntax near '" & x.Text & "'.")
+            End If
+            k += 1
+        End While
+        Dim sb As New StringBuilder("[" & name & "] ")
+        If identity Then
+            If Not type.IsInteger Then Throw New SqlError(2749, "Identity column '" & name & "' must be of data type int, bigint, smallint, tinyint, or decimal or numeric with a scale of 0, and constrained to be nonnullable.")
+            table.IdentityColumn = name
+            sb.Append("INTEGER PRIMARY KEY AUTOINCREMENT NOT NULL")
+        Else
+            sb.Append(type.SqliteDecl(typeName))
+            If primary Then sb.Append(" PRIMARY KEY")
+            If notNull Then sb.Append(" NOT NULL")
+            If unique Then sb.Append(" UNIQUE")
+        End If
+        sb.Append(extra.ToString())
+        Return sb.ToString()
+    End Function
+
+    Private Shared Function IsColumnKeyword(x As Tok) As Boolean
+        Return x.IsWord("IDENTITY", "NOT", "NULL", "PRIMARY", "UNIQUE", "CONSTRAINT", "DEFAULT", "REFERENCES", "CHECK", "COLLATE", "ROWGUIDCOL", "SPARSE")
+    End Function
+
+    ''' <summary>CREATE TRIGGER ... ON t AFTER UPDATE AS body: one SQLite row trigger per event, with
+    ''' the pseudo-tables inserted / deleted as the row's NEW / OLD values.</summary>
+    Private Function CreateTrigger(t As List(Of Tok), scope As Scope) As List(Of String)
+        Dim name As String = t(2).Text
+        If t.Count < 7 OrElse Not t(3).IsWord("ON") Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
+        Dim def As TableDef = CurrentSchema.Find(t(4).Text)
+        If def Is Nothing Then Throw New SqlError(8197, "The object '" & t(4).Text & "' does not exist or is invalid for this operation.")
+        If Not t(5).IsWord("AFTER", "FOR") Then Throw New SqlError(40000, "Only AFTER triggers are supported by this server.")
+        Dim asAt As Integer = t.FindIndex(Function(x) x.IsWord("AS"))
+        Dim events As List(Of Tok) = t.GetRange(6, asAt - 6).FindAll(Function(x) x.IsWord("INSERT", "UPDATE", "DELETE"))
+        Dim stmts As List(Of List(Of Tok)) = SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1))
+        Dim result As New List(Of String)
+        For Each ev As Tok In events
+            Dim body As New StringBuilder()
+            For Each s As List(Of Tok) In stmts
+                If s(0).IsWord("SET") AndAlso s.Count = 3 AndAlso s(1).IsWord("NOCOUNT") Then Continue For
+                If s(0).IsWord("BEGIN", "END") AndAlso s.Count = 1 Then Continue For
+                If Not s(0).IsWord("INSERT", "UPDATE", "DELETE", "SELECT") Then Throw New SqlError(40000, "'" & s(0).Text & "' in a trigger is not supported by this server.")
+                Dim x As New List(Of Tok)(s)
+                For j As Integer = x.Count - 1 To 1 Step -1
+                    If x(j).IsWord("inserted", "deleted") AndAlso x(j - 1).IsWord("FROM", "JOIN") Then
+                        Dim isNew As Boolean = x(j).IsWord("inserted")
+                        Dim present As Boolean = If(isNew, Not ev.IsWord("DELETE"), Not ev.IsWord("INSERT"))
+                        Dim cols As New List(Of String)
+                        For Each c As ColumnDef In def.Columns
+                            cols.Add(If(present, If(isNew, "NEW", "OLD") & ".[" & c.Name & "]", "NULL") & " AS [" & c.Name & "]")
+                        Next
+                        Dim hasAlias As Boolean = j + 1 < x.Count AndAlso (x(j + 1).IsWord("AS") OrElse (x(j + 1).IsIdent AndAlso Not x(j + 1).IsWord("WHERE", "ON", "INNER", "LEFT", "JOIN", "GROUP", "ORDER")))
+                        Dim src As String = "(SELECT " & String.Join(", ", cols) & If(present, "", " WHERE 0") & ")" & If(hasAlias, "", " AS [" & x(j).Text & "]")
+                        x(j) = New Tok(TokKind.Word, src)
+                    End If
+                Next
+                Rewrite(x, New TypeContext(CurrentSchema, scope.VarTypes, x))
+                body.Append(Render(x)).Append("; ")
+            Next
+            Dim tname As String = If(result.Count = 0, name, name & "__" & ev.Text.ToLowerInvariant())
+            result.Add("CREATE TRIGGER [" & tname & "] AFTER " & ev.Text.ToUpperInvariant() & " ON [" & def.Name & "] FOR EACH ROW BEGIN " & body.ToString() & "END")
+        Next
+        Return result
+    End Function
+
+    ' ---- BULK INSERT ---------------------------------------------------------------------------
+
+    ''' <summary>BULK INSERT table FROM 'file' WITH (FIELDTERMINATOR = ..., ROWTERMINATOR = ..., FIRSTROW = n):
+    ''' the server reads the file; empty fields are NULL; all rows or none.</summary>
+    Private Sub BulkInsert(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
+        StripSchema(t)
+        If t.Count < 5 OrElse Not t(1).IsWord("INSERT") OrElse Not t(3).IsWord("FROM") Then Throw New SqlError(102, "Incorrect syntax near 'BULK'.")
+        If t(4).Kind <> TokKind.Str Then Throw New SqlError(102, "Incorrect syntax near '" & t(4).Text & "'.")
+        Dim def As TableDef = CurrentSchema.Find(t(2).Text)
+        If def Is Nothing OrElse def.IsView Then Throw New SqlError(208, "Invalid object name '" & t(2).Text & "'.")
+        Dim fieldTerm As String = vbTab, rowTerm As String = vbCrLf
+        Dim firstRow As Integer = 1
+        If t.Count > 6 AndAlso t(5).IsWord("WITH") AndAlso t(6).Kind = TokKind.LParen Then
+            For Each opt As List(Of Tok) In SplitCommas(t, 7, MatchParen(t, 6))
+                Dim value As String = If(opt.Count >= 3, opt(2).Text, "")
+                Select Case opt(0).Text.ToUpperInvariant()
+                    Case "FIELDTERMINATOR" : fieldTerm = Terminator(value, False)
+                    Case "ROWTERMINATOR" : rowTerm = Terminator(value, True)
+                    Case "FIRSTROW" : firstRow = CInt(value)
+                    Case "CODEPAGE", "DATAFILETYPE", "TABLOCK", "KEEPNULLS"
+                    Case Else : Throw New SqlError(40000, "BULK INSERT option " & opt(0).Text & " is not supported by this server.")
+                End Select
+            Next
+        End If
+        Dim path As String = t(4).Text
+        If Not File.Exists(path) Then Throw New SqlError(4860, "Cannot bulk load. The file """ & path & """ does not exist or you don't have file access rights.")
+        Dim lines As String() = File.ReadAllText(path, Encoding.UTF8).Split({rowTerm}, StringSplitOptions.None)
+        Dim names As New List(Of String)
+        For Each c As ColumnDef In def.Columns
+            names.Add("[" & c.Name & "]")
+        Next
+        Dim count As Long = 0
+        Exec("SAVEPOINT bulk")
+        Try
+            Using cmd As New SqliteCommand("INSERT INTO [" & def.Name & "] (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", Enumerable.Range(0, names.Count).Select(Function(i) "@p" & i)) & ")", m_Conn)
+                For i As Integer = 0 To names.Count - 1
+                    cmd.Parameters.Add(New SqliteParameter("@p" & i))
+                Next
+                For lineNo As Integer = firstRow - 1 To lines.Length - 1
+                    If lineNo = lines.Length - 1 AndAlso lines(lineNo) = "" Then Exit For
+                    Dim fields As String() = lines(lineNo).Split({fieldTerm}, StringSplitOptions.None)
+                    If fields.Length <> names.Count Then Throw New SqlError(4832, "Bulk load: an unexpected end of file was encountered in the data file (row " & (lineNo + 1) & " has " & fields.Length & " of " & names.Count & " columns).")
+                    For i As Integer = 0 To names.Count - 1
+                        Dim type As SqlType = def.Columns(i).Type
+                        Dim f As String = fields(i)
+                        If f = "" Then
+                            cmd.Parameters(i).Value = DBNull.Value
+                        Else
+                            Try
+                                cmd.Parameters(i).Value = type.ToSqlite(type.FromSqlite(f))
+                            Catch ex As Exception
+                                Throw New SqlError(4864, "Bulk load data conversion error (type mismatch or invalid character for the specified codepage) for row " & (lineNo + 1) & ", column " & (i + 1) & " (" & def.Columns(i).Name & ").")
+                            End Try
+                        End If
+                    Next
+                    count += Run(Function() cmd.ExecuteNonQuery())
+                Next
+            End Using
+            Exec("RELEASE bulk")
+        Catch
+            Exec("ROLLBACK TO bulk")
+            Exec("RELEASE bulk")
+            Throw
+        End Try
+        scope.RowCount = count
+        Add(results, scope, ResultKind.Count, count, &HF0US)
+    End Sub
+
+    Private Shared Function Terminator(value As String, row As Boolean) As String
+        If value.StartsWith("0x", StringComparison.OrdinalIgnoreCase) Then Return ChrW(Convert.ToInt32(value.Substring(2), 16))
+        Select Case value
+            Case "\t" : Return vbTab
+            Case "\n" : Return If(row, vbCrLf, vbLf)
+            Case "\r" : Return vbCr
+            Case "\0" : Return ChrW(0)
+        End Select
+        Return value
+    End Function
+
+    ' ---- SQLite errors as SQL Server's ---------------------------------------------------------
+
+    Private Shared Function Run(Of T)(f As Func(Of T)) As T
+        Try
+            Return f()
+        Catch ex As SqliteException
+            Throw Translate(ex)
+        End Try
+    End Function
+
+    Private Shared Function Translate(ex As SqliteException) As SqlError
+        Dim msg As String = ex.Message
+        Dim nl As Integer = msg.LastIndexOf(vbLf, StringComparison.Ordinal)
+        If nl >= 0 Then msg = msg.Substring(nl + 1).Trim()
+        Dim m As Match = Regex.Match(msg, "^no such table: (?:main\.)?(.+)$")
+        If m.Success Then Return New SqlError(208, "Invalid object name '" & m.Groups(1).Value & "'.")
+        m = Regex.Match(msg, "^no such column: (.+)$")
+        If m.Success Then Return New SqlError(207, "Invalid column name '" & m.Groups(1).Value & "'.")
+        m = Regex.Match(msg, "^(?:table|view|index|trigger) \[?(.+?)\]? already exists$")
+        If m.Success Then Return New SqlError(2714, "There is already an object named '" & m.Groups(1).Value & "' in the database.")
+        m = Regex.Match(msg, "^UNIQUE constraint failed: ([^.]+)\.")
+        If m.Success Then Return New SqlError(2627, "Violation of UNIQUE KEY constraint. Cannot insert duplicate key in object 'dbo." & m.Groups(1).Value & "'.")
+        m = Regex.Match(msg, "^NOT NULL constraint failed: ([^.]+)\.(.+)$")
+        If m.Success Then Return New SqlError(515, "Cannot insert the value NULL into column '" & m.Groups(2).Value & "', table 'simplyfactDB.dbo." & m.Groups(1).Value & "'; column does not allow nulls. The statement fails.")
+        If msg.StartsWith("FOREIGN KEY constraint failed") Then Return New SqlError(547, "The statement conflicted with a FOREIGN KEY constraint. The conflict occurred in database 'simplyfactDB'.")
+        m = Regex.Match(msg, "^near ""(.+)"": syntax error$")
+        If m.Success Then Return New SqlError(102, "Incorrect syntax near '" & m.Groups(1).Value & "'.")
+        m = Regex.Match(msg, "^no such function: (.+)$")
+        If m.Success Then Return New SqlError(195, "'" & m.Groups(1).Value & "' is not a recognized built-in function name.")
+        Return New SqlError(50000, msg)
+    End Function
+End Class
