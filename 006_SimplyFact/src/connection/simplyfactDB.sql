@@ -8,7 +8,8 @@
 -- stores real ids; the columns where it stores placeholders (In_Products.inv_id -1 / -2,
 -- Offert_Products / Order_Products / Workfiche_Products.in_prod_id 0, Subscription_Exceptions.subscription_id
 -- 0 or negative, Customer_Holidays.customer before UpdateEmptyCustomerQuery) have none.
--- A customer's or supplier's contacts go with it: the program deletes the customer / supplier row alone.
+-- A customer's or supplier's contacts and an invoice's reminders go with it: the program deletes that row
+-- alone (an invoice after its products).
 
 CREATE TABLE Countries (
     code nvarchar(2) NOT NULL PRIMARY KEY,
@@ -231,7 +232,7 @@ CREATE TABLE InvoiceReminders (
     date datetime NOT NULL,
     out_inv_id bigint NOT NULL,
     surcharge money NULL,
-    CONSTRAINT FK_InvoiceReminders_Out_Invoice FOREIGN KEY (out_inv_id) REFERENCES Out_Invoice (id)
+    CONSTRAINT FK_InvoiceReminders_Out_Invoice FOREIGN KEY (out_inv_id) REFERENCES Out_Invoice (id) ON DELETE CASCADE
 )
 GO
 
@@ -800,9 +801,9 @@ GO
 
 CREATE VIEW IllegalStockView
 AS
-SELECT id
+SELECT StockOutView.id
 FROM StockOutView
-WHERE AvailableQuantity < 0
+WHERE StockOutView.AvailableQuantity < 0
 GO
 
 -- Main.deleteAllData (menu "Delete all data", first-start prompt) through mc_dbclasses.emptyAllTables.
