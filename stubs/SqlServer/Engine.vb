@@ -116,12 +116,14 @@ Friend Class Engine
     ''' backup) is what the next request reads.</summary>
     Private Sub Enter(session As Session)
         Monitor.Enter(m_Lock)
-        If m_Conn Is Nothing Then
-            m_Conn = New SqliteConnection("Data Source=" & m_Path & ";Version=3;Pooling=False")
-            m_Conn.Open()
-            Exec("PRAGMA foreign_keys = ON")
-            Exec("CREATE TABLE IF NOT EXISTS __procedures (name TEXT PRIMARY KEY COLLATE NOCASE, definition TEXT NOT NULL)")
-        End If
+        If m_Conn Is Nothing Then OpenFile()
+    End Sub
+
+    Private Sub OpenFile()
+        m_Conn = New SqliteConnection("Data Source=" & m_Path & ";Version=3;Pooling=False")
+        m_Conn.Open()
+        Exec("PRAGMA foreign_keys = ON")
+        Exec("CREATE TABLE IF NOT EXISTS __procedures (name TEXT PRIMARY KEY COLLATE NOCASE, definition TEXT NOT NULL)")
     End Sub
 
     Private Sub Leave(session As Session)
@@ -243,6 +245,9 @@ Friend Class Engine
                 DeclareStatement(t, scope)
             Case "BULK"
                 BulkInsert(t, scope, results)
+            Case "BACKUP", "RESTORE"
+                BackupOrRestore(t, scope)
+                Add(results, scope, ResultKind.Plain)
             Case "BEGIN"
                 If t.Count > 1 AndAlso t(1).IsWord("TRAN", "TRANSACTION") Then
                     Exec("BEGIN")
@@ -878,6 +883,55 @@ Friend Class Engine
         scope.RowCount = count
         Add(results, scope, ResultKind.Count, count, &HF0US)
     End Sub
+
+    ' ---- BACKUP / RESTORE --------------------------------------------------------------------------
+
+    ''' <summary>BACKUP DATABASE db TO DISK = file [WITH INIT] writes a copy of the database file;
+    ''' RESTORE DATABASE db FROM DISK = file [WITH REPLACE] puts such a copy in its place.</summary>
+    Private Sub BackupOrRestore(t As List(Of Tok), scope As Scope)
+        Dim backup As Boolean = t(0).IsWord("BACKUP")
+        If t.Count < 7 OrElse Not t(1).IsWord("DATABASE") OrElse Not t(3).IsWord(If(backup, "TO", "FROM")) OrElse Not t(4).IsWord("DISK") OrElse Not t(5).IsOp("=") Then
+            Throw New SqlError(102, "Incorrect syntax near '" & t(0).Text & "'.")
+        End If
+        Dim db As String = Convert.ToString(TokenValue(t(2), scope))
+        Dim file As String = Convert.ToString(TokenValue(t(6), scope))
+        Dim options As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        For k As Integer = 7 To t.Count - 1
+            If t(k).Kind = TokKind.Word AndAlso Not t(k).IsWord("WITH") Then options.Add(t(k).Text)
+        Next
+        If Not db.Equals("simplyfactDB", StringComparison.OrdinalIgnoreCase) Then Throw New SqlError(911, "Database '" & db & "' does not exist. Make sure that the name is entered correctly.")
+        If scope.Session.InTransaction Then Throw New SqlError(3021, "Cannot perform a backup or restore operation within a transaction.")
+        If backup Then
+            If System.IO.File.Exists(file) Then
+                If Not options.Contains("INIT") AndAlso Not options.Contains("FORMAT") Then Throw New SqlError(40000, "Adding a backup set to an existing backup file is not supported by this server (use WITH INIT).")
+                System.IO.File.Delete(file)
+            End If
+            Using cmd As New SqliteCommand("VACUUM INTO @file", m_Conn)
+                cmd.Parameters.Add(New SqliteParameter("@file", file))
+                Run(Function() cmd.ExecuteNonQuery())
+            End Using
+            Return
+        End If
+        If Not System.IO.File.Exists(file) Then Throw New SqlError(3201, "Cannot open backup device '" & file & "'. Operating system error 2(The system cannot find the file specified.).")
+        Dim head(15) As Byte
+        Using fs As FileStream = System.IO.File.OpenRead(file)
+            fs.Read(head, 0, 16)
+        End Using
+        If Encoding.ASCII.GetString(head) <> "SQLite format 3" & ChrW(0) Then Throw New SqlError(3241, "The media family on device '" & file & "' is incorrectly formed. SQL Server cannot process this media family.")
+        m_Conn.Close()
+        m_Conn.Dispose()
+        m_Conn = Nothing
+        System.IO.File.Copy(file, m_Path, True)
+        OpenFile()
+        m_Schema = Nothing
+    End Sub
+
+    Private Shared Function TokenValue(k As Tok, scope As Scope) As Object
+        If k.Kind <> TokKind.Var Then Return k.Text
+        Dim v As Object = Nothing
+        If Not scope.Vars.TryGetValue(k.Text.ToLowerInvariant(), v) Then Throw New SqlError(137, "Must declare the scalar variable """ & k.Text & """.")
+        Return v
+    End Function
 
     Private Shared Function Terminator(value As String, row As Boolean) As String
         If value.StartsWith("0x", StringComparison.OrdinalIgnoreCase) Then Return ChrW(Convert.ToInt32(value.Substring(2), 16))

@@ -134,7 +134,8 @@ Friend Class TdsSession
         Dim tdsVersion As UInteger = BitConverter.ToUInt32(msg, 4)
         Dim packetSize As Integer = BitConverter.ToInt32(msg, 8)
         Dim database As String = LoginString(msg, 68)
-        If database <> "" AndAlso Not database.Equals(DatabaseName, StringComparison.OrdinalIgnoreCase) Then
+        If database = "" Then database = DatabaseName
+        If Not database.Equals(DatabaseName, StringComparison.OrdinalIgnoreCase) AndAlso Not database.Equals("master", StringComparison.OrdinalIgnoreCase) Then
             Send(Sub(w)
                      ErrorToken(w, 4060, "Cannot open database """ & database & """ requested by the login. The login failed.")
                      Done(w, &HFD, 2, 0, 0)
@@ -145,7 +146,7 @@ Friend Class TdsSession
         Dim oldSize As Integer = m_PacketSize
         If packetSize >= 512 AndAlso packetSize <= 32767 Then m_PacketSize = packetSize
         Send(Sub(w)
-                 EnvChange(w, 1, DatabaseName, "master")
+                 EnvChange(w, 1, database, "master")
                  EnvChangeBytes(w, 7, SqlType.Collation, New Byte() {})
                  EnvChange(w, 2, "us_english", "")
                  EnvChange(w, 4, CStr(m_PacketSize), CStr(oldSize))
