@@ -768,6 +768,10 @@ Friend Class Engine
             If unique Then sb.Append(" UNIQUE")
         End If
         sb.Append(extra.ToString())
+        If (type.Kind = SqlKind.NVarChar OrElse type.Kind = SqlKind.VarBinary) AndAlso type.Length > 0 Then
+            ' SQL Server refuses a longer value (trailing blanks of a string aside)
+            sb.Append(" CONSTRAINT [len_" & name & "] CHECK (length(" & If(type.IsString, "rtrim([" & name & "], ' ')", "[" & name & "]") & ") <= " & type.Length & ")")
+        End If
         Return sb.ToString()
     End Function
 
@@ -968,6 +972,7 @@ Friend Class Engine
         If m.Success Then Return New SqlError(2627, "Violation of UNIQUE KEY constraint. Cannot insert duplicate key in object 'dbo." & m.Groups(1).Value & "'.")
         m = Regex.Match(msg, "^NOT NULL constraint failed: ([^.]+)\.(.+)$")
         If m.Success Then Return New SqlError(515, "Cannot insert the value NULL into column '" & m.Groups(2).Value & "', table 'simplyfactDB.dbo." & m.Groups(1).Value & "'; column does not allow nulls. The statement fails.")
+        If msg.StartsWith("CHECK constraint failed: len_") Then Return New SqlError(8152, "String or binary data would be truncated.")
         If msg.StartsWith("FOREIGN KEY constraint failed") Then Return New SqlError(547, "The statement conflicted with a FOREIGN KEY constraint. The conflict occurred in database 'simplyfactDB'.")
         m = Regex.Match(msg, "^near ""(.+)"": syntax error$")
         If m.Success Then Return New SqlError(102, "Incorrect syntax near '" & m.Groups(1).Value & "'.")
