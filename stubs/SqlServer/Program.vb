@@ -2,8 +2,9 @@
 ' it through System.Data.SqlClient: a TDS server on 127.0.0.1 whose database lives in a SQLite file, by
 ' default connection/simplyfactDB.mdf next to this program (made from connection/simplyfactDB.sql when
 ' missing).
-'   mono SqlServerStandIn.exe [database file] [--port N] [--no-browser]
+'   mono SqlServerStandIn.exe [database file] [--port N] [--no-browser] [--exit-with-stdin]
 ' --port 0 takes a free port; the port in use is printed ("listening on 127.0.0.1:<port>").
+' --exit-with-stdin ends the stand-in when its standard input closes (the process that started it ended).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -20,6 +21,12 @@ Module Program
             Select Case args(i)
                 Case "--port" : i += 1 : port = Integer.Parse(args(i))
                 Case "--no-browser" : browser = False
+                Case "--exit-with-stdin"
+                    Dim watch As New Thread(Sub()
+                                                Console.In.ReadToEnd()
+                                                Environment.Exit(0)
+                                            End Sub) With {.IsBackground = True}
+                    watch.Start()
                 Case Else : database = args(i)
             End Select
             i += 1

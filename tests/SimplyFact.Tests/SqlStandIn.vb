@@ -38,8 +38,8 @@ Public Class SqlStandIn
         Directory.CreateDirectory(Folder)
         DatabaseFile = Path.Combine(Folder, "simplyfactDB.mdf")
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SqlServerStandIn.exe")
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ """ & DatabaseFile & """ --port 0 --no-browser") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ """ & DatabaseFile & """ --port 0 --no-browser --exit-with-stdin") With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True, .RedirectStandardError = True}
         m_Process = Process.Start(psi)
         Dim errors As Task(Of String) = m_Process.StandardError.ReadToEndAsync()
         Dim line As Task(Of String) = m_Process.StandardOutput.ReadLineAsync()
@@ -50,6 +50,7 @@ Public Class SqlStandIn
         Port = Integer.Parse(Regex.Match(line.Result, "127\.0\.0\.1:(\d+)").Groups(1).Value)
         ConnectionString = "Data Source=127.0.0.1," & Port & ";Initial Catalog=simplyfactDB;User ID=sa;Password=simplyfact"
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Dispose()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Dispose()
     End Sub
 
     ''' <summary>Points the connection string setting of a program's My.Settings (the assembly's) at this
