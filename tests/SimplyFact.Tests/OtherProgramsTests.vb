@@ -245,4 +245,81 @@ Public Class OtherProgramsTests
         Assert.Contains("OnAfterUninstall", uninstalled)
     End Sub
 
+    ' Adds a row with values @p0, @p1, ... and returns its id.
+    Private Shared Function Insert(ByVal con As SqlClient.SqlConnection, ByVal sql As String, ByVal ParamArray values As Object()) As Long
+        Using cmd As New SqlClient.SqlCommand(sql & "; SELECT CAST(SCOPE_IDENTITY() AS bigint)", con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return CLng(cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DatabaseCheckerTestsTheConnectionAndDeletesIllegalReferences()
+        Using db As New SqlStandIn()
+            ' An offer for an existing order and one for an order since deleted; an offer line of an
+            ' existing offer and one of an offer that is gone.
+            Dim offerLegal, offerIllegal, lineLegal, lineIllegal As Long
+            Using con As New SqlClient.SqlConnection(db.ConnectionString)
+                con.Open()
+                Dim customer As Long = Insert(con, "INSERT INTO Customers (enabled, name, dutable, customersince) VALUES (1, @p0, 0, @p1)", "Customer", Today)
+                Dim product As Long = Insert(con, "INSERT INTO Products (code, name) VALUES (@p0, @p1)", "P1", "Product")
+                Dim order As Long = Insert(con, "INSERT INTO [Order] (customer, order_date) VALUES (@p0, @p1)", customer, Today)
+                Dim deletedOrder As Long = Insert(con, "INSERT INTO [Order] (customer, order_date) VALUES (@p0, @p1)", customer, Today)
+                Using cmd As New SqlClient.SqlCommand("DELETE FROM [Order] WHERE id = @p0", con)
+                    cmd.Parameters.AddWithValue("@p0", deletedOrder)
+                    cmd.ExecuteNonQuery()
+                End Using
+                Dim addOffer = "INSERT INTO Offert (customer, order_id, offert_date, exp_date) VALUES (@p0, @p1, @p2, @p2)"
+                offerLegal = Insert(con, addOffer, customer, order, Today)
+                offerIllegal = Insert(con, addOffer, customer, deletedOrder, Today)
+                Dim addLine = "INSERT INTO Offert_Products (prod_id, offert_id, in_prod_id) VALUES (@p0, @p1, 0)"
+                lineLegal = Insert(con, addLine, product, offerLegal)
+                lineIllegal = Insert(con, addLine, product, offerIllegal + 1000)
+            End Using
+
+            ' cConnector reads the connection string from centraldblocation.txt in the current folder.
+            Dim folder As String = Path.Combine(db.Folder, "bin")
+            Directory.CreateDirectory(folder)
+            File.WriteAllText(Path.Combine(folder, "centraldblocation.txt"), db.ConnectionString)
+            Dim currentDir As String = Environment.CurrentDirectory
+            Environment.CurrentDirectory = folder
+            Dim texts As List(Of String)
+            Try
+                texts = RunForm(
+                    Function()
+                        Dim frm As New DatabaseChecker.Main()
+                        Dim testButton As Button = CType(frm.Controls.Find("TestConnection_btn", True)(0), Button)
+                        Dim checkButton As Button = CType(frm.Controls.Find("CheckIllegalReferences", True)(0), Button)
+                        AddHandler frm.Shown, Sub() frm.BeginInvoke(New Action(
+                            Sub()
+                                testButton.PerformClick()
+                                checkButton.PerformClick()
+                                frm.Close()
+                            End Sub))
+                        Return frm
+                    End Function, DialogResult.OK, 60000)
+            Finally
+                Environment.CurrentDirectory = currentDir
+            End Try
+
+            Assert.Equal({"Connection succeeded", "2 invalid references removed"}, texts)
+            Using con As New SqlClient.SqlConnection(db.ConnectionString)
+                con.Open()
+                Dim ids = Function(sql As String) As List(Of Long)
+                              Dim found As New List(Of Long)
+                              Using reader As SqlClient.SqlDataReader = New SqlClient.SqlCommand(sql, con).ExecuteReader()
+                                  While reader.Read()
+                                      found.Add(reader.GetInt64(0))
+                                  End While
+                              End Using
+                              Return found
+                          End Function
+                Assert.Equal({offerLegal}, ids("SELECT id FROM Offert"))
+                Assert.Equal({lineLegal}, ids("SELECT id FROM Offert_Products"))
+            End Using
+        End Using
+    End Sub
+
 End Class
