@@ -36,13 +36,13 @@ Partial Public Class f86_Offert
   ''' Tables are filled before setNewOrUpdate so the combos already hold the values it selects.
   ''' </summary>
   Private Sub f_Offert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    m_CurrentCustomers = Main.CurrentCustomers
+    m_customerCodeList = Main.customerCodeList
     Me.Offert_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Offert_Products)
     Me.OffertTableAdapter.Fill(Me.SimplyfactDBDataSet.Offert)
     Me.CurrenciesTableAdapter.Fill(Me.SimplyfactDBDataSet.Currencies)
     Me.Offert_CompleteProductsViewTableAdapter.FillByOffertId(Me.SimplyfactDBDataSet.Offert_CompleteProductsView, m_currentOffertId)
     Me.CustomersTableAdapter.Fill(Me.SimplyfactDBDataSet.Customers)
-    m_CurrentCustomers = Main.CurrentCustomers
-    m_customerCodeList = Main.customerCodeList
     CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
     loadDefaultCurrency()
     ' Must be set before setNewOrUpdate, which builds the attachment folder from it.

@@ -74,6 +74,8 @@ Partial Public Class f86_Order
     End Sub
 
     Private Sub f_Order_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        m_CurrentCustomers = Main.CurrentCustomers
+        m_customerCodeList = Main.customerCodeList
         Me.PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
         Me.Order_CompleteProductsViewTableAdapter.FillByOrderId(Me.SimplyfactDBDataSet.Order_CompleteProductsView, m_currentOrderId)
         Me.Order_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Order_Products)
@@ -81,8 +83,6 @@ Partial Public Class f86_Order
         Me.CurrenciesTableAdapter.Fill(SimplyfactDBDataSet.Currencies)
         Me.CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
 
-        m_CurrentCustomers = Main.CurrentCustomers
-        m_customerCodeList = Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
 
         'set default currency

@@ -48,6 +48,8 @@ Partial Public Class f86_Out_Invoice
     End Sub
 
     Private Sub f_Out_Invoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
+        m_customerCodeList = My.Forms.Main.customerCodeList
         Me.Creditnote_productsTableAdapter.Fill(Me.SimplyfactDBDataSet.Creditnote_products)
         Me.Out_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Out_Products)
         Me.Out_CompleteProductsViewTableAdapter.FillByInv(Me.SimplyfactDBDataSet.Out_CompleteProductsView, m_currentOutInvoiceId)
@@ -58,8 +60,6 @@ Partial Public Class f86_Out_Invoice
         Me.CustomersTableAdapter.Fill(Me.SimplyfactDBDataSet.Customers)
         Me.ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Products)
         InProductsTableAdapter = New In_ProductsTableAdapter
-        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
-        m_customerCodeList = My.Forms.Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
         ' Runs after the Currencies table is filled, because it needs the combo's items.
         loadDefaultCurrency()

@@ -32,6 +32,10 @@ Public Class f_DirectDebits
     End Sub
 
     Private Sub f_DirectDebits_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
+        m_customerCodeList = My.Forms.Main.customerCodeList
+        m_Changing_CurrentCustomers = My.Forms.Main.CurrentCustomers
+        m_Changing_customerCodeList = My.Forms.Main.customerCodeList
         CreditnrsTableAdapter.Fill(Me.SimplyfactDBDataSet.Creditnrs)
         SubscriptionsTableAdapter.Fill(Me.SimplyfactDBDataSet.Subscriptions)
         PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
@@ -41,12 +45,8 @@ Public Class f_DirectDebits
 
         ' The add group and the change group both take their customer lists and code lists from
         ' Main.
-        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
-        m_customerCodeList = My.Forms.Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
 
-        m_Changing_CurrentCustomers = My.Forms.Main.CurrentCustomers
-        m_Changing_customerCodeList = My.Forms.Main.customerCodeList
         Change_CustomerCode_tb.AutoCompleteCustomSource = m_Changing_customerCodeList
 
     End Sub

@@ -41,6 +41,8 @@ Partial Public Class f_Offert
 
 #Region "form events"
     Private Sub f_Offert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        m_CurrentCustomers = Main.CurrentCustomers
+        m_customerCodeList = Main.customerCodeList
         Me.Offert_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Offert_Products)
         Me.OffertTableAdapter.Fill(Me.SimplyfactDBDataSet.Offert)
         Me.CurrenciesTableAdapter.Fill(Me.SimplyfactDBDataSet.Currencies)
@@ -48,8 +50,6 @@ Partial Public Class f_Offert
         Me.Offert_CompleteProductsViewTableAdapter.FillByOffertId(SimplyfactDBDataSet.Offert_CompleteProductsView, m_currentOffertId)
         Me.CustomersTableAdapter.Fill(Me.SimplyfactDBDataSet.Customers)
 
-        m_CurrentCustomers = Main.CurrentCustomers
-        m_customerCodeList = Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
         Me.loadDefaultCurrency()
 

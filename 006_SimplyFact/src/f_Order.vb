@@ -79,6 +79,8 @@ Partial Public Class f_Order
     End Sub
 
     Private Sub f_Order_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        m_currentCustomers = Main.CurrentCustomers
+        m_customerCodeList = Main.customerCodeList
         Me.PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
         Me.Order_CompleteProductsViewTableAdapter.FillByOrderId(Me.SimplyfactDBDataSet.Order_CompleteProductsView, m_currentOrderId)
         Me.Order_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Order_Products)
@@ -86,8 +88,6 @@ Partial Public Class f_Order
         Me.CurrenciesTableAdapter.Fill(Me.SimplyfactDBDataSet.Currencies)
         Me.CustomersTableAdapter.Fill(Me.SimplyfactDBDataSet.Customers)
 
-        m_currentCustomers = Main.CurrentCustomers
-        m_customerCodeList = Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
 
         ' This does nothing while Currency_combo has no items, so the currency table must be

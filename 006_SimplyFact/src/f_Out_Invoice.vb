@@ -87,6 +87,8 @@ Partial Public Class f_Out_Invoice
     Private m_currencyFactor As Double = 1.0
     Private dezeDir As String
     Private Sub f_Out_Invoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        m_CurrentCustomers = Main.CurrentCustomers
+        m_customerCodeList = Main.customerCodeList
         ' All tables are filled before setNewOrUpdate, which sets SelectedValue on combos bound to
         ' them.
         Me.Creditnote_productsTableAdapter.Fill(Me.SimplyfactDBDataSet.Creditnote_products)
@@ -103,8 +105,6 @@ Partial Public Class f_Out_Invoice
         Me.CustomersTableAdapter.Fill(Me.SimplyfactDBDataSet.Customers)
         Me.ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Products)
         Me.InProductsTableAdapter = New ZensaTo.simplyfactDBDataSetTableAdapters.In_ProductsTableAdapter
-        m_CurrentCustomers = Main.CurrentCustomers
-        m_customerCodeList = Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
 
         loadDefaultCurrency()

@@ -125,6 +125,8 @@ Partial Public Class f_Subscription
     ''' which selects them by myKind.
     ''' </summary>
     Private Sub f_Subscription_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        m_CurrentCustomers = Main.CurrentCustomers
+        m_customerCodeList = Main.customerCodeList
         Subscription_products_pausedTableAdapter.Fill(Me.SimplyfactDBDataSet.subscription_products_paused)
         DirectdebitsTableAdapter.Fill(Me.SimplyfactDBDataSet.directdebits)
         Subscription_ExceptionsTableAdapter.Fill(Me.SimplyfactDBDataSet.Subscription_Exceptions)
@@ -134,8 +136,6 @@ Partial Public Class f_Subscription
         Me.CompleteSubscriptionProductsViewTableAdapter.FillBySubscriptionId(Me.SimplyfactDBDataSet.CompleteSubscriptionProductsView, Me.m_currentSubscriptionId)
         CurrenciesTableAdapter.Fill(SimplyfactDBDataSet.Currencies)
         CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
-        m_CurrentCustomers = Main.CurrentCustomers
-        m_customerCodeList = Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
         loadDefaultCurrency()
         createListsOfIntervalKinds()

@@ -16,6 +16,8 @@ Public Class f_WorkFiche
         mLang.LoadCaptions(Me)
     End Sub
     Private Sub f_WorkFiche_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
+        m_customerCodeList = My.Forms.Main.customerCodeList
         Me.WorkficheTableAdapter.Fill(Me.SimplyfactDBDataSet.Workfiche)
         Me.Workfiche_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Workfiche_Products)
         Me.Workfiche_CompleteProductsViewTableAdapter.Fill(Me.SimplyfactDBDataSet.Workfiche_CompleteProductsView)
@@ -23,8 +25,6 @@ Public Class f_WorkFiche
         Me.CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
         ' Code matching and autocomplete use the lists held by Main, not the Customers table
         ' filled above.
-        m_CurrentCustomers = My.Forms.Main.CurrentCustomers
-        m_customerCodeList = My.Forms.Main.customerCodeList
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
     End Sub
 
