@@ -191,6 +191,7 @@ Friend Class Engine
     ''' <summary>Runs a batch (SQL batch or sp_executesql) and adds its results; an error is thrown
     ''' as SqlError after the results of the statements before it.</summary>
     Public Sub RunBatch(session As Session, sql As String, params As List(Of Param), results As List(Of StmtResult), inProc As Boolean)
+        Dim noCount As Boolean = session.NoCount
         Enter(session)
         Try
             Dim scope As New Scope With {.Session = session, .InProc = inProc}
@@ -199,6 +200,8 @@ Friend Class Engine
             Next
             RunStatements(SplitStatements(Tokenize(sql)), scope, results)
         Finally
+            ' SET options of sp_executesql's statements last as long as the call
+            If inProc Then session.NoCount = noCount
             Leave(session)
         End Try
     End Sub
@@ -316,10 +319,10 @@ Friend Class Engine
             Dim rows As New List(Of Object())
             Using r As SqliteDataReader = Run(Function() cmd.ExecuteReader())
                 Dim n As Integer = r.FieldCount
-                Dim positional As Boolean = items.Count = n
+                Dim positional As Boolean = items.Count = n AndAlso Not items.Exists(Function(it) it.Tokens.Count > 0 AndAlso it.Tokens(it.Tokens.Count - 1).IsOp("*"))
+                Dim outer As Boolean = t.Exists(Function(x) x.IsWord("LEFT", "RIGHT", "FULL", "OUTER"))
                 For i As Integer = 0 To n - 1
                     Dim col As New ResultColumn With {.Name = r.GetName(i), .Type = SqlType.Parse(r.GetDataTypeName(i))}
-                    Dim outer As Boolean = t.Exists(Function(x) x.IsWord("LEFT", "RIGHT", "FULL", "OUTER"))
                     If positional Then
                         Dim item As SelectItem = items(i)
                         If col.Type Is Nothing Then col.Type = ctx.Infer(item.Tokens)
@@ -336,7 +339,8 @@ Friend Class Engine
                 While Run(Function() r.Read())
                     Dim row(n - 1) As Object
                     For i As Integer = 0 To n - 1
-                        row(i) = Run(Function() r.GetValue(i))
+                        Dim column As Integer = i
+                        row(i) = Run(Function() r.GetValue(column))
                     Next
                     rows.Add(row)
                 End While
@@ -536,7 +540,13 @@ Friend Class Engine
         For Each p As Param In params
             If p.Name <> "" AndAlso Not scope.Vars.ContainsKey(p.Name.ToLowerInvariant()) Then Throw New SqlError(8145, p.Name & " is not a parameter for procedure " & name & ".")
         Next
-        RunStatements(SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1)), scope, results)
+        ' SET options of a procedure's statements last as long as the call
+        Dim noCount As Boolean = session.NoCount
+        Try
+            RunStatements(SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1)), scope, results)
+        Finally
+            session.NoCount = noCount
+        End Try
         Return scope.ReturnStatus
     End Function
 
@@ -598,7 +608,6 @@ Friend Class Engine
                             n = cmd.ExecuteNonQuery()
                         End Using
                     ElseIf what = "TRIGGER" Then
-                        n = CInt(ScalarOf("SELECT COUNT(*) FROM sqlite_master WHERE type = 'trigger' AND (name = @n OR name LIKE @n || '\_\_%' ESCAPE '\')", name))
                         Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type = 'trigger' AND (name = @n OR name LIKE @n || '\_\_%' ESCAPE '\')", m_Conn)
                             cmd.Parameters.Add(New SqliteParameter("@n", name))
                             Dim names As New List(Of String)
@@ -610,6 +619,7 @@ Friend Class Engine
                             For Each tn As String In names
                                 Exec("DROP TRIGGER [" & tn & "]")
                             Next
+                            n = names.Count
                         End Using
                     Else
                         Dim def As TableDef = CurrentSchema.Find(name)
@@ -625,13 +635,6 @@ Friend Class Engine
         End Select
         m_Schema = Nothing
     End Sub
-
-    Private Function ScalarOf(sql As String, name As String) As Object
-        Using cmd As New SqliteCommand(sql, m_Conn)
-            cmd.Parameters.Add(New SqliteParameter("@n", name))
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     Private Sub AlterTable(t As List(Of Tok))
         Dim def As TableDef = CurrentSchema.Find(t(2).Text)

@@ -369,8 +369,4 @@ Friend Module TSql
         limit.Add(New Tok(TokKind.RParen, ")"))
         t.InsertRange(stopAt, limit)
     End Sub
-
-    Public Function ParseInt(s As String) As Integer
-        Return Integer.Parse(s, CultureInfo.InvariantCulture)
-    End Function
 End Module
