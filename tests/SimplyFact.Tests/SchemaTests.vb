@@ -56,8 +56,7 @@ Public Class SchemaTests
         Dim sold As New SoldViewTableAdapter()
         Assert.Equal(76.95D, sold.CalcTotalNetByCustomer(1D, customer).Value)
         Assert.Equal(93.1095D, CDec(sold.CalcTotalCompleteByCustomer(1D, customer)))
-        Dim row As simplyfactDBDataSet.SoldViewRow = sold.GetDataByCustomer(customer).Single()
-        Assert.Equal(invoice, row.id)
+        Dim row As simplyfactDBDataSet.SoldViewRow = sold.GetDataByCustomer(customer).Single(Function(r) r.id = invoice)
         Assert.Equal(16.1595D, Math.Round(row.SubTotalVat, 4))
     End Sub
 
@@ -96,11 +95,12 @@ Public Class SchemaTests
         Call New In_InvoiceTableAdapter().Update(purchases)
         Dim inProduct As Long = CLng(New In_ProductsTableAdapter().InsertAndReturnScopeIdentityQuery(product, purchase.id, 10, "", 4D, 21, "", False))
         Dim lines As New Out_ProductsTableAdapter()
-        lines.Insert(NewInvoice(customer, New Date(2031, 2, 10), 0D), inProduct, 3, 50D, 21D, "", 0D, 0D)
-        Dim soldLine As Long = lines.GetDataByInvId(New Out_InvoiceTableAdapter().GetDataByCustomer(customer).Single().id).Single().id
+        Dim sale As Long = NewInvoice(customer, New Date(2031, 2, 10), 0D)
+        lines.Insert(sale, inProduct, 3, 50D, 21D, "", 0D, 0D)
         Dim creditnotes As New CreditnotesTableAdapter()
-        creditnotes.Insert(customer, New Date(2031, 3, 10), False, "", False, 1, 0D, 0D)
-        Call New Creditnote_productsTableAdapter().Insert(creditnotes.GetDataByCustomer(customer).Single().id, soldLine, 1, 50D, 21, "")
+        creditnotes.Insert(customer, New Date(2031, 3, 10), False, "", False, sale, 0D, 0D)
+        Dim creditnote As Long = creditnotes.GetDataByCustomer(customer).Single(Function(c) c.creditnote_nr = sale).id
+        Call New Creditnote_productsTableAdapter().Insert(creditnote, lines.GetDataByInvId(sale).Single().id, 1, 50D, 21, "")
 
         Dim stock = Function(day As Date) RunProcedure("stockInProductsCountByDate", "@endDate", day).Select("id = " & product).Single()
         Assert.Equal(0.0, CDbl(stock(New Date(2031, 1, 9))("StockQuantity")))

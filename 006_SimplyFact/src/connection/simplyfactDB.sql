@@ -6,8 +6,9 @@
 -- Tables: ids are bigint identities (the code never passes an id and reads new ids back with
 -- SCOPE_IDENTITY() or "ORDER BY id DESC"). Foreign keys follow the DataSet relations where the code
 -- stores real ids; the columns where it stores placeholders (In_Products.inv_id -1 / -2,
--- Offert_Products / Order_Products / Workfiche_Products.in_prod_id 0, Subscription_Exceptions.subscription_id
--- 0 or negative, Customer_Holidays.customer before UpdateEmptyCustomerQuery) have none.
+-- Offert_Products / Order_Products.in_prod_id 0, Subscription_Exceptions.subscription_id 0 or negative,
+-- Customer_Holidays.customer before UpdateEmptyCustomerQuery) have none, nor has their twin
+-- Workfiche_Products.in_prod_id (its DataSet relation names Products.id).
 -- A customer's or supplier's contacts and an invoice's reminders go with it: the program deletes that row
 -- alone (an invoice after its products).
 
