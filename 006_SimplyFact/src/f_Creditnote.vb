@@ -84,6 +84,12 @@ Public Class f_Creditnote
             Main.err.appendError(ex, mMessages.translateEntry("<Error while loading invoices>"))
             MessageBox.Show(mMessages.translateEntry("<Error while loading invoices>"))
         End Try
+        ' The combo is bound anew: one that held an empty list does not show the rows filled in
+        ' later.
+        OutInvoice_combo.DataSource = Nothing
+        OutInvoice_combo.DataSource = OutCompleteInvoicesViewBindingSource
+        OutInvoice_combo.DisplayMember = "inv_nr"
+        OutInvoice_combo.ValueMember = "OutInvId"
         fillInvoiceLines()
     End Sub
 

@@ -694,7 +694,7 @@ Public Class f_CurrentOrders
             Try
                 ' Each order line becomes an invoice line with the same quantity, price and tax,
                 ' linked to its in-product.
-                Out_ProductsTableAdapter.Insert(latestInvId, inv_prod_id, row("quantity"), row("net_out_price"), row("out_tax"), row("remark").ToString, 0.0, 0.0)
+                Out_ProductsTableAdapter.Insert(latestInvId, inv_prod_id, row("quantity"), mc_dec(row("net_out_price")), mc_dec(row("out_tax")), row("remark").ToString, 0.0, 0.0)
 
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while adding new out product>"))
