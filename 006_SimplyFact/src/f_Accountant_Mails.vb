@@ -205,8 +205,8 @@ Public Class f_Accountant_Mails
                 My.Computer.FileSystem.CopyFile(m_mergedTempFile, SaveFileDialog1.FileName, True)
             End If
         End If
-        Dim resetProgress = New ResetProgressBarInvoke(AddressOf ResetProgress)
-        Me.Invoke(resetProgress)
+        Dim resetProgressCall = New ResetProgressBarInvoke(AddressOf ResetProgress)
+        Me.Invoke(resetProgressCall)
     End Sub
 
     Private Sub PdfMailBackgroundWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles PdfMailBackgroundWorker.DoWork
@@ -216,8 +216,8 @@ Public Class f_Accountant_Mails
     Private Sub PdfMailBackgroundWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles PdfMailBackgroundWorker.RunWorkerCompleted
         Dim openOldmethod As Boolean = True
 
-        Dim resetProgress = New ResetProgressBarInvoke(AddressOf ResetProgress)
-        Me.Invoke(resetProgress)
+        Dim resetProgressCall = New ResetProgressBarInvoke(AddressOf ResetProgress)
+        Me.Invoke(resetProgressCall)
 
         ' Both branches record every processed invoice as "Processed" once the mail client has
         ' been started or the mail dialog has closed, whatever the dialog's result.

@@ -85,6 +85,47 @@ Public Class f_ImportCustomersXls
         End If
     End Sub
 
+    ''' <summary>
+    ''' Stores every previewed row as a new customer (STREET | NR | ZIP | CITY | NAME, then the optional
+    ''' remark columns) with the default bank and payment method chosen above.
+    ''' </summary>
+    Private Sub SaveCust_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim defaultBank As Nullable(Of Long) = Nothing
+        If cb_banks.SelectedValue IsNot Nothing Then defaultBank = CLng(cb_banks.SelectedValue)
+        Dim defaultPayment As Nullable(Of Long) = Nothing
+        If cb_payments.SelectedValue IsNot Nothing Then defaultPayment = CLng(cb_payments.SelectedValue)
+
+        SaveCust_btn.Enabled = False
+        ToolStripProgressBar1.Maximum = DataGridView1.RowCount
+        ToolStripProgressBar1.Value = 0
+        Dim savedCustomers As Integer = 0
+
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            SetProgress(1)
+            If row.IsNewRow OrElse row.Cells.Count < 5 Then Continue For
+
+            Dim customerName As String = mc_general.mc_str(row.Cells(4).Value).Trim
+            If customerName.Length = 0 Then Continue For
+
+            Dim street As String = (mc_general.mc_str(row.Cells(0).Value) & " " & mc_general.mc_str(row.Cells(1).Value)).Trim
+            Dim remarks As String = String.Empty
+            For i As Integer = 5 To row.Cells.Count - 1
+                remarks = (remarks & " " & mc_general.mc_str(row.Cells(i).Value)).Trim
+            Next
+
+            Try
+                CustomersTableAdapter.Insert(True, String.Empty, customerName, False, String.Empty, String.Empty, street, mc_general.mc_str(row.Cells(2).Value), mc_general.mc_str(row.Cells(3).Value), Nothing, String.Empty, String.Empty, String.Empty, Nothing, Now, Nothing, remarks, String.Empty, String.Empty, defaultBank, defaultPayment, 0, 0, My.Settings.defaultVat)
+                savedCustomers += 1
+            Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error during save of new customer>") & " " & customerName)
+            End Try
+        Next
+
+        CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
+        Main.loadCurrentCustomers()
+        MessageBox.Show(savedCustomers & " " & mMessages.translateEntry("<customers saved>"))
+    End Sub
+
     Private Sub f_ImportXls_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         PaymentTypesTableAdapter.Fill(SimplyfactDBDataSet.PaymentTypes)
         BanksTableAdapter.Fill(SimplyfactDBDataSet.Banks)
