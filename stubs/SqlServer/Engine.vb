@@ -9,8 +9,6 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>The state SQL Server keeps per connection.</summary>
 Friend Class Session
-    Public NoCount As Boolean
-    Public LastIdentity As Object = DBNull.Value
     Public InTransaction As Boolean
 End Class
 
@@ -35,7 +33,6 @@ Friend Class StmtResult
     Public Count As Long
     Public CurCmd As UShort
     Public InProc As Boolean
-    Public NoCount As Boolean
     Public ReturnStatus As Integer
 End Class
 
@@ -46,9 +43,6 @@ Friend Class Scope
     Public ReadOnly Vars As New Dictionary(Of String, Object)
     Public ReadOnly VarTypes As New Dictionary(Of String, SqlType)
     Public ScopeIdentity As Object = DBNull.Value
-    Public RowCount As Long
-    Public Returned As Boolean
-    Public ReturnStatus As Integer
 
     Public Sub SetVar(name As String, type As SqlType, sqliteValue As Object)
         name = name.ToLowerInvariant()
@@ -191,7 +185,6 @@ Friend Class Engine
     ''' <summary>Runs a batch (SQL batch or sp_executesql) and adds its results; an error is thrown
     ''' as SqlError after the results of the statements before it.</summary>
     Public Sub RunBatch(session As Session, sql As String, params As List(Of Param), results As List(Of StmtResult), inProc As Boolean)
-        Dim noCount As Boolean = session.NoCount
         Enter(session)
         Try
             Dim scope As New Scope With {.Session = session, .InProc = inProc}
@@ -200,8 +193,6 @@ Friend Class Engine
             Next
             RunStatements(SplitStatements(Tokenize(sql)), scope, results)
         Finally
-            ' SET options of sp_executesql's statements last as long as the call
-            If inProc Then session.NoCount = noCount
             Leave(session)
         End Try
     End Sub
@@ -218,64 +209,36 @@ Friend Class Engine
 
     Private Sub RunStatements(stmts As List(Of List(Of Tok)), scope As Scope, results As List(Of StmtResult))
         For Each stmt As List(Of Tok) In stmts
-            If scope.Returned Then Exit For
             RunStatement(stmt, scope, results)
         Next
     End Sub
 
     Private Sub Add(results As List(Of StmtResult), scope As Scope, kind As ResultKind, Optional count As Long = 0, Optional curCmd As UShort = 0)
-        results.Add(New StmtResult With {.Kind = kind, .Count = count, .CurCmd = curCmd, .InProc = scope.InProc, .NoCount = scope.Session.NoCount})
+        results.Add(New StmtResult With {.Kind = kind, .Count = count, .CurCmd = curCmd, .InProc = scope.InProc})
     End Sub
 
     Private Sub RunStatement(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
         Dim first As Tok = t(0)
         If first.Kind <> TokKind.Word Then Throw New SqlError(102, "Incorrect syntax near '" & first.Text & "'.")
         Select Case first.Text.ToUpperInvariant()
-            Case "SELECT", "WITH"
+            Case "SELECT"
                 Query(t, scope, results)
             Case "INSERT", "UPDATE", "DELETE"
                 Modify(t, scope, results)
             Case "TRUNCATE"
                 Truncate(t, scope, results)
-            Case "CREATE", "ALTER", "DROP"
+            Case "CREATE", "ALTER"
                 Ddl(t, scope)
                 Add(results, scope, ResultKind.Plain)
             Case "EXEC", "EXECUTE"
                 ExecStatement(t, scope, results)
-            Case "SET"
-                SetStatement(t, scope)
-            Case "DECLARE"
-                DeclareStatement(t, scope)
             Case "BULK"
                 BulkInsert(t, scope, results)
             Case "BACKUP", "RESTORE"
                 BackupOrRestore(t, scope)
                 Add(results, scope, ResultKind.Plain)
-            Case "BEGIN"
-                If t.Count > 1 AndAlso t(1).IsWord("TRAN", "TRANSACTION") Then
-                    Exec("BEGIN")
-                    scope.Session.InTransaction = True
-                    Monitor.Enter(m_Lock)
-                ElseIf t.Count > 1 Then
-                    Throw New SqlError(102, "Incorrect syntax near '" & t(1).Text & "'.")
-                End If
-            Case "END", "PRINT"
-            Case "COMMIT", "ROLLBACK"
-                If Not scope.Session.InTransaction Then Throw New SqlError(3902, "The " & first.Text.ToUpperInvariant() & " TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-                Exec(first.Text.ToUpperInvariant())
-                scope.Session.InTransaction = False
-                Monitor.Exit(m_Lock)
-            Case "RETURN"
-                If t.Count > 1 Then scope.ReturnStatus = CInt(Evaluate(t.GetRange(1, t.Count - 1), scope, New SqlType(SqlKind.Int)))
-                scope.Returned = True
-            Case "USE"
-                If t.Count <> 2 OrElse Not t(1).Text.Equals("simplyfactDB", StringComparison.OrdinalIgnoreCase) Then
-                    Throw New SqlError(911, "Database '" & If(t.Count > 1, t(1).Text, "") & "' does not exist. Make sure that the name is entered correctly.")
-                End If
-            Case "IF", "ELSE", "WHILE", "GO"
-                Throw New SqlError(40000, "'" & first.Text & "' is not supported by this server.")
             Case Else
-                Throw New SqlError(102, "Incorrect syntax near '" & first.Text & "'.")
+                Throw New SqlError(40000, "'" & first.Text & "' is not supported by this server.")
         End Select
     End Sub
 
@@ -294,10 +257,7 @@ Friend Class Engine
             Dim value As Object = Nothing
             Select Case name
                 Case "@__scope_identity" : value = scope.ScopeIdentity
-                Case "@__identity" : value = scope.Session.LastIdentity
-                Case "@__rowcount" : value = scope.RowCount
                 Case Else
-                    If name.StartsWith("@@") Then Throw New SqlError(40000, "'" & k.Text & "' is not supported by this server.")
                     If Not scope.Vars.TryGetValue(name, value) Then Throw New SqlError(137, "Must declare the scalar variable """ & k.Text & """.")
             End Select
             cmd.Parameters.Add(New SqliteParameter(name, value))
@@ -310,11 +270,6 @@ Friend Class Engine
         Dim items As List(Of SelectItem)
         Using cmd As SqliteCommand = Prepare(t, scope, ctx)
             items = SelectItems(t, 0)
-            For Each item As SelectItem In items
-                If item.Tokens.Count > 0 AndAlso item.Tokens(0).Kind = TokKind.Var AndAlso item.Name = "" AndAlso item.Tokens.Count > 2 AndAlso item.Tokens(1).IsOp("=") Then
-                    Throw New SqlError(40000, "SELECT @variable = ... is not supported by this server.")
-                End If
-            Next
             Dim cols As New List(Of ResultColumn)
             Dim rows As New List(Of Object())
             Using r As SqliteDataReader = Run(Function() cmd.ExecuteReader())
@@ -352,8 +307,7 @@ Friend Class Engine
                     If TypeOf row(i) Is DBNull Then cols(i).Nullable = True
                 Next
             Next
-            results.Add(New StmtResult With {.Kind = ResultKind.Rows, .Columns = cols, .Rows = rows, .Count = rows.Count, .CurCmd = SelectCmd, .InProc = scope.InProc, .NoCount = scope.Session.NoCount})
-            scope.RowCount = rows.Count
+            results.Add(New StmtResult With {.Kind = ResultKind.Rows, .Columns = cols, .Rows = rows, .Count = rows.Count, .CurCmd = SelectCmd, .InProc = scope.InProc})
         End Using
     End Sub
 
@@ -400,9 +354,7 @@ Friend Class Engine
             Using cmd As New SqliteCommand("SELECT last_insert_rowid()", m_Conn)
                 scope.ScopeIdentity = cmd.ExecuteScalar()
             End Using
-            scope.Session.LastIdentity = scope.ScopeIdentity
         End If
-        scope.RowCount = count
         Add(results, scope, ResultKind.Count, count, If(verb = "INSERT", &HC3US, If(verb = "DELETE", &HC4US, &HC5US)))
     End Sub
 
@@ -421,72 +373,27 @@ Friend Class Engine
         Add(results, scope, ResultKind.Plain)
     End Sub
 
-    ''' <summary>The value of an expression (a literal, a variable, an expression of them).</summary>
-    Private Function Evaluate(expr As List(Of Tok), scope As Scope, type As SqlType) As Object
-        Dim t As New List(Of Tok) From {New Tok(TokKind.Word, "SELECT")}
-        t.AddRange(expr)
-        Dim ctx As TypeContext = Nothing
-        Using cmd As SqliteCommand = Prepare(t, scope, ctx)
-            Dim v As Object = Run(Function() cmd.ExecuteScalar())
-            If type Is Nothing Then Return If(v, DBNull.Value)
-            Return type.ToSqlite(ConvertValue(type, v))
-        End Using
-    End Function
+    ' ---- EXEC and stored procedures ----------------------------------------------------------
 
-    ' ---- SET, DECLARE, EXEC --------------------------------------------------------------------
-
-    Private Sub SetStatement(t As List(Of Tok), scope As Scope)
-        If t.Count >= 3 AndAlso t(1).Kind = TokKind.Var AndAlso t(2).IsOp("=") Then
-            Dim name As String = t(1).Text.ToLowerInvariant()
-            Dim type As SqlType = Nothing
-            If Not scope.VarTypes.TryGetValue(name, type) Then Throw New SqlError(137, "Must declare the scalar variable """ & t(1).Text & """.")
-            scope.SetVar(name, type, Evaluate(t.GetRange(3, t.Count - 3), scope, type))
-            Return
-        End If
-        If t.Count = 3 AndAlso t(2).IsWord("ON", "OFF") Then
-            Select Case t(1).Text.ToUpperInvariant()
-                Case "NOCOUNT" : scope.Session.NoCount = t(2).IsWord("ON") : Return
-                Case "ANSI_NULLS", "QUOTED_IDENTIFIER", "ANSI_PADDING", "ANSI_WARNINGS", "ARITHABORT", "CONCAT_NULL_YIELDS_NULL" : Return
-            End Select
-        End If
-        Throw New SqlError(40000, "'" & Render(t) & "' is not supported by this server.")
-    End Sub
-
-    Private Sub DeclareStatement(t As List(Of Tok), scope As Scope)
-        For Each part As List(Of Tok) In SplitCommas(t, 1, t.Count)
-            If part.Count < 2 OrElse part(0).Kind <> TokKind.Var Then Throw New SqlError(102, "Incorrect syntax near 'DECLARE'.")
-            Dim eq As Integer = part.FindIndex(Function(x) x.IsOp("="))
-            Dim typeToks As List(Of Tok) = part.GetRange(1, If(eq < 0, part.Count, eq) - 1)
-            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("AS") Then typeToks.RemoveAt(0)
-            Dim type As SqlType = SqlType.Parse(Render(typeToks))
-            If type Is Nothing Then Throw New SqlError(2715, "Column, parameter, or variable: cannot find data type " & Render(typeToks) & ".")
-            scope.SetVar(part(0).Text, type, If(eq < 0, DBNull.Value, Evaluate(part.GetRange(eq + 1, part.Count - eq - 1), scope, type)))
-        Next
-    End Sub
-
+    ''' <summary>EXEC name [@param =] literal, ...: a stored procedure with literal arguments.</summary>
     Private Sub ExecStatement(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
         StripSchema(t)
-        Dim k As Integer = 1
-        Dim retVar As String = Nothing
-        If k + 1 < t.Count AndAlso t(k).Kind = TokKind.Var AndAlso t(k + 1).IsOp("=") Then retVar = t(k).Text : k += 2
-        If k >= t.Count OrElse Not t(k).IsIdent Then Throw New SqlError(102, "Incorrect syntax near 'EXEC'.")
-        Dim name As String = t(k).Text
+        If t.Count < 2 OrElse Not t(1).IsIdent Then Throw New SqlError(102, "Incorrect syntax near '" & t(0).Text & "'.")
         Dim params As New List(Of Param)
-        For Each part As List(Of Tok) In SplitCommas(t, k + 1, t.Count)
+        For Each part As List(Of Tok) In SplitCommas(t, 2, t.Count)
             Dim p As New Param With {.Name = ""}
-            If part.Count >= 3 AndAlso part(0).Kind = TokKind.Var AndAlso part(1).IsOp("=") Then
+            If part.Count = 3 AndAlso part(0).Kind = TokKind.Var AndAlso part(1).IsOp("=") Then
                 p.Name = part(0).Text
-                part = part.GetRange(2, part.Count - 2)
+                part = part.GetRange(2, 1)
             End If
-            If part.Count > 1 AndAlso part(part.Count - 1).IsWord("OUTPUT", "OUT") Then Throw New SqlError(40000, "OUTPUT parameters are not supported by this server.")
-            If part.Count = 1 AndAlso part(0).IsWord("DEFAULT") Then Continue For
-            Dim v As Object = Evaluate(part, scope, Nothing)
-            p.Value = v
-            p.Type = If(TypeOf v Is Long, New SqlType(SqlKind.BigInt), If(TypeOf v Is Double, New SqlType(SqlKind.Float), New SqlType(SqlKind.NVarChar, -1)))
+            If part.Count <> 1 OrElse Not (part(0).Kind = TokKind.Str OrElse part(0).Kind = TokKind.Num OrElse part(0).IsWord("NULL")) Then
+                Throw New SqlError(40000, "EXEC takes literal arguments only on this server.")
+            End If
+            p.Value = If(part(0).IsWord("NULL"), DBNull.Value, CObj(part(0).Text))
+            p.Type = New SqlType(SqlKind.NVarChar, -1)
             params.Add(p)
         Next
-        Dim status As Integer = RunProcedure(scope.Session, name, params, results)
-        If retVar IsNot Nothing Then scope.SetVar(retVar, New SqlType(SqlKind.Int), CLng(status))
+        Dim status As Integer = RunProcedure(scope.Session, t(1).Text, params, results)
         results.Add(New StmtResult With {.Kind = ResultKind.ProcEnd, .ReturnStatus = status, .InProc = scope.InProc, .CurCmd = &HE0US})
     End Sub
 
@@ -497,164 +404,79 @@ Friend Class Engine
         End Using
     End Function
 
+    ''' <summary>Runs a stored procedure (CREATE PROCEDURE name @p type, ... AS statements) with its
+    ''' arguments by name or position; returns its status (0).</summary>
     Private Function RunProcedure(session As Session, name As String, params As List(Of Param), results As List(Of StmtResult)) As Integer
         Dim def As String = ProcedureDefinition(name)
         If def Is Nothing Then Throw New SqlError(2812, "Could not find stored procedure '" & name & "'.")
         Dim t As List(Of Tok) = Tokenize(def)
         StripSchema(t)
-        Dim k As Integer = 3
-        Dim asAt As Integer = -1
-        Dim depth As Integer = 0
-        For j As Integer = k To t.Count - 1
-            If t(j).Kind = TokKind.LParen Then depth += 1
-            If t(j).Kind = TokKind.RParen Then depth -= 1
-            If depth = 0 AndAlso t(j).IsWord("AS") AndAlso (j + 1 >= t.Count OrElse t(j - 1).Kind <> TokKind.Var) Then asAt = j : Exit For
-        Next
+        Dim asAt As Integer = t.FindIndex(3, Function(x) x.IsWord("AS"))
         If asAt < 0 Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
-        Dim decl As List(Of Tok) = t.GetRange(k, asAt - k)
-        If decl.Count > 0 AndAlso decl(0).Kind = TokKind.LParen Then decl = decl.GetRange(1, decl.Count - 2)
         Dim scope As New Scope With {.Session = session, .InProc = True}
-        Dim positional As Integer = 0
-        For Each part As List(Of Tok) In SplitCommas(decl, 0, decl.Count)
-            If part.Count = 0 Then Continue For
+        Dim position As Integer = 0
+        For Each part As List(Of Tok) In SplitCommas(t, 3, asAt)
             Dim pname As String = part(0).Text
-            Dim eq As Integer = part.FindIndex(Function(x) x.IsOp("="))
-            Dim typeEnd As Integer = If(eq < 0, part.Count, eq)
-            While typeEnd > 1 AndAlso part(typeEnd - 1).IsWord("OUTPUT", "OUT", "READONLY")
-                typeEnd -= 1
-            End While
-            Dim typeToks As List(Of Tok) = part.GetRange(1, typeEnd - 1)
-            If typeToks.Count > 0 AndAlso typeToks(0).IsWord("AS") Then typeToks.RemoveAt(0)
-            Dim ptype As SqlType = SqlType.Parse(Render(typeToks))
+            Dim ptype As SqlType = SqlType.Parse(Render(part.GetRange(1, part.Count - 1)))
+            If part(0).Kind <> TokKind.Var OrElse ptype Is Nothing Then Throw New SqlError(102, "Incorrect syntax near '" & Render(part) & "'.")
             Dim arg As Param = params.Find(Function(x) x.Name.Equals(pname, StringComparison.OrdinalIgnoreCase))
-            If arg Is Nothing AndAlso positional < params.Count AndAlso params(positional).Name = "" Then arg = params(positional)
-            positional += 1
-            If arg IsNot Nothing Then
-                scope.SetVar(pname, ptype, ptype.ToSqlite(ConvertValue(ptype, SqliteForm(arg))))
-            ElseIf eq >= 0 Then
-                scope.SetVar(pname, ptype, Evaluate(part.GetRange(eq + 1, part.Count - eq - 1), scope, ptype))
-            Else
-                Throw New SqlError(201, "Procedure or function '" & name & "' expects parameter '" & pname & "', which was not supplied.")
-            End If
+            If arg Is Nothing AndAlso position < params.Count AndAlso params(position).Name = "" Then arg = params(position)
+            position += 1
+            If arg Is Nothing Then Throw New SqlError(201, "Procedure or function '" & name & "' expects parameter '" & pname & "', which was not supplied.")
+            Dim value As Object = arg.Value
+            If Not (TypeOf value Is DateTime AndAlso ptype.Kind = SqlKind.DateTime) Then value = arg.Type.ToSqlite(value)
+            scope.SetVar(pname, ptype, ptype.ToSqlite(ConvertValue(ptype, value)))
         Next
         For Each p As Param In params
             If p.Name <> "" AndAlso Not scope.Vars.ContainsKey(p.Name.ToLowerInvariant()) Then Throw New SqlError(8145, p.Name & " is not a parameter for procedure " & name & ".")
         Next
-        ' SET options of a procedure's statements last as long as the call
-        Dim noCount As Boolean = session.NoCount
-        Try
-            RunStatements(SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1)), scope, results)
-        Finally
-            session.NoCount = noCount
-        End Try
-        Return scope.ReturnStatus
-    End Function
-
-    Private Shared Function SqliteForm(p As Param) As Object
-        If p.Type Is Nothing Then Return p.Value
-        If p.Value Is Nothing OrElse TypeOf p.Value Is DBNull Then Return DBNull.Value
-        If p.Type.Kind = SqlKind.DateTime AndAlso TypeOf p.Value Is DateTime Then Return p.Value
-        Return p.Type.ToSqlite(p.Value)
+        If position < params.Count Then Throw New SqlError(8144, "Procedure or function " & name & " has too many arguments specified.")
+        RunStatements(SplitStatements(t.GetRange(asAt + 1, t.Count - asAt - 1)), scope, results)
+        Return 0
     End Function
 
     ' ---- CREATE / ALTER / DROP ----------------------------------------------------------------
 
+    ''' <summary>CREATE TABLE / VIEW / TRIGGER / PROCEDURE of the schema script, and ALTER TABLE ...
+    ''' DROP CONSTRAINT (which the stand-in cannot do: SQLite keeps its constraints).</summary>
     Private Sub Ddl(t As List(Of Tok), scope As Scope)
-        Dim verb As String = t(0).Text.ToUpperInvariant()
         Dim original As List(Of Tok) = New List(Of Tok)(t)
         StripSchema(t)
-        If t.Count < 3 Then Throw New SqlError(102, "Incorrect syntax near '" & t(t.Count - 1).Text & "'.")
-        Dim what As String = t(1).Text.ToUpperInvariant()
-        If verb = "CREATE" AndAlso t(1).IsWord("UNIQUE", "CLUSTERED", "NONCLUSTERED") Then what = "INDEX"
+        If t.Count < 4 Then Throw New SqlError(102, "Incorrect syntax near '" & t(t.Count - 1).Text & "'.")
         m_Schema = Nothing
-        Select Case verb & " " & what
+        Select Case t(0).Text.ToUpperInvariant() & " " & t(1).Text.ToUpperInvariant()
             Case "CREATE TABLE"
                 Run(Function() Exec(CreateTable(t)))
             Case "CREATE VIEW"
                 Dim asAt As Integer = t.FindIndex(Function(x) x.IsWord("AS"))
                 If asAt < 0 Then Throw New SqlError(102, "Incorrect syntax near '" & t(2).Text & "'.")
                 Dim body As List(Of Tok) = t.GetRange(asAt + 1, t.Count - asAt - 1)
-                Dim ctx As New TypeContext(CurrentSchema, scope.VarTypes, body)
-                Rewrite(body, ctx)
+                Rewrite(body, New TypeContext(CurrentSchema, scope.VarTypes, body))
                 Run(Function() Exec("CREATE VIEW " & Render(t.GetRange(2, asAt - 2)) & " AS " & Render(body)))
-            Case "CREATE INDEX"
-                Dim kept As List(Of Tok) = t.FindAll(Function(x) Not x.IsWord("CLUSTERED", "NONCLUSTERED"))
-                Dim close As Integer = MatchParen(kept, kept.FindIndex(Function(x) x.Kind = TokKind.LParen))
-                Run(Function() Exec(Render(kept.GetRange(0, close + 1))))
             Case "CREATE TRIGGER"
                 For Each sql As String In CreateTrigger(t, scope)
                     Run(Function() Exec(sql))
                 Next
-            Case "CREATE PROCEDURE", "CREATE PROC", "ALTER PROCEDURE", "ALTER PROC"
+            Case "CREATE PROCEDURE", "CREATE PROC"
                 Dim name As String = t(2).Text
-                Dim exists As Boolean = ProcedureDefinition(name) IsNot Nothing
-                If verb = "CREATE" AndAlso exists Then Throw New SqlError(2714, "There is already an object named '" & name & "' in the database.")
-                If verb = "ALTER" AndAlso Not exists Then Throw New SqlError(208, "Invalid object name '" & name & "'.")
-                Using cmd As New SqliteCommand("INSERT OR REPLACE INTO __procedures (name, definition) VALUES (@n, @d)", m_Conn)
+                If ProcedureDefinition(name) IsNot Nothing Then Throw New SqlError(2714, "There is already an object named '" & name & "' in the database.")
+                Using cmd As New SqliteCommand("INSERT INTO __procedures (name, definition) VALUES (@n, @d)", m_Conn)
                     cmd.Parameters.Add(New SqliteParameter("@n", name))
                     cmd.Parameters.Add(New SqliteParameter("@d", Render(original)))
                     cmd.ExecuteNonQuery()
                 End Using
-            Case "DROP TABLE", "DROP VIEW", "DROP PROCEDURE", "DROP PROC", "DROP TRIGGER"
-                Dim k As Integer = 2
-                Dim ifExists As Boolean = t.Count > 4 AndAlso t(2).IsWord("IF") AndAlso t(3).IsWord("EXISTS")
-                If ifExists Then k = 4
-                For Each part As List(Of Tok) In SplitCommas(t, k, t.Count)
-                    Dim name As String = part(part.Count - 1).Text
-                    Dim n As Integer
-                    If what.StartsWith("PROC") Then
-                        Using cmd As New SqliteCommand("DELETE FROM __procedures WHERE name = @n", m_Conn)
-                            cmd.Parameters.Add(New SqliteParameter("@n", name))
-                            n = cmd.ExecuteNonQuery()
-                        End Using
-                    ElseIf what = "TRIGGER" Then
-                        Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type = 'trigger' AND (name = @n OR name LIKE @n || '\_\_%' ESCAPE '\')", m_Conn)
-                            cmd.Parameters.Add(New SqliteParameter("@n", name))
-                            Dim names As New List(Of String)
-                            Using r As SqliteDataReader = cmd.ExecuteReader()
-                                While r.Read()
-                                    names.Add(r.GetString(0))
-                                End While
-                            End Using
-                            For Each tn As String In names
-                                Exec("DROP TRIGGER [" & tn & "]")
-                            Next
-                            n = names.Count
-                        End Using
-                    Else
-                        Dim def As TableDef = CurrentSchema.Find(name)
-                        n = If(def IsNot Nothing AndAlso def.IsView = (what = "VIEW"), 1, 0)
-                        If n = 1 Then Run(Function() Exec("DROP " & what & " [" & def.Name & "]"))
-                    End If
-                    If n = 0 AndAlso Not ifExists Then Throw New SqlError(3701, "Cannot drop the " & If(what.StartsWith("PROC"), "procedure", what.ToLowerInvariant()) & " '" & name & "', because it does not exist or you do not have permission.")
-                Next
             Case "ALTER TABLE"
-                AlterTable(t)
+                Dim def As TableDef = CurrentSchema.Find(t(2).Text)
+                If def Is Nothing OrElse def.IsView Then Throw New SqlError(4902, "Cannot find the object """ & t(2).Text & """ because it does not exist or you do not have permissions.")
+                If t.Count = 6 AndAlso t(3).IsWord("DROP") AndAlso t(4).IsWord("CONSTRAINT") AndAlso
+                        Not Regex.IsMatch(def.Sql, "CONSTRAINT\s+\[?" & Regex.Escape(t(5).Text) & "\]?\s", RegexOptions.IgnoreCase) Then
+                    Throw New SqlError(3728, "'" & t(5).Text & "' is not a constraint.")
+                End If
+                Throw New SqlError(40000, "'" & Render(t.GetRange(0, Math.Min(5, t.Count))) & "' is not supported by this server.")
             Case Else
-                Throw New SqlError(40000, "'" & verb & " " & t(1).Text & "' is not supported by this server.")
+                Throw New SqlError(40000, "'" & t(0).Text & " " & t(1).Text & "' is not supported by this server.")
         End Select
         m_Schema = Nothing
-    End Sub
-
-    Private Sub AlterTable(t As List(Of Tok))
-        Dim def As TableDef = CurrentSchema.Find(t(2).Text)
-        If def Is Nothing OrElse def.IsView Then Throw New SqlError(4902, "Cannot find the object """ & t(2).Text & """ because it does not exist or you do not have permissions.")
-        If t.Count > 5 AndAlso t(3).IsWord("DROP") AndAlso t(4).IsWord("CONSTRAINT") Then
-            Dim name As String = t(5).Text
-            If Not Regex.IsMatch(def.Sql, "CONSTRAINT\s+\[?" & Regex.Escape(name) & "\]?\s", RegexOptions.IgnoreCase) Then
-                Throw New SqlError(3728, "'" & name & "' is not a constraint.")
-            End If
-            Throw New SqlError(40000, "ALTER TABLE ... DROP CONSTRAINT is not supported by this server.")
-        End If
-        If t.Count > 4 AndAlso t(3).IsWord("ADD") Then
-            Dim k As Integer = If(t(4).IsWord("COLUMN"), 5, 4)
-            For Each part As List(Of Tok) In SplitCommas(t, k, t.Count)
-                Dim table As New TableSql()
-                Run(Function() Exec("ALTER TABLE [" & def.Name & "] ADD COLUMN " & ColumnSql(part, table)))
-            Next
-            Return
-        End If
-        Throw New SqlError(40000, "'" & Render(t.GetRange(0, Math.Min(5, t.Count))) & "' is not supported by this server.")
     End Sub
 
     Private Class TableSql
@@ -798,7 +620,6 @@ Friend Class Engine
             Dim body As New StringBuilder()
             For Each s As List(Of Tok) In stmts
                 If s(0).IsWord("SET") AndAlso s.Count = 3 AndAlso s(1).IsWord("NOCOUNT") Then Continue For
-                If s(0).IsWord("BEGIN", "END") AndAlso s.Count = 1 Then Continue For
                 If Not s(0).IsWord("INSERT", "UPDATE", "DELETE", "SELECT") Then Throw New SqlError(40000, "'" & s(0).Text & "' in a trigger is not supported by this server.")
                 Dim x As New List(Of Tok)(s)
                 For j As Integer = x.Count - 1 To 1 Step -1
@@ -825,8 +646,8 @@ Friend Class Engine
 
     ' ---- BULK INSERT ---------------------------------------------------------------------------
 
-    ''' <summary>BULK INSERT table FROM 'file' WITH (FIELDTERMINATOR = ..., ROWTERMINATOR = ..., FIRSTROW = n):
-    ''' the server reads the file; empty fields are NULL; all rows or none.</summary>
+    ''' <summary>BULK INSERT table FROM 'file' WITH (FIELDTERMINATOR = ..., ROWTERMINATOR = ...): the
+    ''' server reads the file; empty fields are NULL; all rows or none.</summary>
     Private Sub BulkInsert(t As List(Of Tok), scope As Scope, results As List(Of StmtResult))
         StripSchema(t)
         If t.Count < 5 OrElse Not t(1).IsWord("INSERT") OrElse Not t(3).IsWord("FROM") Then Throw New SqlError(102, "Incorrect syntax near 'BULK'.")
@@ -834,15 +655,12 @@ Friend Class Engine
         Dim def As TableDef = CurrentSchema.Find(t(2).Text)
         If def Is Nothing OrElse def.IsView Then Throw New SqlError(208, "Invalid object name '" & t(2).Text & "'.")
         Dim fieldTerm As String = vbTab, rowTerm As String = vbCrLf
-        Dim firstRow As Integer = 1
         If t.Count > 6 AndAlso t(5).IsWord("WITH") AndAlso t(6).Kind = TokKind.LParen Then
             For Each opt As List(Of Tok) In SplitCommas(t, 7, MatchParen(t, 6))
                 Dim value As String = If(opt.Count >= 3, opt(2).Text, "")
                 Select Case opt(0).Text.ToUpperInvariant()
                     Case "FIELDTERMINATOR" : fieldTerm = Terminator(value, False)
                     Case "ROWTERMINATOR" : rowTerm = Terminator(value, True)
-                    Case "FIRSTROW" : firstRow = CInt(value)
-                    Case "CODEPAGE", "DATAFILETYPE", "TABLOCK", "KEEPNULLS"
                     Case Else : Throw New SqlError(40000, "BULK INSERT option " & opt(0).Text & " is not supported by this server.")
                 End Select
             Next
@@ -861,7 +679,7 @@ Friend Class Engine
                 For i As Integer = 0 To names.Count - 1
                     cmd.Parameters.Add(New SqliteParameter("@p" & i))
                 Next
-                For lineNo As Integer = firstRow - 1 To lines.Length - 1
+                For lineNo As Integer = 0 To lines.Length - 1
                     If lineNo = lines.Length - 1 AndAlso lines(lineNo) = "" Then Exit For
                     Dim fields As String() = lines(lineNo).Split({fieldTerm}, StringSplitOptions.None)
                     If fields.Length <> names.Count Then Throw New SqlError(4832, "Bulk load: an unexpected end of file was encountered in the data file (row " & (lineNo + 1) & " has " & fields.Length & " of " & names.Count & " columns).")
@@ -887,7 +705,6 @@ Friend Class Engine
             Exec("RELEASE bulk")
             Throw
         End Try
-        scope.RowCount = count
         Add(results, scope, ResultKind.Count, count, &HF0US)
     End Sub
 
@@ -945,8 +762,6 @@ Friend Class Engine
         Select Case value
             Case "\t" : Return vbTab
             Case "\n" : Return If(row, vbCrLf, vbLf)
-            Case "\r" : Return vbCr
-            Case "\0" : Return ChrW(0)
         End Select
         Return value
     End Function

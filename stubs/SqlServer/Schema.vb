@@ -222,7 +222,7 @@ Friend Class TypeContext
                     Return SqlType.Dec(f.Text.Length - 1, f.Text.Length - dot - 1)
                 Case TokKind.Str : Return New SqlType(SqlKind.NVarChar, Math.Max(1, f.Text.Length))
                 Case TokKind.Var
-                    If f.Text.StartsWith("@__") Then Return If(f.Text = "@__rowcount", New SqlType(SqlKind.Int), SqlType.Dec(38, 0))
+                    If f.Text = "@__scope_identity" Then Return SqlType.Dec(38, 0)
                     Dim vt As SqlType = Nothing
                     m_Vars.TryGetValue(f.Text.ToLowerInvariant(), vt)
                     Return vt
@@ -237,26 +237,12 @@ Friend Class TypeContext
             If t(1).IsWord("SELECT") Then Return Nothing
             Return Infer(t.GetRange(1, n - 2))
         End If
-        If f.IsWord("CASE") Then
-            Dim th As Integer = t.FindIndex(Function(x) x.IsWord("THEN"))
-            If th < 0 Then Return Nothing
-            Dim e As Integer = th + 1
-            Dim depth As Integer = 0
-            While e < n
-                If t(e).Kind = TokKind.LParen Then depth += 1
-                If t(e).Kind = TokKind.RParen Then depth -= 1
-                If depth = 0 AndAlso t(e).IsWord("WHEN", "ELSE", "END") Then Exit While
-                e += 1
-            End While
-            Return Infer(t.GetRange(th + 1, e - th - 1))
-        End If
         If f.Kind = TokKind.Word AndAlso t(1).Kind = TokKind.LParen AndAlso MatchParen(t, 1) = n - 1 Then
             Dim args As List(Of List(Of Tok)) = SplitCommas(t, 2, n - 1)
             Dim first As SqlType = If(args.Count > 0, Infer(args(0)), Nothing)
             Select Case f.Text.ToUpperInvariant()
-                Case "COUNT", "DATEDIFF", "LEN", "CHARINDEX", "DATEPART", "YEAR", "MONTH", "DAY" : Return New SqlType(SqlKind.Int)
-                Case "COUNT_BIG" : Return New SqlType(SqlKind.BigInt)
-                Case "GETDATE", "GETUTCDATE", "DATEADD" : Return New SqlType(SqlKind.DateTime)
+                Case "COUNT", "DATEDIFF" : Return New SqlType(SqlKind.Int)
+                Case "GETDATE" : Return New SqlType(SqlKind.DateTime)
                 Case "SUM"
                     If first Is Nothing Then Return Nothing
                     If first.Kind = SqlKind.Decimal Then Return SqlType.Dec(38, first.Scale)
@@ -267,16 +253,11 @@ Friend Class TypeContext
                     If first.Kind = SqlKind.Decimal Then Return SqlType.Dec(38, Math.Max(6, CInt(first.Scale)))
                     If first.Kind = SqlKind.Bit OrElse first.Kind = SqlKind.TinyInt OrElse first.Kind = SqlKind.SmallInt Then Return New SqlType(SqlKind.Int)
                     Return first
-                Case "MIN", "MAX", "ROUND", "ABS", "NULLIF", "FLOOR", "CEILING"
+                Case "MIN", "MAX", "ROUND", "NULLIF"
                     Return first
-                Case "COALESCE", "IFNULL", "ISNULL"
+                Case "COALESCE"
                     If first IsNot Nothing Then Return first
                     Return If(args.Count > 1, Infer(args(1)), Nothing)
-                Case "UPPER", "LOWER", "LTRIM", "RTRIM", "SUBSTRING", "SUBSTR", "REPLACE", "LEFT", "RIGHT", "TRIM"
-                    Return If(first IsNot Nothing AndAlso first.IsString, first, New SqlType(SqlKind.NVarChar, 4000))
-                Case "CAST"
-                    Dim asAt As Integer = t.FindLastIndex(Function(x) x.IsWord("AS"))
-                    If asAt > 0 Then Return SqlType.Parse(Render(t.GetRange(asAt + 1, n - 2 - asAt)))
             End Select
         End If
         Return Nothing

@@ -291,12 +291,8 @@ Friend Module TSql
         End While
     End Sub
 
-    Private ReadOnly TableHints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-        "NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READPAST", "TABLOCK", "TABLOCKX", "READUNCOMMITTED", "READCOMMITTED", "XLOCK", "PAGLOCK", "NOWAIT", "SERIALIZABLE"}
-
-    ''' <summary>The T-SQL forms SQLite writes differently, rewritten in place: SCOPE_IDENTITY(),
-    ''' @@IDENTITY, @@ROWCOUNT, TOP n, INSERT without INTO, DATEDIFF(day, ...), ISNULL, table hints,
-    ''' string + string.</summary>
+    ''' <summary>The T-SQL forms SQLite writes differently, rewritten in place: SCOPE_IDENTITY(), TOP n,
+    ''' INSERT without INTO, DATEDIFF(day, ...), string + string.</summary>
     Public Sub Rewrite(t As List(Of Tok), types As TypeContext)
         StripSchema(t)
         Dim k As Integer = 0
@@ -304,20 +300,11 @@ Friend Module TSql
             Dim tk As Tok = t(k)
             If tk.IsWord("SCOPE_IDENTITY") AndAlso k + 2 < t.Count AndAlso t(k + 1).Kind = TokKind.LParen AndAlso t(k + 2).Kind = TokKind.RParen Then
                 t.RemoveRange(k, 3) : t.Insert(k, New Tok(TokKind.Var, "@__scope_identity"))
-            ElseIf tk.Kind = TokKind.Var AndAlso tk.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then
-                t(k) = New Tok(TokKind.Var, "@__identity")
-            ElseIf tk.Kind = TokKind.Var AndAlso tk.Text.Equals("@@ROWCOUNT", StringComparison.OrdinalIgnoreCase) Then
-                t(k) = New Tok(TokKind.Var, "@__rowcount")
             ElseIf tk.IsWord("INSERT") AndAlso k + 1 < t.Count AndAlso Not t(k + 1).IsWord("INTO") Then
                 t.Insert(k + 1, New Tok(TokKind.Word, "INTO"))
-            ElseIf tk.IsWord("ISNULL") AndAlso k + 1 < t.Count AndAlso t(k + 1).Kind = TokKind.LParen Then
-                t(k) = New Tok(TokKind.Word, "IFNULL")
             ElseIf tk.IsWord("DATEDIFF") AndAlso k + 2 < t.Count AndAlso t(k + 1).Kind = TokKind.LParen AndAlso t(k + 2).Kind = TokKind.Word Then
                 If Not DateDiffFunction.IsDatePart(t(k + 2).Text) Then Throw New SqlError(155, "'" & t(k + 2).Text & "' is not a recognized datediff option.")
                 t(k + 2) = New Tok(TokKind.Str, t(k + 2).Text.ToLowerInvariant())
-            ElseIf tk.IsWord("WITH") AndAlso k + 2 < t.Count AndAlso t(k + 1).Kind = TokKind.LParen AndAlso TableHints.Contains(t(k + 2).Text) Then
-                t.RemoveRange(k, MatchParen(t, k + 1) - k + 1)
-                Continue While
             ElseIf tk.IsWord("SELECT") AndAlso k + 1 < t.Count Then
                 RewriteTop(t, k)
             End If
@@ -331,8 +318,8 @@ Friend Module TSql
         Next
     End Sub
 
-    ''' <summary>SELECT [DISTINCT] TOP (n) [PERCENT] ... becomes SELECT ... LIMIT n at the end of the
-    ''' SELECT's scope (TOP 100 PERCENT of a view is dropped).</summary>
+    ''' <summary>SELECT [DISTINCT] TOP (n) ... becomes SELECT ... LIMIT n at the end of the SELECT's
+    ''' scope.</summary>
     Private Sub RewriteTop(t As List(Of Tok), sel As Integer)
         Dim p As Integer = sel + 1
         If t(p).IsWord("DISTINCT", "ALL") Then p += 1
@@ -346,14 +333,8 @@ Friend Module TSql
             e = p + 1
             countToks.Add(t(e))
         End If
-        Dim percent As Boolean = e + 1 < t.Count AndAlso t(e + 1).IsWord("PERCENT")
-        If percent Then e += 1
-        If e + 2 < t.Count AndAlso t(e + 1).IsWord("WITH") AndAlso t(e + 2).IsWord("TIES") Then Throw New SqlError(40000, "TOP ... WITH TIES is not supported by this server.")
+        If e + 1 < t.Count AndAlso t(e + 1).IsWord("PERCENT", "WITH") Then Throw New SqlError(40000, "TOP ... " & t(e + 1).Text & " is not supported by this server.")
         t.RemoveRange(p, e - p + 1)
-        If percent Then
-            If Render(countToks) <> "100" Then Throw New SqlError(40000, "TOP ... PERCENT is not supported by this server.")
-            Return
-        End If
         ' end of this SELECT's scope: the closing parenthesis of its level or the end of the statement
         Dim depth As Integer = 0
         Dim stopAt As Integer = t.Count

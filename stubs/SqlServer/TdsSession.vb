@@ -64,7 +64,6 @@ Friend Class TdsSession
             Dim data(length - 9) As Byte
             If length > 8 AndAlso Not ReadExactly(data, length - 8) Then Return Nothing
             body.Write(data, 0, length - 8)
-            If (status And &H18) <> 0 Then m_Session.NoCount = False ' reset connection
             If (status And 1) <> 0 Then Exit Do
         Loop
         Return body.ToArray()
@@ -254,7 +253,6 @@ Friend Class TdsSession
                 m_Engine.RunBatch(m_Session, CStr(params(0).Value), values, results, True)
                 Return 0
             Case "sp_reset_connection"
-                m_Session.NoCount = False
                 Return 0
             Case Else
                 If name.StartsWith("sp_", StringComparison.OrdinalIgnoreCase) AndAlso Array.IndexOf(ProcIds, name.ToLowerInvariant()) >= 0 Then
@@ -304,7 +302,7 @@ Friend Class TdsSession
     Private Sub WriteResults(w As BinaryWriter, results As List(Of StmtResult))
         For Each r As StmtResult In results
             Dim token As Byte = CByte(If(r.InProc, &HFF, &HFD))
-            Dim countFlag As UShort = CUShort(If(r.NoCount, 0, &H10))
+            Const countFlag As UShort = &H10
             Select Case r.Kind
                 Case ResultKind.Rows
                     w.Write(CByte(&H81))

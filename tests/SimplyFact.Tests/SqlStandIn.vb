@@ -54,11 +54,14 @@ Public Class SqlStandIn
     End Sub
 
     ''' <summary>Points the connection string setting of a program's My.Settings (the assembly's) at this
-    ''' stand-in, as its config file or centraldblocation.txt do in the installed layout.</summary>
+    ''' stand-in, as its config file or centraldblocation.txt do in the installed layout. One test class
+    ''' at a time: Mono's settings load is not safe from two threads.</summary>
     Public Sub UseFor(program As Assembly)
-        Dim settingsType As Type = program.GetTypes().First(Function(t) t.Name = "MySettings" AndAlso t.Namespace IsNot Nothing AndAlso t.Namespace.EndsWith("My"))
-        Dim settings As ApplicationSettingsBase = CType(settingsType.GetProperty("Default", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), ApplicationSettingsBase)
-        settings("simplyfactDBConnectionString") = ConnectionString
+        SyncLock s_Instance
+            Dim settingsType As Type = program.GetTypes().First(Function(t) t.Name = "MySettings" AndAlso t.Namespace IsNot Nothing AndAlso t.Namespace.EndsWith("My"))
+            Dim settings As ApplicationSettingsBase = CType(settingsType.GetProperty("Default", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), ApplicationSettingsBase)
+            settings("simplyfactDBConnectionString") = ConnectionString
+        End SyncLock
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -5,8 +5,12 @@ Imports ZensaTo
 Imports ZensaTo.simplyfactDBDataSetTableAdapters
 
 ''' <summary>The database through Mono's SqlClient and the SQL Server stand-in: ZensaTo's adapters and
-''' record locks, and the SQL Server behaviour they rest on.</summary>
+''' record locks, and the SQL Server behaviour they rest on. Not beside other tests: cConnector reads
+''' centraldblocation.txt in the current directory, which other tests move.</summary>
+<Collection(SqlStandInTests.Alone)>
 Public Class SqlStandInTests
+    Public Const Alone As String = "current directory left alone"
+
     Private ReadOnly m_Db As SqlStandIn = SqlStandIn.Instance
 
     Public Sub New()
@@ -121,4 +125,8 @@ Public Class SqlStandInTests
             End Using
         End Using
     End Sub
+End Class
+
+<CollectionDefinition(SqlStandInTests.Alone, DisableParallelization:=True)>
+Public Class CurrentDirectoryLeftAlone
 End Class
