@@ -44,6 +44,8 @@ Friend Class TdsSession
         Catch ex As IOException
         Catch ex As SocketException
         Catch ex As ObjectDisposedException
+        Catch ex As Exception
+            Console.Error.WriteLine("SqlServerStandIn: connection ended: " & ex.ToString())
         Finally
             m_Engine.Disconnect(m_Session)
             m_Client.Close()
@@ -61,6 +63,7 @@ Friend Class TdsSession
             type = header(0)
             Dim status As Byte = header(1)
             Dim length As Integer = (CInt(header(2)) << 8) Or header(3)
+            If length < 8 Then Return Nothing
             Dim data(length - 9) As Byte
             If length > 8 AndAlso Not ReadExactly(data, length - 8) Then Return Nothing
             body.Write(data, 0, length - 8)
@@ -79,13 +82,19 @@ Friend Class TdsSession
         Return True
     End Function
 
-    ''' <summary>Sends a tabular result (message type 4) built by write, in packets of the agreed size.</summary>
+    ''' <summary>Sends a tabular result (message type 4) built by write, in packets of the agreed size;
+    ''' an error while building it is sent instead.</summary>
     Private Sub Send(write As Action(Of BinaryWriter))
-        Dim ms As New MemoryStream()
-        Using w As New BinaryWriter(ms, Encoding.Unicode, True)
-            write(w)
-        End Using
-        Dim data As Byte() = ms.ToArray()
+        Dim data As Byte()
+        Try
+            data = Build(write)
+        Catch ex As Exception
+            Dim e As SqlError = AsSqlError(ex)
+            data = Build(Sub(w)
+                             ErrorToken(w, e.Number, e.Message)
+                             Done(w, &HFD, 2, 0, 0)
+                         End Sub)
+        End Try
         Dim chunk As Integer = m_PacketSize - 8
         Dim pos As Integer = 0
         Do
@@ -107,6 +116,14 @@ Friend Class TdsSession
         Loop
         m_Stream.Flush()
     End Sub
+
+    Private Shared Function Build(write As Action(Of BinaryWriter)) As Byte()
+        Dim ms As New MemoryStream()
+        Using w As New BinaryWriter(ms, Encoding.Unicode, True)
+            write(w)
+        End Using
+        Return ms.ToArray()
+    End Function
 
     ' ---- PRELOGIN and LOGIN7 -------------------------------------------------------------------
 
