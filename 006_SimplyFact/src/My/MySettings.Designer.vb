@@ -46,8 +46,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\connection\simplyfactDB.md"& _ 
-            "f;Integrated Security=True;MultipleActiveResultSets=True;User Instance=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=localhost\SQLEXPRESS;Initial Catalog=simplyfactDB;User ID=sa;Password=simplyfact")>  _
         Public ReadOnly Property simplyfactDBConnectionString() As String
             Get
                 Return CType(Me("simplyfactDBConnectionString"),String)
