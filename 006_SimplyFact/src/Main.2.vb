@@ -546,7 +546,8 @@ Partial Public Class Main
                 ' Without registration, startup update checks, autosave and all automatic backups
                 ' are switched off in the settings.
                 My.Settings.checkForUpdatesOnStartup = False
-                My.Application.stopAutoSave()
+                ' My.Application is one per thread: the autosave timer runs on the UI thread's
+                Me.Invoke(New MethodInvoker(Sub() My.Application.stopAutoSave()))
                 My.Settings.BackupOnStartup = False
                 My.Settings.BackupOnExit = False
                 My.Settings.doAutoSave = False

@@ -675,7 +675,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        MessageBox.Show(My.Application.Info.Title & " " & My.Application.Info.Version.ToString, mMessages.translateEntry("<About>"))
+        MessageBox.Show(My.Application.Info.AssemblyName & " " & My.Application.Info.Version.ToString, mMessages.translateEntry("<About>"))
     End Sub
 
     Private Sub RegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterToolStripMenuItem.Click
