@@ -42,9 +42,14 @@ Public Class f_Reminder
 
         ' The reminder is the invoice printed on its reminder layout.
         Me.Cursor = Cursors.WaitCursor
-        Dim reminderFact As New FactObject(m_invoice.id, typeOfDoc.outgoing)
-        Dim reminderPdf As New cToPDF(reminderFact)
-        reminderPdf.pdfFunc(True, My.Settings.defaultUseEuroForm, My.Settings.defaultUseNewEuroForm, False, True)
+        Try
+            Dim reminderFact As New FactObject(m_invoice.id, typeOfDoc.outgoing)
+            Dim reminderPdf As New cToPDF(reminderFact)
+            reminderPdf.pdfFunc(True, My.Settings.defaultUseEuroForm, My.Settings.defaultUseNewEuroForm, False, True)
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while creating the reminder>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while creating the reminder>"))
+        End Try
         Me.Cursor = Cursors.Default
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
