@@ -182,6 +182,7 @@ Partial Public Class Main
     Private Delegate Sub SetOnlineTextInvoke(ByVal isOnline As Boolean)
 
     Private m_startPanel As StartPanel
+    Private m_isLoaded As Boolean
 
     Public Sub New()
         'language files and messages for this form and every form opened from it
@@ -243,6 +244,7 @@ Partial Public Class Main
         myStatusTimer = New System.Timers.Timer(60000)
         myStatusTimer.AutoReset = False
         myStatusTimer.Start()
+        m_isLoaded = True
     End Sub
 
     Private Sub myStatusTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles myStatusTimer.Elapsed
@@ -281,8 +283,12 @@ Partial Public Class Main
     End Sub
 
     Private Sub closeGeneralApplication()
-        'closes once the form is shown, so it also serves a call from Load
-        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+        If m_isLoaded Then
+            Me.Close()
+        Else
+            'Load is still running: the form closes once it is shown
+            AddHandler Me.Shown, Sub() Me.Close()
+        End If
     End Sub
 
     Private Sub closeApplication()
