@@ -585,7 +585,7 @@ Public Class FactObject
         End If
         ' Image.FromFile throws if logo.bmp is missing, and it keeps the file locked while the
         ' image is alive.
-        m_factLogo = Image.FromFile(factlogopath & "\logo.bmp")
+        m_factLogo = Image.FromFile(IO.Path.Combine(factlogopath, "logo.bmp"))
 
         getTotals()
         getSettings()

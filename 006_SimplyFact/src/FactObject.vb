@@ -643,7 +643,7 @@ Public Class FactObject
 
         ' logo.bmp must exist in that folder, because Image.FromFile throws when the file is
         ' missing. The file also stays locked while the image is held.
-        m_factLogo = Image.FromFile(AppPath & "\logo.bmp")
+        m_factLogo = Image.FromFile(Path.Combine(AppPath, "logo.bmp"))
 
         getTotals()
         ' Settings load last, so the document's own load has already run by the time company and

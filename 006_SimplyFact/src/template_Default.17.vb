@@ -24,7 +24,7 @@ Partial Public Class template_Default
                 ' rebuilds the same folder with a trailing separator, e.g. C:\App\bin becomes
                 ' C:\App\bin\. A path of fewer than three segments, such as C:\bin, uses the
                 ' current directory instead.
-                Dim solutionDir() As String = absoluteFilePath.Split("\")
+                Dim solutionDir() As String = absoluteFilePath.Split("\"c, "/"c)
                 Dim combinedLogoPath As String = ""
 
                 If solutionDir.Length > 2 Then

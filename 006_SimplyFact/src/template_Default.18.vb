@@ -17,7 +17,7 @@ Partial Public Class template_Default
             ' Splitting and rejoining the path restores the folder with a trailing backslash. A
             ' UNC path such as \\server\share\app splits into five parts and comes back as
             ' \\server\share\app\.
-            tmpDir = logoString.Split("\")
+            tmpDir = logoString.Split("\"c, "/"c)
             Dim TmpLogopathString As String = ""
             ' A path with two parts or fewer, such as C:\App, falls back to the process's current
             ' directory instead.

@@ -25,7 +25,7 @@ Partial Public Class template_Default
             ' The assembly folder is split on backslashes and every part is joined back with a
             ' trailing backslash, so "C:\Apps\Fact" becomes "C:\Apps\Fact\". A path with fewer
             ' than three parts, such as "C:\Apps", uses the current directory instead.
-            Dim array() As String = System.IO.Path.GetDirectoryName(test).Split(New [Char]() {"\"c})
+            Dim array() As String = System.IO.Path.GetDirectoryName(test).Split(New [Char]() {"\"c, "/"c})
             supImage = ""
             If array.Length > 2 Then
                 Dim j = 0

@@ -14,7 +14,7 @@ Partial Public Class template_Default
             ' "C:\Apps\Fact" splits into three parts and becomes "C:\Apps\Fact\". A path of fewer
             ' than three parts, such as "C:\Apps", falls back to the current working directory, so
             ' the logo is then looked up there.
-            Dim inputStringArr() As String = imagename.Split("\")
+            Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
                 For i As Integer = 0 To inputStringArr.GetUpperBound(0)

@@ -17,7 +17,7 @@ Partial Public Class template_Default
             ' backslashes and rejoined with a trailing backslash, so "C:\Apps\Fact" becomes
             ' "C:\Apps\Fact\".
             Dim logoPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim destinationInstallBlank As String() = logoPath.Split("\"c)
+            Dim destinationInstallBlank As String() = logoPath.Split("\"c, "/"c)
             Dim destinationInstall_path As String = ""
             ' With two parts or fewer, such as "C:\Fact", the current working directory is used
             ' instead. That folder can differ from the assembly folder.

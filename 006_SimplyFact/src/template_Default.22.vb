@@ -18,7 +18,7 @@ Partial Public Class template_Default
             Dim dirName As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
 
 
-            Dim dirNameArray() As String = dirName.Split("\")
+            Dim dirNameArray() As String = dirName.Split("\"c, "/"c)
             Dim dirNameString As String = ""
             ' Rebuilds the assembly folder with a trailing backslash so that "logo.bmp" can be
             ' appended directly. For example, "C:\App\bin" splits into three parts and becomes

@@ -29,7 +29,7 @@ Partial Public Class template_Default
             ' The logo is looked up in the folder of the running assembly, not in the working
             ' directory.
             Dim folderPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim secs() As String = folderPath.Split("\")
+            Dim secs() As String = folderPath.Split("\"c, "/"c)
             logofilepath = ""
 
             ' The path is rebuilt segment by segment, so it ends in a backslash and "logo.bmp" can

@@ -13,7 +13,7 @@ Partial Public Class template_Default
             ' "C:\Apps\Fact" splits into three parts and becomes "C:\Apps\Fact\". A path of fewer
             ' than three parts, such as "C:\Apps", falls back to the current working directory, so
             ' the logo is then looked up there.
-            Dim inputStringArr() As String = imagename.Split("\")
+            Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
                 For i As Integer = 0 To inputStringArr.GetUpperBound(0)
@@ -427,7 +427,7 @@ Partial Public Class template_Default
             ' backslashes and rejoined with a trailing backslash, so "C:\Apps\Fact" becomes
             ' "C:\Apps\Fact\".
             Dim logoPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim destinationInstallBlank As String() = logoPath.Split("\"c)
+            Dim destinationInstallBlank As String() = logoPath.Split("\"c, "/"c)
             Dim destinationInstall_path As String = ""
             ' With two parts or fewer, such as "C:\Fact", the current working directory is used
             ' instead. That folder can differ from the assembly folder.

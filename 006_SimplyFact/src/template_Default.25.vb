@@ -24,7 +24,7 @@ Partial Public Class template_Default
         Try
 
             Dim appPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
-            Dim splittedPath() As String = appPath.Split("\"c)
+            Dim splittedPath() As String = appPath.Split("\"c, "/"c)
             Dim oldPath As String = ""
 
 

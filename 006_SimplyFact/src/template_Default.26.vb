@@ -19,7 +19,7 @@ Partial Public Class template_Default
     Private Function generateDelNoteDoc_Template_1(ByVal whichDoc As Document) As Document
         Try
             Dim imagename As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim inputStringArr() As String = imagename.Split("\")
+            Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
                 For i As Integer = 0 To inputStringArr.GetUpperBound(0)

@@ -21,7 +21,7 @@ Partial Public Class template_Default
             ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, falls back to
             ' the current directory instead.
             Dim striph As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim splitt() As String = striph.Split("\")
+            Dim splitt() As String = striph.Split("\"c, "/"c)
 
             Dim mainpath As String = ""
             If splitt.Length > 2 Then

@@ -23,7 +23,7 @@ Partial Public Class template_Default
             ' backslash, e.g. "C:\App\bin" gives "C:\App\bin\". The logo path below is appended
             ' straight onto it.
             Dim directoryPath As String = Path.GetDirectoryName(GetExecutingAssembly.Location)
-            Dim aryfilname() As String = directoryPath.Split("\")
+            Dim aryfilname() As String = directoryPath.Split("\"c, "/"c)
             Dim tempPath As String = ""
             If (aryfilname.Length > 2) Then
 

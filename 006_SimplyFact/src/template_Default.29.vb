@@ -25,7 +25,7 @@ Partial Public Class template_Default
             ' Works out the folder that holds the running assembly, so the logo is found next to
             ' the executable whatever the current directory is.
             Dim ePath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
-            Dim singleDir() As String = ePath.Split("\")
+            Dim singleDir() As String = ePath.Split("\"c, "/"c)
             Dim pathAppExec As String = ""
             ' Rejoining every segment with a trailing backslash gives a prefix that the file name
             ' can be appended to directly. For example, "C:\App\bin" becomes "C:\App\bin\" and

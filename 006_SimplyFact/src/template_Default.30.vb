@@ -22,7 +22,7 @@ Partial Public Class template_Default
             ' The logo is looked up next to the executing assembly, not in the working directory,
             ' unless the short-path branch below applies.
             Dim imgPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim path() As String = imgPath.Split("\")
+            Dim path() As String = imgPath.Split("\"c, "/"c)
             Dim pathString As String = ""
 
             ' Rejoining the split parts gives the same directory with a trailing backslash, so

@@ -12,7 +12,7 @@ Partial Public Class template_Default
             ' The logo is looked up next to the executing assembly when its folder has more than
             ' two path parts. Otherwise it is looked up in the current directory.
             Dim imagePath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location)
-            Dim imagePathTemp() As String = imagePath.Split("\"c)
+            Dim imagePathTemp() As String = imagePath.Split("\"c, "/"c)
 
             Dim exePath As String = ""
             ' Joining the parts back with "\" gives the assembly folder with a trailing backslash.

@@ -2581,7 +2581,8 @@ Namespace My
                 m_upgrading = True
                 My.Settings.Upgrade()
                 My.Settings.shouldUpgradeSettings = False
-                My.Settings.Save()
+                ' No Save here: saved while they load (Mono), the values not yet read are written, and
+                ' read back, as empty. The program saves its settings on exit.
                 m_upgrading = False
             End If
         End Sub
