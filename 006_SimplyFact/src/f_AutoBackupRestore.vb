@@ -32,7 +32,8 @@ Public Class f_AutoBackupRestore
         ' Personal settings are looked up in the UserConfig subfolder of the XML backup location,
         ' joined by plain string concatenation.
         SettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation & "UserConfig\"
-        XmlSettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation
+        ' The automatic backup copies the application data and log folders into CompleteBackup.
+        XmlSettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup"
 
         ' Setting the text above already fires BULocationTextBox_TextChanged, which fills the list
         ' when the folder exists; fillFolderList clears the list first, so filling twice adds no

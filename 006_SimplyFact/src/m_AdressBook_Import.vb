@@ -215,6 +215,8 @@ Public Class m_AdressBook_Import
         ToolStripStatusLabel1.Text = leggiEmail.Count() & " " & mMessages.translateEntry("<items found>")
         StatusStrip1.Update()
 
+        m_foundItems = New List(Of AdressBookClass)
+
         Dim i As Integer = 0
 
         ' An empty folder ends the import here, before any database work.

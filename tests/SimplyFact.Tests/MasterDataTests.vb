@@ -1,0 +1,465 @@
+Imports System.Configuration
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' The master data, settings, backup, import, mail and admin jobs of SimplyFact through their own
+''' forms, each opened by the main window's menu item handler (the form becomes an MDI child of the
+''' main window), with the SQL Server stand-in behind the connection strings. The forms run in an
+''' application domain of their own, on one thread: Mono's WinForms keeps state of the first thread
+''' that showed a window.
+''' </summary>
+<Collection("registry")>
+Public Class MasterDataTests
+
+    Private Shared ReadOnly UiWork As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private Shared ReadOnly UiThread As Thread = StartUiThread()
+    Private Shared ReadOnly Domain As AppDomain = CreateDomain()
+
+    Private Shared Function StartUiThread() As Thread
+        Dim t As New Thread(Sub()
+                                For Each work As Action In UiWork.GetConsumingEnumerable()
+                                    work()
+                                Next
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function CreateDomain() As AppDomain
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim setup As New AppDomainSetup() With {.ApplicationBase = dir, .ConfigurationFile = Path.Combine(dir, "SimplyFact.exe.config")}
+        Dim d As AppDomain = AppDomain.CreateDomain("SimplyFactMasterData", Nothing, setup)
+        d.SetData("connection", SqlStandIn.Instance.ConnectionString)
+        Return d
+    End Function
+
+    ''' <summary>Runs a job (a Shared Sub of this class) in the program's domain on the UI thread.</summary>
+    Private Shared Sub RunJob(ByVal job As String)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        UiWork.Add(Sub()
+                       Try
+                           Domain.SetData("job", job)
+                           Domain.SetData("failure", Nothing)
+                           Domain.DoCallBack(AddressOf Dispatch)
+                       Catch ex As Exception
+                           failure = ex
+                       Finally
+                           done.Set()
+                       End Try
+                   End Sub)
+        Assert.True(done.Wait(180000), job & " did not end")
+        If failure IsNot Nothing Then Throw New Exception(job & " failed", failure)
+        Dim inner As String = CStr(Domain.GetData("failure"))
+        If inner IsNot Nothing Then Throw New Exception(job & " failed: " & inner)
+    End Sub
+
+    <Fact> Public Sub CustomerIsAddedListedExportedChangedAndDeleted()
+        RunJob(NameOf(CustomersJob))
+    End Sub
+
+    <Fact> Public Sub SupplierIsAddedListedAndDeleted()
+        RunJob(NameOf(SuppliersJob))
+    End Sub
+
+    <Fact> Public Sub ReferenceListsTakeNewEntries()
+        RunJob(NameOf(ReferenceListsJob))
+    End Sub
+
+    <Fact> Public Sub ProductIsAddedListedChangedInBothEditorsAndDeleted()
+        RunJob(NameOf(ProductsJob))
+    End Sub
+
+    <Fact> Public Sub StockIsShownOnADateAndSoldBetweenDatesAndItsLinesEdited()
+        RunJob(NameOf(StockJob))
+    End Sub
+
+    <Fact> Public Sub EmployeeIsAddedListedAndChanged()
+        RunJob(NameOf(EmployeesJob))
+    End Sub
+
+    ' ------------------------------------------------------------------------------------------
+    ' Everything below runs in the program's domain.
+    ' ------------------------------------------------------------------------------------------
+
+    Private Shared s_Program As Assembly
+    Private Shared s_Container As Form
+    Private Shared s_Messages As List(Of String)
+    Private Shared s_Dialogs As Dictionary(Of String, Action(Of Form))
+
+    Private Shared Sub Dispatch()
+        Try
+            s_Messages = New List(Of String)
+            s_Dialogs = New Dictionary(Of String, Action(Of Form))
+            If s_Program Is Nothing Then StartProgram()
+            GetType(MasterDataTests).GetMethod(CStr(AppDomain.CurrentDomain.GetData("job")), BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Catch ex As Exception
+            AppDomain.CurrentDomain.SetData("failure", ex.ToString() & vbNewLine & "messages: " & String.Join(" | ", s_Messages))
+        Finally
+            For Each child As Form In s_Container.MdiChildren
+                child.Close()
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>The program's settings pointed at the stand-in and its main window's handle made,
+    ''' the window the menu items open their forms in.</summary>
+    Private Shared Sub StartProgram()
+        ' the program folder as the installer registers it, with the English language files there
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
+        End Using
+        s_Program = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimplyFact.exe"))
+        Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
+        For Each program As Assembly In {s_Program, GetType(ZensaTo.simplyfactDBDataSet).Assembly}
+            Dim settings As ApplicationSettingsBase = ProgramSettings(program)
+            settings("simplyfactDBConnectionString") = connection
+            If program Is s_Program Then settings("language") = "English"
+        Next
+        AddHandler Application.ThreadException, Sub(sender, e) s_Messages.Add("exception: " & e.Exception.ToString())
+        Dim answer As New System.Windows.Forms.Timer() With {.Interval = 100}
+        AddHandler answer.Tick, AddressOf AnswerDialogs
+        answer.Start()
+        s_Container = New Form() With {.IsMdiContainer = True, .Width = 1280, .Height = 1024}
+        s_Container.Show()
+        ' the main window is not shown (its start asks for the password); its handle is made
+        Dim handle As IntPtr = CType(MainWindow(), Form).Handle
+        Call Invoke(MainWindow(), "loadCurrentCustomers")
+    End Sub
+
+    Private Shared Function ProgramSettings(ByVal program As Assembly) As ApplicationSettingsBase
+        Dim settingsType As Type = program.GetTypes().First(Function(t) t.Name = "MySettings" AndAlso t.Namespace IsNot Nothing AndAlso t.Namespace.EndsWith("My"))
+        Return CType(settingsType.GetProperty("Default", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), ApplicationSettingsBase)
+    End Function
+
+    Private Shared Property Setting(ByVal name As String) As Object
+        Get
+            Return ProgramSettings(s_Program)(name)
+        End Get
+        Set(value As Object)
+            ProgramSettings(s_Program)(name) = value
+        End Set
+    End Property
+
+    ''' <summary>Message boxes are noted and answered Yes/OK; other dialogs by the job's handler.</summary>
+    Private Shared Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not open.Visible Then Continue For
+            Dim name As String = open.GetType().Name
+            If name = "MessageBoxForm" Then
+                Dim field As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                s_Messages.Add(If(field Is Nothing, open.Text, CStr(field.GetValue(open))))
+                Dim buttons As FieldInfo = open.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(open), MessageBoxButtons))
+                open.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+            ElseIf open.Modal AndAlso s_Dialogs.ContainsKey(name) Then
+                Dim handler As Action(Of Form) = s_Dialogs(name)
+                s_Dialogs.Remove(name)
+                ' run outside this tick, so that the message boxes the handler raises are answered
+                Dim dialog As Form = open
+                dialog.BeginInvoke(New MethodInvoker(Sub() handler(dialog)))
+            End If
+        Next
+    End Sub
+
+    Private Shared Function MainWindow() As Object
+        Dim project As Type = s_Program.GetType("SimplyFact.My.MyProject")
+        Dim forms As Object = project.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        Return forms.GetType().GetProperty("Main").GetValue(forms)
+    End Function
+
+    ''' <summary>Runs the main window's handler of a menu item; returns the form it opened as MDI child,
+    ''' moved to a shown window (the main window itself is not shown).</summary>
+    Private Shared Function FromMenu(ByVal menuItem As String, ByVal formName As String) As Form
+        Dim main As Form = CType(MainWindow(), Form)
+        Dim item As Object = Ctl(main, menuItem)
+        main.GetType().GetMethod(menuItem & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(main, {item, EventArgs.Empty})
+        Dim opened As Form = main.MdiChildren.LastOrDefault(Function(f) String.Equals(f.GetType().Name, formName, StringComparison.OrdinalIgnoreCase))
+        If opened Is Nothing Then Throw New InvalidOperationException(menuItem & " opened no " & formName & "; messages: " & String.Join(" | ", s_Messages))
+        opened.MdiParent = s_Container
+        opened.Show()
+        Application.DoEvents()
+        Return opened
+    End Function
+
+    Private Shared Function OpenForm(ByVal formName As String) As Form
+        Dim found As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = formName)
+        If found Is Nothing Then Throw New InvalidOperationException(formName & " is not open; messages: " & String.Join(" | ", s_Messages))
+        Return found
+    End Function
+
+    Private Shared Function Ctl(ByVal frm As Object, ByVal name As String) As Object
+        Dim t As Type = frm.GetType()
+        While t IsNot Nothing
+            Dim p As PropertyInfo = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(frm)
+            Dim f As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(frm)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(frm.GetType().Name, name)
+    End Function
+
+    Private Shared Function Invoke(ByVal target As Object, ByVal method As String, ByVal ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Function
+
+    Private Shared Sub Click(ByVal frm As Object, ByVal button As String)
+        CType(Ctl(frm, button), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub SetText(ByVal frm As Object, ByVal box As String, ByVal text As String)
+        CType(Ctl(frm, box), Control).Text = text
+    End Sub
+
+    Private Shared Function Scalar(ByVal sql As String, ByVal ParamArray values As Object()) As Object
+        Using con As New SqlConnection(CStr(AppDomain.CurrentDomain.GetData("connection")))
+            con.Open()
+            Dim cmd As New SqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub SelectRow(ByVal grid As DataGridView, ByVal column As String, ByVal value As Object)
+        For Each row As DataGridViewRow In grid.Rows
+            If Object.Equals(CStr(row.Cells(column).Value), CStr(value)) Then
+                grid.ClearSelection()
+                grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                row.Selected = True
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Throw New InvalidOperationException("no row " & column & " = " & CStr(value))
+    End Sub
+
+    ''' <summary>The grid exported to an Excel file by the program's cExcelGenerator; the file's text.</summary>
+    Private Shared Function ExcelExport(ByVal grid As DataGridView) As String
+        Dim generator As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cExcelGenerator"))
+        Dim book As Object = Invoke(generator, "generate", grid, False)
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+        book.GetType().GetMethod("Save", {GetType(String)}).Invoke(book, {file})
+        Dim text As String = IO.File.ReadAllText(file)
+        IO.File.Delete(file)
+        Return text
+    End Function
+
+    ' The jobs -------------------------------------------------------------------------------
+
+    Private Shared Sub CustomersJob()
+        ' Customers > New: the card saved, a blank card opens in its place
+        Dim card As Form = FromMenu("new_CustomersToolStripMenuItem1", "f_Customer")
+        SetText(card, "in_CompanyName", "Master Customer One")
+        SetText(card, "in_Code", "MCUST1")
+        SetText(card, "in_Adress_street", "Mainstreet 1")
+        Click(card, "Save_Btn")
+        Dim id As Long = CLng(Scalar("SELECT id FROM Customers WHERE code = @p0", "MCUST1"))
+        Assert.Equal("Master Customer One", CStr(Scalar("SELECT name FROM Customers WHERE id = @p0", id)))
+        Assert.True(card.IsDisposed, "the card stayed open")
+        OpenForm("f_Customer").Close()
+
+        ' Customers > Current: listed, exported to Excel, changed through the card, deleted
+        Dim list As Form = FromMenu("current_CustomersToolStripMenuItem1", "f_CurrentCustomers")
+        Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
+        SelectRow(grid, "id", id)
+        Assert.Contains("Master Customer One", ExcelExport(grid))
+
+        s_Dialogs("f_Customer") = Sub(edit)
+                                      SetText(edit, "in_Adress_street", "Side street 2")
+                                      Click(edit, "Change_Button")
+                                  End Sub
+        Click(list, "Edit_button")
+        Assert.Equal("Side street 2", CStr(Scalar("SELECT adress_street FROM Customers WHERE id = @p0", id)))
+
+        Click(list, "Refresh_button")
+        SelectRow(grid, "id", id)
+        Click(list, "Delete_button")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Customers WHERE id = @p0", id)))
+    End Sub
+
+    Private Shared Sub SuppliersJob()
+        ' Suppliers > New
+        Dim card As Form = FromMenu("NewToolStripMenuItem1", "f_Supplier")
+        SetText(card, "in_CompanyName", "Master Supplier One")
+        SetText(card, "in_Code", "MSUP1")
+        Click(card, "Save_Btn")
+        Dim id As Long = CLng(Scalar("SELECT id FROM Suppliers WHERE code = @p0", "MSUP1"))
+        OpenForm("f_Supplier").Close()
+
+        ' Suppliers > Current: listed and deleted
+        Dim list As Form = FromMenu("CurrentToolStripMenuItem", "f_CurrentSuppliers")
+        Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
+        SelectRow(grid, "id", id)
+        Click(list, "Delete_button")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Suppliers WHERE id = @p0", id)))
+    End Sub
+
+    Private Shared Sub ReferenceListsJob()
+        Dim banks As Form = FromMenu("BanksToolStripMenuItem", "f_Bank")
+        SetText(banks, "in_Name", "Master Bank")
+        SetText(banks, "in_Bic", "MASTBEBB")
+        Click(banks, "Add_Btn")
+        Assert.Equal("MASTBEBB", CStr(Scalar("SELECT bic FROM Banks WHERE name = @p0", "Master Bank")))
+
+        Dim countries As Form = FromMenu("CountriesToolStripMenuItem", "f_Country")
+        SetText(countries, "in_Code", "MQ")
+        SetText(countries, "in_Name", "Master Country")
+        Click(countries, "Add_Btn")
+        Assert.Equal("Master Country", CStr(Scalar("SELECT name FROM Countries WHERE code = @p0", "MQ")))
+
+        Dim sectors As Form = FromMenu("SectorsToolStripMenuItem", "f_Sector")
+        SetText(sectors, "in_Name", "Master Sector")
+        Click(sectors, "Add_Btn")
+        Dim sector As Long = CLng(Scalar("SELECT id FROM Sectors WHERE name = @p0", "Master Sector"))
+        Dim grid As DataGridView = CType(Ctl(sectors, "DataGridView1"), DataGridView)
+        SelectRow(grid, "IdDataGridViewTextBoxColumn", sector)
+        Click(sectors, "Remove_Btn")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Sectors WHERE id = @p0", sector)))
+
+        Dim paymentTypes As Form = FromMenu("PaymentTypesToolStripMenuItem", "f_PaymentType")
+        SetText(paymentTypes, "in_Name", "Master Payment")
+        Click(paymentTypes, "Add_Btn")
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM PaymentTypes WHERE name = @p0", "Master Payment")))
+
+        Dim contactTypes As Form = FromMenu("ContactTypesToolStripMenuItem", "F_ContactType")
+        SetText(contactTypes, "in_Name", "Master Contact")
+        Click(contactTypes, "Add_Btn")
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM ContactTypes WHERE name = @p0", "Master Contact")))
+
+        Dim currencies As Form = FromMenu("CurrenciesToolStripMenuItem", "f_Currency")
+        SetText(currencies, "in_Name", "Master Dollar")
+        SetText(currencies, "in_Symbol", "M$")
+        CType(Ctl(currencies, "nud_currencyvalue"), NumericUpDown).Value = 2
+        Click(currencies, "Add_Btn")
+        Assert.Equal(2.0, CDbl(Scalar("SELECT value FROM Currencies WHERE name = @p0", "Master Dollar")))
+
+        ' File > Bookyears: a year that lies after every other
+        Dim bookyears As Form = FromMenu("NewBookyearToolStripMenuItem", "f_Bookyear")
+        CType(Ctl(bookyears, "StartDate_dtp"), DateTimePicker).Value = New Date(2091, 1, 1)
+        CType(Ctl(bookyears, "EndDate_dtp"), DateTimePicker).Value = New Date(2091, 12, 31)
+        SetText(bookyears, "in_Name", "MY2091")
+        Click(bookyears, "Create_Btn")
+        Assert.Equal(New Date(2091, 1, 1), CDate(Scalar("SELECT startdate FROM Bookyears WHERE name = @p0", "MY2091")))
+    End Sub
+
+    Private Shared Sub ProductsJob()
+        ' Products > New: the plain editor (IceCat off)
+        Setting("IC_useIcecat") = False
+        Dim card As Form = FromMenu("new_ProductsToolStripMenuItem", "f_Product")
+        SetText(card, "in_Code", "MPROD1")
+        SetText(card, "in_CompanyName", "Master Product")
+        CType(Ctl(card, "nud_in_PricePerPiece"), NumericUpDown).Value = 10
+        CType(Ctl(card, "nud_out_PricePerPiece"), NumericUpDown).Value = 20
+        Click(card, "SaveAndClose_btn")
+        Dim id As Long = CLng(Scalar("SELECT id FROM Products WHERE code = @p0", "MPROD1"))
+        Assert.Equal(20.0, CDbl(Scalar("SELECT netoutprice FROM Products WHERE id = @p0", id)))
+        Assert.Equal(id, CLng(Ctl(card, "savedId")))
+
+        ' Products > Current: edited with the plain editor, then with the IceCat editor
+        Dim list As Form = FromMenu("current_ProductsToolStripMenuItem", "f_AllProducts")
+        Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
+        SelectRow(grid, "id", id)
+        Assert.Contains("Master Product", ExcelExport(grid))
+        s_Dialogs("f_Product") = Sub(edit)
+                                     SetText(edit, "in_Description", "Changed plainly")
+                                     Click(edit, "Change_Button")
+                                 End Sub
+        Click(list, "Edit_button")
+        Assert.Equal("Changed plainly", CStr(Scalar("SELECT description FROM Products WHERE id = @p0", id)))
+
+        Setting("IC_useIcecat") = True
+        SelectRow(grid, "id", id)
+        s_Dialogs("f_ExtendedProduct") = Sub(edit)
+                                             SetText(edit, "in_Manufacturer", "Master Works")
+                                             Click(edit, "Change_Button")
+                                         End Sub
+        Click(list, "Edit_button")
+        Setting("IC_useIcecat") = False
+        Assert.Equal("Master Works", CStr(Scalar("SELECT manufacturer FROM Products WHERE id = @p0", id)))
+        Assert.Equal("Changed plainly", CStr(Scalar("SELECT description FROM Products WHERE id = @p0", id)))
+
+        SelectRow(grid, "id", id)
+        Click(list, "Delete_button")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Products WHERE id = @p0", id)))
+
+        ' Admin > Extended product: a new product with its IceCat fields
+        Dim extended As Form = FromMenu("ExtendedProductToolStripMenuItem", "f_ExtendedProduct")
+        SetText(extended, "in_Code", "MPROD2")
+        SetText(extended, "in_CompanyName", "Master Extended")
+        SetText(extended, "in_Sku", "MX-2")
+        SetText(extended, "in_Category", "Tools")
+        Click(extended, "SaveAndClose_btn")
+        Assert.Equal("Tools", CStr(Scalar("SELECT category FROM Products WHERE code = @p0", "MPROD2")))
+    End Sub
+
+    Private Shared Sub StockJob()
+        ' five in stock, two of them sold yesterday
+        Scalar("INSERT INTO Products (code, eancode, name, description, netinprice, intaxrate, netoutprice, outtaxrate, war_years, war_months, war_days, nostockcount) VALUES ('MSTOCK', '', 'Master Stock', '', 10, 21, 25, 21, 0, 0, 0, 0)")
+        Dim product As Long = CLng(Scalar("SELECT id FROM Products WHERE code = 'MSTOCK'"))
+        Scalar("INSERT INTO Suppliers (enabled, code, name, dutable, suppliersince) VALUES (1, 'MSTOCKS', 'Stock Supplier', 0, @p0)", Today)
+        Dim supplier As Long = CLng(Scalar("SELECT id FROM Suppliers WHERE code = 'MSTOCKS'"))
+        Scalar("INSERT INTO In_Invoice (inv_nr, supplier, inv_date, payed, paydate, paytype, exp_date) VALUES (1, @p0, @p1, 0, @p1, 1, @p1)", supplier, Today.AddDays(-5))
+        Dim inInvoice As Long = CLng(Scalar("SELECT MAX(id) FROM In_Invoice WHERE supplier = @p0", supplier))
+        Scalar("INSERT INTO In_Products (prod_id, inv_id, serial, in_tax, remark, manual, quantity, net_in_price) VALUES (@p0, @p1, '', 21, '', 0, 5, 10)", product, inInvoice)
+        Dim stock As Long = CLng(Scalar("SELECT MAX(id) FROM In_Products WHERE inv_id = @p0", inInvoice))
+        Scalar("INSERT INTO Customers (enabled, code, name, dutable, customersince, paymentmethod, paymentterm) VALUES (1, 'MSTOCKC', 'Stock Customer', 0, @p0, 1, 30)", Today)
+        Dim customer As Long = CLng(Scalar("SELECT id FROM Customers WHERE code = 'MSTOCKC'"))
+        Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (870001, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today.AddDays(-1))
+        Dim outInvoice As Long = CLng(Scalar("SELECT MAX(id) FROM Out_Invoice WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Out_Products (inv_id, in_prod_id, quantity, out_price, out_tax, remark, discount_amount, discount_percent) VALUES (@p0, @p1, 2, 25, 21, '', 0, 0)", outInvoice, stock)
+
+        ' Products > Stock > on a date: three left, worth 30
+        Dim onDate As Form = FromMenu("StockOnDateToolStripMenuItem", "f_StockHistory")
+        CType(Ctl(onDate, "DateTimePicker1"), DateTimePicker).Value = Today.AddDays(1)
+        Click(onDate, "Button1")
+        Dim row As DataRow = CType(Ctl(onDate, "myDataTable"), DataTable).Select("netinprice = 10 AND StockQuantity = 3").Single()
+        Assert.Equal(30.0, CDbl(row("StockSubTotal")))
+
+        ' Products > Stock > sold between: two sold
+        Dim sold As Form = FromMenu("StockQuantityToolStripMenuItem", "f_StockQuantity")
+        CType(Ctl(sold, "DateTimePicker1"), DateTimePicker).Value = Today.AddDays(-3)
+        CType(Ctl(sold, "DateTimePicker2"), DateTimePicker).Value = Today.AddDays(1)
+        Click(sold, "Button1")
+        Dim soldRow As DataRow = CType(Ctl(sold, "myDataTable"), DataTable).Select("code = 'MSTOCK'").Single()
+        Assert.Equal(2.0, CDbl(soldRow("SoldQuantity")))
+
+        ' Admin > DataView in/out products: a line's remark changed in the grid and saved
+        Dim dataView As Form = FromMenu("DataViewInOutProductsToolStripMenuItem", "f_DataView")
+        Dim inProducts As DataTable = CType(Ctl(Ctl(dataView, "SimplyfactDBDataSet"), "In_Products"), DataTable)
+        inProducts.Select("id = " & stock).Single()("remark") = "counted"
+        Click(dataView, "Save_In_Btn")
+        Assert.Equal("counted", CStr(Scalar("SELECT remark FROM In_Products WHERE id = @p0", stock)))
+    End Sub
+
+    Private Shared Sub EmployeesJob()
+        ' Control > Employees > Add
+        Dim card As Form = FromMenu("AddEmployeeMenuItem", "f_Employee")
+        SetText(card, "in_Firstname", "Mira")
+        SetText(card, "in_Lastname", "Master")
+        SetText(card, "in_EmployeeNr", "E-77")
+        Click(card, "Save_Btn")
+        Dim id As Long = CLng(Scalar("SELECT id FROM Employees WHERE employeenr = @p0", "E-77"))
+
+        ' Control > Employees > Control: listed and changed
+        Dim list As Form = FromMenu("ControlEmployeesMenuItem", "f_CurrentEmployees")
+        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", id)
+        s_Dialogs("f_Employee") = Sub(edit)
+                                      SetText(edit, "in_Lastname", "Mastered")
+                                      Click(edit, "Change_Button")
+                                  End Sub
+        Click(list, "Edit_button")
+        Assert.Equal("Mastered", CStr(Scalar("SELECT lastname FROM Employees WHERE id = @p0", id)))
+    End Sub
+
+End Class
