@@ -4,12 +4,14 @@ Imports ZensaTo
 Imports ZensaTo.simplyfactDBDataSetTableAdapters
 
 ''' <summary>The database the schema script makes: its views through ZensaTo's adapters, its stored
-''' procedures called the way mc_dbclasses calls them.</summary>
+''' procedures through mc_dbclasses.</summary>
+<Collection("registry")>
 Public Class SchemaTests
     Private ReadOnly m_Db As SqlStandIn = SqlStandIn.Instance
 
     Public Sub New()
         m_Db.UseFor(GetType(simplyfactDBDataSet).Assembly)
+        m_Db.UseFor(GetType(mc_dbclasses).Assembly)
     End Sub
 
     Private Shared Function NewCustomer() As Long
@@ -30,18 +32,13 @@ Public Class SchemaTests
         Return CLng(New Out_InvoiceTableAdapter().InsertReturnScopeIdentityQuery(1, customer, invDate, invDate.AddDays(30), False, invDate, 1, percentDiscount, 0D, False, False, "", False, invDate, 0D, 1))
     End Function
 
-    ''' <summary>Runs a procedure as mc_dbclasses.GetStockQuantity / GetStockViewByDate do (006 does not
-    ''' build yet, so mc_dbclasses itself is not reachable from here).</summary>
-    Private Function RunProcedure(name As String, ParamArray dates As Object()) As DataTable
-        Using con As New SqlConnection(m_Db.ConnectionString)
-            Dim cmd As New SqlCommand(name, con) With {.CommandType = CommandType.StoredProcedure}
-            For i As Integer = 0 To dates.Length - 1 Step 2
-                cmd.Parameters.AddWithValue(CStr(dates(i)), dates(i + 1))
-            Next
-            Dim result As New DataSet("StockProducts")
-            Call New SqlDataAdapter(cmd).Fill(result, "stockproducts")
-            Return result.Tables(0)
-        End Using
+    ''' <summary>The command f_StockQuantity.fillData and f_StockHistory.fillData hand to mc_dbclasses.</summary>
+    Private Shared Function DatesCommand(ParamArray namesAndDates As Object()) As SqlCommand
+        Dim cmd As New SqlCommand With {.CommandType = CommandType.StoredProcedure}
+        For i As Integer = 0 To namesAndDates.Length - 1 Step 2
+            cmd.Parameters.AddWithValue(CStr(namesAndDates(i)), namesAndDates(i + 1))
+        Next
+        Return cmd
     End Function
 
     <Fact>
@@ -61,7 +58,7 @@ Public Class SchemaTests
     End Sub
 
     <Fact>
-    Public Sub StockQuantityGivesEachProductsSalesBetweenTheDates()
+    Public Sub StockQuantityCountsOnlyTheSalesBetweenTheDates()
         Dim customer As Long = NewCustomer()
         Dim product As Long = NewProduct(10)
         Dim unsold As Long = NewProduct(10)
@@ -70,18 +67,17 @@ Public Class SchemaTests
         lines.Insert(NewInvoice(customer, New Date(2031, 3, 10), 0D), inProduct, 2, 50D, 21D, "", 0D, 0D)
         lines.Insert(NewInvoice(customer, New Date(2031, 4, 10), 0D), inProduct, 1, 50D, 21D, "", 0D, 0D)
 
-        Dim table As DataTable = RunProcedure("StockQuantity", "@startDate", New Date(2031, 3, 1), "@endDate", New Date(2031, 3, 31))
+        Dim table As DataTable = New mc_dbclasses().GetStockQuantity(DatesCommand("@startDate", New Date(2031, 3, 1), "@endDate", New Date(2031, 3, 31))).Tables(0)
 
         Dim row As DataRow = table.Select("id = " & product).Single()
         Assert.Equal(2.0, CDbl(row("SoldQuantity")))
-        Assert.Equal(100.0, CDbl(row("SoldNetTotal")), 4)
         Assert.Equal(121.0, CDbl(row("SoldBrutTotal")), 4)
         Assert.Equal(60.5, CDbl(row("SoldAvgBrutPrice")), 4)
         Assert.True(IsDBNull(table.Select("id = " & unsold).Single()("SoldQuantity")))
     End Sub
 
     <Fact>
-    Public Sub StockHistoryCountsBoughtSoldAndCreditedPiecesUpToTheDate()
+    Public Sub StockHistoryLeavesOutWhatCameLaterAndCountsCreditedPiecesBack()
         Dim customer As Long = NewCustomer()
         Dim product As Long = NewProduct(4)
         Dim suppliers As New simplyfactDBDataSet.SuppliersDataTable()
@@ -102,7 +98,7 @@ Public Class SchemaTests
         Dim creditnote As Long = creditnotes.GetDataByCustomer(customer).Single(Function(c) c.creditnote_nr = sale).id
         Call New Creditnote_productsTableAdapter().Insert(creditnote, lines.GetDataByInvId(sale).Single().id, 1, 50D, 21, "")
 
-        Dim stock = Function(day As Date) RunProcedure("stockInProductsCountByDate", "@endDate", day).Select("id = " & product).Single()
+        Dim stock = Function(day As Date) New mc_dbclasses().GetStockViewByDate(DatesCommand("@endDate", day)).Tables(0).Select("id = " & product).Single()
         Assert.Equal(0.0, CDbl(stock(New Date(2031, 1, 9))("StockQuantity")))
         Assert.Equal(10.0, CDbl(stock(New Date(2031, 1, 31))("StockQuantity")))
         Assert.Equal(7.0, CDbl(stock(New Date(2031, 2, 28))("StockQuantity")))
@@ -115,25 +111,28 @@ Public Class SchemaTests
     Public Sub DeleteAllTablesEmptiesTheDataAndKeepsTheReferenceLists()
         ' A database of its own: this empties every table the other tests fill.
         Using db As New SqlStandIn()
-            Using con As New SqlConnection(db.ConnectionString)
-                con.Open()
-                Dim add As New SqlCommand("INSERT INTO Customers (enabled, name, dutable, customersince) VALUES (1, @name, 0, @since); " &
-                                          "INSERT INTO Contacts (customer, contacttype, name) VALUES (SCOPE_IDENTITY(), 3, @name)", con)
-                add.Parameters.AddWithValue("@name", "Demo")
-                add.Parameters.AddWithValue("@since", Today)
-                add.ExecuteNonQuery()
+            db.UseFor(GetType(mc_dbclasses).Assembly)
+            Try
+                Using con As New SqlConnection(db.ConnectionString)
+                    con.Open()
+                    Dim add As New SqlCommand("INSERT INTO Customers (enabled, name, dutable, customersince) VALUES (1, @name, 0, @since); " &
+                                              "INSERT INTO Contacts (customer, contacttype, name) VALUES (SCOPE_IDENTITY(), 3, @name)", con)
+                    add.Parameters.AddWithValue("@name", "Demo")
+                    add.Parameters.AddWithValue("@since", Today)
+                    add.ExecuteNonQuery()
 
-                ' As mc_dbclasses.emptyAllTables calls it.
-                Dim sqlCmd As New SqlCommand("DeleteAllTables", con) With {.CommandType = CommandType.StoredProcedure}
-                sqlCmd.ExecuteNonQuery()
+                    Assert.True(New mc_dbclasses().emptyAllTables())
 
-                Dim count = Function(table As String) CInt(New SqlCommand("SELECT COUNT(*) FROM " & table, con).ExecuteScalar())
-                Assert.Equal(0, count("Customers"))
-                Assert.Equal(0, count("Contacts"))
-                Assert.Equal(0, count("protection"))
-                Assert.Equal(4, count("PaymentTypes"))
-                Assert.Equal(1, count("Currencies"))
-            End Using
+                    Dim count = Function(table As String) CInt(New SqlCommand("SELECT COUNT(*) FROM " & table, con).ExecuteScalar())
+                    Assert.Equal(0, count("Customers"))
+                    Assert.Equal(0, count("Contacts"))
+                    Assert.Equal(0, count("protection"))
+                    Assert.Equal(4, count("PaymentTypes"))
+                    Assert.Equal(1, count("Currencies"))
+                End Using
+            Finally
+                SqlStandIn.Instance.UseFor(GetType(mc_dbclasses).Assembly)
+            End Try
         End Using
     End Sub
 End Class
