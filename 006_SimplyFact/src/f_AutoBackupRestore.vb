@@ -33,7 +33,7 @@ Public Class f_AutoBackupRestore
         ' joined by plain string concatenation.
         SettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation & "UserConfig\"
         ' The automatic backup copies the application data and log folders into CompleteBackup.
-        XmlSettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup"
+        XmlSettingsLocation_textbox.Text = My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup\"
 
         ' Setting the text above already fires BULocationTextBox_TextChanged, which fills the list
         ' when the folder exists; fillFolderList clears the list first, so filling twice adds no

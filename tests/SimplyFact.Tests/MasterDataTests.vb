@@ -85,6 +85,18 @@ Public Class MasterDataTests
         RunJob(NameOf(EmployeesJob))
     End Sub
 
+    <Fact> Public Sub SettingsAreSavedWithTheLanguageInTheRegistry()
+        RunJob(NameOf(SettingsJob))
+    End Sub
+
+    <Fact> Public Sub UpdateServerLastCheckDateAndLogoAreSet()
+        RunJob(NameOf(SmallSettingsJob))
+    End Sub
+
+    <Fact> Public Sub AutomaticBackupIsSetMadeAndRestored()
+        RunJob(NameOf(BackupJob))
+    End Sub
+
     ' ------------------------------------------------------------------------------------------
     ' Everything below runs in the program's domain.
     ' ------------------------------------------------------------------------------------------
@@ -93,12 +105,20 @@ Public Class MasterDataTests
     Private Shared s_Container As Form
     Private Shared s_Messages As List(Of String)
     Private Shared s_Dialogs As Dictionary(Of String, Action(Of Form))
+    ''' <summary>Message box texts (parts of) answered No instead of Yes.</summary>
+    Private Shared s_AnswerNo As List(Of String)
+    ''' <summary>The files the next file dialogs choose.</summary>
+    Private Shared s_Files As Queue(Of String)
 
     Private Shared Sub Dispatch()
         Try
             s_Messages = New List(Of String)
             s_Dialogs = New Dictionary(Of String, Action(Of Form))
+            s_AnswerNo = New List(Of String)
+            s_Files = New Queue(Of String)
             If s_Program Is Nothing Then StartProgram()
+            ' (again: the settings dialog reloads the settings from the configuration)
+            PointAtStandIn()
             GetType(MasterDataTests).GetMethod(CStr(AppDomain.CurrentDomain.GetData("job")), BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
         Catch ex As Exception
             AppDomain.CurrentDomain.SetData("failure", ex.ToString() & vbNewLine & "messages: " & String.Join(" | ", s_Messages))
@@ -117,12 +137,7 @@ Public Class MasterDataTests
             key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
         End Using
         s_Program = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimplyFact.exe"))
-        Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
-        For Each program As Assembly In {s_Program, GetType(ZensaTo.simplyfactDBDataSet).Assembly}
-            Dim settings As ApplicationSettingsBase = ProgramSettings(program)
-            settings("simplyfactDBConnectionString") = connection
-            If program Is s_Program Then settings("language") = "English"
-        Next
+        PointAtStandIn()
         AddHandler Application.ThreadException, Sub(sender, e) s_Messages.Add("exception: " & e.Exception.ToString())
         Dim answer As New System.Windows.Forms.Timer() With {.Interval = 100}
         AddHandler answer.Tick, AddressOf AnswerDialogs
@@ -132,6 +147,16 @@ Public Class MasterDataTests
         ' the main window is not shown (its start asks for the password); its handle is made
         Dim handle As IntPtr = CType(MainWindow(), Form).Handle
         Call Invoke(MainWindow(), "loadCurrentCustomers")
+    End Sub
+
+    ''' <summary>The program's connection strings at the stand-in, its language English.</summary>
+    Private Shared Sub PointAtStandIn()
+        Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
+        For Each program As Assembly In {s_Program, GetType(ZensaTo.simplyfactDBDataSet).Assembly}
+            Dim settings As ApplicationSettingsBase = ProgramSettings(program)
+            settings("simplyfactDBConnectionString") = connection
+            If program Is s_Program Then settings("language") = "English"
+        Next
     End Sub
 
     Private Shared Function ProgramSettings(ByVal program As Assembly) As ApplicationSettingsBase
@@ -158,7 +183,18 @@ Public Class MasterDataTests
                 s_Messages.Add(If(field Is Nothing, open.Text, CStr(field.GetValue(open))))
                 Dim buttons As FieldInfo = open.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(open), MessageBoxButtons))
-                open.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                Dim text As String = s_Messages(s_Messages.Count - 1)
+                If kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel Then
+                    open.DialogResult = If(s_AnswerNo.Any(Function(no) text.Contains(no)), DialogResult.No, DialogResult.Yes)
+                Else
+                    open.DialogResult = DialogResult.OK
+                End If
+            ElseIf name = "DialogForm" AndAlso s_Files.Count > 0 Then
+                ' a file dialog: the file typed in its name box and opened
+                Dim fileDialog As Object = open.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)
+                Dim fileBox As ComboBox = CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(fileDialog), ComboBox)
+                fileBox.Text = s_Files.Dequeue()
+                GetType(FileDialog).GetMethod("OnClickOpenSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(fileDialog, {Nothing, EventArgs.Empty})
             ElseIf open.Modal AndAlso s_Dialogs.ContainsKey(name) Then
                 Dim handler As Action(Of Form) = s_Dialogs(name)
                 s_Dialogs.Remove(name)
@@ -188,6 +224,16 @@ Public Class MasterDataTests
         Application.DoEvents()
         Return opened
     End Function
+
+    ''' <summary>Runs the main window's handler of a menu item that shows a dialog; the handler
+    ''' works the dialog.</summary>
+    Private Shared Sub MenuDialog(ByVal menuItem As String, ByVal formName As String, ByVal handler As Action(Of Form))
+        s_Dialogs(formName) = handler
+        Dim main As Form = CType(MainWindow(), Form)
+        main.GetType().GetMethod(menuItem & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(main, {Ctl(main, menuItem), EventArgs.Empty})
+        Application.DoEvents()
+        Assert.False(s_Dialogs.ContainsKey(formName), menuItem & " showed no " & formName)
+    End Sub
 
     Private Shared Function OpenForm(ByVal formName As String) As Form
         Dim found As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = formName)
@@ -460,6 +506,129 @@ Public Class MasterDataTests
                                   End Sub
         Click(list, "Edit_button")
         Assert.Equal("Mastered", CStr(Scalar("SELECT lastname FROM Employees WHERE id = @p0", id)))
+    End Sub
+
+    Private Shared Sub SettingsJob()
+        ' Tools > Settings: the company's data, and another language (restart: no)
+        Dim settings As Form = FromMenu("SettingsToolStripMenuItem", "f_Settings")
+        SetText(settings, "in_CompanyName", "Master Company")
+        SetText(settings, "in_VAT", "BE0123456789")
+        SetText(settings, "in_LocationId", "LOC-123456")
+        SetText(settings, "in_street", "Company street 5")
+        SetText(settings, "in_Zipcode", "9000")
+        SetText(settings, "in_City", "Gent")
+        CType(Ctl(settings, "combolist_Country"), ComboBox).SelectedValue = "BE"
+        SetText(settings, "tb_icecatlanguage", "NL")
+        CType(Ctl(settings, "in_default_Language"), ComboBox).SelectedValue = "Nederlands"
+        s_AnswerNo.Add("restart")
+        Try
+            Click(settings, "Save_Btn")
+            Assert.Equal("Master Company", CStr(Setting("myCompanyName")))
+            Assert.Equal("Nederlands", CStr(Setting("language")))
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+                Assert.Equal("Nederlands", CStr(key.GetValue("Language")))
+            End Using
+            Assert.Contains(s_Messages, Function(m) m.Contains("restart"))
+        Finally
+            Setting("language") = "English"
+            ProgramSettings(s_Program).Save()
+        End Try
+    End Sub
+
+    Private Shared Sub SmallSettingsJob()
+        ' File > Update > Change update server: the URL the update check and the updater read
+        Dim registry As String = "Software\Bumper.be\SimplyFact"
+        Dim original As Object = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registry).GetValue("DownloadUrl")
+        Try
+            MenuDialog("ChangeUpdateServerToolStripMenuItem", "p_ChangeUpdateServer", Sub(dialog)
+                                                                                          SetText(dialog, "NewServer_tb", "http://127.0.0.1:18099")
+                                                                                          Click(dialog, "OK_Button")
+                                                                                      End Sub)
+            Assert.Equal("http://127.0.0.1:18099/", CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registry).GetValue("DownloadUrl")))
+        Finally
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(registry)
+                If original Is Nothing Then key.DeleteValue("DownloadUrl", False) Else key.SetValue("DownloadUrl", original)
+            End Using
+        End Try
+
+        ' Control > Subscriptions > Last check date
+        MenuDialog("LastCheckDateToolStripMenuItem", "p_LastCheckDate", Sub(dialog)
+                                                                              CType(Ctl(dialog, "LastCheckDate_dtp"), DateTimePicker).Value = New Date(2020, 3, 4)
+                                                                              Click(dialog, "OK_Button")
+                                                                          End Sub)
+        Assert.Equal(New Date(2020, 3, 4), CDate(Setting("lastSubscriptionCheck")))
+
+        ' Tools > Set logo: the chosen picture becomes logo_new.bmp in the program folder (restart:
+        ' no), which the next start puts in the place of logo.bmp
+        Dim programFolder As String = Path.Combine(Path.GetTempPath(), "sf_logo_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(programFolder)
+        File.WriteAllText(Path.Combine(programFolder, "logo.bmp"), "old logo")
+        Dim picture As String = Path.Combine(programFolder, "mine.png")
+        File.WriteAllText(picture, "new logo")
+        Dim main As Object = MainWindow()
+        Dim folderField As FieldInfo = main.GetType().GetField("m_currentDirectory", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim startFolder As Object = folderField.GetValue(main)
+        ' f_Logo moves the current directory to the program folder
+        Dim currentDirectory As String = Environment.CurrentDirectory
+        folderField.SetValue(main, programFolder & Path.DirectorySeparatorChar)
+        Try
+            Dim logo As Form = FromMenu("SetLogoToolStripMenuItem", "f_Logo")
+            s_Files.Enqueue(picture)
+            s_AnswerNo.Add("restart")
+            Click(logo, "SelectLogo_Button")
+            Assert.Equal("new logo", File.ReadAllText(Path.Combine(programFolder, "logo_new.bmp")))
+            Invoke(main, "checkNewLogo")
+            Assert.Equal("new logo", File.ReadAllText(Path.Combine(programFolder, "logo.bmp")))
+            Assert.False(File.Exists(Path.Combine(programFolder, "logo_new.bmp")))
+        Finally
+            folderField.SetValue(main, startFolder)
+            Environment.CurrentDirectory = currentDirectory
+            Directory.Delete(programFolder, True)
+        End Try
+    End Sub
+
+    Private Shared Sub BackupJob()
+        Dim root As String = Path.Combine(Path.GetTempPath(), "sf_backup_" & Guid.NewGuid().ToString("N"))
+        Dim invoiceLog As String = Path.Combine(root, "invoicelog")
+        Directory.CreateDirectory(invoiceLog)
+        ' the folders the folder dialogs pick
+        Directory.CreateDirectory(Path.Combine(root, "db"))
+        Directory.CreateDirectory(Path.Combine(root, "files"))
+        File.WriteAllText(Path.Combine(invoiceLog, "invoice_1.txt"), "logged invoice")
+        ' the document log folders as the settings name them
+        For Each logSetting As String In {"myInvoiceLogLocation", "myOrderLogLocation", "myOffertLogLocation", "myDelNotesLogLocation", "myCreditNotesLogLocation", "myWorkfichesLogLocation", "myEmailLogLocation"}
+            Dim logFolder As String = If(logSetting = "myInvoiceLogLocation", invoiceLog, Path.Combine(root, logSetting))
+            Directory.CreateDirectory(logFolder)
+            Setting(logSetting) = logFolder
+        Next
+        Try
+            ' File > Backup > Auto backup settings
+            Dim backupSettings As Form = FromMenu("AutoBackupSettingsToolStripMenuItem", "f_AutoBackupSettings")
+            SetText(backupSettings, "BULocationTextBox", Path.Combine(root, "db") & Path.DirectorySeparatorChar)
+            SetText(backupSettings, "BU_xml_LocationTextBox", Path.Combine(root, "files") & Path.DirectorySeparatorChar)
+            CType(Ctl(backupSettings, "AutoSaveMinutes_cb"), CheckBox).Checked = False
+            Click(backupSettings, "Save_btn")
+            Assert.Equal(Path.Combine(root, "db") & Path.DirectorySeparatorChar, CStr(Setting("AutoSaveBackupLocation")))
+
+            ' the backup the timer, the start and the exit make
+            Dim application As Object = s_Program.GetType("SimplyFact.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+            Invoke(application, "doBackup")
+            Dim bak As String = Directory.GetFiles(Path.Combine(root, "db"), "autobackup_*.bak").Single()
+            Assert.Equal("logged invoice", File.ReadAllText(Path.Combine(root, "files", "CompleteBackup", "Invoices_log", "invoice_1.txt")))
+            Assert.True(Directory.Exists(Path.Combine(root, "files", "CompleteBackup", "languages", "English")), "the language files were not copied")
+
+            ' File > Backup > Recover auto backup: the database and the log folders as they were
+            Scalar("INSERT INTO Sectors (name) VALUES ('After the backup')")
+            File.Delete(Path.Combine(invoiceLog, "invoice_1.txt"))
+            Dim restore As Form = FromMenu("RecoverAutoBackupToolStripMenuItem", "f_AutoBackupRestore")
+            CType(Ctl(restore, "ListBox1"), ListBox).SelectedItem = bak
+            CType(Ctl(restore, "RestoreXmls_cb"), CheckBox).Checked = True
+            Click(restore, "Restore_btn")
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Sectors WHERE name = 'After the backup'")))
+            Assert.Equal("logged invoice", File.ReadAllText(Path.Combine(invoiceLog, "invoice_1.txt")))
+        Finally
+            Directory.Delete(root, True)
+        End Try
     End Sub
 
 End Class
