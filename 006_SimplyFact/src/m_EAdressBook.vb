@@ -47,6 +47,9 @@ Public Class m_EAdressBook
         ' ClearBeforeFill is set, so this replaces the rows loaded in the constructor rather than
         ' adding to them.
         Me.AdressbookTableAdapter.Fill(Me.SimplyfactDBDataSet.Adressbook)
+        ' Bound anew after the fill: under Mono the grid showed none of the address book's rows.
+        DataGridView1.DataSource = Nothing
+        DataGridView1.DataSource = AdressbookBindingSource
 
     End Sub
 

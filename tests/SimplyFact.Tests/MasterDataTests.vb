@@ -97,6 +97,10 @@ Public Class MasterDataTests
         RunJob(NameOf(BackupJob))
     End Sub
 
+    <Fact> Public Sub PostalCodesCustomersAndAddressBooksAreImported()
+        RunJob(NameOf(ImportsJob))
+    End Sub
+
     ' ------------------------------------------------------------------------------------------
     ' Everything below runs in the program's domain.
     ' ------------------------------------------------------------------------------------------
@@ -628,6 +632,64 @@ Public Class MasterDataTests
             Assert.Equal("logged invoice", File.ReadAllText(Path.Combine(invoiceLog, "invoice_1.txt")))
         Finally
             Directory.Delete(root, True)
+        End Try
+    End Sub
+
+    Private Shared Sub ImportsJob()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "sf_import_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            ' File > Import geodata: a postal code dump of geonames.org, one tab-separated place a line
+            Dim geoFile As String = Path.Combine(folder, "MQ.txt")
+            File.WriteAllText(geoFile, "MQ" & vbTab & "97200" & vbTab & "Fort-de-France" & vbTab & "Martinique" & vbTab & "972" & vbTab & vbTab & vbTab & vbTab & vbTab & "14.6" & vbTab & "-61.07" & vbTab & "1" & vbLf)
+            Dim geo As Form = FromMenu("ImportGeoToolStripMenuItem", "f_ImportGeoData")
+            s_Files.Enqueue(geoFile)
+            Click(geo, "Select_btn")
+            Click(geo, "Import_Button")
+            Assert.Equal("Fort-de-France", CStr(Scalar("SELECT place_name FROM Geodata WHERE country_code = 'MQ' AND postal_code = '97200'")))
+
+            ' Admin > Import > Customers from Excel: the sheet's rows as the preview shows them, saved
+            Dim excel As Form = FromMenu("CustomersFromExcelToolStripMenuItem", "f_ImportCustomersXls")
+            Dim sheet As New DataTable("sheet1")
+            For Each column As String In {"STREET", "NR", "ZIP", "CITY", "NAME", "REMARK"}
+                sheet.Columns.Add(column)
+            Next
+            sheet.Rows.Add("Excel street", "12", "8000", "Brugge", "Excel Customer", "from the sheet")
+            CType(Ctl(excel, "DataGridView1"), DataGridView).DataSource = sheet
+            CType(Ctl(excel, "SaveCust_btn"), Button).Enabled = True
+            Click(excel, "SaveCust_btn")
+            Assert.Equal("Excel street 12", CStr(Scalar("SELECT adress_street FROM Customers WHERE name = 'Excel Customer'")))
+            Assert.Equal("from the sheet", CStr(Scalar("SELECT remarks FROM Customers WHERE name = 'Excel Customer'")))
+
+            ' MailCenter > Adressbook > Import: the e-mail contacts of the customers, then Outlook's
+            Dim customer As Long = CLng(Scalar("SELECT id FROM Customers WHERE name = 'Excel Customer'"))
+            Dim emailType As Long = CLng(Scalar("SELECT id FROM ContactTypes WHERE name = 'Email'"))
+            Scalar("INSERT INTO Contacts (name, customer, contacttype) VALUES ('excel@customer.example', @p0, @p1)", customer, emailType)
+            Dim import As Form = FromMenu("ImportAdressBookMenuItem", "m_AdressBook_Import")
+            CType(Ctl(import, "ProgOrigin_combo"), ComboBox).SelectedItem = "SimplyFact"
+            Dim types As ComboBox = CType(Ctl(import, "emailContact_cb"), ComboBox)
+            types.SelectedIndex = types.Items.Cast(Of DataRowView).ToList().FindIndex(Function(row) CLng(row("id")) = emailType)
+            Click(import, "Import_btn")
+            Assert.Equal("Excel Customer", CStr(Scalar("SELECT name FROM Adressbook WHERE email = 'excel@customer.example'")))
+
+            Dim contacts As String = Path.Combine(folder, "contacts.txt")
+            File.WriteAllText(contacts, "Olga Outlook" & vbTab & "olga@outlook.example" & vbLf)
+            Environment.SetEnvironmentVariable("OUTLOOK_CONTACTS_FILE", contacts)
+            Try
+                CType(Ctl(import, "ProgOrigin_combo"), ComboBox).SelectedItem = "Outlook 2007"
+                CType(Ctl(import, "RemoveDuplicates_cb"), CheckBox).Checked = True
+                Click(import, "Import_btn")
+            Finally
+                Environment.SetEnvironmentVariable("OUTLOOK_CONTACTS_FILE", Nothing)
+            End Try
+            Assert.Equal("Olga Outlook", CStr(Scalar("SELECT name FROM Adressbook WHERE email = 'olga@outlook.example'")))
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Adressbook WHERE email = 'excel@customer.example'")))
+
+            ' MailCenter > Adressbook > View: listed and exported to Excel
+            Dim book As Form = FromMenu("ViewAdressBookMenuItem", "m_EAdressBook")
+            Assert.Contains("olga@outlook.example", ExcelExport(CType(Ctl(book, "DataGridView1"), DataGridView)))
+        Finally
+            Directory.Delete(folder, True)
         End Try
     End Sub
 
