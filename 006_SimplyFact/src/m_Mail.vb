@@ -905,9 +905,10 @@ DoneValidating:
         Dim templatepathText As String = ""
         Dim templatepathSignatures As String = ""
 
-        templatepath = Application.StartupPath & "\languages\" & My.Settings.language & "\mailtemplates\html\"
-        templatepathText = Application.StartupPath & "\languages\" & My.Settings.language & "\mailtemplates\plain\"
-        templatepathSignatures = Application.StartupPath & "\languages\" & My.Settings.language & "\mailtemplates\signatures\"
+        ' The templates of the install folder, where the settings dialog lists and chooses them.
+        templatepath = RegisterClass.getInstallPath() & "languages\" & My.Settings.language & "\mailtemplates\html\"
+        templatepathText = RegisterClass.getInstallPath() & "languages\" & My.Settings.language & "\mailtemplates\plain\"
+        templatepathSignatures = RegisterClass.getInstallPath() & "languages\" & My.Settings.language & "\mailtemplates\signatures\"
 
         mMyListOfMailTemplates = New List(Of cFolderFile)
         mMyListOfSignatureTemplates = New List(Of cFolderFile)

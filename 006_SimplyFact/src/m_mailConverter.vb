@@ -59,7 +59,8 @@ Public Class m_mailConverter
     End Sub
 
     Private Function checkMailHasDate() As Boolean
-        If myMail.Headers("date").ToString.Length < 1 Then
+        ' Mono's SmtpClient writes the Date header without adding it to the message's headers.
+        If myMail.Headers("date") Is Nothing OrElse myMail.Headers("date").Length < 1 Then
             Return False
         Else
             Return True
@@ -302,8 +303,9 @@ Public Class m_mailConverter
     End Function
 
     Public Sub convertToTxt()
-        Dim inhoud As String = NaarTxt()
+        ' The title first: it gives a mail without a date the current one, which the text shows.
         Dim filename As String = createUniqueTitle(".rtf")
+        Dim inhoud As String = NaarTxt()
 
         AutoSaveTxtToFile(inhoud, filename)
     End Sub

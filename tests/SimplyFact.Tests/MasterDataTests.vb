@@ -101,6 +101,10 @@ Public Class MasterDataTests
         RunJob(NameOf(ImportsJob))
     End Sub
 
+    <Fact> Public Sub MailSettingsAreTestedAndAMailIsSentAndArchived()
+        RunJob(NameOf(MailJob))
+    End Sub
+
     ' ------------------------------------------------------------------------------------------
     ' Everything below runs in the program's domain.
     ' ------------------------------------------------------------------------------------------
@@ -262,7 +266,15 @@ Public Class MasterDataTests
     End Function
 
     Private Shared Sub Click(ByVal frm As Object, ByVal button As String)
-        CType(Ctl(frm, button), Button).PerformClick()
+        Dim clicked As Button = CType(Ctl(frm, button), Button)
+        ' the tab pages it stands on shown first, as a user does
+        Dim parent As Control = clicked.Parent
+        While parent IsNot Nothing
+            If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = CType(parent, TabPage)
+            parent = parent.Parent
+        End While
+        Application.DoEvents()
+        clicked.PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -690,6 +702,122 @@ Public Class MasterDataTests
             Assert.Contains("olga@outlook.example", ExcelExport(CType(Ctl(book, "DataGridView1"), DataGridView)))
         Finally
             Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    ''' <summary>A mail server on this machine that takes every message and keeps its text.</summary>
+    Private Class SmtpSink
+        Public ReadOnly Listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Public ReadOnly Messages As New System.Collections.Concurrent.ConcurrentQueue(Of String)
+
+        Public Sub New()
+            Listener.Start()
+            Dim t As New Thread(AddressOf Serve) With {.IsBackground = True}
+            t.Start()
+        End Sub
+
+        Public ReadOnly Property Port As Integer
+            Get
+                Return CType(Listener.LocalEndpoint, Net.IPEndPoint).Port
+            End Get
+        End Property
+
+        Private Sub Serve()
+            Try
+                Do
+                    Dim client As Net.Sockets.TcpClient = Listener.AcceptTcpClient()
+                    Dim t As New Thread(Sub() Talk(client)) With {.IsBackground = True}
+                    t.Start()
+                Loop
+            Catch ex As Exception
+                ' the listener was stopped
+            End Try
+        End Sub
+
+        Private Sub Talk(ByVal client As Net.Sockets.TcpClient)
+            Using client
+                Dim stream As Net.Sockets.NetworkStream = client.GetStream()
+                Dim reader As New StreamReader(stream)
+                Dim writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                writer.WriteLine("220 sink ready")
+                Do
+                    Dim line As String = reader.ReadLine()
+                    If line Is Nothing Then Exit Do
+                    Dim verb As String = line.Split(" "c)(0).ToUpperInvariant()
+                    If verb = "DATA" Then
+                        writer.WriteLine("354 go ahead")
+                        Dim text As New Text.StringBuilder()
+                        Do
+                            Dim dataLine As String = reader.ReadLine()
+                            If dataLine Is Nothing OrElse dataLine = "." Then Exit Do
+                            text.AppendLine(dataLine)
+                        Loop
+                        Messages.Enqueue(text.ToString())
+                        writer.WriteLine("250 queued")
+                    ElseIf verb = "QUIT" Then
+                        writer.WriteLine("221 bye")
+                        Exit Do
+                    Else
+                        writer.WriteLine("250 ok")
+                    End If
+                Loop
+            End Using
+        End Sub
+    End Class
+
+    Private Shared Sub WaitFor(ByVal condition As Func(Of Boolean), ByVal what As String)
+        Dim until As Date = Now.AddSeconds(60)
+        While Not condition()
+            If Now > until Then Throw New TimeoutException(what & "; messages: " & String.Join(" | ", s_Messages))
+            Application.DoEvents()
+            Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Sub MailJob()
+        Dim sink As New SmtpSink()
+        Dim archive As String = Path.Combine(Path.GetTempPath(), "sf_mail_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(archive)
+        Try
+            ' Tools > Settings > Test: a test mail through the server on the screen
+            Dim settings As Form = FromMenu("SettingsToolStripMenuItem", "f_Settings")
+            SetText(settings, "in_smtpout", "127.0.0.1")
+            CType(Ctl(settings, "nud_smtp_port"), NumericUpDown).Value = sink.Port
+            SetText(settings, "in_emailfrom", "shop@master.example")
+            SetText(settings, "in_replyemail", "shop@master.example")
+            CType(Ctl(settings, "cb_auth_required"), CheckBox).Checked = False
+            CType(Ctl(settings, "cb_ssl"), CheckBox).Checked = False
+            Click(settings, "TestSettings_button")
+            Assert.Contains("Simply Fact test email", sink.Messages.Single())
+            Assert.Contains(s_Messages, Function(m) m.Contains("Test succesfull"))
+            Click(settings, "Cancel_btn")
+
+            ' MailCenter > New mail: sent to one address, archived as text
+            Setting("myEmailSmtpOut") = "127.0.0.1"
+            Setting("MySMTP_port") = sink.Port
+            Setting("MySMTP_require_auth") = False
+            Setting("MySMTP_ssl") = False
+            Setting("myEmailFrom") = "shop@master.example"
+            Setting("myEmailReplyTo") = "shop@master.example"
+            Setting("myEmailSendersName") = "Master Shop"
+            Setting("myEmailSaveAsTxt") = True
+            Setting("myEmailLogLocation") = archive
+            Dim mail As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
+            SetText(mail, "TextBoxAan", "Carla Customer<carla@customer.example>")
+            SetText(mail, "TextBoxOnderwerp", "Your order")
+            SetText(mail, "TextBoxBericht", "It leaves today.")
+            Click(mail, "SendButton")
+            Dim queue As IList = CType(Ctl(MainWindow(), "queuedMailMessages"), IList)
+            WaitFor(Function() sink.Messages.Count = 2 AndAlso queue.Count = 0, "the mail was not sent")
+            Dim sent As String = sink.Messages.Last()
+            Assert.Contains("Your order", sent)
+            Assert.Contains("carla@customer.example", sent)
+            Assert.Contains("It leaves today.", sent)
+            Assert.Contains("Your order", File.ReadAllText(Directory.GetFiles(archive).Single()))
+        Finally
+            Setting("myEmailSaveAsTxt") = False
+            sink.Listener.Stop()
+            Directory.Delete(archive, True)
         End Try
     End Sub
 
