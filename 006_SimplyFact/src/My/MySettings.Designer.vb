@@ -2581,10 +2581,16 @@ Namespace My
                 m_upgrading = True
                 My.Settings.Upgrade()
                 My.Settings.shouldUpgradeSettings = False
-                ' No Save here: saved while they load (Mono), the values not yet read are written, and
-                ' read back, as empty. The program saves its settings on exit.
+                My.Settings.Save()
                 m_upgrading = False
             End If
+        End Sub
+
+        'Mono writes a text setting that was read and still holds its default as empty; assigned, it is written
+        Private Sub savingSettings(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
         End Sub
     End Class
 End Namespace
