@@ -13,6 +13,7 @@ Imports ZensaTo.simplyfactDBDataSetTableAdapters
 ''' </summary>
 <Collection("registry")>
 Public Class PdfTests
+    Implements IDisposable
 
     Private Shared ReadOnly s_Db As SqlStandIn = SqlStandIn.Instance
     Private Shared ReadOnly s_Docs As New Lazy(Of SavedDocuments)(Function() New SavedDocuments(), True)
@@ -30,6 +31,10 @@ Public Class PdfTests
         For Each setting As String In {"myInvoiceLogLocation", "myOffertLogLocation", "myOrderLogLocation", "myDelNotesLogLocation", "myCreditNotesLogLocation", "myWorkfichesLogLocation"}
             SetSetting(setting, m_LogDir)
         Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(m_LogDir) Then Directory.Delete(m_LogDir, True)
     End Sub
 
     ''' <summary>The settings the Settings form saves, set on the program's My.Settings.</summary>
@@ -71,7 +76,9 @@ Public Class PdfTests
                 location = pdf.pdfLocation
             End Sub)
         Assert.Equal(Path.Combine(m_LogDir, fileName), location.Replace("\", "/"))
-        Assert.True(New iTextSharp.text.pdf.PdfReader(location).NumberOfPages >= 1)
+        Dim reader As New iTextSharp.text.pdf.PdfReader(location)
+        Assert.True(reader.NumberOfPages >= 1)
+        reader.Close()
     End Sub
 
     <Fact>
