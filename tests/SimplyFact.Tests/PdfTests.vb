@@ -118,6 +118,12 @@ Public Class PdfTests
     End Sub
 
     <Fact>
+    Public Sub ReminderPdfWithoutPluginTakesTheProgramsLayoutOfThatName()
+        SetSetting("myRemOutInvoiceTemplate", "Default_2")
+        AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_rem_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf", isReminder:=True)
+    End Sub
+
+    <Fact>
     Public Sub CreditNotePdf()
         SetSetting("myCreditNoteTemplate", "Default_1")
         AssertPdf(s_Docs.Value.CreditNote, typeOfDoc.creditnote, "pdf/creditnote_" & s_Docs.Value.CreditNote & ".pdf")
