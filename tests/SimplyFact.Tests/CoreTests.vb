@@ -10,7 +10,7 @@ Imports Xunit
 ''' What every form of SimplyFact stands on: the language files (read from the install folder the
 ''' suite's registry key names), the error log behind Main.err, and the automatic database backup.
 ''' </summary>
-<Collection("registry")>
+<Collection("registry"), KeepsInstallValues>
 Public Class CoreTests
 
     ''' <summary>The program's own settings (My.Settings), set as the Settings form saves them.</summary>

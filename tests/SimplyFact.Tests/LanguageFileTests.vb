@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports SimplyFactClasses
 Imports Xunit
 
-<Collection("registry")>
+<Collection("registry"), KeepsInstallValues>
 Public Class LanguageFileTests
 
     <Fact>

@@ -8,7 +8,7 @@ Imports Microsoft.Win32
 Imports Xunit
 
 ''' <summary>The programs beside SimplyFact: BackupCenter, DatabaseChecker, InstallHelper, SimplyFactUpdater.</summary>
-<Collection("registry")>
+<Collection("registry"), KeepsInstallValues>
 Public Class OtherProgramsTests
 
     ' Every form of these tests runs on this one thread: Mono's WinForms keeps state of the first
@@ -184,9 +184,11 @@ Public Class OtherProgramsTests
     <Fact>
     Public Sub BackupCenterCreatesAndRestoresABackup()
         Dim installPath As String = InstallDir.Create()
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
-            key.SetValue("Language", "English")
-        End Using
+        For Each hive As RegistryKey In {Registry.LocalMachine, Registry.CurrentUser}
+            Using key As RegistryKey = hive.CreateSubKey("Software\Bumper.be\SimplyFact")
+                key.SetValue("Language", "English")
+            End Using
+        Next
         InstallDir.WriteLanguageFile(installPath, "English", "English.txt", "<Create a backup>;Create a backup")
         InstallDir.WriteLanguageFile(installPath, "English", "messages.txt",
             "<Backup created successfully>;Backup created", "<Backup restored successfully>;Backup restored")
