@@ -60,12 +60,7 @@ Public Class f_Holidays
                 End If
             End With
         End If
-        ' As on the customer card: the grid has no columns yet while its list is empty.
-        Try
-            setAnnualHolData()
-        Catch ex As Exception
-
-        End Try
+        setAnnualHolData()
     End Sub
 
     ''' <summary>
@@ -136,11 +131,6 @@ Public Class f_Holidays
             End If
         Next
         m_ListOfAnnualHols.Add(entry)
-        Try
-            setAnnualHolData()
-        Catch ex As Exception
-
-        End Try
     End Sub
 
     Private Sub AddDate_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddDate_btn.Click
@@ -174,10 +164,12 @@ Public Class f_Holidays
 
     Private Sub Save_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Btn.Click
         saveHolidayXml()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
     Private Sub Cancel_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Btn.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 

@@ -1063,8 +1063,7 @@ DoneValidating:
             mMyListOfMailTemplates = Nothing
             mMyListOfSignatureTemplates = Nothing
             myParser = Nothing
-            ' Closed, not disposed here: Mono never ends ShowDialog for a dialog disposed while it
-            ' closes (Close disposes a form that is not a dialog).
+            Dispose()
             Close()
         End If
     End Sub
@@ -1167,6 +1166,7 @@ DoneValidating:
         mMyListOfMailTemplates = Nothing
         mMyListOfSignatureTemplates = Nothing
         myParser = Nothing
+        Dispose()
 
     End Sub
 
