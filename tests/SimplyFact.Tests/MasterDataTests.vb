@@ -768,7 +768,7 @@ Public Class MasterDataTests
     Private Shared Sub WaitFor(ByVal condition As Func(Of Boolean), ByVal what As String)
         Dim until As Date = Now.AddSeconds(60)
         While Not condition()
-            If Now > until Then Throw New TimeoutException(what & "; messages: " & String.Join(" | ", s_Messages))
+            If Now > until Then Throw New TimeoutException(what & "; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name)) & "; dialogs not shown: " & String.Join(", ", s_Dialogs.Keys) & "; messages: " & String.Join(" | ", s_Messages))
             Application.DoEvents()
             Thread.Sleep(50)
         End While
