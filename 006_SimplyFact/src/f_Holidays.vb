@@ -60,7 +60,12 @@ Public Class f_Holidays
                 End If
             End With
         End If
-        setAnnualHolData()
+        ' As on the customer card: the grid has no columns yet while its list is empty.
+        Try
+            setAnnualHolData()
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     ''' <summary>
@@ -131,6 +136,11 @@ Public Class f_Holidays
             End If
         Next
         m_ListOfAnnualHols.Add(entry)
+        Try
+            setAnnualHolData()
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub AddDate_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddDate_btn.Click
@@ -164,12 +174,10 @@ Public Class f_Holidays
 
     Private Sub Save_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Btn.Click
         saveHolidayXml()
-        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
     Private Sub Cancel_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Btn.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 

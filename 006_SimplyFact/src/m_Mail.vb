@@ -1063,7 +1063,8 @@ DoneValidating:
             mMyListOfMailTemplates = Nothing
             mMyListOfSignatureTemplates = Nothing
             myParser = Nothing
-            Dispose()
+            ' Closed, not disposed here: Mono never ends ShowDialog for a dialog disposed while it
+            ' closes (Close disposes a form that is not a dialog).
             Close()
         End If
     End Sub
@@ -1166,7 +1167,6 @@ DoneValidating:
         mMyListOfMailTemplates = Nothing
         mMyListOfSignatureTemplates = Nothing
         myParser = Nothing
-        Dispose()
 
     End Sub
 

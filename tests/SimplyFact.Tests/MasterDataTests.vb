@@ -14,6 +14,7 @@ Imports Xunit
 ''' that showed a window.
 ''' </summary>
 <Collection("registry")>
+<KeepsInstallValues>
 Public Class MasterDataTests
 
     Private Shared ReadOnly UiWork As New System.Collections.Concurrent.BlockingCollection(Of Action)
@@ -105,6 +106,27 @@ Public Class MasterDataTests
         RunJob(NameOf(MailJob))
     End Sub
 
+    <Fact> Public Sub TextMessageIsSentThroughTheGateway()
+        RunJob(NameOf(SmsJob))
+    End Sub
+
+    <Fact> Public Sub OutgoingInvoiceReportIsShown()
+        RunJob(NameOf(ReportJob))
+    End Sub
+
+    <Fact> Public Sub AdminLoginRefusesAnUnknownCombination()
+        RunJob(NameOf(AdminJob))
+    End Sub
+
+    <Fact> Public Sub CompanyHolidaysAreSavedAndCounted()
+        RunJob(NameOf(HolidaysJob))
+    End Sub
+
+    <Fact> Public Sub InvoicesAreMailedToTheAccountant()
+        RunJob(NameOf(AccountantJob))
+    End Sub
+
+
     ' ------------------------------------------------------------------------------------------
     ' Everything below runs in the program's domain.
     ' ------------------------------------------------------------------------------------------
@@ -117,6 +139,9 @@ Public Class MasterDataTests
     Private Shared s_AnswerNo As List(Of String)
     ''' <summary>The files the next file dialogs choose.</summary>
     Private Shared s_Files As Queue(Of String)
+    ''' <summary>After this time the job's dialogs are closed, so that a job that hangs in a dialog
+    ''' does not keep the UI thread from the next jobs.</summary>
+    Private Shared s_Deadline As Date
 
     Private Shared Sub Dispatch()
         Try
@@ -124,6 +149,7 @@ Public Class MasterDataTests
             s_Dialogs = New Dictionary(Of String, Action(Of Form))
             s_AnswerNo = New List(Of String)
             s_Files = New Queue(Of String)
+            s_Deadline = Now.AddSeconds(150)
             If s_Program Is Nothing Then StartProgram()
             ' (again: the settings dialog reloads the settings from the configuration)
             PointAtStandIn()
@@ -140,10 +166,9 @@ Public Class MasterDataTests
     ''' <summary>The program's settings pointed at the stand-in and its main window's handle made,
     ''' the window the menu items open their forms in.</summary>
     Private Shared Sub StartProgram()
-        ' the program folder as the installer registers it, with the English language files there
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
-            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
-        End Using
+        ' the settings of this domain as a fresh installation has them
+        Dim userConfig As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+        If File.Exists(userConfig) Then File.Delete(userConfig)
         s_Program = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimplyFact.exe"))
         PointAtStandIn()
         AddHandler Application.ThreadException, Sub(sender, e) s_Messages.Add("exception: " & e.Exception.ToString())
@@ -157,8 +182,12 @@ Public Class MasterDataTests
         Call Invoke(MainWindow(), "loadCurrentCustomers")
     End Sub
 
-    ''' <summary>The program's connection strings at the stand-in, its language English.</summary>
+    ''' <summary>The program's folder registered, its connection strings at the stand-in, its language English.</summary>
     Private Shared Sub PointAtStandIn()
+        ' the program folder as the installer registers it, with the English language files there
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
+        End Using
         Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
         For Each program As Assembly In {s_Program, GetType(ZensaTo.simplyfactDBDataSet).Assembly}
             Dim settings As ApplicationSettingsBase = ProgramSettings(program)
@@ -185,6 +214,11 @@ Public Class MasterDataTests
     Private Shared Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not open.Visible Then Continue For
+            If Now > s_Deadline AndAlso open.Modal Then
+                s_Messages.Add("closed after the deadline: " & open.GetType().Name)
+                open.Close()
+                Continue For
+            End If
             Dim name As String = open.GetType().Name
             If name = "MessageBoxForm" Then
                 Dim field As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
@@ -208,7 +242,7 @@ Public Class MasterDataTests
                 s_Dialogs.Remove(name)
                 ' run outside this tick, so that the message boxes the handler raises are answered
                 Dim dialog As Form = open
-                dialog.BeginInvoke(New MethodInvoker(Sub() handler(dialog)))
+                s_Container.BeginInvoke(New MethodInvoker(Sub() handler(dialog)))
             End If
         Next
     End Sub
@@ -485,7 +519,8 @@ Public Class MasterDataTests
         Dim onDate As Form = FromMenu("StockOnDateToolStripMenuItem", "f_StockHistory")
         CType(Ctl(onDate, "DateTimePicker1"), DateTimePicker).Value = Today.AddDays(1)
         Click(onDate, "Button1")
-        Dim row As DataRow = CType(Ctl(onDate, "myDataTable"), DataTable).Select("netinprice = 10 AND StockQuantity = 3").Single()
+        Dim row As DataRow = CType(Ctl(onDate, "myDataTable"), DataTable).Select("code = 'MSTOCK'").Single()
+        Assert.Equal(3.0, CDbl(row("StockQuantity")))
         Assert.Equal(30.0, CDbl(row("StockSubTotal")))
 
         ' Products > Stock > sold between: two sold
@@ -818,6 +853,146 @@ Public Class MasterDataTests
             Setting("myEmailSaveAsTxt") = False
             sink.Listener.Stop()
             Directory.Delete(archive, True)
+        End Try
+    End Sub
+
+
+    Private Shared Sub SmsJob()
+        Dim outbox As String = Path.Combine(Path.GetTempPath(), "sf_sms_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(outbox)
+        Environment.SetEnvironmentVariable("SMS_OUTBOX_DIR", outbox)
+        Setting("mySMS_API_ID") = "3001"
+        Setting("mySMS_username") = "master"
+        Setting("mySMS_password") = "secret"
+        Setting("mySMS_Sender_ID") = "MasterShop"
+        Try
+            ' Tools > Send SMS: the number cleaned to its digits
+            Dim sms As Form = FromMenu("SendSMSToolStripMenuItem", "f_SMS")
+            SetText(sms, "tb_recipient", "+32 (0)475 12 34 56")
+            SetText(sms, "tb_sms_text", "Your order is ready")
+            Click(sms, "Send_Btn")
+            Dim sent As String() = File.ReadAllText(Path.Combine(outbox, "sms_outbox.txt")).TrimEnd().Split(ControlChars.Tab)
+            Assert.Equal({"MasterShop", "32475123456", "Your order is ready"}, sent.Skip(2).ToArray())
+            Assert.Contains(s_Messages, Function(m) m.Contains("Message has been sent"))
+        Finally
+            Environment.SetEnvironmentVariable("SMS_OUTBOX_DIR", Nothing)
+            Directory.Delete(outbox, True)
+        End Try
+    End Sub
+
+    ''' <summary>An outgoing invoice of a customer of its own with one line; its id.</summary>
+    Private Shared Function NewInvoice(ByVal code As String) As Long
+        Scalar("INSERT INTO Customers (enabled, code, name, dutable, customersince, paymentmethod, paymentterm, adress_street, adress_zip, adress_city, adress_country) VALUES (1, @p0, @p1, 0, @p2, 1, 30, 'Street 1', '9000', 'Gent', 'BE')", code, "Customer " & code, Today)
+        Dim customer As Long = CLng(Scalar("SELECT MAX(id) FROM Customers WHERE code = @p0", code))
+        Scalar("INSERT INTO Products (code, eancode, name, description, netinprice, intaxrate, netoutprice, outtaxrate, war_years, war_months, war_days, nostockcount) VALUES (@p0, '', @p1, '', 10, 21, 25, 21, 0, 0, 0, 0)", code, "Product " & code)
+        Dim product As Long = CLng(Scalar("SELECT MAX(id) FROM Products WHERE code = @p0", code))
+        Scalar("INSERT INTO Suppliers (enabled, code, name, dutable, suppliersince) VALUES (1, @p0, @p1, 0, @p2)", code, "Supplier " & code, Today)
+        Dim supplier As Long = CLng(Scalar("SELECT MAX(id) FROM Suppliers WHERE code = @p0", code))
+        Scalar("INSERT INTO In_Invoice (inv_nr, supplier, inv_date, payed, paydate, paytype, exp_date) VALUES (1, @p0, @p1, 0, @p1, 1, @p1)", supplier, Today.AddDays(-5))
+        Dim inInvoice As Long = CLng(Scalar("SELECT MAX(id) FROM In_Invoice WHERE supplier = @p0", supplier))
+        Scalar("INSERT INTO In_Products (prod_id, inv_id, serial, in_tax, remark, manual, quantity, net_in_price) VALUES (@p0, @p1, '', 21, '', 0, 5, 10)", product, inInvoice)
+        Dim stock As Long = CLng(Scalar("SELECT MAX(id) FROM In_Products WHERE inv_id = @p0", inInvoice))
+        Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (@p0, @p1, @p2, @p3, 0, 1, 0, 0, 0, 0, '', 0, 1)", 880000 + customer, customer, Today.AddDays(-2), Today.AddDays(28))
+        Dim invoice As Long = CLng(Scalar("SELECT MAX(id) FROM Out_Invoice WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Out_Products (inv_id, in_prod_id, quantity, out_price, out_tax, remark, discount_amount, discount_percent) VALUES (@p0, @p1, 2, 25, 21, '', 0, 0)", invoice, stock)
+        Return invoice
+    End Function
+
+    Private Shared Sub ReportJob()
+        Dim invoice As Long = NewInvoice("MREP")
+        ' Reports > Invoices > Outgoing: the report of all outgoing invoices between two dates
+        Dim report As Form = FromMenu("OutgoingToolStripMenuItem", "ReportForm")
+        Invoke(report, "LinkLabel6_LinkClicked", Ctl(report, "LinkLabel6"), New LinkLabelLinkClickedEventArgs(Nothing))
+        Dim localReport As Object = Ctl(Ctl(report, "ReportViewer1"), "LocalReport")
+        Assert.Equal("SimplyFact.rep_OutInvoices.rdlc", CStr(Ctl(localReport, "ReportEmbeddedResource")))
+        Dim rows As BindingSource = CType(Ctl(report, "Reporting_Compl_InvoiceAndProductsBindingSource"), BindingSource)
+        Assert.Contains(rows.Cast(Of DataRowView), Function(row) row("id").Equals(invoice))
+    End Sub
+
+    Private Shared Sub AdminJob()
+        ' Help > Admin: a combination that is not the administrator's keeps the admin menu hidden
+        Dim shown As Boolean = False
+        MenuDialog("AdminToolStripMenuItem1", "f_AdminLogin", Sub(login)
+                                                                 SetText(login, "UsernameTextBox", "admin")
+                                                                 SetText(login, "PasswordTextBox", "admin")
+                                                                 Click(login, "OK")
+                                                                 shown = login.Visible
+                                                                 Click(login, "Cancel")
+                                                             End Sub)
+        Assert.True(shown, "the login closed on a wrong combination")
+        Assert.False(CType(Ctl(MainWindow(), "AdminToolStripMenuItem"), ToolStripMenuItem).Available)
+    End Sub
+
+    Private Shared Sub HolidaysJob()
+        Dim holidayFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SimplyFact", "myHolidays.xml")
+        Dim previous As Byte() = If(File.Exists(holidayFile), File.ReadAllBytes(holidayFile), Nothing)
+        Try
+            ' Tools > Holidays: Christmas, a week in August every year and one fixed day
+            Dim holidays As Form = FromMenu("HolidaysToolStripMenuItem", "f_Holidays")
+            CType(Ctl(holidays, "Christmas_cb"), CheckBox).Checked = True
+            CType(Ctl(holidays, "AnnualStart_dtp"), DateTimePicker).Value = New Date(Today.Year, 8, 10)
+            CType(Ctl(holidays, "AnnualEnd_dtp"), DateTimePicker).Value = New Date(Today.Year, 8, 16)
+            SetText(holidays, "Comment_tb", "summer")
+            Click(holidays, "addAnnualHol_btn")
+            CType(Ctl(holidays, "StartDate_dtp"), DateTimePicker).Value = New Date(2093, 3, 3)
+            CType(Ctl(holidays, "EndDate_dtp"), DateTimePicker).Value = New Date(2093, 3, 3)
+            SetText(holidays, "fixedComment_tb", "moving day")
+            Click(holidays, "AddDate_btn")
+            Click(holidays, "Save_Btn")
+
+            ' the company's holidays as subscriptions count them
+            Dim checker As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cHolidayChecker"), New Date(2093, 1, 1), New Date(2093, 12, 31))
+            Dim days As List(Of Date) = CType(Ctl(checker, "ExceptionDates"), IEnumerable).Cast(Of Object).Select(Function(d) CDate(Ctl(d, "theDate"))).ToList()
+            Assert.Contains(New Date(2093, 12, 25), days)
+            Assert.Contains(New Date(2093, 8, 12), days)
+            Assert.Contains(New Date(2093, 3, 3), days)
+            Assert.DoesNotContain(New Date(2093, 1, 1), days)
+        Finally
+            If previous Is Nothing Then File.Delete(holidayFile) Else File.WriteAllBytes(holidayFile, previous)
+            Scalar("DELETE FROM Subscription_Exceptions WHERE subscription_id = -1 AND remark = 'moving day'")
+        End Try
+    End Sub
+
+    Private Shared Sub AccountantJob()
+        Dim invoice As Long = NewInvoice("MACC")
+        Dim sink As New SmtpSink()
+        Setting("myEmailSmtpOut") = "127.0.0.1"
+        Setting("MySMTP_port") = sink.Port
+        Setting("MySMTP_require_auth") = False
+        Setting("MySMTP_ssl") = False
+        Setting("myEmailFrom") = "shop@master.example"
+        Setting("myEmailReplyTo") = "shop@master.example"
+        Setting("myEmailUseBuiltinEmail") = True
+        Setting("accountant_name") = "Accountant"
+        Setting("accountant_email") = "books@accountant.example"
+        Setting("accountant_email_title") = "Invoices"
+        Setting("accountant_merge_pdf") = False
+        Setting("myOutInvoiceTemplate") = "Default_1"
+        Try
+            ' File > Export to accountant: the invoice's PDF in the program's own mail form, addressed
+            ' to the accountant and sent; the invoice is then noted as mailed
+            Dim accountant As Form = FromMenu("ExportToAccountantToolStripMenuItem", "f_Accountant_Mails")
+            Dim grid As DataGridView = CType(Ctl(accountant, "DataGridView1"), DataGridView)
+            SelectRow(grid, "OutInvId", invoice)
+            grid.SelectedRows(0).Cells("Select_check").Value = True
+            Dim attachments As New List(Of String)
+            Dim addressedTo As String = Nothing
+            s_Dialogs("m_Mail") = Sub(mail)
+                                      attachments.AddRange(CType(Ctl(mail, "lstAttachment"), ListBox).Items.Cast(Of String))
+                                      addressedTo = CType(Ctl(mail, "TextBoxAan"), TextBox).Text
+                                      Click(mail, "SendButton")
+                                  End Sub
+            Click(accountant, "mail_button")
+            WaitFor(Function() CInt(Scalar("SELECT COUNT(*) FROM accountant_mails WHERE invoice_id = @p0", invoice)) > 0, "the invoice was not noted")
+            Assert.Equal("Processed", CStr(Scalar("SELECT mail_result FROM accountant_mails WHERE invoice_id = @p0", invoice)))
+            Assert.Equal("Accountant<books@accountant.example>;", addressedTo)
+            Assert.StartsWith("%PDF", File.ReadAllText(attachments.Single()))
+            WaitFor(Function() sink.Messages.Count = 1, "the mail did not arrive")
+            Assert.Contains("books@accountant.example", sink.Messages.Single())
+            Assert.Contains("application/pdf", sink.Messages.Single())
+        Finally
+            Setting("myEmailUseBuiltinEmail") = False
+            sink.Listener.Stop()
         End Try
     End Sub
 
