@@ -310,6 +310,7 @@ Partial Class ReportForm
         Me.ClientSize = New System.Drawing.Size(784, 562)
         Me.Controls.Add(Me.SplitContainer1)
         Me.Name = "ReportForm"
+        Me.Tag = "<Outgoing invoices>"
         Me.Text = "ReportForm"
         CType(Me.Reporting_Compl_InvoiceAndProductsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.simplyfactDBDataSet, System.ComponentModel.ISupportInitialize).EndInit()

@@ -24,6 +24,7 @@ Public Class ReportForm
     End Sub
 
     Private Sub ReportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cGeneral.languagefile.LoadCaptions(Me)
 
         'load all data
         Me.Reporting_Compl_InvoiceAndProductsTableAdapter.Fill(Me.simplyfactDBDataSet.Reporting_Compl_InvoiceAndProducts)

@@ -302,6 +302,7 @@ Partial Class f_DataView
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "f_DataView"
+        Me.Tag = "<DataView In-Out Products>"
         Me.Text = "f_DataView"
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -1,6 +1,7 @@
 Public Class f_DataView
 
     Private Sub f_DataView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cGeneral.languagefile.LoadCaptions(Me)
         ' ClearBeforeFill replaces existing rows on each fill.
         Me.Out_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Out_Products)
         Me.In_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.In_Products)

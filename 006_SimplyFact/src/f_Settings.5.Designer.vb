@@ -703,7 +703,7 @@ Partial Class f_Settings
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New System.Drawing.Size(511, 13)
         Me.Label107.TabIndex = 62
-        Me.Label107.Tag = "<Create a free account for Open icecat use; For all products and manufacturers, u" & _
+        Me.Label107.Tag = "<Create a free account for Open icecat use. For all products and manufacturers, u" & _
             "se the Full Icecat service. >"
         Me.Label107.Text = "Create a free account for Open icecat use; For all products and manufacturers, u" & _
             "se the Full Icecat service. "

@@ -156,6 +156,7 @@ Partial Class f_StockHistory
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Name = "f_StockHistory"
+        Me.Tag = "<View in stock on date>"
         Me.Text = "f_StockHistory"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

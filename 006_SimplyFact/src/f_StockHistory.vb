@@ -7,6 +7,7 @@ Public Class f_StockHistory
     Private myDataTable As DataTable
     Private NetTotal As Double = 0
     Private Sub f_StockHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cGeneral.languagefile.LoadCaptions(Me)
 
     End Sub
 
