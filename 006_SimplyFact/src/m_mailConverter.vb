@@ -114,9 +114,21 @@ Public Class m_mailConverter
         tekst &= "Prioriteit:" & vbTab & vbTab & vbTab & myMail.Priority.ToString
         tekst &= vbNewLine
         tekst &= vbNewLine
-        tekst &= myMail.Body
+        tekst &= getMailBody(myMail)
 
         Return tekst
+    End Function
+
+    ''' <summary>
+    ''' The mail's text. The mail form puts it only in an alternate view, so the body is then empty
+    ''' (Nothing under Mono) and the text is read from the first view, from its start.
+    ''' </summary>
+    Private Function getMailBody(welkeMail As MailMessage) As String
+        If Not String.IsNullOrEmpty(welkeMail.Body) OrElse welkeMail.AlternateViews.Count = 0 Then Return welkeMail.Body & ""
+        Dim viewStream As Stream = welkeMail.AlternateViews(0).ContentStream
+        viewStream.Position = 0
+        ' the reader is not closed: that would close the view's stream, which the other format reads too
+        Return New StreamReader(viewStream).ReadToEnd()
     End Function
 
     Private Function AutoSaveTxtToFile(welkeTxt As String, deTitel As String) As Boolean
@@ -206,7 +218,7 @@ Public Class m_mailConverter
 
             'mailbody
             objWriter.WriteStartElement("Body")
-            objWriter.WriteAttributeString("Content", welkeMail.Body.ToString)
+            objWriter.WriteAttributeString("Content", getMailBody(welkeMail))
             objWriter.WriteEndElement()
 
             'end Mailmessage
