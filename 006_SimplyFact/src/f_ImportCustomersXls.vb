@@ -48,20 +48,24 @@ Public Class f_ImportCustomersXls
             Exit Sub
         End If
 
-        ' The Jet provider only reads the .xls format, matching the dialog filter, and only runs
-        ' in a 32-bit process.
-        stexConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BULocationTextBox.Text & ";Extended Properties=Excel 8.0;"
-        cnExcel = New OleDbConnection(stexConn)
-        daExcel = New OleDbDataAdapter
-
-        cmdExcel = New OleDbCommand
-        cmdExcel.Connection = cnExcel
-        ' Only a sheet named Sheet1 is read; any other sheet name makes Fill fail into the Catch
-        ' below.
-        cmdExcel.CommandText = "SELECT * FROM [Sheet1$]"
-        daExcel.SelectCommand = cmdExcel
-
         Try
+            ' Mono has no OleDb: its OleDbConnection throws from its constructor and again from its
+            ' finalizer, which ends the program, so none is made there and the import fails here.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then Throw New PlatformNotSupportedException("OleDb is not implemented under Mono")
+
+            ' The Jet provider only reads the .xls format, matching the dialog filter, and only runs
+            ' in a 32-bit process.
+            stexConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & BULocationTextBox.Text & ";Extended Properties=Excel 8.0;"
+            cnExcel = New OleDbConnection(stexConn)
+            daExcel = New OleDbDataAdapter
+
+            cmdExcel = New OleDbCommand
+            cmdExcel.Connection = cnExcel
+            ' Only a sheet named Sheet1 is read; any other sheet name makes Fill fail into the Catch
+            ' below.
+            cmdExcel.CommandText = "SELECT * FROM [Sheet1$]"
+            daExcel.SelectCommand = cmdExcel
+
             daExcel.Fill(simpDBDataSet, "sheet1")
             MessageBox.Show("The import is complete!")
             DataGridView1.DataSource = simpDBDataSet
