@@ -87,7 +87,8 @@ Public Class m_EAdressBook
         AdressbookTableAdapter.Fill(SimplyfactDBDataSet.Adressbook)
         For Each item As DataRowView In AdressbookBindingSource
 
-            If item("name") IsNot Nothing AndAlso item("email") IsNot Nothing Then
+            ' A field without a value is DBNull, never Nothing: so are those of the grid's new row.
+            If Not IsDBNull(item("name")) AndAlso Not IsDBNull(item("email")) Then
                 CompleteList.Add(New AdressBookClass(CLng(item("id")), CStr(item("name")), CStr(item("email")), True))
             End If
         Next
