@@ -433,6 +433,34 @@ Partial Public Class Main
 
     End Sub
 
+    ''' <summary>
+    ''' Deletes the incoming products that subscription invoicing generated (inv_id -1, serial
+    ''' "&lt;random&gt;_&lt;subscription id&gt;") and that no invoice line uses; a credit-note line
+    ''' refers to an invoice line, so none of them is credited either.
+    ''' </summary>
+    Private Sub cleanUpOldSubscriptionData()
+        If MsgBox(mMessages.translateEntry("<Delete the products generated for subscriptions that no invoice or creditnote uses?>"), MsgBoxStyle.YesNo, mMessages.translateEntry("<Are you sure?>")) <> MsgBoxResult.Yes Then
+            Exit Sub
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim inProductsAdapter As New In_ProductsTableAdapter
+        Dim outProductsAdapter As New Out_ProductsTableAdapter
+        Dim deleted As Integer = 0
+        Try
+            For Each inProduct As In_ProductsRow In inProductsAdapter.GetDataByInvId(-1).Rows
+                If inProduct.IsserialNull OrElse Not inProduct.serial Like "*_#*" Then Continue For
+                If mc_int(outProductsAdapter.TotalByInProdIdQuery(inProduct.id)) > 0 Then Continue For
+                deleted += inProductsAdapter.DeleteByIdQuery(inProduct.id)
+            Next
+        Catch ex As Exception
+            err.appendError(ex, mMessages.translateEntry("<Error while cleaning up old subscription data>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while cleaning up old subscription data>"))
+        End Try
+        Me.Cursor = Cursors.Default
+        MessageBox.Show(deleted & " " & mMessages.translateEntry("<generated subscription products deleted>"))
+    End Sub
+
 
     Private Sub checkForOverdueInvoices()
 

@@ -583,8 +583,12 @@ Partial Public Class Main
         showChildForm(New f_CurrentOfferts)
     End Sub
 
-    Private Sub CurrentOrders_tsmi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentOrders_tsmi.Click, SingleOrderToInvoiceToolStripMenuItem.Click, MultipleOrdersToInvoiceToolStripMenuItem.Click
+    Private Sub CurrentOrders_tsmi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentOrders_tsmi.Click, SingleOrderToInvoiceToolStripMenuItem.Click
         showChildForm(New f_CurrentOrders)
+    End Sub
+
+    Private Sub MultipleOrdersToInvoiceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultipleOrdersToInvoiceToolStripMenuItem.Click
+        showChildForm(New f_CurrentOrders With {.multipleOrders = True})
     End Sub
 
     Private Sub CurrentCreditNotes_tsmi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentCreditNotes_tsmi.Click
@@ -733,6 +737,10 @@ Partial Public Class Main
         showChildForm(New f_ImportCustomersXls)
     End Sub
 
+    Private Sub FromXlsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FromXlsToolStripMenuItem.Click, ProductsFromExcelToolStripMenuItem.Click
+        showChildForm(New f_ImportProductsXls)
+    End Sub
+
     Private Sub DataViewInOutProductsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataViewInOutProductsToolStripMenuItem.Click
         showChildForm(New f_DataView)
     End Sub
@@ -749,6 +757,10 @@ Partial Public Class Main
     Private Sub ChangeSubscriptionPaymentDaysToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeSubscriptionPaymentDaysToolStripMenuItem.Click
         Dim paymentTermForm As New p_ChangeSubscriptionPaymentTerm
         paymentTermForm.ShowDialog()
+    End Sub
+
+    Private Sub CleanUpOldToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CleanUpOldToolStripMenuItem.Click
+        cleanUpOldSubscriptionData()
     End Sub
 
     Private Sub CreditproductsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreditproductsToolStripMenuItem.Click

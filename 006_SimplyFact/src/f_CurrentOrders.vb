@@ -35,6 +35,10 @@ Public Class f_CurrentOrders
     Private helpDataTable As DataTable
     Private dezeDir As String
     Private myInvoiceHelper As mc_invoicehelper
+
+    ''' <summary>Set by Orders > Convert > Multiple orders to invoice: Convert_Invoice_btn makes one
+    ''' invoice of all selected orders (of one customer) instead of the first selected.</summary>
+    Public Property multipleOrders As Boolean
 #End Region
 
 #Region "Initialize"
@@ -555,29 +559,45 @@ Public Class f_CurrentOrders
     Private Sub Convert_Invoice_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Convert_Invoice_btn.Click
         If Me.DataGridView1.SelectedRows.Count <= 0 Then Exit Sub
 
+        ' The orders that become the invoice: the first selected, or every selected one of one customer.
+        Dim orderRows As New List(Of DataGridViewRow)
+        orderRows.Add(Me.DataGridView1.SelectedRows(0))
+        If multipleOrders Then
+            For Each row As DataGridViewRow In Me.DataGridView1.SelectedRows
+                If row.Index = orderRows(0).Index Then Continue For
+                If Not row.Cells("CustomerId").Value.Equals(orderRows(0).Cells("CustomerId").Value) Then
+                    MessageBox.Show(mMessages.translateEntry("<Only orders of one customer can be converted to one invoice>"))
+                    Exit Sub
+                End If
+                orderRows.Add(row)
+            Next
+        End If
+
         ' CHECK IF ORDER HAS ALREADY BEEN CONVERTED TO INVOICE, IF SO, PROMPT USER
 
-        Dim invId As Integer = 0
-        Try
-            ' A failed lookup counts as "no invoice".
-            invId = OrderTableAdapter.SelectInvoiceIdByIdQuery(Me.DataGridView1.SelectedRows(0).Cells("theId").Value)
-        Catch ex As Exception
-            invId = 0
-        End Try
-        ' Conversion is refused only while the linked Out_Invoice row still exists. Once that
-        ' invoice is removed, the order can be converted again.
-        If invId > 0 Then
-            Dim hasInvoice As Integer = 0
+        For Each orderRow As DataGridViewRow In orderRows
+            Dim invId As Integer = 0
             Try
-                hasInvoice = Out_InvoiceTableAdapter.CountByIdQuery(invId)
+                ' A failed lookup counts as "no invoice".
+                invId = OrderTableAdapter.SelectInvoiceIdByIdQuery(orderRow.Cells("theId").Value)
             Catch ex As Exception
-                hasInvoice = 0
+                invId = 0
             End Try
-            If hasInvoice > 0 Then
-                MessageBox.Show(mMessages.translateEntry("<Order has already been converted to invoice, present invoice id = >") & invId)
-                Exit Sub
+            ' Conversion is refused only while the linked Out_Invoice row still exists. Once that
+            ' invoice is removed, the order can be converted again.
+            If invId > 0 Then
+                Dim hasInvoice As Integer = 0
+                Try
+                    hasInvoice = Out_InvoiceTableAdapter.CountByIdQuery(invId)
+                Catch ex As Exception
+                    hasInvoice = 0
+                End Try
+                If hasInvoice > 0 Then
+                    MessageBox.Show(mMessages.translateEntry("<Order has already been converted to invoice, present invoice id = >") & invId)
+                    Exit Sub
+                End If
             End If
-        End If
+        Next
 
         ' CONVERT TO INVOICE
         myInvoiceHelper = New mc_invoicehelper
@@ -586,7 +606,10 @@ Public Class f_CurrentOrders
 
         Dim dt As New DataTable
         Try
-            dt = Order_ProductsTableAdapter.GetDataByOrderId(Me.DataGridView1.SelectedRows(0).Cells("theId").Value)
+            ' the lines of all the orders
+            For Each orderRow As DataGridViewRow In orderRows
+                dt.Merge(Order_ProductsTableAdapter.GetDataByOrderId(orderRow.Cells("theId").Value))
+            Next
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching order products>"))
             MessageBox.Show(mMessages.translateEntry("<Error while fetching order products>"))
@@ -706,9 +729,11 @@ Public Class f_CurrentOrders
         Next
 
         Try
-            ' Links the order to the invoice. The already-converted check at the top reads this
+            ' Links each order to the invoice. The already-converted check at the top reads this
             ' link.
-            OrderTableAdapter.UpdateInvIdByIdQuery(latestInvId, Me.DataGridView1.SelectedRows(0).Cells("theId").Value)
+            For Each orderRow As DataGridViewRow In orderRows
+                OrderTableAdapter.UpdateInvIdByIdQuery(latestInvId, orderRow.Cells("theId").Value)
+            Next
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while changing invoice id on current order>"))
             MessageBox.Show(mMessages.translateEntry("<Error while changing invoice id on current order>"))

@@ -906,7 +906,7 @@ Public Class MasterDataTests
         Dim localReport As Object = Ctl(Ctl(report, "ReportViewer1"), "LocalReport")
         Assert.Equal("SimplyFact.rep_OutInvoices.rdlc", CStr(Ctl(localReport, "ReportEmbeddedResource")))
         Dim rows As BindingSource = CType(Ctl(report, "Reporting_Compl_InvoiceAndProductsBindingSource"), BindingSource)
-        Assert.Contains(rows.Cast(Of DataRowView), Function(row) row("id").Equals(invoice))
+        Assert.Contains(rows.Cast(Of DataRowView), Function(row) row("OutInvId").Equals(invoice))
     End Sub
 
     Private Shared Sub AdminJob()
