@@ -160,7 +160,7 @@ Partial Public Class Main
                 Catch
                 End Try
             Next
-            ' m_currentDirectory is joined without a separator, so it must end with a backslash.
+            ' m_currentDirectory is joined without a separator, so it must end with its separator.
             For Each tmpFilePath As String In IO.Directory.GetFiles(m_currentDirectory & "TempLiveUpdate\")
                 Try
                     IO.File.Copy(tmpFilePath, m_currentDirectory & System.IO.Path.GetFileName(tmpFilePath), True)

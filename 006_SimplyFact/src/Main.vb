@@ -188,7 +188,9 @@ Partial Public Class Main
         'language files and messages for this form and every form opened from it
         mGeneral = New cGeneral
         mMessages = cGeneral.mMessages
-        m_currentDirectory = Application.StartupPath & "\"
+        ' the program folder with its separator: Mono looks for the libraries of a program started
+        ' as "<folder>\<name>.exe" in the folder above
+        m_currentDirectory = Application.StartupPath & IO.Path.DirectorySeparatorChar
         queuedMailMessages = New List(Of System.Net.Mail.MailMessage)
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf CurrentDomain_UnhandledException
 

@@ -230,10 +230,14 @@ Partial Public Class f_Settings
         'grab range of templates
         Dim range As New template_Default
         m_availableOutInvoicesTemplates = returnInstalledTemplates(typeOfDoc.outgoing, False)
+        ' beside the installed plug-ins, the program's own invoice layouts, which cToPDF lays out
+        ' when no plug-in has that name (for reminders too)
+        m_availableOutInvoicesTemplates.AddRange(range.returnInvoicesTemplates)
         m_availableInInvoicesTemplates = range.returnInvoicesTemplates
         ' The reminder list comes from the same call as the outgoing invoices, with True instead
         ' of False.
         m_availableRemOutInvoicesTemplates = returnInstalledTemplates(typeOfDoc.outgoing, True)
+        m_availableRemOutInvoicesTemplates.AddRange(range.returnInvoicesTemplates)
         m_availableOffertsTemplates = range.returnOffertTemplates
         m_availableOrdersTemplates = range.returnOrderTemplates
         m_availableDelNotesTemplates = range.returnDelNotesTemplates

@@ -338,12 +338,10 @@ Partial Public Class f_Settings
                     ' Strips the 4-character ".dll" extension. The name is taken from foundFile,
                     ' which has the same length as shortenedName at this point.
                     shortenedName = shortenedName.Remove(foundFile.Length - 4, 4)
-                    ' Drops the install dir plus "templates\rem_<type>\" (10 + 4 + 1 = 15 fixed
-                    ' characters) so that only the bare template name is left. With install dir
-                    ' "C:\App\" and type "Invoice", "C:\App\templates\rem_Invoice\Basic" loses 7 +
-                    ' 7 + 15 = 29 characters and becomes "Basic". This only works while
-                    ' mMyInstallDir ends in a backslash and matches the prefix passed to GetFiles.
-                    allInstalledTemplates.Add(shortenedName.Remove(0, mMyInstallDir.Length + whichType.ToString.Length + 15))
+                    ' Only the bare template name is left: "C:\App\templates\rem_Invoice\Basic"
+                    ' becomes "Basic" (Mono puts a separator of its own between the folder asked
+                    ' for and the file, so no fixed length is cut off).
+                    allInstalledTemplates.Add(System.IO.Path.GetFileName(shortenedName))
                 End If
             Next
 
@@ -354,10 +352,8 @@ Partial Public Class f_Settings
                     'xtract the info
                     Dim shortenedName As String = foundFile
                     shortenedName = shortenedName.Remove(foundFile.Length - 4, 4)
-                    ' Same trim for normal templates: "templates\" plus the closing backslash is
-                    ' 11 fixed characters. For "C:\App\templates\Invoice\Basic" that removes 7 + 7
-                    ' + 11 = 25 characters and leaves "Basic".
-                    allInstalledTemplates.Add(shortenedName.Remove(0, mMyInstallDir.Length + whichType.ToString.Length + 11))
+                    ' The same for normal templates: "C:\App\templates\Invoice\Basic" leaves "Basic".
+                    allInstalledTemplates.Add(System.IO.Path.GetFileName(shortenedName))
                 End If
             Next
 
@@ -384,8 +380,8 @@ Partial Public Class f_Settings
         End Try
         'check for backslash, must end with directoryindicator
         If Not myInstallDir.EndsWith("\") Then
-            ' returnInstalledTemplates appends "templates\" directly and counts fixed offsets from
-            ' this length, so the trailing backslash is required.
+            ' returnInstalledTemplates appends "templates\" directly, so the trailing backslash is
+            ' required.
             myInstallDir += "\"
         End If
 

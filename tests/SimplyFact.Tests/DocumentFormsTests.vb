@@ -174,9 +174,9 @@ Public Class DocumentFormsTests
     ''' <summary>The program's settings pointed at the stand-in and its main window's customer
     ''' lists loaded.</summary>
     Private Shared Sub StartProgram()
-        ' the program folder as the installer registers it, and the English language files there
+        ' the program folder as the installer registers it (ending with its separator), and the English language files there
         Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
-            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
+            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar)
         End Using
         ' the settings read the current directory, which a test before may have removed
         Try

@@ -21,7 +21,7 @@ Public Class InstallDir
             Next
         End If
         Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey(Key)
-            regKey.SetValue("InstallPath", dir)
+            regKey.SetValue("InstallPath", dir & Path.DirectorySeparatorChar)
         End Using
         Return dir
     End Function

@@ -184,9 +184,9 @@ Public Class MasterDataTests
 
     ''' <summary>The program's folder registered, its connection strings at the stand-in, its language English.</summary>
     Private Shared Sub PointAtStandIn()
-        ' the program folder as the installer registers it, with the English language files there
+        ' the program folder as the installer registers it (ending with its separator), with the English language files there
         Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
-            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar))
+            key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar)
         End Using
         Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
         For Each program As Assembly In {s_Program, GetType(ZensaTo.simplyfactDBDataSet).Assembly}

@@ -81,21 +81,19 @@ Public Class PdfTests
         reader.Close()
     End Sub
 
+    ' Offers, orders, delivery notes, credit notes and work fiches: the layout setting as shipped.
     <Fact>
     Public Sub OfferPdf()
-        SetSetting("myOffertTemplate", "Default_1")
         AssertPdf(s_Docs.Value.Offer, typeOfDoc.offert, "pdf/offert_" & s_Docs.Value.Offer & ".pdf")
     End Sub
 
     <Fact>
     Public Sub OrderPdf()
-        SetSetting("myOrderTemplate", "Template_3")
         AssertPdf(s_Docs.Value.Order, typeOfDoc.order, "pdf/order_" & s_Docs.Value.Order & ".pdf")
     End Sub
 
     <Fact>
     Public Sub DeliveryNotePdfOfAnOrder()
-        SetSetting("myDelNoteTemplate", "Template_1")
         AssertPdf(s_Docs.Value.Order, typeOfDoc.deliverynote, "pdf/delnote_" & s_Docs.Value.Order & ".pdf")
     End Sub
 
@@ -125,13 +123,11 @@ Public Class PdfTests
 
     <Fact>
     Public Sub CreditNotePdf()
-        SetSetting("myCreditNoteTemplate", "Default_1")
         AssertPdf(s_Docs.Value.CreditNote, typeOfDoc.creditnote, "pdf/creditnote_" & s_Docs.Value.CreditNote & ".pdf")
     End Sub
 
     <Fact>
     Public Sub WorkFichePdf()
-        SetSetting("myWorkficheTemplate", "Template_1")
         AssertPdf(s_Docs.Value.WorkFiche, typeOfDoc.workfiche, "pdf/workfiche_" & s_Docs.Value.WorkFiche & ".pdf")
     End Sub
 

@@ -265,7 +265,7 @@ Partial Class MyApplication
             myBackup.completeCopy(My.Settings.myWorkfichesLogLocation, My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\Workfiches_log", True)
             myBackup.completeCopy(My.Settings.myEmailLogLocation, My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\Emails_log", True)
             ' lang files
-            myBackup.completeCopy(getInstallDir() & "\languages", My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\languages", True)
+            myBackup.completeCopy(getInstallDir() & "languages", My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\languages", True)
 
             myBackup.errorShow()
         Catch ex As Exception

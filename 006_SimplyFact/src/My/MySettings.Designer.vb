@@ -307,7 +307,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Invoices_log")>  _
         Public Property myInvoiceLogLocation() As String
             Get
                 Return CType(Me("myInvoiceLogLocation"),String)
@@ -439,7 +439,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Emails_log")>  _
         Public Property myEmailLogLocation() As String
             Get
                 Return CType(Me("myEmailLogLocation"),String)
@@ -989,7 +989,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Default_1")>  _
         Public Property myOffertTemplate() As String
             Get
                 Return CType(Me("myOffertTemplate"),String)
@@ -1001,7 +1001,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Template_3")>  _
         Public Property myOrderTemplate() As String
             Get
                 Return CType(Me("myOrderTemplate"),String)
@@ -1013,7 +1013,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Template_1")>  _
         Public Property myDelNoteTemplate() As String
             Get
                 Return CType(Me("myDelNoteTemplate"),String)
@@ -1025,7 +1025,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Default_1")>  _
         Public Property myCreditNoteTemplate() As String
             Get
                 Return CType(Me("myCreditNoteTemplate"),String)
@@ -1037,7 +1037,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Template_1")>  _
         Public Property myWorkficheTemplate() As String
             Get
                 Return CType(Me("myWorkficheTemplate"),String)
@@ -1049,7 +1049,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Offerts_log")>  _
         Public Property myOffertLogLocation() As String
             Get
                 Return CType(Me("myOffertLogLocation"),String)
@@ -1061,7 +1061,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Orders_log")>  _
         Public Property myOrderLogLocation() As String
             Get
                 Return CType(Me("myOrderLogLocation"),String)
@@ -1073,7 +1073,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Delnotes_log")>  _
         Public Property myDelNotesLogLocation() As String
             Get
                 Return CType(Me("myDelNotesLogLocation"),String)
@@ -1085,7 +1085,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Creditnotes_log")>  _
         Public Property myCreditNotesLogLocation() As String
             Get
                 Return CType(Me("myCreditNotesLogLocation"),String)
@@ -1097,7 +1097,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Workfiches_log")>  _
         Public Property myWorkfichesLogLocation() As String
             Get
                 Return CType(Me("myWorkfichesLogLocation"),String)
@@ -2584,6 +2584,11 @@ Namespace My
                 My.Settings.Save()
                 m_upgrading = False
             End If
+            'the shipped document log locations name folders of the program folder, the current directory
+            'SimplyFact starts in: they are held as full paths (Mono maps "\" in full paths only)
+            For Each logLocation As String In {"myInvoiceLogLocation", "myOrderLogLocation", "myOffertLogLocation", "myDelNotesLogLocation", "myCreditNotesLogLocation", "myWorkfichesLogLocation", "myEmailLogLocation"}
+                If CStr(Me(logLocation)) <> "" AndAlso Not Global.System.IO.Path.IsPathRooted(CStr(Me(logLocation))) Then Me(logLocation) = Global.System.IO.Path.GetFullPath(CStr(Me(logLocation)))
+            Next
         End Sub
 
         'Mono writes a text setting that was read and still holds its default as empty; assigned, it is written
