@@ -5,6 +5,8 @@
 '   POST <DownloadUrl>simplyregister/updater.php       -> the update zip (with Content-Length)
 '   GET  <DownloadUrl>updates/SimplyFact.zip           -> the update zip (with Last-Modified)
 '   any registration request                           -> "fail," (this stand-in registers no one)
+' With --host NAME it also answers requests for that host name (the registration server's, mapped to
+' 127.0.0.1 in /etc/hosts), on the address NAME resolves to.
 Imports System.IO
 Imports System.IO.Compression
 Imports System.Net
@@ -17,6 +19,8 @@ Public Class UpdateServer
     Private m_LastModified As DateTime
 
     Public ReadOnly Property Port As Integer
+    ''' <summary>A host name answered beside 127.0.0.1, or Nothing.</summary>
+    Public Property HostName As String
     Public ReadOnly Property Url As String
         Get
             Return "http://127.0.0.1:" & Port & "/"
@@ -50,6 +54,7 @@ Public Class UpdateServer
     Public Sub Start()
         m_Listener = New HttpListener()
         m_Listener.Prefixes.Add(Url)
+        If HostName IsNot Nothing Then m_Listener.Prefixes.Add("http://" & HostName & ":" & Port & "/")
         m_Listener.Start()
         Dim t As New Thread(AddressOf Listen)
         t.IsBackground = True
@@ -113,16 +118,20 @@ End Class
 
 Public Module Program
     ''' <summary>
-    ''' UpdateServer.exe [folder or zip] [--port N]: serves a zip of folder (default: the folder this
+    ''' UpdateServer.exe [folder or zip] [--port N] [--host NAME]: serves a zip of folder (default: the folder this
     ''' program is in), or the given zip, on http://127.0.0.1:N/ (default port 18080) until stopped.
     ''' </summary>
     Public Sub Main(ByVal args As String())
         Dim source As String = AppDomain.CurrentDomain.BaseDirectory
         Dim port As Integer = 18080
+        Dim hostName As String = Nothing
         Dim i As Integer = 0
         While i < args.Length
             If args(i) = "--port" AndAlso i + 1 < args.Length Then
                 port = CInt(args(i + 1))
+                i += 1
+            ElseIf args(i) = "--host" AndAlso i + 1 < args.Length Then
+                hostName = args(i + 1)
                 i += 1
             Else
                 source = args(i)
@@ -135,7 +144,7 @@ Public Module Program
             zip = Path.Combine(Path.GetTempPath(), "SimplyFact_update_" & Guid.NewGuid().ToString("N") & ".zip")
             UpdateServer.ZipBuild(source, zip)
         End If
-        Dim server As New UpdateServer(zip, port)
+        Dim server As New UpdateServer(zip, port) With {.HostName = hostName}
         server.Start()
         Console.WriteLine("Update server on " & server.Url & " serving " & zip)
         Thread.Sleep(Timeout.Infinite)
