@@ -501,6 +501,8 @@ SET NOCOUNT ON;
 UPDATE Out_Invoice SET altered_datetime = GETDATE() WHERE id IN (SELECT id FROM inserted);
 GO
 
+-- An invoice without prepayment has no prepaid_paytype (the invoice form leaves it NULL): the view keeps
+-- it, with an empty prepaid payment name (the DataSet's PrepaidPaymentName takes no NULL).
 CREATE VIEW Out_CompleteInvoicesView
 AS
 SELECT Out_Invoice.id AS OutInvId, Out_Invoice.inv_nr, Out_Invoice.customer, Out_Invoice.inv_date, Out_Invoice.exp_date,
@@ -513,12 +515,12 @@ SELECT Out_Invoice.id AS OutInvId, Out_Invoice.inv_nr, Out_Invoice.customer, Out
        Customers.paymentmethod, Customers.paymentterm, Customers.paymentdiscount, Customers.paymenttax,
        PaymentTypes.name AS PaymentName,
        Out_Invoice.prepaid, Out_Invoice.prepaid_date, Out_Invoice.prepaid_amount, Out_Invoice.prepaid_paytype,
-       PrepaidPaymentTypes.name AS PrepaidPaymentName,
+       COALESCE(PrepaidPaymentTypes.name, '') AS PrepaidPaymentName,
        Out_Invoice.created_datetime, Out_Invoice.altered_datetime
 FROM Out_Invoice
      INNER JOIN Customers ON Customers.id = Out_Invoice.customer
      INNER JOIN PaymentTypes ON PaymentTypes.id = Out_Invoice.paytype
-     INNER JOIN PaymentTypes AS PrepaidPaymentTypes ON PrepaidPaymentTypes.id = Out_Invoice.prepaid_paytype
+     LEFT OUTER JOIN PaymentTypes AS PrepaidPaymentTypes ON PrepaidPaymentTypes.id = Out_Invoice.prepaid_paytype
 GO
 
 CREATE VIEW Out_CompleteProductsView
