@@ -68,6 +68,10 @@ Public Class f_CurrentCreditnotes
     End Sub
 
     Private Sub Currency_combo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Currency_combo.SelectedIndexChanged
+        ' The load's fill of the currencies raises this while the fill's reader is still open on the
+        ' currencies adapter's connection; a query on it then would be a second reader there (the
+        ' connection string has no MARS). The amounts start as stored, as in the product list.
+        If m_isFirstLoad Then Exit Sub
         Try
             ' Converting SelectedValue to Long throws when no currency is selected; the previous
             ' factor then stays in use.
