@@ -9,19 +9,30 @@ Public Class cCsvGenerator
         Dim strRow As String = ""
         Dim cell As DataGridViewColumn
         Dim tmpCell As String
+        ' Each display position is looked at once and a position without a visible column is passed
+        ' over: under Mono a hidden column keeps its position (the caller's renumbering does not
+        ' move it) and DisplayedColumnCount counts hidden columns too.
+        Dim visibleCount As Integer = 0
+        For Each cell In datagridview.Columns
+            If cell.Visible = True Then visibleCount = visibleCount + 1
+        Next
+        Dim position As Integer
 
         'first make the column headers visible
         '-------------------------------------
-        While colIndex < datagridview.DisplayedColumnCount(True) - 1
+        position = 0
+        While position < datagridview.ColumnCount
             For Each cell In datagridview.Columns
-                If cell.DisplayIndex = colIndex And cell.Visible = True Then
+                If cell.DisplayIndex = position And cell.Visible = True Then
                     strRow = strRow & cell.HeaderText
-                    If colIndex <> datagridview.DisplayedColumnCount(True) - 1 Then
+                    If colIndex <> visibleCount - 1 Then
                         strRow = strRow & ";"
                     End If
                     colIndex = colIndex + 1
+                    Exit For
                 End If
             Next
+            position = position + 1
         End While
 
         ' False overwrites any existing file. The header line is written even when no row gets
@@ -41,10 +52,11 @@ Public Class cCsvGenerator
                 rowIndex = rowIndex + 1
             Else
                 colIndex = 0
+                position = 0
                 strRow = ""
-                While colIndex < datagridview.DisplayedColumnCount(True)
+                While position < datagridview.ColumnCount
                     For Each cell In datagridview.Columns
-                        If cell.DisplayIndex = colIndex And cell.Visible = True Then
+                        If cell.DisplayIndex = position And cell.Visible = True Then
                             ' FormattedValue exports the text as the grid displays it, not the
                             ' underlying value.
                             tmpCell = datagridview.Item(cell.Index, rowIndex).FormattedValue.ToString()
@@ -53,7 +65,7 @@ Public Class cCsvGenerator
                             tmpCell = tmpCell.Replace(";", ",")
                             tmpCell = mc_general.RemoveSpecialChars(tmpCell)
                             strRow = strRow & tmpCell
-                            If colIndex <> datagridview.DisplayedColumnCount(True) - 1 Then
+                            If colIndex <> visibleCount - 1 Then
                                 strRow = strRow & ";"
                             End If
                             colIndex = colIndex + 1
@@ -62,6 +74,7 @@ Public Class cCsvGenerator
                             Exit For
                         End If
                     Next
+                    position = position + 1
                 End While
                 exportFile.WriteLine(strRow)
                 rowIndex = rowIndex + 1
