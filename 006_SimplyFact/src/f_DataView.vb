@@ -1,9 +1,15 @@
 Public Class f_DataView
 
     Private Sub f_DataView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The grids are bound anew after the fill: under Mono a grid bound during the fill showed
+        ' none of its table's rows (and one bound anew only after it showed an empty row too).
+        DataGridView1.DataSource = Nothing
+        DataGridView2.DataSource = Nothing
         ' ClearBeforeFill replaces existing rows on each fill.
         Me.Out_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Out_Products)
         Me.In_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.In_Products)
+        DataGridView1.DataSource = InProductsBindingSource
+        DataGridView2.DataSource = OutProductsBindingSource
 
     End Sub
 
