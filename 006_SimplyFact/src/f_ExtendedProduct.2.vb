@@ -381,7 +381,7 @@ Partial Public Class f_ExtendedProduct
     End Function
 
     Private Function checkEanFormat(ByVal _Ean As String) As Boolean
-        If _Ean.Length <= 8 AndAlso _Ean.Length >= 14 Then Return False
+        If _Ean.Length <= 8 OrElse _Ean.Length >= 14 Then Return False
         Return IsNumeric(_Ean)
     End Function
 
