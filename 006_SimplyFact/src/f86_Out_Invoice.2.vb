@@ -350,7 +350,12 @@ Partial Public Class f86_Out_Invoice
     End Sub
 
     Private Sub setMinimumExpDate()
-        InvoiceExpirationDate_dtp.MinDate = InvoiceDate_dtp.Value
+        ' Keeps the expiration date from preceding the invoice date: an earlier one is raised to the
+        ' invoice date. Not through the picker's MinDate: under Mono the picker's drop-down calendar
+        ' and arrow keys still set an earlier day, and the picker then throws.
+        If InvoiceExpirationDate_dtp.Value.Date < InvoiceDate_dtp.Value.Date Then
+            InvoiceExpirationDate_dtp.Value = InvoiceDate_dtp.Value
+        End If
     End Sub
 
     ''' <summary>

@@ -122,6 +122,10 @@ Partial Public Class f86_Out_Invoice
         setMinimumExpDate()
     End Sub
 
+    Private Sub InvoiceExpirationDate_dtp_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoiceExpirationDate_dtp.ValueChanged
+        setMinimumExpDate()
+    End Sub
+
     Private Sub IsPayed_cb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsPayed_cb.CheckedChanged
         InvoicePaymentDate_dtp.Enabled = IsPayed_cb.Checked
     End Sub

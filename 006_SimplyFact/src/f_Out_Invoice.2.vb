@@ -459,8 +459,12 @@ Partial Public Class f_Out_Invoice
     End Sub
 
     Private Sub setMinimumExpDate()
-        ' Keeps the expiration date from preceding the invoice date.
-        InvoiceExpirationDate_dtp.MinDate = InvoiceDate_dtp.Value
+        ' Keeps the expiration date from preceding the invoice date: an earlier one is raised to the
+        ' invoice date. Not through the picker's MinDate: under Mono the picker's drop-down calendar
+        ' and arrow keys still set an earlier day, and the picker then throws.
+        If InvoiceExpirationDate_dtp.Value.Date < InvoiceDate_dtp.Value.Date Then
+            InvoiceExpirationDate_dtp.Value = InvoiceDate_dtp.Value
+        End If
     End Sub
 
     ' error on window, refreshing all fields
