@@ -514,7 +514,8 @@ Partial Public Class f_CurrentOutgoingInvoices
         Out_CompleteInvoicesViewTableAdapter.Dispose()
         BookyearsTableAdapter.Dispose()
         SimplyfactDBDataSet.Dispose()
-        helpDataTable.Dispose()
+        ' Only a row entered in the grid fills helpDataTable: an empty list has none.
+        If helpDataTable IsNot Nothing Then helpDataTable.Dispose()
         Me.Dispose()
         Me.Close()
     End Sub

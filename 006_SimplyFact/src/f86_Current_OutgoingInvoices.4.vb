@@ -458,7 +458,8 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.Out_CompleteInvoicesViewTableAdapter.Dispose()
         Me.BookyearsTableAdapter.Dispose()
         Me.SimplyfactDBDataSet.Dispose()
-        Me.helpDataTable.Dispose()
+        ' Only a row entered in the grid fills helpDataTable: an empty list has none.
+        If Me.helpDataTable IsNot Nothing Then Me.helpDataTable.Dispose()
         Me.Dispose()
         Me.Close()
     End Sub
