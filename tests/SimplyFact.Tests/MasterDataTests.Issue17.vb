@@ -2,13 +2,9 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-' Issue 17 (the mail archive, the customers' Excel import, the program's version) and issue 19's
+' Issue 17 (the customers' Excel import, the program's version) and issue 19's
 ' address book export, through the program's own forms.
 Partial Public Class MasterDataTests
-
-    <Fact> Public Sub NewMailIsArchivedWithItsTextAsTextAndAsData()
-        RunJob(NameOf(MailArchiveJob))
-    End Sub
 
     <Fact> Public Sub CustomersFromExcelEndInTheFormsImportFailedMessage()
         RunJob(NameOf(ExcelImportJob))
@@ -20,42 +16,6 @@ Partial Public Class MasterDataTests
 
     <Fact> Public Sub AddressBookIsExportedWithoutAnError()
         RunJob(NameOf(AddressBookExportJob))
-    End Sub
-
-    Private Shared Sub MailArchiveJob()
-        Dim sink As New SmtpSink()
-        Dim archive As String = Path.Combine(Path.GetTempPath(), "sf_archive_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(archive)
-        Try
-            Setting("myEmailSmtpOut") = "127.0.0.1"
-            Setting("MySMTP_port") = sink.Port
-            Setting("MySMTP_require_auth") = False
-            Setting("MySMTP_ssl") = False
-            Setting("myEmailFrom") = "shop@master.example"
-            Setting("myEmailReplyTo") = "shop@master.example"
-            Setting("myEmailSendersName") = "Master Shop"
-            Setting("myEmailSaveAsTxt") = True
-            Setting("myEmailSaveAsData") = True
-            Setting("myEmailLogLocation") = archive
-            ' MailCenter > New mail: the archive holds the mail as text and as data, each with its text
-            Dim mail As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
-            SetText(mail, "TextBoxAan", "Carla Customer<carla@customer.example>")
-            SetText(mail, "TextBoxOnderwerp", "Archived order")
-            SetText(mail, "TextBoxBericht", "It is archived today.")
-            Click(mail, "SendButton")
-            Dim queue As IList = CType(Ctl(MainWindow(), "queuedMailMessages"), IList)
-            WaitFor(Function() sink.Messages.Count = 1 AndAlso queue.Count = 0, "the mail was not sent")
-            Assert.Empty(s_Messages)
-            Assert.Contains("It is archived today.", File.ReadAllText(Directory.GetFiles(archive, "*.rtf").Single()))
-            Dim data As New Xml.XmlDocument()
-            data.Load(Directory.GetFiles(archive, "*.xml").Single())
-            Assert.Contains("It is archived today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
-        Finally
-            Setting("myEmailSaveAsTxt") = False
-            Setting("myEmailSaveAsData") = False
-            sink.Listener.Stop()
-            Directory.Delete(archive, True)
-        End Try
     End Sub
 
     Private Shared Sub ExcelImportJob()

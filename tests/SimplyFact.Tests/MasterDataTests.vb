@@ -827,7 +827,7 @@ Public Class MasterDataTests
             Assert.Contains(s_Messages, Function(m) m.Contains("Test succesfull"))
             Click(settings, "Cancel_btn")
 
-            ' MailCenter > New mail: sent to one address, archived as text
+            ' MailCenter > New mail: sent to one address, archived as text and as data, each with its text
             Setting("myEmailSmtpOut") = "127.0.0.1"
             Setting("MySMTP_port") = sink.Port
             Setting("MySMTP_require_auth") = False
@@ -836,7 +836,9 @@ Public Class MasterDataTests
             Setting("myEmailReplyTo") = "shop@master.example"
             Setting("myEmailSendersName") = "Master Shop"
             Setting("myEmailSaveAsTxt") = True
+            Setting("myEmailSaveAsData") = True
             Setting("myEmailLogLocation") = archive
+            s_Messages.Clear()
             Dim mail As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
             SetText(mail, "TextBoxAan", "Carla Customer<carla@customer.example>")
             SetText(mail, "TextBoxOnderwerp", "Your order")
@@ -848,9 +850,16 @@ Public Class MasterDataTests
             Assert.Contains("Your order", sent)
             Assert.Contains("carla@customer.example", sent)
             Assert.Contains("It leaves today.", sent)
-            Assert.Contains("Your order", File.ReadAllText(Directory.GetFiles(archive).Single()))
+            Assert.Empty(s_Messages)
+            Dim text As String = File.ReadAllText(Directory.GetFiles(archive, "*.rtf").Single())
+            Assert.Contains("Your order", text)
+            Assert.Contains("It leaves today.", text)
+            Dim data As New Xml.XmlDocument()
+            data.Load(Directory.GetFiles(archive, "*.xml").Single())
+            Assert.Contains("It leaves today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
         Finally
             Setting("myEmailSaveAsTxt") = False
+            Setting("myEmailSaveAsData") = False
             sink.Listener.Stop()
             Directory.Delete(archive, True)
         End Try
