@@ -869,9 +869,9 @@ Public Class FactObject
     Private Function returnToCurrencyDbl(ByVal inputValue As Double, _
                                          ByVal delimiter As Integer) As String
 
-        ' "F" with no precision uses the culture's NumberDecimalDigits and no group separator. For
+        ' "F" with the given precision uses the culture's decimal separator and no group separator. For
         ' example, 1234.5 gives "1234.50" under en-US and "1234,50" under de-DE.
-        Dim d As String = inputValue.ToString("F", System.Globalization.CultureInfo.CurrentCulture)
+        Dim d As String = inputValue.ToString("F" & delimiter.ToString(), System.Globalization.CultureInfo.CurrentCulture)
 
         Return d
 
