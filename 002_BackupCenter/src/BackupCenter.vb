@@ -56,15 +56,17 @@ Public Class BackupCenter
         eindeClasse()
     End Sub
     Private Sub zetBackupTerug()
-        Dim backupForm As New RestoreBackup()
-        ' The dialog result is not used, so OK and Cancel both return to this window.
-        If backupForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-        End If
+        Using backupForm As New RestoreBackup()
+            ' The dialog result is not used, so OK and Cancel both return to this window.
+            If backupForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            End If
+        End Using
     End Sub
     Private Sub maakBackup()
-        Dim backupForm As New CreateBackup()
-        If backupForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-        End If
+        Using backupForm As New CreateBackup()
+            If backupForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            End If
+        End Using
     End Sub
     Private Sub eindeClasse()
         Me.Close()
