@@ -75,12 +75,13 @@ Public Class InstallerHelper
                 registrykey.SetAccessControl(acl)
             End Using
 
-            Dim thisProcess As New Process
+            Using thisProcess As New Process
             With Me.Context
                 Dim info As New ProcessStartInfo(.Parameters("assemblypath"))
                 thisProcess.StartInfo = info
             End With
             thisProcess.Start()
+            End Using
 
         Catch ex As Exception
 
