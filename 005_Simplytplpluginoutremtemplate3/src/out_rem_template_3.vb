@@ -45,10 +45,9 @@ Public Class out_rem_template_3
         End Try
 
         Try
-            ' The logo is read from the working directory, while the reminder text is located from
-            ' the startup path. Any error loading it leaves the Try before Open, so no letter
-            ' content is written.
-            Dim myTextimage As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            ' The logo and the reminder text are both located from the program's folder. Any error
+            ' loading it leaves the Try before Open, so no letter content is written.
+            Dim myTextimage As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' ScaleToFit keeps the aspect ratio inside a 400 by 75 point box.
             myTextimage.ScaleToFit(400.0F, 75.0F)
             ' The image chunk is offset 60 points right and 40 points down from the current text
@@ -346,9 +345,9 @@ Public Class out_rem_template_3
             whichDoc.Add(mypara28)
             Dim resultText As String = ""
             Dim whichFileName As String
-            ' The reminder template is looked up per configured language under the application's
-            ' startup folder.
-            whichFileName = System.Windows.Forms.Application.StartupPath & "\languages\" & CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "language")) & "\InvoiceReminderText.txt"
+            ' The reminder template is looked up per configured language under the program's
+            ' folder.
+            whichFileName = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "languages\" & CStr(m_myFactObject.GetSettingValueFromAppConfigForDLL("SimplyFact", "language")) & "\InvoiceReminderText.txt")
             Dim myTemplateHashTable As Hashtable
             If m_myFactObject Is Nothing Then
                 myTemplateHashTable = New Hashtable
@@ -356,13 +355,13 @@ Public Class out_rem_template_3
                 ' Supplies the values Parser uses to fill in the template.
                 myTemplateHashTable = m_myFactObject.returnHashTable
             End If
-            ' A template that cannot be read or parsed is swallowed here. resultText then stays
+            ' A template that cannot be read or parsed is reported here. resultText then stays
             ' empty and the letter prints without body text.
             Try
                 Dim myFireParser As New Parser(whichFileName, myTemplateHashTable)
                 resultText = myFireParser.Parse()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
             Dim mypara2 As New iTextSharp.text.Paragraph
             mypara2.Alignment = 1
