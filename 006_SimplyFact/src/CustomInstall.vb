@@ -58,8 +58,8 @@ Imports System.Configuration.Install
             Dim curUser As String = getCurrentUser()
             Try
                 ' whichdir is converted to String at this call, so a non-string folder fails here
-                ' and gets the same message as a rights failure. With no inheritance flags, the
-                ' rule covers only the folder itself, not its contents.
+                ' and gets the same message as a rights failure. The rule is inherited by the
+                ' folder's files and subfolders.
                 AddDirectorySecurity(whichdir, curUser, Security.AccessControl.FileSystemRights.FullControl, Security.AccessControl.AccessControlType.Allow)
             Catch ex As Exception
                 MessageBox.Show("Folder rights couldn't be set")
@@ -87,7 +87,7 @@ Imports System.Configuration.Install
         Dim dSecurity As System.Security.AccessControl.DirectorySecurity = dInfo.GetAccessControl()
 
         ' Add the FileSystemAccessRule to the security settings. 
-        dSecurity.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Account, Rights, ControlType))
+        dSecurity.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Account, Rights, System.Security.AccessControl.InheritanceFlags.ContainerInherit Or System.Security.AccessControl.InheritanceFlags.ObjectInherit, System.Security.AccessControl.PropagationFlags.None, ControlType))
 
         ' Set the new access settings.
         dInfo.SetAccessControl(dSecurity)
