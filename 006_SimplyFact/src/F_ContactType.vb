@@ -139,7 +139,7 @@ Public Class f_ContactType
     End Sub
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
         If e.ColumnIndex >= 0 AndAlso e.RowIndex >= 0 Then
-            m_helpContactType = DirectCast(DataGridView1(e.ColumnIndex, e.RowIndex).Value, String)
+            m_helpContactType = Convert.ToString(DataGridView1(e.ColumnIndex, e.RowIndex).Value)
         End If
     End Sub
 
@@ -151,7 +151,7 @@ Public Class f_ContactType
     Private Sub DataGridView1_Cellvalidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
         ' An unchanged value exits early, so re-committing a row's own name is not reported as a
         ' duplicate.
-        If e.FormattedValue.ToString = DataGridView1(e.ColumnIndex, e.RowIndex).Value Then
+        If e.FormattedValue.ToString = Convert.ToString(DataGridView1(e.ColumnIndex, e.RowIndex).Value) Then
             Exit Sub
         End If
 
@@ -162,11 +162,12 @@ Public Class f_ContactType
                     If e.FormattedValue.ToString.Length < 3 Then
                         MessageBox.Show(mMessages.translateEntry("<Invalid entry>"))
                         Me.DataGridView1.CancelEdit()
+                        Exit Sub
                     End If
 
-                    ' m_helpContactType holds the value of the last clicked cell. This skips the
-                    ' duplicate check when a name is set back to that value.
-                    If e.FormattedValue.ToString <> m_helpContactType Then
+                    ' The duplicate check is skipped only when the name equals this cell's own
+                    ' current value.
+                    If e.FormattedValue.ToString <> Convert.ToString(DataGridView1(e.ColumnIndex, e.RowIndex).Value) Then
                         If checkIfNamePresent(e.FormattedValue.ToString) Then
                             MessageBox.Show(mMessages.translateEntry("<Already in use>"))
                             Me.DataGridView1.CancelEdit()
