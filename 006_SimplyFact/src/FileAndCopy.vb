@@ -95,15 +95,15 @@ Public Class FileAndCopy
     ''' <param name="dest">Desination directory</param>
     Private Sub PrepareInfo(ByVal src As String, ByVal dest As String)
 
-        ' A file given as src is moved into dest right away and never enters the lists, so Copy
-        ' then reports zero directories and zero files.
+        ' A file given as src is added to the lists for dest, so Copy creates dest and copies
+        ' the file into it like any other file.
         If System.IO.File.Exists(src) Then 'já é ficheiro 
             MessageBox.Show("Its a file")
             Dim destdir = dest
             If Not destdir.EndsWith("\") Then destdir &= "\"
             Dim newSrcFile = New System.IO.FileInfo(src)
-            System.IO.File.Copy(src, destdir & newSrcFile.Name, True)
-            System.IO.File.Delete(src)
+            Directories.Add(New CreateDir(dest))
+            Files.Add(New CopyFile(src, destdir & newSrcFile.Name))
             Return
         End If
 
@@ -154,8 +154,10 @@ Public Class FileAndCopy
     Public Sub Copy(ByVal src As String, ByVal dest As String)
         Try
             DoMessage("Building work")
-            ' Directories and Files are never cleared, so entries from earlier calls on this
-            ' instance are created and copied again.
+            ' Directories and Files are cleared first, so entries from earlier calls on this
+            ' instance are not created and copied again.
+            Me.Directories.Clear()
+            Me.Files.Clear()
             PrepareInfo(src, dest)
             DoMessage("There are " & Me.Directories.Count & " directories being created")
             DoMessage("There are " & Me.Files.Count & " files being copied")
@@ -188,6 +190,7 @@ Public Class FileAndCopy
             System.IO.File.Delete(src)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -202,6 +205,7 @@ Public Class FileAndCopy
         If Not destdir.EndsWith("\") Then destdir &= "\"
 
         Try
+            If String.Equals(System.IO.Path.GetFullPath(src), System.IO.Path.GetFullPath(destdir & newName), StringComparison.OrdinalIgnoreCase) Then Return
             If System.IO.File.Exists(destdir & newName) Then
                 System.IO.File.Delete(destdir & newName)
             End If
