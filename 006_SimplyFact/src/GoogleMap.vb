@@ -72,28 +72,28 @@ Public Class GoogleMap
         Dim myZip As String = String.Empty
 
         If Me.wStreet <> String.Empty Then
-            myAddr = Me.wStreet.Replace(" ", "+")
+            myAddr = Uri.EscapeDataString(Me.wStreet).Replace("%20", "+")
             myMapString.Append(myAddr & ",+")
         End If
 
         If Me.wCity <> String.Empty Then
 
-            myCity = Me.wCity.Replace(" ", "+")
+            myCity = Uri.EscapeDataString(Me.wCity).Replace("%20", "+")
             myMapString.Append(myCity & ",+")
 
         End If
 
         If Me.wZip <> String.Empty Then
 
-            ' Spaces in the zip are not replaced, unlike the other parts.
-            myZip = Me.wZip.ToString()
+            ' Spaces in the zip are not replaced with +, unlike the other parts.
+            myZip = Uri.EscapeDataString(Me.wZip.ToString())
             myMapString.Append(myZip & ",+")
 
         End If
 
         If Me.wCountry <> String.Empty Then
 
-            myState = Me.wCountry.Replace(" ", "+")
+            myState = Uri.EscapeDataString(Me.wCountry).Replace("%20", "+")
             ' The country is the last part, so no separator follows it.
             myMapString.Append(myState)
 
