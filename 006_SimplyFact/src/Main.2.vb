@@ -241,11 +241,17 @@ Partial Public Class Main
     Public Sub GeoBulkImport(ByVal SourcePath As String)
         Dim sourceDir As New System.IO.DirectoryInfo(SourcePath)
         If sourceDir.Exists Then
+            Dim tmpAllImported As Boolean = True
             For Each sourcefile As System.IO.FileInfo In sourceDir.GetFiles
-                ' The Boolean result of each file import is not checked. Only a missing directory
+                ' Files that are not .txt are skipped. A failed .txt import or a missing directory
                 ' makes the caller keep the geodata folder.
-                GeoFileImport(sourcefile)
+                If Not GeoFileImport(sourcefile) AndAlso sourcefile.Extension = ".txt" Then
+                    tmpAllImported = False
+                End If
             Next
+            If Not tmpAllImported Then
+                Throw New System.IO.IOException("Geodata import failed: " & sourceDir.FullName)
+            End If
         Else
             Throw New System.IO.DirectoryNotFoundException("Source directory does not exist: " & sourceDir.FullName)
         End If
@@ -289,6 +295,10 @@ Partial Public Class Main
         'rowterminator carriage : 0x0d
         Try
             Dim tmpExecuted As Boolean = doDbQuery(sqlQuery)
+            If Not tmpExecuted Then
+                err.appendError(Nothing, mMessages.translateEntry("<Error while trying to import Geodata data for country>") & " " & tmpCountryCode)
+                Return False
+            End If
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<Error while trying to import Geodata data for country>") & " " & tmpCountryCode)
             Return False
@@ -362,6 +372,7 @@ Partial Public Class Main
     Private Sub checkDbUpdate()
         If IO.Directory.Exists(m_currentDirectory & "DbLiveUpdate\") Then
             Dim tmpTempFolderName As String = System.IO.Path.GetTempFileName
+            Dim tmpTempFileName As String = tmpTempFolderName
             ' GetTempFileName creates a unique .tmp file; dropping the last four characters gives
             ' a folder name, e.g. tmpA1B2.tmp becomes tmpA1B2.
             tmpTempFolderName = tmpTempFolderName.Substring(0, tmpTempFolderName.Length - 4)
@@ -413,6 +424,11 @@ Partial Public Class Main
             Catch ex As Exception
                 err.appendError(Nothing, mMessages.translateEntry("<Error while trying to delete DbLiveUpdate folder, make sure you have sufficient rights on the program folder>"))
             End Try
+            Try
+                IO.File.Delete(tmpTempFileName)
+            Catch
+            End Try
+            RecursiveDelete(tmpTempFolderName, True)
         End If
         ' The integrity check and the geodata import come after the schema scripts. A failing
         ' check must not stop the geodata step.
@@ -448,16 +464,12 @@ Partial Public Class Main
         Try
             ' The whole file is sent as one command, so a script must be a single T-SQL batch. GO
             ' lines are not accepted by SqlClient.
-            Dim MySqlCommand As New SqlClient.SqlCommand(System.IO.File.OpenText(whichSqlFile).ReadToEnd, SQLConnection1)
+            Dim MySqlCommand As New SqlClient.SqlCommand(System.IO.File.ReadAllText(whichSqlFile), SQLConnection1)
             MySqlCommand.ExecuteNonQuery()
         Catch exSql As SqlClient.SqlException
-            ' A SqlException with this ErrorCode counts as success. The caller then moves the
-            ' script to history.
-            If exSql.ErrorCode = -2146232060 Then
-                Return True
-            Else
-                Return False
-            End If
+            ' A SqlException counts as failure. The caller then keeps the script in DbLiveUpdate.
+            SQLConnection1.Close()
+            Return False
         Catch ex As Exception
             err.appendError(Nothing, mMessages.translateEntry("<Error while trying to execute custom sql>"))
             SQLConnection1.Close()
@@ -475,11 +487,8 @@ Partial Public Class Main
             Dim MySqlCommand As New SqlClient.SqlCommand(whichSql, SQLConnection1)
             MySqlCommand.ExecuteNonQuery()
         Catch exSql As SqlClient.SqlException
-            If exSql.ErrorCode = -2146232060 Then
-                Return True
-            Else
-                Return False
-            End If
+            SQLConnection1.Close()
+            Return False
         Catch ex As Exception
             err.appendError(Nothing, mMessages.translateEntry("<Error while trying to execute direct query sql>"))
             SQLConnection1.Close()
