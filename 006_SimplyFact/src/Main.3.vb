@@ -194,12 +194,15 @@ Partial Public Class Main
         Try
             regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
             regKey.SetValue("DownloadUrl", "http://www.update-host.example/")
-
-            Dim regkeyLocal As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Bumper.be\SimplyFact")
-            regkeyLocal.SetValue("DownloadUrl", "http://www.update-host.example/")
-
             regKey.Close()
-            regkeyLocal.Close()
+
+            Try
+                Dim regkeyLocal As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Bumper.be\SimplyFact")
+                regkeyLocal.SetValue("DownloadUrl", "http://www.update-host.example/")
+                regkeyLocal.Close()
+            Catch exLocal As Exception
+                err.appendError(exLocal, mMessages.translateEntry("<Error while setting the update location registration key>"))
+            End Try
         Catch ex As Exception
             MessageBox.Show(mMessages.translateEntry("<Error while setting the update location registration key>"), mMessages.translateEntry("<Error>"), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -369,7 +372,7 @@ Partial Public Class Main
         Try
             lastUp = dataOfStream
         Catch ex As Exception
-            lastUp = Now
+            Return False
         End Try
 
         If lastUp <= _dLastUpdateDate Then
@@ -551,6 +554,7 @@ Partial Public Class Main
         Try
             regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
             regKey.SetValue("Language", My.Settings.language)
+            regKey.Close()
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<Error while setting current language into registry (Current User)>"))
         End Try
@@ -559,6 +563,7 @@ Partial Public Class Main
         Try
             regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Bumper.be\SimplyFact")
             regKey.SetValue("Language", My.Settings.language)
+            regKey.Close()
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<Error while setting current language into registry (Local Machine)>"))
         End Try
@@ -591,6 +596,7 @@ Partial Public Class Main
         Try
             Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(".pdf", False)
             progInstalled = DirectCast(regKey.GetValue("Content Type", "0"), String)
+            regKey.Close()
         Catch ex As Exception
             err.appendError(ex, mMessages.translateEntry("<No program associated for .pdf files>"))
             Return False
