@@ -107,7 +107,7 @@ Partial Public Class Main
             Try
                 ' Reached only when logging failed. Application.Exit in the Finally runs on this
                 ' path only; a successful log does not exit here.
-                MessageBox.Show("Fatal Non-UI Error", "Fatal Non-UI Error. Could not write the error to the event log. Reason: " & exc.Message, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                MessageBox.Show("Fatal Non-UI Error. Could not write the error to the event log. Reason: " & exc.Message, "Fatal Non-UI Error", MessageBoxButtons.OK, MessageBoxIcon.Stop)
 
 
             Finally
