@@ -13,6 +13,7 @@ Partial Class MyApplication
 
     Public WithEvents myBackupTimer As New Timers.Timer
     Dim backupIsInProgress As Boolean = False
+    Private ReadOnly backupLock As New Object
     Dim dezeDir As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\SimplyFact"
     Private _IgnoreBackupOnExit As Boolean
 
@@ -195,11 +196,11 @@ Partial Class MyApplication
     Private Function getInstallDir() As String
         Dim nReturnValue As String = ""
         Try
-            Dim regKey As Microsoft.Win32.RegistryKey
-            regKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
-            nReturnValue = CType(regKey.GetValue("InstallPath", ""), String)
+            Using regKey As Microsoft.Win32.RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
+                nReturnValue = CType(regKey.GetValue("InstallPath", ""), String)
+            End Using
         Catch ex As Exception
-            Return False
+            Return ""
         End Try
         Return nReturnValue
     End Function
@@ -227,10 +228,14 @@ Partial Class MyApplication
     Public Sub doBackup()
         ' updated  29/07/2008 17:09
         'check if backup is already in progress, if so cancel... should not happen if I program flawsless... ;)
-        If backupIsInProgress = True Then
+        Dim alreadyRunning As Boolean
+        SyncLock backupLock
+            alreadyRunning = backupIsInProgress
+            backupIsInProgress = True
+        End SyncLock
+        If alreadyRunning = True Then
 
         Else
-        backupIsInProgress = True
         Try
 
             Dim myBackup As New cBackupAndRestore(My.Settings.MaxBackups, My.Settings.MaxDailyBackups)
@@ -265,7 +270,8 @@ Partial Class MyApplication
             myBackup.completeCopy(My.Settings.myWorkfichesLogLocation, My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\Workfiches_log", True)
             myBackup.completeCopy(My.Settings.myEmailLogLocation, My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\Emails_log", True)
             ' lang files
-            myBackup.completeCopy(getInstallDir() & "languages", My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\languages", True)
+            Dim installDir As String = getInstallDir()
+            If installDir <> "" Then myBackup.completeCopy(installDir & "languages", My.Settings.AutoSaveXmlBackupLocation & "CompleteBackup" & "\languages", True)
 
             myBackup.errorShow()
         Catch ex As Exception
