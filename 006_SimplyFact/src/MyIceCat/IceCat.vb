@@ -114,6 +114,8 @@ Public Class ICECATinterface
             ' the string itself is read.
             settings.XmlResolver = Nothing
             stringReader = New System.IO.StringReader(xml)
+            ' Text produced by expanding entities may not exceed the length of the input itself.
+            settings.MaxCharactersFromEntities = xml.Length
             ' The reader is built over the string reader and is not disposed separately. Closing
             ' the string reader in Finally ends the input.
             Return CType(Serializer.Deserialize(System.Xml.XmlReader.Create(stringReader, settings)), ICECATinterface)
