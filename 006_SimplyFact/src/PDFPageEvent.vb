@@ -117,7 +117,7 @@ Public Class PDFPageEvent
         Else
             ' In duplex every sheet holds two PDF pages, a front and a back, so the total is
             ' halved. 6 PDF pages print as 3.
-            moTemplate.ShowText(((writer.PageNumber - 1) / 2).ToString)
+            moTemplate.ShowText(CInt(Math.Ceiling((writer.PageNumber - 1) / 2)).ToString)
         End If
         moTemplate.EndText()
     End Sub
@@ -624,8 +624,8 @@ Public Class PDFPageEvent
     Private Sub setBackSideDisclaimer(ByVal oWriter As iTextSharp.text.pdf.PdfWriter, ByVal oDocument As Document)
         'reset margin so text can go to the end
         If oWriter.PageNumber Mod 2 = 0 Then
-            'only change even pages
-            oDocument.SetMargins(0, 0, 40, 120)
+            'margins set here apply from the next page on, which is a front side
+            oDocument.SetMargins(40, 40, 40, 40)
             Dim txtDisclaimer As New Chunk(mMessages.translateEntry("<Disclaimer>"), m_css.tMediumBold)
             Dim paragDisclaimer As New Paragraph
             paragDisclaimer.Add(txtDisclaimer)
@@ -641,9 +641,9 @@ Public Class PDFPageEvent
             ' a front side.
             oDocument.NewPage()
         Else
-            ' Odd pages are the fronts, so margins go back to 40 on all sides after a back side
-            ' used its own.
-            oDocument.SetMargins(40, 40, 40, 40)
+            ' Odd pages are the fronts; margins set here apply to the next page, a back side,
+            ' which uses zero side margins and a wider bottom.
+            oDocument.SetMargins(0, 0, 40, 120)
         End If
 
     End Sub
@@ -687,13 +687,13 @@ Public Class PDFPageEvent
                 iInstuctionDecLeft = CInt(Math.Floor(mDocObject.out_Invoice.InvoiceTotalAll))
                 iInstuctionDecRight = CInt(Math.Round((mDocObject.out_Invoice.InvoiceTotalAll - iInstuctionDecLeft), 2) * 100)
             End If
-            Dim viCompNameInv As New PdfPCell(New Phrase(iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString, m_css.ftMedium))
+            Dim viCompNameInv As New PdfPCell(New Phrase(iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString("00"), m_css.ftMedium))
             viCompNameInv.Border = 0
             viCompNameInv.HorizontalAlignment = Element.ALIGN_CENTER
             Dim viCompNameInvEmpty As New PdfPCell(New Phrase("", m_css.ftMedium))
             viCompNameInvEmpty.Border = 0
             viCompNameInvEmpty.HorizontalAlignment = Element.ALIGN_LEFT
-            Dim viCompNameInv2 As New PdfPCell(New Phrase(iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString, m_css.ftMedium))
+            Dim viCompNameInv2 As New PdfPCell(New Phrase(iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString("00"), m_css.ftMedium))
             viCompNameInv2.Border = 0
             viCompNameInv2.HorizontalAlignment = Element.ALIGN_CENTER
             Dim iCompNameInvCells As PdfPCell() = {viCompNameInv, viCompNameInvEmpty, viCompNameInv2}
@@ -890,7 +890,7 @@ Public Class PDFPageEvent
                 iInstuctionDecRight = CInt(Math.Round((mDocObject.out_Invoice.InvoiceTotalAll - iInstuctionDecLeft), 2) * 100)
             End If
             ' The amount is framed by + signs and right-aligned in the third column.
-            Dim viCompNameInv2 As New PdfPCell(New Phrase("+" & iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString & "+", m_css.ftMedium))
+            Dim viCompNameInv2 As New PdfPCell(New Phrase("+" & iInstuctionDecLeft.ToString & "  ,  " & iInstuctionDecRight.ToString("00") & "+", m_css.ftMedium))
             viCompNameInv2.Border = 0
             viCompNameInv2.HorizontalAlignment = Element.ALIGN_RIGHT
             ' Fixed leading 1 with multiplier 0 leaves this line almost no leading; the customer
