@@ -97,6 +97,7 @@ Public Class TemplateInstallGenerator
             serialInstall.SerializeMeToFile(tmpInstaller, TargetDir_tb.Text)
         Catch ex As Exception
             MessageBox.Show("error trying to serialise object; " & vbCrLf & ex.ToString)
+            Exit Sub
         End Try
 
         'finish and clear forms
@@ -121,10 +122,10 @@ Public Class TemplateInstallGenerator
         For i = 0 To files.GetUpperBound(0)
             Dim tmpStr As String = files(i)
             Dim sourceCharCount As Integer = 0
-            sourceCharCount = Folder_tb.Text.Length
+            sourceCharCount = Folder_tb.Text.TrimEnd(System.IO.Path.DirectorySeparatorChar, System.IO.Path.AltDirectorySeparatorChar).Length
             ' Strips the folder text plus one separator, so "C:\Tpl" (6 chars) and entry
             ' "C:\Tpl\inv.docx" give "inv.docx"; this relies on each entry starting with the
-            ' folder text exactly as typed, followed by a single separator.
+            ' folder text exactly as typed (trailing separators not counted), followed by a single separator.
             tmpStr = tmpStr.Remove(0, sourceCharCount + 1)
             relFiles(i) = tmpStr
         Next
