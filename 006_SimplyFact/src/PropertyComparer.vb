@@ -45,8 +45,11 @@ Public Class PropertyComparer(Of T)
     Private Function CompareAscending(ByVal xValue As Object, ByVal yValue As Object) As Integer
         Dim result As Integer
 
-        ' If values implement IComparer
-        If TypeOf xValue Is IComparable Then
+        ' Empty values sort before any other value
+        If xValue Is Nothing OrElse yValue Is Nothing Then
+            result = If(xValue Is Nothing, If(yValue Is Nothing, 0, -1), 1)
+            ' If values implement IComparer
+        ElseIf TypeOf xValue Is IComparable Then
             result = DirectCast(xValue, IComparable).CompareTo(yValue)
             ' If values don't implement IComparer but are equivalent
         ElseIf xValue.Equals(yValue) Then
