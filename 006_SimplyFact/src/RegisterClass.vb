@@ -146,7 +146,7 @@ Public Class RegisterClass
         Try
             Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(sRegKey, False)
             If key IsNot Nothing Then
-                strData = key.GetValue("InstallPath")
+                strData = key.GetValue("InstallPath", String.Empty)
             End If
         Catch ex As Exception
         End Try
@@ -246,6 +246,7 @@ Public Class RegisterClass
         Try
             key = Registry.CurrentUser.CreateSubKey(sRegKey)
             key.SetValue("LastUpdateDate", sCheckWrite)
+            key.Close()
         Catch ex As Exception
             Return False
         End Try
@@ -385,12 +386,16 @@ Public Class RegisterClass
         Dim sData As String = "aaaaaaaaaaaaaaaaaaaaaaaaaaaaaaaa"
         Dim buffer As Byte() = System.Text.Encoding.ASCII.GetBytes(sData)
         Dim timeout As Integer = 120
-        Dim reply As PingReply = pingSender.Send(sOnlineServerCheck, timeout, buffer, options)
-        If reply.Status = IPStatus.Success Then
-            Return True
-        Else
+        Try
+            Dim reply As PingReply = pingSender.Send(sOnlineServerCheck, timeout, buffer, options)
+            If reply.Status = IPStatus.Success Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
             Return False
-        End If
+        End Try
     End Function
     Private Shared Function getRemoteDate() As DateTime
         Try
@@ -432,7 +437,10 @@ Public Class RegisterClass
 
         Try
             For Each di As DirectoryInfo In wDir.GetDirectories
-                CountAllFilesInFolder(di, currentCount)
+                Try
+                    CountAllFilesInFolder(di, currentCount)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try
