@@ -20,6 +20,10 @@ Public Class StartPanel
     Private trashPanelMoved As Boolean = False
 
 
+    <System.Runtime.InteropServices.DllImport("user32.dll")> _
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+    End Function
+
     Public Sub New()
 
         ' This call is required by the designer.
@@ -198,7 +202,8 @@ doloop:
         End If
         m_currentTileCount = maxTiles
 
-        For Each stackControl As Control In StackFlowPanel.Controls
+        For stackIndex As Integer = StackFlowPanel.Controls.Count - 1 To 0 Step -1
+            Dim stackControl As Control = StackFlowPanel.Controls(stackIndex)
             If Not stackControl.HasChildren Then StackFlowPanel.Controls.Remove(stackControl)
         Next
         StackFlowPanel.Invalidate()
@@ -293,6 +298,10 @@ doloop:
 
         ' The button's own picture becomes the drag cursor. Its type is kept because the button is
         ' the drag data and is read back with GetData(dragtype).
+        If Me.dragcursor IsNot Nothing Then
+            If Type.GetType("Mono.Runtime") Is Nothing Then DestroyIcon(Me.dragcursor.Handle)
+            Me.dragcursor.Dispose()
+        End If
         Using image As Bitmap = New Bitmap(clickedButton.Width, clickedButton.Height)
             clickedButton.DrawToBitmap(image, New Rectangle(Point.Empty, clickedButton.Size))
             Me.dragcursor = New Cursor(image.GetHicon)
@@ -377,7 +386,8 @@ doloop:
 
             ' A drag out of the shelf leaves its panel empty, so empty shelf panels are dropped
             ' before saving.
-            For Each myControl In StackFlowPanel.Controls
+            For stackIndex As Integer = StackFlowPanel.Controls.Count - 1 To 0 Step -1
+                myControl = StackFlowPanel.Controls(stackIndex)
                 If myControl.Controls.Count <= 0 Then
                     StackFlowPanel.Controls.Remove(myControl)
                 End If
@@ -502,7 +512,8 @@ doloop:
                         End If
                     Next
                     Dim testControl As Control
-                    For Each testControl In StackFlowPanel.Controls
+                    For stackIndex As Integer = StackFlowPanel.Controls.Count - 1 To 0 Step -1
+                        testControl = StackFlowPanel.Controls(stackIndex)
                         If testControl.HasChildren = False Then
                             StackFlowPanel.Controls.Remove(testControl)
                         End If
