@@ -433,27 +433,27 @@ Partial Public Class template_Default
                     Dim empentrynameCell As New iTextSharp.text.Cell(empentryname)
                     empentrynameCell.Colspan = 2
                     empentrynameCell.HorizontalAlignment = Element.ALIGN_LEFT
-                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     descriptionTable.AddCell(empentrynameCell, New System.Drawing.Point(mainItr, 0))
                     '
                     empentrynameCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(" ", Me.m_Css.tTen))
-                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     descriptionTable.AddCell(empentrynameCell, New System.Drawing.Point(mainItr, 2))
                     '
                     empentrynameCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(" ", Me.m_Css.tTen))
-                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     descriptionTable.AddCell(empentrynameCell, New System.Drawing.Point(mainItr, 3))
                     '
                     empentrynameCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(" ", _
                                                                   Me.m_Css.tTen))
                     empentrynameCell.HorizontalAlignment = Element.ALIGN_RIGHT
-                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     descriptionTable.AddCell(empentrynameCell, New System.Drawing.Point(mainItr, 4))
                     '
                     empentrynameCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(" ", _
                                                                  Me.m_Css.tTen))
                     empentrynameCell.HorizontalAlignment = Element.ALIGN_RIGHT
-                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                    empentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     descriptionTable.AddCell(empentrynameCell, New System.Drawing.Point(mainItr, 5))
 
                     mainItr = mainItr + 1
@@ -495,12 +495,12 @@ Partial Public Class template_Default
                             '
                             descriptioncontentcell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(objout2.quantity, Me.m_Css.tTen))
                             descriptioncontentcell.Leading = 8
-                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             descriptionTable.AddCell(descriptioncontentcell, New System.Drawing.Point(mainItr, 2))
                             '
                             descriptioncontentcell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(returnToCurrencyDbl(objout2.netprice, 2), Me.m_Css.tTen))
                             descriptioncontentcell.Leading = 8
-                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             descriptionTable.AddCell(descriptioncontentcell, New System.Drawing.Point(mainItr, 3))
                             '
                             descriptioncontentcell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(returnToCurrencyDbl(objout2.outtax, 0) & " % ", Me.m_Css.tTen))
@@ -508,13 +508,13 @@ Partial Public Class template_Default
                             ' so a rate of 21 shows as 21 with the percent sign.
                             descriptioncontentcell.Leading = 8
                             descriptioncontentcell.HorizontalAlignment = Element.ALIGN_RIGHT
-                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             descriptionTable.AddCell(descriptioncontentcell, New System.Drawing.Point(mainItr, 4))
                             '
                             descriptioncontentcell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(strAmount2 & " ", Me.m_Css.tTen))
                             descriptioncontentcell.Leading = 8
                             descriptioncontentcell.HorizontalAlignment = Element.ALIGN_RIGHT
-                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                            descriptioncontentcell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             descriptionTable.AddCell(descriptioncontentcell, New System.Drawing.Point(mainItr, 5))
 
                             ' Each product line takes one row; when the loop ends, mainItr is the
@@ -535,13 +535,13 @@ Partial Public Class template_Default
             mempentrynameCell.Colspan = 2
             mempentrynameCell.VerticalAlignment = Element.ALIGN_MIDDLE
             mempentrynameCell.HorizontalAlignment = Element.ALIGN_LEFT
-            mempentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+            mempentrynameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
             '
             Dim mempentryname1 As New iTextSharp.text.Phrase("  ", Me.m_Css.tTen)
             Dim mempentryname1Cell As New iTextSharp.text.Cell(mempentryname1)
             mempentryname1Cell.VerticalAlignment = Element.ALIGN_MIDDLE
             mempentryname1Cell.HorizontalAlignment = Element.ALIGN_LEFT
-            mempentryname1Cell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+            mempentryname1Cell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
             ' After the loop, mainItr is the first free row. The totals block starts at mainItr +
             ' 1, so row mainItr gets no cells. Example: one product id with two lines uses rows 1
@@ -559,7 +559,7 @@ Partial Public Class template_Default
             autrePmtNameCell.Leading = 8
             autrePmtNameCell.VerticalAlignment = Element.ALIGN_MIDDLE
             autrePmtNameCell.HorizontalAlignment = Element.ALIGN_LEFT
-            autrePmtNameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+            autrePmtNameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
             ' Payment terms always appear, in row mainItr + 2, spanning columns 0 and 1.
             descriptionTable.AddCell(autrePmtNameCell, New System.Drawing.Point(mainItr + 2, 0))
 
@@ -581,7 +581,7 @@ Partial Public Class template_Default
                 autrePayedNameCell.Leading = 8
                 autrePayedNameCell.VerticalAlignment = Element.ALIGN_MIDDLE
                 autrePayedNameCell.HorizontalAlignment = Element.ALIGN_LEFT
-                autrePayedNameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER & iTextSharp.text.Rectangle.LEFT_BORDER
+                autrePayedNameCell.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                 descriptionTable.AddCell(autrePayedNameCell, New System.Drawing.Point(mainItr + 2, 0))
 
                 descriptionTable.AddCell(mempentryname1Cell, New System.Drawing.Point(mainItr + 2, 2))
