@@ -17,6 +17,7 @@ Public Class TranslationMissingHandler
         If Not File.Exists(m_errorLogLocation) Then
             If Not Directory.Exists(m_applicFolder) Then
                 Try
+                    Directory.CreateDirectory(m_applicFolder)
                     File.Create(m_applicFolder & "\missing_translations.txt").Close()
                 Catch ex As Exception
                 End Try
