@@ -150,6 +150,7 @@ Public Class cAccountantMail
             m_invoice_id = mc_general.mc_lng(datarow.Item("invoice_id"))
             m_invoice_type = mc_general.mc_str(datarow.Item("invoice_type"))
             m_accountant_mail = mc_general.mc_str(datarow.Item("accountant_mail"))
+            m_sent_date = mc_general.mc_date(datarow.Item("sent_date"))
             m_mail_result = mc_general.mc_str(datarow.Item("mail_result"))
             ' The flag follows the count the invoice adapter returns for this invoice id and the
             ' row's sent date. A count of 1 or more sets it and 0 clears it.
