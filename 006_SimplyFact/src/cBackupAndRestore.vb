@@ -29,7 +29,7 @@ Public Class cBackupAndRestore
 
     ''' <summary>
     ''' The default limits are 10 items in total and 3 per day. The error text starts with a
-    ''' translated header, written once, and each skipped file is appended below it.
+    ''' translated header, written again after each errorShow, and each skipped file is appended below it.
     ''' </summary>
     Sub New(Optional ByVal maxItems As Integer = 10, Optional ByVal maxDayItems As Integer = 3)
         mMessages = cGeneral.mMessages
@@ -125,6 +125,8 @@ Public Class cBackupAndRestore
             MessageBox.Show(errMsg.ToString)
         End If
         errFnd = False
+        errMsg.Length = 0
+        errMsg.Append(mMessages.translateEntry("<One or more files could not be backupped:>") & vbNewLine)
     End Sub
     Private Sub RecursiveDelete(ByVal Path As String)
         ' Subfolders are emptied first but never removed. Any error is written to debug output and
@@ -288,6 +290,8 @@ Public Class cBackupAndRestore
 
     Public Function checkCurrentBackupFolders(ByVal destinationFldr As String, ByVal backupName As String, ByVal xmlDestinationFolder As String) As Boolean
         Dim sb As New StringBuilder
+        m_illegalDbBackupLocation = False
+        m_illegalCompleteBackupLocation = False
 
         sb.Append(mMessages.translateEntry("<Please correct you backup destinations...>") & vbNewLine)
 
@@ -332,7 +336,7 @@ Public Class cBackupAndRestore
         If checkFolderLength(xmlDestinationFolder) = False Then
             Return False
         End If
-        ' The flags are cleared only here. After a failed check they stay True.
+        ' The flags are cleared here and at the start of each check. After a failed check they stay True.
         m_illegalDbBackupLocation = False
         m_illegalCompleteBackupLocation = False
         Return True
@@ -345,10 +349,11 @@ Public Class cBackupAndRestore
             ' value is missing, the startup path is used.
             key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             strPath = CType(key.GetValue("InstallPath", Application.StartupPath), String)
+            key.Close()
 
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while getting current install path>"))
-            Return False
+            Return Application.StartupPath
         End Try
         Return strPath
     End Function
