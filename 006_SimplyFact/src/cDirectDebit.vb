@@ -157,6 +157,7 @@ Public Class cDirectDebit
         Catch ex As Exception
             Main.err.appendError(ex, "Error while getting direct debit data")
             MessageBox.Show("Error while getting direct debit data" & vbCrLf & ex.ToString)
+            disposeConnections()
             Exit Sub
         End Try
 
