@@ -64,7 +64,7 @@ Public Class cEncrypt
             Return encoding.GetString(ms.ToArray)
         Catch ex As Exception
             main.err.appendError(ex, "Error while decrypting")
-            Return ex.Message
+            Return ""
         End Try
     End Function
 
