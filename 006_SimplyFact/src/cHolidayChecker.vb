@@ -21,15 +21,18 @@ Public Class cHolidayChecker
         mMessages = cGeneral.mMessages
         initialiseConnections()
         ' m_Holidays must be loaded before getExceptions runs. If deserializing fails, a message
-        ' box is shown and m_Holidays stays Nothing, so the list ends up empty.
+        ' box is shown and m_Holidays stays Nothing, so only the fixed dates from the database are added.
         deserializeHoliday()
         m_startDate = startDate
         m_endDate = endDate
         m_ExceptionDates = New List(Of cExceptionDates)
         ' This needs the adapter created above and the dates set just before. It must run before
         ' disposeConnections, because add_fixed_holidays queries through the adapter.
-        getExceptions()
-        disposeConnections()
+        Try
+            getExceptions()
+        Finally
+            disposeConnections()
+        End Try
     End Sub
 
     'constructor for customers with own holidays
@@ -114,8 +117,11 @@ Public Class cHolidayChecker
     Private Sub getExceptions()
         'resets
         m_ExceptionDates = New List(Of cExceptionDates)
-        'if no holidays have been defined, no exceptions are added
-        If m_Holidays Is Nothing Then Exit Sub
+        'if no holidays have been defined, only the fixed exceptions are added
+        If m_Holidays Is Nothing Then
+            add_fixed_holidays()
+            Exit Sub
+        End If
         'adds nieuwjaar
         If m_Holidays.NewyearsdaySelected Then add_Newyearsdays()
         'allsaintsDay
@@ -261,9 +267,11 @@ Public Class cHolidayChecker
         If whichYear < 1700 Then m = 4
         n = ((2 * b + 4 * c + 6 * d + 5 + m) Mod 7)
 
-        ' d is 0 to 29 and n is 0 to 6, so day falls between 22 and 57. That keeps the result
-        ' between 22 March and 26 April.
+        ' d is 0 to 29 and n is 0 to 6, so day falls between 22 and 57 before the corrections
+        ' below. That keeps the result between 22 March and 25 April.
         day = 22 + d + n
+        If d = 29 AndAlso n = 6 Then day = day - 7
+        If d = 28 AndAlso n = 6 AndAlso a > 10 Then day = day - 7
         month = 3 'default in march
         If day > 31 Then
             month = 4 'easter moves to next month April
@@ -317,13 +325,14 @@ Public Class cHolidayChecker
         ' An empty array has an upper bound of -1, so no periods means no loop.
         If (m_Holidays.myAnnualHolidays).GetUpperBound(0) > -1 Then
             Dim tempStartDate, tempEndDate As Date
-            For i = m_startDate.Year To m_endDate.Year
+            For i = Math.Max(1, m_startDate.Year - 1) To m_endDate.Year
                 For j = 0 To m_Holidays.myAnnualHolidays.GetUpperBound(0)
-                    ' New Date throws if a stored month and day do not exist in year i, for
-                    ' example 29 February in a non-leap year. Nothing in this method catches that,
-                    ' so the constructor fails.
-                    tempStartDate = New Date(i, m_Holidays.myAnnualHolidays(j).startMonth, m_Holidays.myAnnualHolidays(j).startDay)
-                    tempEndDate = New Date(i, m_Holidays.myAnnualHolidays(j).endMonth, m_Holidays.myAnnualHolidays(j).endDay)
+                    ' A stored day that does not exist in year i, for example 29 February in a
+                    ' non-leap year, becomes the last day of that month. A period ending before it
+                    ' starts crosses New Year and ends in the next year, so the loop starts a year early.
+                    tempStartDate = annualDate(i, m_Holidays.myAnnualHolidays(j).startMonth, m_Holidays.myAnnualHolidays(j).startDay)
+                    tempEndDate = annualDate(i, m_Holidays.myAnnualHolidays(j).endMonth, m_Holidays.myAnnualHolidays(j).endDay)
+                    If tempEndDate < tempStartDate Then tempEndDate = annualDate(i + 1, m_Holidays.myAnnualHolidays(j).endMonth, m_Holidays.myAnnualHolidays(j).endDay)
                     ' Skips periods that do not overlap the search range. With a range of 10–20
                     ' July, a period of 15 July–5 August is kept, and only 15–20 July is added.
                     If Not (m_startDate <= tempEndDate AndAlso m_endDate >= tempStartDate) Then
@@ -352,6 +361,10 @@ Public Class cHolidayChecker
             Next
         End If
     End Sub
+
+    Private Function annualDate(ByVal year As Integer, ByVal month As Integer, ByVal day As Integer) As Date
+        Return New Date(year, month, Math.Min(day, Date.DaysInMonth(year, month)))
+    End Function
 
     Public Sub add_fixed_holidays()
         '----------------------------------------------------------------------------------------------
