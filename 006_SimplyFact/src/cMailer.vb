@@ -70,7 +70,7 @@ Public Class cMailer
         Try
             ' The test address is both sender and recipient, so the message comes back to the same
             ' mailbox.
-            Dim message As MailMessage = New MailMessage(New MailAddress(m_testEmail.Trim, "SimplyFact"), New MailAddress(m_testEmail, "SimplyFact user"))
+            Using message As MailMessage = New MailMessage(New MailAddress(m_testEmail.Trim, "SimplyFact"), New MailAddress(m_testEmail, "SimplyFact user"))
 
             message.BodyEncoding = Encoding.[Default]
             message.Subject = "Simply Fact test email"
@@ -82,7 +82,7 @@ Public Class cMailer
             message.ReplyTo = New MailAddress(m_replyEmail, m_sendersName)
             message.Headers.Add("X-Organization", m_myOrganisation)
 
-            Dim smtp As SmtpClient = New SmtpClient(m_testSmtp, m_smtp_port)
+            Using smtp As SmtpClient = New SmtpClient(m_testSmtp, m_smtp_port)
             smtp.DeliveryMethod = SmtpDeliveryMethod.Network
             Dim credential As NetworkCredential = New NetworkCredential()
             If m_require_auth Then
@@ -137,6 +137,8 @@ Public Class cMailer
                 Main.err.appendError(ex, "Error while sending smtp mail message")
                 Return False
             End Try
+            End Using
+            End Using
         Catch ex As Exception
             m_smtp_error = "Failure while sending smtp mail message : " & ex.Message.ToString
             Main.err.appendError(ex, "Error while sending smtp message")
