@@ -7,8 +7,8 @@ Public Class cNetworkUtilities
     ''' </summary>
     Public Shared Function CheckForInternetConnection() As Boolean
         Try
-            Using client As Object = New WebClient()
-                Using stream As Object = client.OpenRead("http://www.google.com")
+            Using client As WebClient = New WebClient()
+                Using stream As System.IO.Stream = client.OpenRead("http://www.google.com")
                     Return True
                 End Using
             End Using
