@@ -402,6 +402,14 @@ Public Class cOrder
             m_OrderTotalAll = m_OrderTotalNetWithDiscount + m_OrderTotalVat
         Next
 
+        ' The amount discount is taken off the discounted net, and the VAT is lowered in the same
+        ' proportion.
+        If m_amount_discount <> 0 AndAlso m_OrderTotalNetWithDiscount <> 0 Then
+            m_OrderTotalVat = m_OrderTotalVat * (m_OrderTotalNetWithDiscount - m_amount_discount) / m_OrderTotalNetWithDiscount
+            m_OrderTotalNetWithDiscount -= m_amount_discount
+            m_OrderTotalAll = m_OrderTotalNetWithDiscount + m_OrderTotalVat
+        End If
+
         ' The prepayment is subtracted only once it is marked paid, and nothing stops the result
         ' from going below zero.
         If m_isPayed Then
