@@ -434,10 +434,10 @@ Public Class cOut_Invoice
             'getting reminders
             Try
                 Dim mDataTable As DataTable
-                mDataTable = ReminderTableAdapter.GetDataByOutInvId(m_id)
                 ' Like the product list, this is empty rather than Nothing when there are no
                 ' reminders.
                 m_listOfReminders = New List(Of cReminder)
+                mDataTable = ReminderTableAdapter.GetDataByOutInvId(m_id)
 
                 If mDataTable.Rows.Count > 0 Then
                     'we have reminders
