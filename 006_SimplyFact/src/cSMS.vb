@@ -127,8 +127,8 @@ Public Class cSMS
             Dim tmpString = respo.Substring(5)
             Dim pos As Integer = tmpString.IndexOf(",")
 
-            Dim errorId As String = tmpString.Substring(0, pos).Trim
-            Dim errorComment As String = tmpString.Substring(pos + 1).Trim
+            Dim errorId As String = If(pos < 0, tmpString, tmpString.Substring(0, pos)).Trim
+            Dim errorComment As String = If(pos < 0, tmpString, tmpString.Substring(pos + 1)).Trim
 
             Dim tmp As Integer
             ' An id that is not numeric leaves sendErrorId at 0.
