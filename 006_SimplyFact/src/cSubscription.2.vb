@@ -69,13 +69,13 @@ Public Class cSubscription_Export_Product
         Select Case mintSortOrder
             Case dateSortOrder.DateAsc
                 Dim temp As cSubscription_Export_Product = CType(obj, cSubscription_Export_Product)
-                Return Date.Compare(myDate, CType(obj, cSubscription_Export_Product).myDate) < 0
+                Return Date.Compare(myDate, CType(obj, cSubscription_Export_Product).myDate)
             Case dateSortOrder.DateDesc
                 Dim temp As cSubscription_Export_Product = CType(obj, cSubscription_Export_Product)
-                Return Date.Compare(myDate, CType(obj, cSubscription_Export_Product).myDate) > 0
+                Return Date.Compare(CType(obj, cSubscription_Export_Product).myDate, myDate)
             Case Else
                 Dim temp As cSubscription_Export_Product = CType(obj, cSubscription_Export_Product)
-                Return Date.Compare(myDate, CType(obj, cSubscription_Export_Product).myDate) < 0
+                Return Date.Compare(myDate, CType(obj, cSubscription_Export_Product).myDate)
         End Select
     End Function
 
@@ -393,13 +393,13 @@ Public Class cSubscriptionInvoice
         Select Case mintSortOrder
             Case dateSortOrder.DateAsc
                 Dim temp As cSubscriptionInvoice = CType(obj, cSubscriptionInvoice)
-                Return Date.Compare(myDate, CType(obj, cSubscriptionInvoice).myDate) < 0
+                Return Date.Compare(myDate, CType(obj, cSubscriptionInvoice).myDate)
             Case dateSortOrder.DateDesc
                 Dim temp As cSubscriptionInvoice = CType(obj, cSubscriptionInvoice)
-                Return Date.Compare(myDate, CType(obj, cSubscriptionInvoice).myDate) > 0
+                Return Date.Compare(CType(obj, cSubscriptionInvoice).myDate, myDate)
             Case Else
                 Dim temp As cSubscriptionInvoice = CType(obj, cSubscriptionInvoice)
-                Return Date.Compare(myDate, CType(obj, cSubscriptionInvoice).myDate) < 0
+                Return Date.Compare(myDate, CType(obj, cSubscriptionInvoice).myDate)
         End Select
     End Function
 
