@@ -877,7 +877,7 @@ Public Class cSubscription
             Case "Weekday(s)" : returnDate = returnDate.AddDays(7 * periods)
             Case "Week(s)" : returnDate = returnDate.AddDays(7 * periods)
             Case "Month(s)" : returnDate = returnDate.AddMonths(periods)
-            Case "Year(s)" : returnDate = returnDate.AddYears(periods)
+            Case "Year(s)" : returnDate = dateAddYears_sensible(returnDate, periods)
         End Select
         Return returnDate
     End Function
@@ -1155,6 +1155,7 @@ Public Class cSubscription
                     End Try
                     If newProdId = 0 Then
                         MessageBox.Show(mMessages.translateEntry("<Invalid id (0)>"))
+                        Continue For
                     End If
                     Try
                         outgoingProductsTableAdapter.Insert(alreadyId, _
@@ -1182,6 +1183,9 @@ Public Class cSubscription
             ' The number is taken within the book year that contains invoiceDate; 0 means
             ' numbering failed.
             invoiceNr = setMinimumInvoiceValue(invoiceDate)
+            If invoiceNr = 0 Then
+                Return newId
+            End If
             Dim invoiceComment As String
             If Not m_useremark Then
                 invoiceComment = ""
