@@ -75,10 +75,12 @@ Public Class cToPDF
         ' viewer does not collide with the next run.
         m_tmpLocation = Path.GetTempPath & "simply\" & Guid.NewGuid.ToString & ".pdf"
 
+        Dim tmpStream As FileStream = Nothing
         Try
             ' The writer has to exist before generateDoc runs, because generateDoc attaches the
             ' page event to it.
-            myWriter = PdfWriter.GetInstance(document, New FileStream(m_tmpLocation, FileMode.Create))
+            tmpStream = New FileStream(m_tmpLocation, FileMode.Create)
+            myWriter = PdfWriter.GetInstance(document, tmpStream)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while creating pdf, please verify the file isn't already opened >"))
             MessageBox.Show(mMessages.translateEntry("<Error while creating pdf, please verify the file isn't already opened >"))
@@ -87,6 +89,14 @@ Public Class cToPDF
 
         'start making the pdf file
         document = generateDoc(document, useEuroForm, useNewEuroForm, isReminder, isDuplicate, useAccountantBarcode)
+
+        ' The writer only releases the stream when the document was opened and closed, so the
+        ' temp file is released here in every case.
+        tmpStream.Close()
+
+        If document Is Nothing Then
+            Return True
+        End If
 
         document = Nothing
 
@@ -335,8 +345,8 @@ Public Class cToPDF
 
     ''' <summary>
     ''' Returns an instance of the last type in the assembly that implements ITemplateBuilder. Any
-    ''' exception, such as a missing file, a type load error or no parameterless constructor, is
-    ''' swallowed. The result is then whatever was assigned before the failure, or Nothing if
+    ''' exception, such as a type load error or no parameterless constructor, is logged; a missing
+    ''' file is not. The result is then whatever was assigned before the failure, or Nothing if
     ''' nothing was.
     ''' </summary>
     Private Function LoadPlugIn(ByVal LoadPath As String) As ITemplateBuilder
@@ -353,7 +363,7 @@ Public Class cToPDF
             For Each PlugInType In PlugInTypes
                 ' The interface is found by its full name, but the CType below still needs it to
                 ' be this program's ITemplateBuilder type. Otherwise the cast throws and the
-                ' exception is swallowed.
+                ' exception is logged.
                 InterfaceType = PlugInType.GetInterface("SimplyTemplateInterface.ITemplateBuilder")
 
                 If Not InterfaceType Is Nothing Then
@@ -361,6 +371,9 @@ Public Class cToPDF
                 End If
             Next
         Catch ex As Exception
+            ' A missing file is the usual case of a layout without plug-in, so only a file that is
+            ' there and fails to load is logged.
+            If System.IO.File.Exists(LoadPath) Then Main.err.appendError(ex, mMessages.translateEntry("<Template class not found.>") & vbNewLine & LoadPath)
         End Try
 
         Return LoadPlugIn
