@@ -169,8 +169,13 @@ Public Class er_DirectDebits
             Finally
                 temp = Nothing
                 Dim del3 As New SetProgressBarInvoke(AddressOf SetProgress)
-                Invoke(del3, New Object() {1})
+                Try
+                    Invoke(del3, New Object() {1})
+                Catch ex3 As ObjectDisposedException
+                Catch ex3 As InvalidOperationException
+                End Try
             End Try
+            If IsDisposed Then Exit Sub
         Next
         Dim del4 As New SetProgressBarInvoke(AddressOf SetProgress)
         ' The bar value cannot pass Maximum, so this extra step only clamps the bar at full.
