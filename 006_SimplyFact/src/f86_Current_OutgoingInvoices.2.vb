@@ -98,13 +98,18 @@ Partial Public Class f86_Current_OutgoingInvoices
         Try
             helpDataTable = Out_ProductsTableAdapter.GetDataByInvId(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value)
         Catch ex As Exception
-            ' Runs four more attempts. If every attempt fails, helpDataTable stays the empty table
-            ' created above, so all totals stay 0 and no product counts as credited.
+            ' Runs up to four more attempts. If every attempt fails, the failure is logged,
+            ' helpDataTable stays the empty table created above so all totals stay 0, and deletion
+            ' is locked as for a credited invoice.
             For sub_try_counter = 0 To 3
                 Try
                     helpDataTable = Out_ProductsTableAdapter.GetDataByInvId(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value)
+                    Exit For
                 Catch exT As Exception
-
+                    If sub_try_counter = 3 Then
+                        Main.err.appendError(exT, "Error while loading invoice products")
+                        hasCredited = True
+                    End If
                 End Try
             Next
         End Try
@@ -209,7 +214,7 @@ Partial Public Class f86_Current_OutgoingInvoices
 
         ' An invoice whose date falls in no bookyear is not restricted by the last-invoice rule.
         If currentActiveBookyear Is Nothing Then
-            If ButtonsOverride = False Then
+            If ButtonsOverride = False AndAlso Not hasCredited Then
                 Delete_button.Enabled = True
             End If
         Else
@@ -219,7 +224,7 @@ Partial Public Class f86_Current_OutgoingInvoices
                 ' The row is deletable only when its inv_nr is at least the latest id found in its
                 ' bookyear's date range.
                 If lastFactureId <= CLng(DataGridView1.Rows(e.RowIndex).Cells("inv_nr").Value) Then 'check if the current marked id is the last id in the active bookyear 
-                    If ButtonsOverride = False Then
+                    If ButtonsOverride = False AndAlso Not hasCredited Then
                         Delete_button.Enabled = True
                     End If
                 Else
@@ -239,7 +244,8 @@ Partial Public Class f86_Current_OutgoingInvoices
             TotalAmountOfReminders = mc_lng(InvoiceRemindersTableAdapter.CountWithOutInvIdQuery(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value))
             TotalReminders_tb.Text = TotalAmountOfReminders
         Catch ex As Exception
-
+            Main.err.appendError(ex, "Error while counting invoice reminders")
+            TotalReminders_tb.Text = ""
         End Try
 
 
@@ -573,6 +579,7 @@ Partial Public Class f86_Current_OutgoingInvoices
 
     Private Sub createCurrentColumnTitles()
         ColumnTitlesCollection_CB.Items.Clear()
+        FilterTitlesCollection_CB.Items.Clear()
         m_currentColumnHeaders = New List(Of s_ColumnAndState)
         Dim counter As Integer = 0
         Dim ColumnArray() As s_ColumnAndState
