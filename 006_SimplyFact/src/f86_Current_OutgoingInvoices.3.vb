@@ -183,11 +183,11 @@ Partial Public Class f86_Current_OutgoingInvoices
             URLString = "mailto:" & URLString
         End If
         If Subject <> "" Then
-            URLString &= "?subject=" & Subject
+            URLString &= "?subject=" & Uri.EscapeDataString(Subject)
         End If
         If Body <> "" Then
             URLString &= IIf(Subject = "", "?", "&")
-            URLString &= "body=" & Body
+            URLString &= "body=" & Uri.EscapeDataString(Body)
         End If
         Try
             ' This opens the mailto URL in the default mail handler. On failure the error is
@@ -227,7 +227,7 @@ Partial Public Class f86_Current_OutgoingInvoices
     Private Sub loadCurrentBookyears()
         ' The list is replaced before loading, so a failure leaves it empty or partial.
         m_myCurrentBookyears = New List(Of cBookyear)
-        If BookyearsTableAdapter Is Nothing = True Then
+        If BookyearsTableAdapter Is Nothing = False Then
             Me.BookyearsTableAdapter.Fill(Me.SimplyfactDBDataSet.Bookyears)
         Else
             Me.BookyearsTableAdapter.Update(Me.SimplyfactDBDataSet.Bookyears)
@@ -268,12 +268,16 @@ Partial Public Class f86_Current_OutgoingInvoices
 
         'holder for PdfCopy object
         Dim writer As iTextSharp.text.pdf.PdfCopy = Nothing
+        Dim outStream As FileStream = Nothing
+        Dim readers As New List(Of PdfReader)
 
         ' Each file's bookmarks are shifted by the pages of all earlier files. For example, with
         ' files of 3 and 2 pages, a bookmark to page 1 of the second file ends up pointing at page
         ' 4.
+        Try
         While f < filesNames.Length
             Dim reader As New PdfReader(filesNames(f))
+            readers.Add(reader)
             reader.ConsolidateNamedDestinations()
 
             'we retrieve the total number of pages
@@ -297,7 +301,8 @@ Partial Public Class f86_Current_OutgoingInvoices
                 document = New Document(reader.GetPageSizeWithRotation(1))
 
                 'step 2: we create a writer that listens to the document
-                writer = New PdfCopy(document, New FileStream(outFile, FileMode.Create))
+                outStream = New FileStream(outFile, FileMode.Create)
+                writer = New PdfCopy(document, outStream)
 
                 'step 3: open the document
                 document.Open()
@@ -328,6 +333,17 @@ Partial Public Class f86_Current_OutgoingInvoices
         If Not (document) Is Nothing Then
             document.Close()
         End If
+        Finally
+            If Not (document) Is Nothing AndAlso document.IsOpen() Then
+                document.Close()
+            End If
+            If Not (outStream) Is Nothing Then
+                outStream.Close()
+            End If
+            For Each openReader As PdfReader In readers
+                openReader.Close()
+            Next
+        End Try
         ' create process object
         Dim psi As New ProcessStartInfo
         With psi
