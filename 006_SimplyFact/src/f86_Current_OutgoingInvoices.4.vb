@@ -169,8 +169,8 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.compListSmallObjects.Clear()
         toSortArray = Nothing
 
-        ' After a cancel, the buttons disabled at the start are re-enabled here. Otherwise the
-        ' generated PDFs are combined into outputPrint.pdf.
+        ' The buttons disabled at the start are re-enabled here. Without a cancel, the
+        ' generated PDFs are combined into outputPrint.pdf first.
         If Me.printIsCancelled = True Then
             Me.print_invoice_button.Enabled = True
             Me.print_preview_button.Enabled = True
@@ -184,10 +184,20 @@ Partial Public Class f86_Current_OutgoingInvoices
             Try
                 CombineMultiplePDFs(toPrintArray, "outputPrint.pdf")
             Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while creating output pdf>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while creating output pdf>"))
             End Try
             toPrintArray = Nothing
 
             Me.Invoke(setTextInvoker, "")
+            Me.print_invoice_button.Enabled = True
+            Me.print_preview_button.Enabled = True
+            Me.print_order_button.Enabled = True
+            Me.Delete_button.Enabled = True
+            Me.DeleteProducts_btn.Enabled = True
+            Me.Edit_button.Enabled = True
+            Me.CancelPrint_btn.Enabled = False
+            Me.ButtonsOverride = False
         End If
     End Sub
 
@@ -408,7 +418,8 @@ Partial Public Class f86_Current_OutgoingInvoices
                     MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected invoice>"))
                 End Try
             Catch ex As Exception
-
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete selected invoice>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected invoice>"))
             End Try
         Next
         Me.filterCurrentView()
