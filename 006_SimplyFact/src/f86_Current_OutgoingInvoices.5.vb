@@ -185,11 +185,12 @@ Partial Public Class f86_Current_OutgoingInvoices
 
                 currDT = New DataTable
 
-                ' If loading the products fails, currDT stays the empty table created above, so
-                ' this invoice adds nothing to the net or VAT totals.
+                ' If loading the products fails, the error is passed on so the calculation reports
+                ' it instead of showing understated totals.
                 Try
                     currDT = Out_ProductsTableAdapter.GetDataByInvId(CType(rw.Cells("inv_id").Value, System.Nullable(Of Long)))
                 Catch ex2 As Exception
+                    Throw
 
                 End Try
 
@@ -239,11 +240,12 @@ Partial Public Class f86_Current_OutgoingInvoices
         Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
         Try
 
-            ' Exceptions are logged here and not rethrown, so RunWorkerCompleted sees no Error and
-            ' shows the totals gathered so far.
+            ' Exceptions are logged here and rethrown, so RunWorkerCompleted sees the Error and
+            ' does not show partial totals.
             calculateTotalsVisibleRows(worker, e)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while calculating totals>"))
+            Throw
         End Try
     End Sub
 
@@ -280,7 +282,9 @@ Partial Public Class f86_Current_OutgoingInvoices
         Dim y As SetProgressBarInvoke
         y = New SetProgressBarInvoke(AddressOf SetProgress)
 
-        Invoke(y, e.ProgressPercentage)
+        ' The percentage is cumulative and SetProgress adds a step, so the step is what the bar
+        ' still lacks to reach it.
+        Invoke(y, e.ProgressPercentage - ToolStripProgressBar1.Value)
     End Sub
 
     Private Sub CancelCalc_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelCalc_btn.Click
@@ -313,22 +317,22 @@ Partial Public Class f86_Current_OutgoingInvoices
 
         ' My.Settings.default_dec_price must be between 0 and 15, or Math.Round throws.
         TotalAmount_payed_tb.Text = Math.Round(ttlPayedNet / m_changingFactor, My.Settings.default_dec_price)
-        ' The VAT sums are shown without dividing by m_changingFactor.
-        VatPayed_tb.Text = Math.Round(payedVat, My.Settings.default_dec_price)
+        ' The VAT sums are also divided by m_changingFactor.
+        VatPayed_tb.Text = Math.Round(payedVat / m_changingFactor, My.Settings.default_dec_price)
 
         TotalAmount_unpayed_tb.Text = Math.Round(ttlUnpayedNet / m_changingFactor, My.Settings.default_dec_price)
-        VatUnpayed_tb.Text = Math.Round(unpayedVat, My.Settings.default_dec_price)
+        VatUnpayed_tb.Text = Math.Round(unpayedVat / m_changingFactor, My.Settings.default_dec_price)
 
         ' Shown negated, since this total is subtracted from the amount still due.
-        TotalInclPrepaid_tb.Text = -Math.Round(totalUnButPrepaid, My.Settings.default_dec_price)
+        TotalInclPrepaid_tb.Text = -Math.Round(totalUnButPrepaid / m_changingFactor, My.Settings.default_dec_price)
 
         TotalAmount_all_tb.Text = Math.Round((ttlPayedNet + ttlUnpayedNet) / m_changingFactor, My.Settings.default_dec_price)
-        VatTotal.Text = Math.Round(payedVat + unpayedVat, My.Settings.default_dec_price)
+        VatTotal.Text = Math.Round((payedVat + unpayedVat) / m_changingFactor, My.Settings.default_dec_price)
 
         TotalInclPayed_tb.Text = Math.Round((ttlPayedNet + payedVat) / m_changingFactor, My.Settings.default_dec_price)
-        ' The prepaid total is subtracted after the division and is itself not divided. Example:
-        ' net 100, VAT 21, factor 2, prepaid 10 gives 121 / 2 - 10 = 50.5.
-        TotalInclUnpayed_tb.Text = Math.Round(((ttlUnpayedNet + unpayedVat) / m_changingFactor) - totalUnButPrepaid, My.Settings.default_dec_price)
+        ' The prepaid total is divided as well before it is subtracted. Example:
+        ' net 100, VAT 21, factor 2, prepaid 10 gives 121 / 2 - 10 / 2 = 55.5.
+        TotalInclUnpayed_tb.Text = Math.Round(((ttlUnpayedNet + unpayedVat) / m_changingFactor) - (totalUnButPrepaid / m_changingFactor), My.Settings.default_dec_price)
         TotalInclAll_tb.Text = Math.Round(((ttlPayedNet + payedVat + ttlUnpayedNet + unpayedVat) / m_changingFactor), My.Settings.default_dec_price)
 
 
@@ -357,12 +361,15 @@ Partial Public Class f86_Current_OutgoingInvoices
 
             CancelPrint_btn.Enabled = False
             ButtonsOverride = False
+
+            toPrintArray = Nothing
         Else
             Try
                 ' The combined file has a relative name, so it lands in the process's current
-                ' directory. A failure to combine is ignored.
+                ' directory. A failure to combine is reported.
                 CombineMultiplePDFs(toPrintArray, "outputPrint.pdf")
             Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while combining PDFs>"))
 
             End Try
 
