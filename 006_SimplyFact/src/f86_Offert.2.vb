@@ -65,7 +65,7 @@ Partial Public Class f86_Offert
     ' Ids below 1 are treated as no customer selected.
     If Customer_combo.SelectedValue < 1 Then
       If Customer_combo.Items.Count > 0 Then
-        Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+        Customer_combo.SelectedIndex = 0
       End If
     End If
     ' Setting the code text fires the code box's TextChanged, which selects the same id again; the
