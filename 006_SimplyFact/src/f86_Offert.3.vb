@@ -333,9 +333,9 @@ Partial Public Class f86_Offert
                 For Each newPIn As cProduct_In In selectKnownProduct.listOfProductsIn
                     Dim newPOut As New p_ProdSellItem(newPIn)
                     ' Cancelling any item stops the whole loop. Items handled before it are
-                    ' already stored, but the grid is not reloaded.
+                    ' already stored, and the grid is reloaded below.
                     If Not newPOut.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        Exit Sub
+                        Exit For
                     Else
                         Dim foundAndUpdated As Boolean = False
                         'need to check per row if the outlinked id*price*tax and client remark is the same, then you can add and increase quant
