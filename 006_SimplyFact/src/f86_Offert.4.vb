@@ -163,16 +163,17 @@ Partial Public Class f86_Offert
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete attachment from folder, please try to delete manual>"))
             MessageBox.Show(mMessages.translateEntry("<Error while trying to delete attachment from folder, please try to delete manual>"))
+            Exit Sub
         End Try
-        ' The entry leaves the list even when the file delete failed, so a file that still exists
-        ' can drop out of view.
+        ' The entry leaves the list only after the file delete worked, so a file that still exists
+        ' stays in view.
         ListBox1.Items.Remove(ListBox1.SelectedItem)
     End Sub
 #End Region
 
 
     Private Sub ChangeDetails_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDetails_button.Click
-        If DataGridView1.SelectedRows Is Nothing Then Exit Sub
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Try
             Offert_ProductsTableAdapter.UpdateOffertProductDetails(Convert.ToDouble(Quantity_nud.Value), Convert.ToDouble(nud_out_PricePerPiece.Value), Convert.ToDouble(nud_out_TaxRate.Value), prod_spec_remark.Text, CLng(DataGridView1.SelectedRows.Item(0).Cells("theId").Value))
         Catch ex As Exception
