@@ -247,9 +247,9 @@ Partial Public Class f86_Order
                 For Each item As cProduct_In In selProducts.listOfProductsIn
                     Dim F1 As New p_ProdSellItem(item)
                     ' Cancelling any sell dialog ends the whole loop; lines merged or inserted for
-                    ' earlier items stay in the table, and the reload below is skipped.
+                    ' earlier items stay in the table, and the reload below still runs.
                     If F1.ShowDialog <> Windows.Forms.DialogResult.OK Then
-                        Exit Sub
+                        Exit For
                     Else
 
                         Dim productIsInList As Boolean = False
@@ -444,6 +444,9 @@ Partial Public Class f86_Order
         ' The reload runs whether or not the delete succeeded.
         Order_ProductsTableAdapter.Fill(SimplyfactDBDataSet.Order_Products)
         Order_CompleteProductsViewTableAdapter.FillByOrderId(Me.SimplyfactDBDataSet.Order_CompleteProductsView, m_currentOrderId)
+        changeTableToCurrency()
+        computeTotals()
+        setChangingFactor()
     End Sub
 
 #End Region
