@@ -109,7 +109,7 @@ Partial Public Class f86_Order
         'value changed, update the textbox with the new code
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
 
