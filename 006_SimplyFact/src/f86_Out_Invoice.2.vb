@@ -144,6 +144,7 @@ Partial Public Class f86_Out_Invoice
         Dim totalPriceWithDiscountInclVat As Double = 0
         Dim discountPercent As Double
         Dim taxRateList As New System.Collections.Generic.List(Of cTaxRateItem)
+        Dim taxRateKeys As New System.Collections.Generic.List(Of Double)
 
         ' With the no-discount option the percent box is ignored, whatever it holds.
         If NoDiscount_rb.Checked Then
@@ -203,11 +204,12 @@ Partial Public Class f86_Out_Invoice
                     'following is for breakdown of amounts based on VAT rates
 
                     Dim whichVatRate As Double = row.Cells("out_tax").Value
-                    Dim possibleTaxListItem As cTaxRateItem = taxRateList.Find(AddressOf whichVatRate.Equals)
+                    Dim possibleTaxListItem As cTaxRateItem = If(taxRateKeys.Contains(whichVatRate), taxRateList(taxRateKeys.IndexOf(whichVatRate)), Nothing)
 
                     'if nothing found, add new item with current tax rate
                     If possibleTaxListItem Is Nothing Then
                         taxRateList.Add(New cTaxRateItem(whichVatRate, totalVatAmountLocal))
+                        taxRateKeys.Add(whichVatRate)
                     Else
                         'increase value
                         possibleTaxListItem.increaseValue(totalVatAmountLocal)
