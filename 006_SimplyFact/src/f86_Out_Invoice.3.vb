@@ -207,6 +207,7 @@ Partial Public Class f86_Out_Invoice
             ' The selector is built for the currency currently chosen in Currency_combo.
             newForm_SelectOutProduct = New f_NewSelectOutProduct(Currency_combo.SelectedValue)
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MessageBox.Show("Unable to load the product selector: " & ex.ToString)
             Exit Sub
         End Try
