@@ -155,12 +155,12 @@ Partial Public Class f86_Out_Invoice
                         End Try
 
 
-                        'delete old in product
+                        'take one from total for old in product
                         Try
-                            InProductsTableAdapter.DeleteByIdQuery(in_prod_id)
+                            InProductsTableAdapter.AddQuantityQuery(-1, in_prod_id)
                         Catch ex As Exception
-                            Main.err.appendError(ex, mMessages.translateEntry("<Error while deleting unused in product row>"))
-                            MessageBox.Show(mMessages.translateEntry("<Error while deleting unused in product row>"))
+                            Main.err.appendError(ex, mMessages.translateEntry("<Error while changing original in products quantity>"))
+                            MessageBox.Show(mMessages.translateEntry("<Error while changing original in products quantity>"))
                             errorUpdate()
                             Exit Sub
                         End Try
@@ -249,6 +249,10 @@ Partial Public Class f86_Out_Invoice
         ' 3, so three single-unit lines are created.
         q = Math.Floor(Quantity_nud.Value)
         q = Math.Round(CDec(q), My.Settings.default_dec_quantities)
+
+        If DataGridView1.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
 
         rest_q = DataGridView1.SelectedRows(0).Cells("quantity").EditedFormattedValue - q
         rest_q = Math.Round(rest_q, My.Settings.default_dec_quantities)
