@@ -81,7 +81,7 @@ Partial Public Class f86_Out_Invoice
     Private Sub Customer_combo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Customer_combo.SelectedIndexChanged
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
         ' Only positive ids are looked up. The combo's text box and the customer defaults then
@@ -184,17 +184,21 @@ Partial Public Class f86_Out_Invoice
         ' plus this row's own quantity, because the total already counts it. For example, 10
         ' received and 7 sold in all, 3 of them on this row, gives a maximum of 10 - 7 + 3 = 6.
         Quantity_nud.Maximum = CDec(DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - totalOutQuantity + DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
-        ' Each value is copied in turn. A value outside a control's range throws, and the
-        ' remaining fields then keep what they showed for the previous row.
+        ' Each value is copied in turn. A value outside a control's range is brought to the
+        ' nearest limit of that control.
         Try
-            Quantity_nud.Value = CDec(DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
-            nud_out_PricePerPiece.Value = CDec(DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue)
-            nud_out_TaxRate.Value = CDec(DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue)
-            nud_out_discount_amount.Value = CDec(DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue)
-            nud_out_discount_percent.Value = CDec(DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue)
+            Quantity_nud.Value = clampToRange(Quantity_nud, CDec(DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue))
+            nud_out_PricePerPiece.Value = clampToRange(nud_out_PricePerPiece, CDec(DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue))
+            nud_out_TaxRate.Value = clampToRange(nud_out_TaxRate, CDec(DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue))
+            nud_out_discount_amount.Value = clampToRange(nud_out_discount_amount, CDec(DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue))
+            nud_out_discount_percent.Value = clampToRange(nud_out_discount_percent, CDec(DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue))
         Catch ex As Exception
         End Try
     End Sub
+
+    Private Function clampToRange(ByVal whichControl As System.Windows.Forms.NumericUpDown, ByVal whichValue As Decimal) As Decimal
+        Return Math.Min(whichControl.Maximum, Math.Max(whichControl.Minimum, whichValue))
+    End Function
 
     Private Sub prepaid_cb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prepaid_cb.CheckedChanged
         prepaid_date_dtp.Enabled = prepaid_cb.Checked
