@@ -438,6 +438,7 @@ Public Class f_AllProducts
     End Sub
     Private Sub Refresh_button_Click(sender As Object, e As EventArgs) Handles Refresh_button.Click
         ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Products)
+        Currency_combo_SelectedIndexChanged(Currency_combo, e)
     End Sub
     '*********************************
     '          filter part
@@ -510,6 +511,7 @@ Public Class f_AllProducts
             ' "*" becomes the SQL LIKE wildcard, so "ab*" is sent as "ab%".
             filterWord = filterWord.Replace("*", "%")
             ProductsTableAdapter.FillByAllLikeValue(Me.SimplyfactDBDataSet.Products, filterWord)
+            Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
         End If
     End Sub
     Private Sub filterThisTableOnSerial(ByVal filterSerial As String)
@@ -518,6 +520,7 @@ Public Class f_AllProducts
             ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Products)
             filterSerial = filterSerial.Replace("*", "%")
             ProductsTableAdapter.FillByLikeSerial(Me.SimplyfactDBDataSet.Products, filterSerial)
+            Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
         End If
     End Sub
     Private Sub checkFilter()
@@ -553,6 +556,7 @@ Public Class f_AllProducts
         ' columns are reshaped only for the export.
         export_xls_btn.Enabled = False
         m_ignoreColumnChange = True
+        Try
         orderHideColumnsAndRemoveRows(DataGridView1)
         Dim fileHandler As String = ""
         If SaveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
@@ -574,11 +578,13 @@ Public Class f_AllProducts
             ' Opens the saved file in the application registered for its extension.
             System.Diagnostics.Process.Start(fileHandler)
         End If
-        export_xls_btn.Enabled = True
-        m_ignoreColumnChange = False
-        ' Restores the stored visibility and widths. Display order is not stored, so the order set
-        ' by orderHideColumnsAndRemoveRows remains.
-        deserializeCurrent()
+        Finally
+            export_xls_btn.Enabled = True
+            ' Restores the stored visibility and widths. Display order is not stored, so the order set
+            ' by orderHideColumnsAndRemoveRows remains.
+            deserializeCurrent()
+            m_ignoreColumnChange = False
+        End Try
 
     End Sub
     ''' <summary>
@@ -636,8 +642,8 @@ Public Class f_AllProducts
             End If
         End If
         export_csv_btn.Enabled = True
-        m_ignoreColumnChange = False
         deserializeCurrent()
+        m_ignoreColumnChange = False
     End Sub
     '*********************************
     '          serial filter part
