@@ -160,7 +160,7 @@ Public Class f_Bank
     Private Sub DataGridView1_Cellvalidating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
         ' An unchanged cell skips the checks, so leaving a cell without editing it never shows a
         ' message.
-        If e.FormattedValue.ToString = DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value Then
+        If e.FormattedValue.ToString = Convert.ToString(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value) Then
             Exit Sub
         End If
 
