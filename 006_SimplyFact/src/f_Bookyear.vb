@@ -202,6 +202,8 @@ Public Class f_Bookyear
             Dim main1 As Main = CType(Me.MdiParent, Main)
             main1.setAvailableBookyearsMenu()
         End If
+
+        loadCurrentBookyears()
     End Sub
 
     Private Sub Delete_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Btn.Click
