@@ -40,6 +40,7 @@ Public Class f_Currency
         ' Pending grid edits are saved first, because the Fill below uses ClearBeforeFill and
         ' would discard any unsaved changes in the grid.
         Save_DG_Btn_Click(Me, e)
+        If Me.SimplyfactDBDataSet.Currencies.GetChanges() IsNot Nothing Then Return
 
         If m_isValidName = False Then
             MessageBox.Show(mMessages.translateEntry("<Invalid name>"), mMessages.translateEntry("<Invalid name>"))
@@ -206,7 +207,8 @@ Public Class f_Currency
             Case 3
                 If e.RowIndex > -1 Then
                     ' The value must not be empty or 0.
-                    If e.FormattedValue.ToString = "" OrElse e.FormattedValue = 0 Then
+                    Dim parsedValue As Double
+                    If e.FormattedValue.ToString = "" OrElse Not Double.TryParse(e.FormattedValue.ToString, parsedValue) OrElse parsedValue = 0 Then
                         MessageBox.Show(mMessages.translateEntry("<Invalid entry>"))
                         DataGridView1.CancelEdit()
                     End If
@@ -266,6 +268,7 @@ Public Class f_Currency
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error during fetch of latest id>"))
             MessageBox.Show(mMessages.translateEntry("<Error during fetch of latest id>"))
+            Return
         End Try
 
         MessageBox.Show(mMessages.translateEntry("<New default currency set>"))
