@@ -102,8 +102,8 @@ Public Class f_CurrentCreditnotes
 
     Private Sub DataGridView1_RowEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.RowEnter
         Dim exclude As New List(Of Long)
-        ' All totals are reset first. If loading the credit note throws, the method exits before
-        ' the text boxes are rewritten.
+        ' All totals are reset first. If loading the credit note throws, the text boxes are
+        ' rewritten with the reset totals and the method exits.
         m_subTotalNet = 0
         m_totalNet = 0
         m_totalVat = 0
@@ -120,6 +120,8 @@ Public Class f_CurrentCreditnotes
         Try
             creditnote.loadPropertiesById()
         Catch ex As Exception
+            My.Forms.Main.err.appendError(ex, mMessages.translateEntry("<Error while loading properties>"))
+            setConvertedTotals()
             Exit Sub
         End Try
 
@@ -458,25 +460,9 @@ Public Class f_CurrentCreditnotes
         If MsgBox(mMessages.translateEntry("<Are you sure, this action cannot be reversed !>"), MsgBoxStyle.YesNoCancel, mMessages.translateEntry("<Delete creditnote>")) <> MsgBoxResult.Yes Then Exit Sub
 
         Dim mId As Long = DataGridView1.SelectedRows(0).Cells("CreditnoteId").Value
-        ' Attachments live in AppData\SimplyFact\creditnote_attachments\<id>\. Files that fail to
-        ' delete are skipped; the non-recursive Directory.Delete then throws and the folder stays.
-        Dim attachFolder As String = dezeDir & "\creditnote_attachments\" & mId.ToString & "\"
-        If My.Computer.FileSystem.DirectoryExists(attachFolder) Then
-            For Each delFile As String In My.Computer.FileSystem.GetFiles(attachFolder)
-                Try
-                    File.Delete(delFile)
-                Catch ex As Exception
-                End Try
-            Next
-            Try
-                Directory.Delete(dezeDir & "\creditnote_attachments\" & mId.ToString & "\")
-            Catch ex As Exception
 
-            End Try
-        End If
-
-        ' Products are deleted before the credit note row, and the attachments are already gone by
-        ' this point. A failure here stops before the credit note itself is deleted.
+        ' Products are deleted before the credit note row, and the attachments only after both.
+        ' A failure here stops before the credit note itself is deleted.
         Try
             Creditnote_productsTableAdapter.DeleteByCreditnoteIdQuery(mId)
         Catch ex As Exception
@@ -493,6 +479,23 @@ Public Class f_CurrentCreditnotes
             MessageBox.Show(mMessages.translateEntry("<Error while trying to delete creditnote>"))
             Exit Sub
         End Try
+
+        ' Attachments live in AppData\SimplyFact\creditnote_attachments\<id>\. Files that fail to
+        ' delete are skipped; the non-recursive Directory.Delete then throws and the folder stays.
+        Dim attachFolder As String = dezeDir & "\creditnote_attachments\" & mId.ToString & "\"
+        If My.Computer.FileSystem.DirectoryExists(attachFolder) Then
+            For Each delFile As String In My.Computer.FileSystem.GetFiles(attachFolder)
+                Try
+                    File.Delete(delFile)
+                Catch ex As Exception
+                End Try
+            Next
+            Try
+                Directory.Delete(dezeDir & "\creditnote_attachments\" & mId.ToString & "\")
+            Catch ex As Exception
+
+            End Try
+        End If
 
 
         'refresh
