@@ -146,6 +146,7 @@ Public Class f_CurrentCustomers
         If fNewUser.ShowDialog = Windows.Forms.DialogResult.OK Then
             Refresh_Btn_Click(Me, e)
         End If
+        fNewUser.Dispose()
         reselectSelectedItem()
         m_isDgRedraw = False
     End Sub
@@ -213,7 +214,7 @@ Public Class f_CurrentCustomers
                 Next
                 stop_opperation = True
                 showerrorMsg(mMessages.translateEntry("<Outgoing invoices>"), rowList)
-                Exit Sub
+                Exit For
             End If
 
             '' creditnotes
@@ -228,7 +229,7 @@ Public Class f_CurrentCustomers
                 Next
                 stop_opperation = True
                 showerrorMsg(mMessages.translateEntry("<Creditnotes>"), rowList)
-                Exit Sub
+                Exit For
             End If
 
 
@@ -242,7 +243,7 @@ Public Class f_CurrentCustomers
                 Next
                 stop_opperation = True
                 showerrorMsg(mMessages.translateEntry("<Direct debits>"), rowList)
-                Exit Sub
+                Exit For
             End If
 
             '' offerts
@@ -255,7 +256,7 @@ Public Class f_CurrentCustomers
                 Next
                 stop_opperation = True
                 showerrorMsg(mMessages.translateEntry("<Offerts>"), rowList)
-                Exit Sub
+                Exit For
             End If
 
             '' subscriptions
@@ -268,7 +269,7 @@ Public Class f_CurrentCustomers
                 Next
                 stop_opperation = True
                 showerrorMsg(mMessages.translateEntry("<Subscriptions>"), rowList)
-                Exit Sub
+                Exit For
             End If
 
             '' delete record
@@ -364,7 +365,7 @@ Public Class f_CurrentCustomers
             theFilterState.header = dataColumn.HeaderText
             theFilterState.state = theState
 
-            FilterTitlesCollection_CB.Items.Add(theFilterState)
+            If m_isFirstLoad Then FilterTitlesCollection_CB.Items.Add(theFilterState)
 
             FilterTitlesCollection_CB.ValueMember = "title"
             FilterTitlesCollection_CB.DisplayMember = "header"
@@ -502,6 +503,9 @@ Public Class f_CurrentCustomers
         If FilterOnDescription_cb.Checked = False Then
             CustomersBindingSource.Filter = ""
             CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
+            m_isDgRedraw = False
+            reselectSelectedItem()
+            Exit Sub
         End If
 
         '' if filtering on column only
@@ -587,6 +591,7 @@ Public Class f_CurrentCustomers
         If FilterOnDescription_cb.Checked = False Then
             CustomersBindingSource.Filter = ""
             CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
+            Exit Sub
         End If
         '' if filtering on column only
         If FilterOn_cb.Checked = True Then
@@ -600,6 +605,7 @@ Public Class f_CurrentCustomers
         Else
             filterThisTableOn(filter_in.Text)
         End If
+        m_isDgRedraw = False
     End Sub
 
     Private Sub export_xls_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles export_xls_btn.Click
@@ -627,6 +633,7 @@ Public Class f_CurrentCustomers
         orderHideColumnsAndRemoveRows(DataGridView1)
         Dim fPath As String = ""
 
+        Try
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             fPath = SaveFileDialog1.FileName
             Dim xlTgenerator As New cExcelGenerator
@@ -641,11 +648,13 @@ Public Class f_CurrentCustomers
             Process.Start(fPath)
         End If
 
+        Finally
         export_xls_btn.Enabled = True
-        m_ignoreColumnChange = False
         ' Puts back the saved visibility and widths, undoing what orderHideColumnsAndRemoveRows
         ' changed for the export.
         deserializeCurrent()
+        m_ignoreColumnChange = False
+        End Try
     End Sub
 
     Private Sub export_csv_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles export_csv_btn.Click
@@ -677,8 +686,8 @@ Public Class f_CurrentCustomers
         End If
 
         export_csv_btn.Enabled = True
-        m_ignoreColumnChange = False
         deserializeCurrent()
+        m_ignoreColumnChange = False
 
     End Sub
 
