@@ -69,7 +69,8 @@ Public Class f_CurrentEmployees
 
         Me.Cursor = Cursors.WaitCursor
 
-        With New f_Employee
+        Using empForm As New f_Employee
+        With empForm
             .changingEmployee = theEmp
             .WindowState = FormWindowState.Normal
             .StartPosition = FormStartPosition.CenterScreen
@@ -81,6 +82,7 @@ Public Class f_CurrentEmployees
                 Refresh_Btn_Click(Me, e)
             End If
         End With
+        End Using
     End Sub
 
     Private Sub applyFilter_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles applyFilter_button.Click
