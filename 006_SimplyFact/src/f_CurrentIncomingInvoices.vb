@@ -406,6 +406,7 @@ Public Class f_CurrentIncomingInvoices
                         rowText = rowText + CStr(prodId) + " (offert) " + vbNewLine
                     End If
                 Catch ex As Exception
+                    stillUsed = True
                     Main.err.appendError(ex, mMessages.translateEntry("<Error during count current sold products>"))
                     MessageBox.Show(mMessages.translateEntry("<Error during count current sold products>"))
                 End Try
@@ -676,9 +677,8 @@ Public Class f_CurrentIncomingInvoices
             End Try
         Next
 
-        ' This reloads the full view. A filter string still on the binding source keeps applying,
-        ' but a bookyear date range does not.
-        Me.In_CompleteInvoicesViewTableAdapter.Fill(Me.SimplyfactDBDataSet.In_CompleteInvoicesView)
+        ' This reloads the view with the current filters applied again.
+        filterCurrentView()
 
     End Sub
 
