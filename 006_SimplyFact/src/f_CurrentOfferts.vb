@@ -122,8 +122,8 @@ Public Class f_CurrentOfferts
         m_helpSubTotalNetWithDiscount = 0
         'discount currency
         If DataGridView1.Rows(e.RowIndex).Cells.Item("percent_discount").Value > 0 Then
-            ' Only a positive percent_discount is applied to the totals. In every other case the
-            ' discount is treated as 0.
+            ' A positive percent_discount is applied to each line. In every other case the stored
+            ' amount discount is read after the loop and taken off the net total.
             m_discountType = "%"
             m_Discount = DataGridView1.Rows(e.RowIndex).Cells.Item("percent_discount").Value
         Else
@@ -134,13 +134,18 @@ Public Class f_CurrentOfferts
         Try
             productsTable = Offert_ProductsTableAdapter.GetDataByOffertId(DataGridView1.Rows(e.RowIndex).Cells.Item("theId").Value)
         Catch ex As Exception
-            ' These four retries run one after another. If all of them fail, productsTable stays
-            ' empty and every total shows 0.
+            ' Up to four retries run one after another. If all of them fail, the error is reported,
+            ' productsTable stays empty and every total shows 0.
             Dim attempt As Integer
             For attempt = 0 To 3
                 Try
                     productsTable = Offert_ProductsTableAdapter.GetDataByOffertId(DataGridView1.Rows(e.RowIndex).Cells.Item("theId").Value)
+                    Exit For
                 Catch retryEx As Exception
+                    If attempt = 3 Then
+                        Main.err.appendError(retryEx, mMessages.translateEntry("<Error while fetching offert products>"))
+                        MessageBox.Show(mMessages.translateEntry("<Error while fetching offert products>"))
+                    End If
                 End Try
             Next
         End Try
@@ -157,6 +162,19 @@ Public Class f_CurrentOfferts
         Next
         ' m_subTotalNet and m_finalTotal include VAT. In the example above both are 108.9, while
         ' SubTotal_tb shows m_totalNet (90).
+        If m_discountType = "" Then
+            Try
+                ' An adapter of its own: the row is also entered while the view's fill still reads
+                ' on the form's adapter connection.
+                Using amountAdapter As New ZensaTo.simplyfactDBDataSetTableAdapters.Offerts_CompleteViewTableAdapter
+                    m_Discount = mc_general.mc_dbl(amountAdapter.SelectAmountDiscountById(CType(DataGridView1.Rows(e.RowIndex).Cells.Item("theId").Value, Long)))
+                End Using
+            Catch ex As Exception
+                Main.err.appendError(ex, "Error while fetching amount discount, discount set to 0")
+                m_Discount = 0
+            End Try
+            m_totalNet = m_totalNet - m_Discount
+        End If
         m_subTotalNet = m_totalNet + m_totalVat
         m_finalTotal = m_subTotalNet
         setConvertedTotals()
@@ -528,9 +546,9 @@ Public Class f_CurrentOfferts
         Try
             ' Insert's return value is overwritten below; the new id is instead read back with
             ' SelectLatestIdQuery. That only finds this order if no other order is inserted
-            ' between the two calls. The amount_discount passed here is the grid cell, which the
-            ' currency handler overwrites with the converted value.
-            new_order_id = OrderTableAdapter.Insert(CType(DataGridView1.SelectedRows(0).Cells.Item("CustomerId").Value, Long), Now.Date, Now.Date, DataGridView1.SelectedRows(0).Cells.Item("percent_discount").Value, DataGridView1.SelectedRows(0).Cells.Item("amount_discount").Value, DataGridView1.SelectedRows(0).Cells.Item("taxfree").Value, DataGridView1.SelectedRows(0).Cells.Item("use_remark").Value, CStr(DataGridView1.SelectedRows(0).Cells.Item("remark").Value), False, 0, 0, 0, False, Now.Date, My.Settings.defaultPaymentType)
+            ' between the two calls. The amount_discount passed here is read from the database,
+            ' not from the grid cell that the currency handler converts.
+            new_order_id = OrderTableAdapter.Insert(CType(DataGridView1.SelectedRows(0).Cells.Item("CustomerId").Value, Long), Now.Date, Now.Date, DataGridView1.SelectedRows(0).Cells.Item("percent_discount").Value, Offerts_CompleteViewTableAdapter.SelectAmountDiscountById(CType(DataGridView1.SelectedRows(0).Cells.Item("theId").Value, Long)), DataGridView1.SelectedRows(0).Cells.Item("taxfree").Value, DataGridView1.SelectedRows(0).Cells.Item("use_remark").Value, CStr(DataGridView1.SelectedRows(0).Cells.Item("remark").Value), False, 0, 0, 0, False, Now.Date, My.Settings.defaultPaymentType)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error converting to Order while making new order>"))
             MessageBox.Show(mMessages.translateEntry("<Error converting to Order while making new order>"))
@@ -621,6 +639,8 @@ Public Class f_CurrentOfferts
                     MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected offert>"))
                 End Try
             Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete selected offert>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected offert>"))
             End Try
         Next
         filterCurrentView()
