@@ -118,7 +118,7 @@ Public Class f_CurrentOrders
                     Discount = 0.0
                 End Try
                 ' The amount_discount cell now holds the converted value.
-                ' Convert_Invoice_btn_Click copies this cell into the new invoice.
+                ' Convert_Invoice_btn_Click reads the stored amount from the database instead.
                 row.Cells("amount_discount").Value = Math.Round(Discount / m_changingFactor, 2)
             Next
         End If
@@ -639,8 +639,8 @@ Public Class f_CurrentOrders
         ' The invoice number is derived from the current date by the helper.
         invoiveNr = myInvoiceHelper.setMinimumInvoiceValue(Now)
         Try
-            ' The due date is 10 days after today. Discount, tax, remark and prepaid values are
-            ' copied from the grid cells, not from the database.
+            ' The due date is 10 days after today. The amount discount is read from the database;
+            ' the other discount, tax, remark and prepaid values are copied from the grid cells.
             Out_InvoiceTableAdapter.Insert(invoiveNr, _
                             Me.DataGridView1.SelectedRows(0).Cells("CustomerId").Value, _
                             Now.Date, _
@@ -649,7 +649,7 @@ Public Class f_CurrentOrders
                             Now.Date, _
                             My.Settings.defaultPaymentType, _
                             Me.DataGridView1.SelectedRows(0).Cells("percent_discount").Value, _
-                            Me.DataGridView1.SelectedRows(0).Cells("amount_discount").Value, _
+                            System.Convert.ToDouble(Orders_CompleteViewTableAdapter.SelectAmountDiscountById(Me.DataGridView1.SelectedRows(0).Cells("theId").Value)), _
                             Me.DataGridView1.SelectedRows(0).Cells("taxfree").Value, _
                             Me.DataGridView1.SelectedRows(0).Cells("use_remark").Value, _
                             Me.DataGridView1.SelectedRows(0).Cells("remark").Value, _
