@@ -30,19 +30,27 @@ Partial Class f_CurrentOutgoingInvoices
         '* FETCH A DATATABLE FILLED WITH THE SELECTED INVOICE PRODUCTS 
         helpDataTable = New DataTable
         Try
-            ' After a failed fetch, four more attempts run. If every attempt fails, the empty
-            ' table created above remains, so all totals stay 0 and no credit-note check runs.
+            ' After a failed fetch, four more attempts run. If every attempt fails, the error is
+            ' logged, deletion is disabled and the handler returns early.
             helpDataTable = Out_ProductsTableAdapter.GetDataByInvId(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value)
         Catch ex As Exception
+            Dim fetched As Boolean = False
             For i As Integer = 0 To 3
 
                 Try
                     helpDataTable = Out_ProductsTableAdapter.GetDataByInvId(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value)
+                    fetched = True
                 Catch ex2 As Exception
 
                 End Try
 
             Next
+            If fetched = False Then
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while loading invoice products>"))
+                Delete_button.Enabled = False
+                DeleteProducts_btn.Enabled = False
+                Exit Sub
+            End If
         End Try
 
         '* FILL AN INVOICE WITH THE INFORMATION FROM THE HELPTABLE & CREATE A LIST WITH THE PRODUCTS OF THE INVOICE
@@ -132,10 +140,12 @@ Partial Class f_CurrentOutgoingInvoices
         '* CHECK HOW MANY REMINDERS THERE ARE 
         Dim vReminders As Long = 0
         Try
-            ' If counting fails, the reminder box keeps the previous row's count.
+            ' If counting fails, the error is logged and the reminder box is cleared.
             vReminders = mc_general.mc_lng(InvoiceRemindersTableAdapter.CountWithOutInvIdQuery(DataGridView1.Rows(e.RowIndex).Cells("inv_id").Value))
             TotalReminders_tb.Text = CStr(vReminders)
         Catch e3 As Exception
+            Main.err.appendError(e3, mMessages.translateEntry("<Error while counting reminders>"))
+            TotalReminders_tb.Text = ""
         End Try
 
         ' While loading for the first time, or while marks are being applied, the remembered
@@ -490,6 +500,7 @@ Partial Class f_CurrentOutgoingInvoices
     '* CREATE COLUMN HEADER COLLECTION 
     Private Sub createCurrentColumnTitles()
         ColumnTitlesCollection_CB.Items.Clear()
+        FilterTitlesCollection_CB.Items.Clear()
         m_currentColumnHeaders = New List(Of s_ColumnAndState)
         Dim i As Integer = 0
         Dim currentTitles() As s_ColumnAndState
