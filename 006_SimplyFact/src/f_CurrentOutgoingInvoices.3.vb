@@ -119,10 +119,10 @@ Partial Public Class f_CurrentOutgoingInvoices
         End If
 
         ' Add subject and body if provided
-        If Subject <> "" Then sEMailAddress &= "?subject=" & Subject
+        If Subject <> "" Then sEMailAddress &= "?subject=" & Uri.EscapeDataString(Subject)
         If Body <> "" Then
             sEMailAddress &= CStr(IIf(Subject = "", "?", "&"))
-            sEMailAddress &= "body=" & Body
+            sEMailAddress &= "body=" & Uri.EscapeDataString(Body)
         End If
 
         Try
@@ -243,8 +243,8 @@ Partial Public Class f_CurrentOutgoingInvoices
             If bookmarks IsNot Nothing Then
                 If NumberOfPages <> 0 Then
                     SimpleBookmark.ShiftPageNumbers(bookmarks, NumberOfPages, Nothing)
-                    listOfBookmarks.AddRange(bookmarks)
                 End If
+                listOfBookmarks.AddRange(bookmarks)
             End If
             NumberOfPages += numberOfPagesInCurrentDocument
 
@@ -298,7 +298,7 @@ Partial Public Class f_CurrentOutgoingInvoices
         iprocess = New System.Diagnostics.Process
         iprocess.EnableRaisingEvents = True
         iprocess.StartInfo = myprocessStartInfo
-        iprocess.Start()
+        Dim printStarted As Boolean = iprocess.Start()
 
         Dim setstatustextinvokeprocess As New SetStatusTextInvoke(AddressOf SetStatusText)
         Me.ToolStripProgressBar1.Value = 0
@@ -314,6 +314,7 @@ Partial Public Class f_CurrentOutgoingInvoices
         Me.Edit_button.Enabled = True
         Me.CancelPrint_btn.Enabled = False
         ButtonsOverride = False
+        If Not printStarted Then Return
 
         ' DoEvents keeps the UI responsive during the wait. The 60-second limit is counted from
         ' the process start time, not from this line.
