@@ -57,8 +57,9 @@ Partial Public Class f_CurrentOutgoingInvoices
 #End Region
 
     ''' <summary>
-    ''' Step is set and then added, so each call moves the bar forward by WSteps rather than setting
-    ''' it to WSteps.
+    ''' Step is set and then added, so each call moves the bar forward by WSteps. The PDF runs
+    ''' step by 1 per document; the totals' worker reports cumulative percentages and sets the
+    ''' bar itself.
     ''' </summary>
     Public Sub SetProgress(ByVal WSteps As Integer)
         ToolStripProgressBar1.Step = WSteps
@@ -130,11 +131,12 @@ Partial Public Class f_CurrentOutgoingInvoices
 
                     ''Return a table with products of selected invoices
                     Dim prodTable As New DataTable
-                    ' If the lookup throws, prodTable stays the empty table made above, so this
-                    ' invoice adds nothing to net or VAT.
+                    ' If the lookup throws, the error is passed on so the totals are not shown
+                    ' as complete.
                     Try
                         prodTable = Me.Out_ProductsTableAdapter.GetDataByInvId(row.Cells("inv_id").Value)
                     Catch ex As Exception
+                        Throw
                     End Try
 
                     If mc_general.mc_bool(row.Cells("payed").Value) Then
@@ -159,8 +161,8 @@ Partial Public Class f_CurrentOutgoingInvoices
 
                         Next
                     Else 'not payed
-                        ' Prepayments count only for unpaid invoices. They are added even when the
-                        ' product lookup failed and prodTable is empty.
+                        ' Prepayments count only for unpaid invoices. They are added even when
+                        ' prodTable is empty.
                         totalUnButPrepaid += prepaidAmount
                         For Each prodrow As DataRow In prodTable.Rows
                             rowPrice = prodrow("quantity") * prodrow("out_price")
@@ -180,8 +182,8 @@ Partial Public Class f_CurrentOutgoingInvoices
     End Sub
 
     ''' <summary>
-    ''' Exceptions are logged here and not rethrown, so RunWorkerCompleted then sees no Error and
-    ''' takes the completed branch.
+    ''' Exceptions are logged here and rethrown, so RunWorkerCompleted then sees the Error and
+    ''' takes the error branch.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
@@ -189,6 +191,7 @@ Partial Public Class f_CurrentOutgoingInvoices
             calculateTotalsVisibleRows(worker, e)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while calculating totals>"))
+            Throw
         End Try
     End Sub
 
@@ -212,8 +215,9 @@ Partial Public Class f_CurrentOutgoingInvoices
     End Sub
 
     Private Sub BackgroundWorker1_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
-        Dim setProgPBInvoke As New SetProgressBarInvoke(AddressOf SetProgress)
-        Me.Invoke(setProgPBInvoke, New Object() {e.ProgressPercentage})
+        ' The percentage is cumulative (33, 67, 100), so the bar is set to it, on a scale of 100.
+        ToolStripProgressBar1.Maximum = 100
+        ToolStripProgressBar1.Value = e.ProgressPercentage
     End Sub
 
     Private Sub CancelCalc_btn_Click(sender As System.Object, e As System.EventArgs) Handles CancelCalc_btn.Click
@@ -247,12 +251,12 @@ Partial Public Class f_CurrentOutgoingInvoices
         '' payed
         '''''''''''''''''''''''''''
         TotalAmount_payed_tb.Text = Math.Round(ttlPayedNet / m_changingFactor, My.Settings.default_dec_price)
-        VatPayed_tb.Text = Math.Round(payedVat, My.Settings.default_dec_price)
+        VatPayed_tb.Text = Math.Round(payedVat / m_changingFactor, My.Settings.default_dec_price)
         '''''''''''''''''''''''''''
         '' unpayed
         '''''''''''''''''''''''''''
         TotalAmount_unpayed_tb.Text = Math.Round(ttlUnpayedNet / m_changingFactor, My.Settings.default_dec_price)
-        VatUnpayed_tb.Text = Math.Round(unpayedVat, My.Settings.default_dec_price)
+        VatUnpayed_tb.Text = Math.Round(unpayedVat / m_changingFactor, My.Settings.default_dec_price)
         '''''''''''''''''''''''''''
         '' unpayed - prepaid
         '''''''''''''''''''''''''''
@@ -262,7 +266,7 @@ Partial Public Class f_CurrentOutgoingInvoices
         '' total all (payed and unpayed)
         '''''''''''''''''''''''''''
         TotalAmount_all_tb.Text = Math.Round((ttlPayedNet + ttlUnpayedNet) / m_changingFactor, My.Settings.default_dec_price)
-        VatTotal.Text = Math.Round(payedVat + unpayedVat, My.Settings.default_dec_price)
+        VatTotal.Text = Math.Round((payedVat + unpayedVat) / m_changingFactor, My.Settings.default_dec_price)
         TotalInclPayed_tb.Text = Math.Round((ttlPayedNet + payedVat) / m_changingFactor, My.Settings.default_dec_price)
         ' The prepaid sum is subtracted after conversion: net 200, VAT 42, factor 2, prepaid 20
         ' gives 121 - 20 = 101.
@@ -295,9 +299,10 @@ Partial Public Class f_CurrentOutgoingInvoices
         Else
             Try
                 ' PDFs are combined only when the run was not cancelled. Failures while combining
-                ' are ignored, and the status is still cleared below.
+                ' are logged, and the status is still cleared below.
                 CombineMultiplePDFs(toPrintArray, "outputPrint.pdf")
             Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while combining PDFs>"))
             End Try
 
             ' Reset so the next sorted run starts with a fresh array.
