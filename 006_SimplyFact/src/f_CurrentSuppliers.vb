@@ -107,6 +107,7 @@ Public Class f_CurrentSuppliers
         If SupplierForm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Call Refresh_Btn_Click(Me, e)
         End If
+        SupplierForm.Dispose()
     End Sub
 #End Region
 
