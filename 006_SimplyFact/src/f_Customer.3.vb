@@ -103,6 +103,7 @@ Partial Public Class f_Customer
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error during update of customer>"))
                 MessageBox.Show(mMessages.translateEntry("<Error during update of customer>"))
+                Exit Sub
             End Try
             MessageBox.Show(mMessages.translateEntry("<Successfully updated>"), mMessages.translateEntry("<Successfully saved>"))
             'inserting contacts in db
@@ -278,7 +279,7 @@ Partial Public Class f_Customer
         ' 100/260, roughly 38%, of the width, and each month column about 23%.
         DataGridView1.Columns("startDay").FillWeight = 20
         DataGridView1.Columns("startDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("startDay").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("startDay").ValueType = GetType(Integer)
         DataGridView1.Columns("startDay").ReadOnly = True
         DataGridView1.Columns("startDay").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("startDay").DisplayIndex = 0
