@@ -205,8 +205,9 @@ Partial Public Class f_Customer
             setBackgroundCode()
         Else
             'check if the old and new value are different, otherwise skip check
-            If (Not (m_changingCustomer.code = in_Code.Text.ToString)) Then
-                ' The lookup runs only when the text differs from the stored code. Otherwise the
+            If (Not String.Equals(m_changingCustomer.code, in_Code.Text.ToString, StringComparison.CurrentCultureIgnoreCase)) Then
+                ' The lookup runs only when the text differs from the stored code, ignoring letter
+                ' case since the lookup is upper-cased. Otherwise the
                 ' customer's own record would be counted and its unchanged code shown as already
                 ' in use.
                 m_isValidcode = checkIfValidCode(Me.in_Code.Text.ToString)
