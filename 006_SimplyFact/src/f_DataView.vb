@@ -16,10 +16,18 @@ Public Class f_DataView
 
     Private Sub Save_In_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_In_Btn.Click
         ' Saves only In_Products changes; edits in the other grid wait for their own button.
+        Me.Validate()
+        For Each row As DataRow In Me.SimplyfactDBDataSet.In_Products.Rows
+            row.EndEdit()
+        Next
         Me.In_ProductsTableAdapter.Update(Me.SimplyfactDBDataSet.In_Products)
     End Sub
 
     Private Sub Save_Out_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Out_Btn.Click
+        Me.Validate()
+        For Each row As DataRow In Me.SimplyfactDBDataSet.Out_Products.Rows
+            row.EndEdit()
+        Next
         Me.Out_ProductsTableAdapter.Update(Me.SimplyfactDBDataSet.Out_Products)
     End Sub
 End Class
