@@ -55,7 +55,7 @@ Public Class f_DirectDebits
 
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
 
@@ -88,7 +88,7 @@ Public Class f_DirectDebits
     Private Sub Changing_Customer_combo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_Customer_combo.SelectedIndexChanged
         If Change_Customer_combo.SelectedValue < 1 Then
             If Change_Customer_combo.Items.Count > 0 Then
-                Change_Customer_combo.SelectedValue = Change_Customer_combo.ValueMember(0)
+                Change_Customer_combo.SelectedIndex = 0
             End If
         End If
 
@@ -265,14 +265,15 @@ Public Class f_DirectDebits
     Private Sub Delete_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Btn.Click
         Try
             Dim test As Integer = 0
-            ' If the usage count throws, the error is swallowed and the flow carries on to the
-            ' confirmation prompt.
+            ' If the usage count throws, the error is logged and nothing is deleted.
             If SubscriptionsTableAdapter.CountWithDirectdebitQuery(DataGridView1.SelectedRows(0).Cells("theId").FormattedValue) > test Then
                 MessageBox.Show(mMessages.translateEntry("<Unable to delete selected direct debit because still in use in a subscription !>"))
                 Exit Sub
             End If
         Catch ex As Exception
-
+            MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected direct debit>"))
+            My.Forms.Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete selected direct debit>"))
+            Exit Sub
         End Try
 
         Dim confirmation As Integer = 0
