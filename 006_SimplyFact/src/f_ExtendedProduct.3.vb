@@ -111,7 +111,12 @@ Partial Public Class f_ExtendedProduct
         If prodFeatureFound.Count <> 0 Then
 
           ''here we must add alle the features that are found in the group. also groups here based on the category GroupID
-          Dim lstGroup As New ListViewGroup(group.FeatureGroup(0).ID, group.FeatureGroup(0).Name(0).Value)
+          Dim lstGroup As ListViewGroup
+          If group.FeatureGroup.Count > 0 AndAlso group.FeatureGroup(0).Name.Count > 0 Then
+            lstGroup = New ListViewGroup(group.FeatureGroup(0).ID, group.FeatureGroup(0).Name(0).Value)
+          Else
+            lstGroup = New ListViewGroup(CStr(group.ID), String.Empty)
+          End If
 
           rtb_listview.Groups.Add(lstGroup)
 
@@ -275,13 +280,14 @@ Partial Public Class f_ExtendedProduct
     End If
 
     ' The id must fit in an Integer here, otherwise CInt throws. If folder creation fails,
-    ' allPictures and showPic are left as they were.
+    ' the online URLs are used instead.
     If createImageFolders(CInt(rndNumber.ToString)) = False Then
       MessageBox.Show(mMessages.translateEntry("<Unable to create image folder(s), please verify folder rights or disable local download of images>"))
+      useOnlinePics(xProduct)
       Exit Sub
     End If
 
-    Dim myNetworkCredentials As New WebClient
+    Using myNetworkCredentials As New WebClient
 
     Dim newSourceLocationthumb As String = mainImagelocation & rndNumber.ToString & "\thumb.jpg"
     Dim newSourceLocationsmall As String = mainImagelocation & rndNumber.ToString & "\small.jpg"
@@ -351,29 +357,30 @@ Partial Public Class f_ExtendedProduct
     Dim tempSourceLocationsmall As String = mainImagelocation & rndNumber.ToString & "\small\"
     Dim tempSourceLocationhigh As String = mainImagelocation & rndNumber.ToString & "\high\"
 
-    ' Files are named by gallery index so a later local load finds them in order. An entry that
-    ' throws is not added, while later entries keep their own index in the file name.
+    ' Files are named by the count of saved entries so a later local load finds them in order. An
+    ' entry that throws is not added, and the next entry reuses its index in the file name.
     For x As Integer = 0 To xProduct.ProductGallery.Count - 1
+      Dim fileName As String = CStr(allPictures.Count) & ".jpg"
       Try
 
         If xProduct.ProductGallery(x).ThumbPic.Length > 0 Then
-          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).ThumbPic, tempSourceLocationthumb & CStr(x) & ".jpg")
+          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).ThumbPic, tempSourceLocationthumb & fileName)
         End If
 
         If xProduct.ProductGallery(x).LowPic.Length > 0 Then
-          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).LowPic, tempSourceLocationsmall & CStr(x) & ".jpg")
+          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).LowPic, tempSourceLocationsmall & fileName)
         End If
 
         If xProduct.ProductGallery(x).Pic.Length > 0 Then
-          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).Pic, tempSourceLocationhigh & CStr(x) & ".jpg")
+          myNetworkCredentials.DownloadFile(xProduct.ProductGallery(x).Pic, tempSourceLocationhigh & fileName)
         End If
 
         Dim ProdGalleryProdpic As New MyIceCat.ProductGalleryProductPicture
 
         With ProdGalleryProdpic
-          .ThumbPic = tempSourceLocationthumb & CStr(x) & ".jpg"
-          .LowPic = tempSourceLocationsmall & CStr(x) & ".jpg"
-          .Pic = tempSourceLocationhigh & CStr(x) & ".jpg"
+          .ThumbPic = tempSourceLocationthumb & fileName
+          .LowPic = tempSourceLocationsmall & fileName
+          .Pic = tempSourceLocationhigh & fileName
           ' Every gallery entry gets the main high picture's size, not its own.
           .PicHeight = xProduct.HighPicHeight
           .PicWidth = xProduct.HighPicWidth
@@ -382,10 +389,14 @@ Partial Public Class f_ExtendedProduct
         allPictures.Add(ProdGalleryProdpic)
 
       Catch ex As Exception
-
+        Try
+          File.Delete(tempSourceLocationthumb & fileName)
+        Catch
+        End Try
       End Try
     Next
 
+    End Using
   End Sub
 
   ''' <summary>
