@@ -81,7 +81,8 @@ Partial Public Class f_ExtendedProduct
         Try
             setNewOrUpdate()
         Catch ex As Exception
-
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while loading product>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while loading product>") + vbNewLine + ex.Message)
         End Try
 
         ' Records the currency shown after loading as the baseline for the first conversion in the
@@ -220,6 +221,7 @@ Partial Public Class f_ExtendedProduct
             ' Selecting the default currency runs the combo handler, which converts the prices
             ' just loaded.
             If My.Settings.defaultCurrency <> 0 Then
+                m_previousSelectedCurrency = My.Settings.defaultCurrency
                 Currency_combo.SelectedValue = My.Settings.defaultCurrency
             End If
 
@@ -433,6 +435,7 @@ Partial Public Class f_ExtendedProduct
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error during save of new product>"))
             MessageBox.Show(mMessages.translateEntry("<Error during save of new product>"))
+            Return False
         End Try
 
         MessageBox.Show(mMessages.translateEntry("<Successfully saved>"), mMessages.translateEntry("<Successfully saved>"))
