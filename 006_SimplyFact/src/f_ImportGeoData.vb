@@ -55,6 +55,7 @@ Public Class f_ImportGeoData
     If Not geoInfo.Exists Then
       Main.err.appendError(Nothing, mMessages.translateEntry("<Tried importing non-existant geodata file>"))
       Windows.Forms.MessageBox.Show(mMessages.translateEntry("<Tried importing non-existant geodata file>"))
+      Return
     End If
 
     Dim result As Boolean = False
@@ -105,11 +106,12 @@ Public Class f_ImportGeoData
 
     ' First delete all the data of this country in the database
     Try
-			' If this delete fails, the error is shown but the bulk load still runs.
+			' If this delete fails, the error is shown and the bulk load does not run.
 			GeodataTableAdapter.DeleteByCountryCode(countryAbbreviation)
 		Catch exSql As Exception
 			Main.err.appendError(exSql, mMessages.translateEntry("<Error while trying to delete current Geodata data for country>") & " " & countryAbbreviation)
 			Windows.Forms.MessageBox.Show(mMessages.translateEntry("<Error while trying to delete current Geodata data for country>") & " " & countryAbbreviation)
+			Return False
 		End Try
 
 		' BULK INSERT runs on the SQL Server, so the path must be readable from the server. Quotes
@@ -125,6 +127,7 @@ Public Class f_ImportGeoData
 
 		Try
 			Dim results As Boolean = doDbQuery(strSqlImport)
+			If Not results Then Return False
 		Catch exSql As Exception
 			Main.err.appendError(exSql, mMessages.translateEntry("<Error while trying to import Geodata data for country>") & " " & countryAbbreviation)
 			Return False
@@ -151,14 +154,10 @@ Public Class f_ImportGeoData
       Command.ExecuteNonQuery()
 
     Catch ex As SqlException
-      ' Only this ErrorCode counts as success; any other SqlException returns False without
-      ' logging or closing the connection.
-      If (ex.ErrorCode = -2146232060) Then
-        Return True
-
-      Else
-        Return False
-      End If
+      ' Any SqlException means the query failed; it is logged and the connection is closed.
+      Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to execute direct query sql>"))
+      Connection.Close()
+      Return False
     Catch ex As Exception
       Main.err.appendError(Nothing, mMessages.translateEntry("<Error while trying to execute direct query sql>"))
       Connection.Close()
