@@ -197,6 +197,20 @@ Partial Public Class f_In_Invoice
         End If
 
 
+        'checks for nr - supplier combination when the supplier changes :
+        If CLng(Supplier_combo.SelectedValue) <> CLng(m_changingInvoice.supplier) Then
+            Try
+                If mc_general.mc_int(In_InvoiceTableAdapter.CountWithInvnrAndSupplierQuery(In_InvoiceNr_nud.Value, Supplier_combo.SelectedValue)) > 0 Then
+                    MessageBox.Show(mMessages.translateEntry("<Combination invoice number - supplier already exists, please choose another supplier and/or invoice number>"))
+                    Exit Sub
+                End If
+            Catch ex As Exception
+                Main.err.appendError(ex, mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
+                MessageBox.Show(mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
+                Exit Sub
+            End Try
+        End If
+
         Try
             ' This query takes the expiration date before the paid flag and the payment date,
             ' unlike Insert, so the arguments must not be copied between the two calls.
@@ -328,7 +342,7 @@ Partial Public Class f_In_Invoice
             InvoiceDate_dtp.Value = m_changingInvoice.invoice_date
             In_InvoiceNr_nud.Value = m_changingInvoice.invoice_nr
             ' The number cannot be edited on an existing invoice. Change_Button_Click therefore
-            ' does not repeat the uniqueness check for it.
+            ' repeats the uniqueness check only when the supplier changes.
             In_InvoiceNr_nud.Enabled = False
             IsPayed_cb.Checked = m_changingInvoice.payed 'Betaald door klant
             InvoicePaymentDate_dtp.Value = m_changingInvoice.paydate 'Betaaaldatum
@@ -374,11 +388,11 @@ Partial Public Class f_In_Invoice
         Dim sTempFolder As String = dezeDir & "\incoming_attachments\" & m_currentInInvoiceId & "\" & sTempFN
         Dim tempInfo As New DirectoryInfo(sTempFolder)
         If tempInfo.Exists Then
-            Dim alFiles() As String = Directory.GetFiles(sTempFolder)
-            For i As Integer = 0 To alFiles.GetUpperBound(0)
-                File.Delete(alFiles(i))
-            Next
             Try
+                Dim alFiles() As String = Directory.GetFiles(sTempFolder)
+                For i As Integer = 0 To alFiles.GetUpperBound(0)
+                    File.Delete(alFiles(i))
+                Next
                 ' Files are deleted first. The recursive delete then also removes any subfolders
                 ' left behind.
                 Directory.Delete(sTempFolder, True)
