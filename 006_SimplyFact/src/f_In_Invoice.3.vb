@@ -257,10 +257,9 @@ Partial Public Class f_In_Invoice
                     If s_input.Length > 0 AndAlso serialPresent = 0 Then serialPresent = co
 
                     If co = serialPresent Then
-                        ' This tests soldProducts from the last entered row, not the sold count of
-                        ' this row. With nothing sold, the row itself becomes the first serialised
-                        ' item, with quantity 1.
-                        If soldProducts = 0 Then
+                        ' This tests the sold count of this row. With nothing sold, the row itself
+                        ' becomes the first serialised item, with quantity 1.
+                        If sold = 0 Then
                             Try
                                 In_ProductsTableAdapter.UpdateSmallByIdQuery(CType(1, Double), s_input.ToString, CType(nud_in_PricePerPiece.Value, Decimal), CType(nud_in_TaxRate.Value, Double), CType(product.Cells("id").Value, Long))
                             Catch ex As Exception
@@ -275,6 +274,7 @@ Partial Public Class f_In_Invoice
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating last selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating last selected product quantity>") & vbNewLine & ex.ToString)
+                                Exit Sub
                             End Try
 
                             Try
