@@ -115,6 +115,7 @@ Partial Public Class f_In_Invoice
         Me.Cursor = Cursors.Default
         If f.ShowDialog = DialogResult.OK Then
             If f.listOfProductsIn IsNot Nothing AndAlso f.listOfProductsIn.Count > 0 Then
+                Dim failed As Boolean = False
                 For Each pr As cProduct_In In f.listOfProductsIn
                     Dim exists As Boolean = False
                     For Each r As DataGridViewRow In DataGridView1.Rows
@@ -132,15 +133,17 @@ Partial Public Class f_In_Invoice
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                ' Leaving here keeps products already written earlier in this loop
-                                ' in the database, but the grid is not refilled and the totals are
-                                ' not recomputed.
-                                Exit Sub
+                                ' Leaving the loop here keeps products already written earlier in
+                                ' this loop in the database; the grid is refilled and the totals
+                                ' are recomputed below.
+                                failed = True
+                                Exit For
                             End Try
                             exists = True
                             Exit For
                         End If
                     Next
+                    If failed Then Exit For
                     If exists = False Then
                         'add it to in_products and change quantity
                         Try
@@ -148,7 +151,7 @@ Partial Public Class f_In_Invoice
                         Catch ex As Exception
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") + vbCrLf + ex.ToString)
-                            Exit Sub
+                            Exit For
                         End Try
                     End If
                 Next
