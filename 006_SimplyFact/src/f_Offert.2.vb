@@ -75,7 +75,7 @@ Partial Public Class f_Offert
     Private Sub Customer_combo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Customer_combo.SelectedIndexChanged
         If Customer_combo.SelectedValue < 1 Then  'no selected value
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
 
@@ -153,9 +153,9 @@ Partial Public Class f_Offert
             Dim gebr_qu As Double = 0
             gebr_qu = mc_dbl(Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_lng(DataGridView1.Rows(e.RowIndex).Cells("in_prod_id").Value)))
 
-            ' The cap is the incoming quantity minus what outgoing products have already used. For
-            ' example, 100 received and 30 used gives a maximum of 70.
-            Quantity_nud.Maximum = tot_qu - gebr_qu
+            ' The cap is the incoming quantity minus what outgoing products and the other lines of
+            ' this offer have already used. For example, 100 received and 30 used gives a maximum of 70.
+            Quantity_nud.Maximum = tot_qu - gebr_qu - (cur_qu - mc_dbl(DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue))
 
         End If
 
