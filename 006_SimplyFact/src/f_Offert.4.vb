@@ -173,7 +173,7 @@ Partial Public Class f_Offert
         Me.ListBox1.Items.Remove(Me.ListBox1.SelectedItem)
     End Sub
     Private Sub ChangeDetails_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDetails_button.Click
-        If Me.DataGridView1.SelectedRows Is Nothing Then
+        If Me.DataGridView1.SelectedRows.Count = 0 Then
             Exit Sub
         End If
         Try
