@@ -312,10 +312,10 @@ Partial Public Class f_Order
                     Dim px As New p_ProdSellItem(a)
 
                     ' Cancelling any one line's dialog stops the rest of the batch. Lines written
-                    ' earlier stay in the database, but the grid refresh below is skipped.
+                    ' earlier stay in the database, and the grid refresh below still runs.
                     If px.ShowDialog <> Windows.Forms.DialogResult.OK Then
                         'skip if click the cancel button
-                        Exit Sub
+                        Exit For
 
                     End If
 
@@ -594,6 +594,10 @@ Partial Public Class f_Order
             ' Both the line table and the view are reloaded, even when the delete failed.
             Me.Order_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.Order_Products)
             Me.Order_CompleteProductsViewTableAdapter.FillByOrderId(Me.SimplyfactDBDataSet.Order_CompleteProductsView, m_currentOrderId)
+
+            changeTableToCurrency()
+            computeTotals()
+            setChangingFactor()
         End If
     End Sub
 
