@@ -115,7 +115,7 @@ Partial Public Class f_Order
     Private Sub Customer_combo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Customer_combo.SelectedIndexChanged
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
         ' Setting the code fires CustomerCode_tb_TextChanged, which selects the same customer
@@ -151,6 +151,9 @@ Partial Public Class f_Order
     End Sub
 
     Private Sub DiscountPercent_nud_ValueChanged(sender As System.Object, e As System.EventArgs) Handles DiscountPercent_nud.ValueChanged
+        computeTotals()
+    End Sub
+    Private Sub DiscountAmount_Changed(sender As System.Object, e As System.EventArgs) Handles DiscountAmount_nud.ValueChanged, DiscountAmount_rb.CheckedChanged
         computeTotals()
     End Sub
     Private Sub DiscountPercent_rb_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles DiscountPercent_rb.CheckedChanged
@@ -246,10 +249,12 @@ Partial Public Class f_Order
         Dim totalVat As Double = 0
         Dim totalRevision As Double = 0
         Dim localPercentage As Double
-        ' The percentage is zero only when no discount is chosen. Any other option takes the
-        ' percent box value.
+        ' The percentage is zero only when no discount is chosen. An amount discount is turned
+        ' into the matching percentage of the net total; otherwise the percent box value is used.
         If NoDiscount_rb.Checked Then
             localPercentage = 0
+        ElseIf DiscountAmount_rb.Checked Then
+            localPercentage = amountAsPercentage()
         Else
             localPercentage = DiscountPercent_nud.Value
         End If
@@ -286,6 +291,18 @@ Partial Public Class f_Order
         End If
 
     End Sub
+
+    Private Function amountAsPercentage() As Double
+        Dim grossTotal As Double = 0
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            Try
+                grossTotal += CDbl(row.Cells("quantity").Value) * CDbl(row.Cells("net_out_price").Value)
+            Catch ex As Exception
+            End Try
+        Next
+        If grossTotal = 0 Then Return 0
+        Return CDbl(DiscountAmount_nud.Value) / grossTotal * 100
+    End Function
 
     ''' <summary>
     ''' If the lookup fails, the previous factor is kept. A zero factor is replaced by 1.
