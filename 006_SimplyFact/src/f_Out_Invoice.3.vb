@@ -174,6 +174,7 @@ Partial Public Class f_Out_Invoice
         prefixstring = prefix
         newInvNr = prefixstring & counter
         newNrLong = CLng(newInvNr)
+        If prefix = 0 Then Return previousInvNr + 1
         While newNrLong < previousInvNr
             counter = "0" & counter
             newInvNr = prefixstring & counter
@@ -392,6 +393,7 @@ Partial Public Class f_Out_Invoice
 
         Catch ex As Exception
             MessageBox.Show("Unable to load the product selector: " & ex.ToString)
+            Me.Cursor = Cursors.Default
             Exit Sub
         End Try
 
@@ -404,6 +406,7 @@ Partial Public Class f_Out_Invoice
                     ' A failed add stops the remaining products and also skips the grid refresh
                     ' below.
                     If addNewProduct(product, False) = False Then
+                        popup_itemSelector.Dispose()
                         Exit Sub
                     End If
                 Next
@@ -417,6 +420,7 @@ Partial Public Class f_Out_Invoice
             End If
 
         End If
+        popup_itemSelector.Dispose()
     End Sub
 
     Private Sub Change_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_Button.Click
