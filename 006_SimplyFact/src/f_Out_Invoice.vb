@@ -128,7 +128,7 @@ Partial Public Class f_Out_Invoice
 
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
         ' Checked again because the fallback above may not yield a valid id.
@@ -253,8 +253,8 @@ Partial Public Class f_Out_Invoice
             ' of 6.
             Quantity_nud.Maximum = (DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - nostockcountquantity) + (DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
         End If
-        ' A value outside a NumericUpDown's range throws. The empty Catch then leaves the
-        ' remaining controls with the previous row's values.
+        ' A value outside a NumericUpDown's range throws. The Catch logs the error; the
+        ' remaining controls keep the previous row's values.
         Try
 
             Quantity_nud.Value = DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue
@@ -277,7 +277,7 @@ Partial Public Class f_Out_Invoice
                 WarrantyExpirationDate_tb.BackColor = Drawing.Color.Red
             End If
         Catch ex As Exception
-
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while loading row values>"))
         End Try
 
     End Sub
