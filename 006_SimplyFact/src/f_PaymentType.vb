@@ -37,9 +37,7 @@ Public Class f_PaymentType
         If Me.PaymentTypesTableAdapter Is Nothing = True Then
             Me.PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
         Else
-            ' Any pending grid edits are written to the database here, before the name list is
-            ' re-read, so a duplicate check also saves those edits.
-            Me.PaymentTypesTableAdapter.Update(Me.SimplyfactDBDataSet.PaymentTypes)
+            ' Pending grid edits stay in the bound table until Save; only the database is read below.
         End If
 
         Dim rec As New DataTable
@@ -92,6 +90,16 @@ Public Class f_PaymentType
             Exit Sub
         End If
 
+        ' Pending grid edits are written first, because the Fill below replaces the whole table
+        ' and would discard them.
+        Try
+            Me.PaymentTypesTableAdapter.Update(Me.SimplyfactDBDataSet.PaymentTypes)
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error during update of current payment types>"))
+            MessageBox.Show(mMessages.translateEntry("<Error during update of current payment types>"))
+            Exit Sub
+        End Try
+
         Try
             Me.PaymentTypesTableAdapter.Insert(in_Name.Text)
         Catch ex As Exception
@@ -101,7 +109,7 @@ Public Class f_PaymentType
         End Try
 
         ' Insert writes straight to the database, so the bound table must be refilled for the new
-        ' row to show. With ClearBeforeFill this also drops any unsaved grid edits.
+        ' row to show.
         Me.PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
         ' Clearing the box raises TextChanged, which turns it red and blocks Add until a valid
         ' name is typed.
@@ -148,10 +156,13 @@ Public Class f_PaymentType
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error during deleting current entry>"))
             MessageBox.Show(mMessages.translateEntry("<Error during deleting current entry>"))
+            Exit Sub
         End Try
 
-        ' Refills even when the delete failed, which also discards unsaved grid edits.
-        Me.PaymentTypesTableAdapter.Fill(Me.SimplyfactDBDataSet.PaymentTypes)
+        ' Removes only the deleted row from the bound table, so unsaved grid edits are kept.
+        For Each delRow As DataRow In Me.SimplyfactDBDataSet.PaymentTypes.Select("id = " & id)
+            Me.SimplyfactDBDataSet.PaymentTypes.Rows.Remove(delRow)
+        Next
 
     End Sub
 #End Region
@@ -185,6 +196,10 @@ Public Class f_PaymentType
 
     End Sub
 
+    Private Sub DataGridView1_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
+        m_helpPaymentType = Convert.ToString(DataGridView1.Item(e.ColumnIndex, e.RowIndex).Value)
+    End Sub
+
     Private Sub DataGridView1_Cellvaluechanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
 
     End Sub
@@ -208,6 +223,7 @@ Public Class f_PaymentType
                     If e.FormattedValue.ToString.Length < 3 Then
                         MessageBox.Show(mMessages.translateEntry("<Invalid entry>"))
                         DataGridView1.CancelEdit()
+                        Exit Sub
                     End If
                     'changed payment type name
                     If e.FormattedValue.ToString <> m_helpPaymentType Then
