@@ -28,9 +28,7 @@ Public Class f_Sector
 
         m_currentSectors = New List(Of cSector)
         If SectorsTableAdapter Is Nothing Then
-            SectorsTableAdapter.Fill(SimplyfactDBDataSet.Sectors)
-        Else
-            SectorsTableAdapter.Update(SimplyfactDBDataSet.Sectors)
+            SectorsTableAdapter = New ZensaTo.simplyfactDBDataSetTableAdapters.SectorsTableAdapter()
         End If
 
         ' GetData returns a new table, so this read leaves the bound dataset alone.
@@ -81,6 +79,9 @@ Public Class f_Sector
         ' Pending grid edits are written first, because the Fill below replaces the whole table
         ' and would discard them. This call also shows the saved message.
         Save_DG_Btn_Click(Me, e)
+        If SimplyfactDBDataSet.Sectors.GetChanges() IsNot Nothing Then
+            Exit Sub
+        End If
 
         ' If name is OK, try to make the insertion
         If m_isValidName = False Then
@@ -139,6 +140,12 @@ Public Class f_Sector
             ' The id column is hidden but still holds the row key. DirectCast needs the cell to
             ' hold a boxed Long.
             Dim mId As Long = DirectCast(DataGridView1("IdDataGridViewTextBoxColumn", rowIndex).Value, Long)
+            If SimplyfactDBDataSet.Sectors.GetChanges() IsNot Nothing Then
+                Save_DG_Btn_Click(Me, e)
+                If SimplyfactDBDataSet.Sectors.GetChanges() IsNot Nothing Then
+                    Exit Sub
+                End If
+            End If
             Try
                 SectorsTableAdapter.DeleteByIdQuery(mId)
             Catch ex As Exception
@@ -177,8 +184,7 @@ Public Class f_Sector
             Exit Sub
         End If
 
-        ' The clicked cell's value is kept so that validation can tell an unchanged name from a
-        ' duplicate.
+        ' The clicked cell's value is kept.
         m_helpSector = DirectCast(Me.DataGridView1(e.ColumnIndex, e.RowIndex).Value, String)
     End Sub
     Private Sub DataGridView1_Cellvaluechanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
@@ -201,9 +207,9 @@ Public Class f_Sector
                         MessageBox.Show(mMessages.translateEntry("<Invalid entry>"))
                         DataGridView1.CancelEdit()
                     End If
-                    ' A name equal to the one captured at click is already in the list, so it
+                    ' A name equal to this row's own stored value is not a duplicate, so it
                     ' skips the duplicate check.
-                    If e.FormattedValue.ToString <> m_helpSector Then
+                    If e.FormattedValue.ToString <> Convert.ToString(DataGridView1(e.ColumnIndex, e.RowIndex).Value) Then
 
                         If checkIfNamePresent(e.FormattedValue.ToString) = True Then
                             MessageBox.Show(mMessages.translateEntry("<Already in use>"))
