@@ -167,9 +167,11 @@ Partial Public Class f_Settings
         If InExample_cb.Checked Then
             Dim inv_DataForm As New p_TemplateDemo(typeOfDoc.incoming, in_Template_combo.SelectedItem)
             inv_DataForm.ShowDialog()
+            inv_DataForm.Dispose()
         Else
             Dim out_DataForm As New p_TemplateDemo(typeOfDoc.outgoing, out_Template_combo.SelectedItem)
             out_DataForm.ShowDialog()
+            out_DataForm.Dispose()
         End If
     End Sub
 
@@ -187,10 +189,10 @@ Partial Public Class f_Settings
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while saving settings>"))
             MessageBox.Show(mMessages.translateEntry("<Error while saving settings>") & ex.Message)
+            Exit Sub
         End Try
-        ' This check still runs when saving threw. A failed save that asked for no restart
-        ' therefore closes the form like a successful one. Answering No to the restart leaves the
-        ' form open.
+        ' A failed save returns before this check, so the form stays open with its edits.
+        ' Answering No to the restart leaves the form open.
         If m_needsRestart Then
             ' The numbers are DialogResult values: 7 is No and 6 is Yes. dr starts at No, so only
             ' an explicit Yes restarts the application.
@@ -211,16 +213,19 @@ Partial Public Class f_Settings
     Private Sub order_ex_template_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles order_ex_template_btn.Click
         Dim demoform As New p_TemplateDemo(typeOfDoc.order, order_Template_combo.SelectedItem)
         demoform.ShowDialog()
+        demoform.Dispose()
     End Sub
 
     Private Sub offert_ex_template_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles offert_ex_template_btn.Click
         Dim demoform As New p_TemplateDemo(typeOfDoc.offert, offert_Template_combo.SelectedItem)
         demoform.ShowDialog()
+        demoform.Dispose()
     End Sub
 
     Private Sub creditnote_ex_template_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles creditnote_ex_template_btn.Click
         Dim demoform As New p_TemplateDemo(typeOfDoc.creditnote, creditnote_Template_combo.SelectedItem)
         demoform.ShowDialog()
+        demoform.Dispose()
     End Sub
 
     ''' <summary>
@@ -589,7 +594,7 @@ Partial Public Class f_Settings
         If System.IO.File.Exists(mail_signaturelogo_location.Text) Then
             If mail_signaturelogo_location.Text.ToUpper.EndsWith(".JPG") _
                 OrElse mail_signaturelogo_location.Text.ToUpper.EndsWith(".BMP") _
-                OrElse mail_signaturelogo_location.Text.ToUpper.EndsWith("GIF") _
+                OrElse mail_signaturelogo_location.Text.ToUpper.EndsWith(".GIF") _
                 OrElse mail_signaturelogo_location.Text.ToUpper.EndsWith(".PNG") Then
                 mail_signaturelogo_location.BackColor = Drawing.Color.LightGreen
                 loadLogoPreview()
