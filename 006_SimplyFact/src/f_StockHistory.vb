@@ -44,9 +44,10 @@ Public Class f_StockHistory
         DataGridView1.Columns("outtaxrate").ValueType = GetType(Double)
     End Sub
     Private Sub CountTotals()
-        ' Sum over an empty table yields DBNull, and CDbl then throws, so a date with no stock
-        ' rows fails here.
-        NetTotal = CDbl(myDataTable.Compute("Sum(StockSubTotal)", ""))
+        ' Sum over an empty table yields DBNull, which is shown as a zero total for a date
+        ' with no stock rows.
+        Dim sumValue As Object = myDataTable.Compute("Sum(StockSubTotal)", "")
+        NetTotal = If(IsDBNull(sumValue), 0.0, CDbl(sumValue))
         TotalTB.Text = NetTotal.ToString()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
