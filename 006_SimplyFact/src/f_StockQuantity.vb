@@ -248,6 +248,7 @@ Public Class f_StockQuantity
         If (DataGridView1.RowCount <= 0) Then Exit Sub
         'disable buttons
         export_xls_btn.Enabled = False
+        Try
 
         '--------------------------------------------------------------------------------------------
         'Generate excel file from datagridview
@@ -274,7 +275,9 @@ Public Class f_StockQuantity
         '-----------------------------------------------------------------------------------
         ' enable buttons
         '-----------------------------------------------------------------------------------
-        export_xls_btn.Enabled = True
+        Finally
+            export_xls_btn.Enabled = True
+        End Try
     End Sub
 
     Private Sub orderHideColumnsAndRemoveRows()
