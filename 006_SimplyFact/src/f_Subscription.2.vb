@@ -152,6 +152,7 @@ Partial Public Class f_Subscription
         ' Exception dates can only be picked between the start and the computed end.
         Dim tf As New f_SubscriptionExceptions(m_currentSubscriptionId, StartDate_dtp.Value.Date, toEnd)
         tf.ShowDialog()
+        tf.Dispose()
     End Sub
 
 
@@ -161,7 +162,7 @@ Partial Public Class f_Subscription
         Me.Cursor = Cursors.WaitCursor
 
         ' open item form
-        Dim tF_sP As New f_SelectProduct(True)
+        Using tF_sP As New f_SelectProduct(True)
         tF_sP.NetPriceLabel.Text = mMessages.translateEntry("<Net price>")
         tF_sP.NetPriceLabel.Tag = "<Net price>"
         tF_sP.Comment_tb.Enabled = False
@@ -225,6 +226,7 @@ Partial Public Class f_Subscription
                 setChangingFactor()
             End If
         End If
+        End Using
 
     End Sub
 
