@@ -5,7 +5,7 @@ Partial Public Class f_Subscription
 
     Private Sub Customer_combo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Customer_combo.SelectedIndexChanged
         If Not (Customer_combo.SelectedValue > 0) Then
-            If Customer_combo.Items.Count > 0 Then Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+            If Customer_combo.Items.Count > 0 Then Customer_combo.SelectedIndex = 0
         End If
 
         If Not (Customer_combo.SelectedValue < 1) Then
@@ -69,7 +69,7 @@ Partial Public Class f_Subscription
                 numberToPutInNud = (System.DateTime.DaysInMonth(StartDate_dtp.Value.Year, StartDate_dtp.Value.Month) - StartDate_dtp.Value.Day)
             Case "Year(s)"
                 ' Days from the start to 31 December. Example: 1 December gives 30.
-                numberToPutInNud = New DateTime(StartDate_dtp.Value.Year, 12, 31).Subtract(StartDate_dtp.Value).Days
+                numberToPutInNud = New DateTime(StartDate_dtp.Value.Year, 12, 31).Subtract(StartDate_dtp.Value.Date).Days
         End Select
         AutoInvoicePreAlert_nud.Value = numberToPutInNud
     End Sub
