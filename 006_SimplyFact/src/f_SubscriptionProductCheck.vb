@@ -177,6 +177,8 @@ Public Class f_SubscriptionProductCheck
             ' Cancellation is checked only between subscriptions, and cancelComplete is set only
             ' on this early exit. Cancel_btn waits for it whenever checkIsBusy is true.
             If cancelClicked = True Then
+                RemoveHandler finishedGetting, AddressOf Me.setCurrentData
+                checkIsBusy = False
                 cancelComplete = True
                 Exit Sub
             End If
@@ -251,7 +253,9 @@ Public Class f_SubscriptionProductCheck
             Finally
                 ' Continue For inside the Try still runs this Finally, so skipped subscriptions
                 ' also get their connections disposed and advance the progress bar.
-                s1.disposeConnections()
+                If s1 IsNot Nothing Then
+                    s1.disposeConnections()
+                End If
                 s1 = Nothing
                 Invoke(progressDelegate, 1)
             End Try
@@ -502,8 +506,9 @@ Public Class f_SubscriptionProductCheck
             cancelClicked = True
             ' The worker marshals status and progress updates through Invoke, which needs the UI
             ' thread to keep pumping messages, so this wait uses DoEvents instead of blocking. It
-            ' ends once the worker reaches its next cancel check at the top of the loop.
-            While cancelComplete = False
+            ' ends once the worker reaches its next cancel check at the top of the loop or
+            ' finishes the run.
+            While cancelComplete = False AndAlso checkIsBusy = True
                 System.Windows.Forms.Application.DoEvents()
             End While
         End If
