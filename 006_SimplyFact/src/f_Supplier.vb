@@ -326,6 +326,7 @@ Public Class f_Supplier
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error during save of new supplier>"))
             MessageBox.Show(mMessages.translateEntry("<Error during save of new supplier>"))
+            Exit Sub
         End Try
 
         MessageBox.Show(mMessages.translateEntry("<Successfully saved>"), mMessages.translateEntry("<Successfully saved>"))
@@ -410,6 +411,7 @@ Public Class f_Supplier
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error during update of supplier>"))
             MessageBox.Show(mMessages.translateEntry("<Error during update of supplier>"))
+            Exit Sub
         End Try
 
         MessageBox.Show(mMessages.translateEntry("<Successfully updated>"), mMessages.translateEntry("<Successfully saved>"))
