@@ -47,7 +47,7 @@ Public Class f_WorkFiche
     Private Sub Customer_combo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Customer_combo.SelectedIndexChanged
         If Not Customer_combo.SelectedValue > 0 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
         ' Ids below 1 count as no selection, so the code box is only filled for a real customer.
