@@ -53,6 +53,7 @@ Public Class largeImage
                 ' The sizes are written back onto the passed picture object.
                 wImage.PicWidth = oImage.Width
                 wImage.PicHeight = oImage.Height
+                oImage.Dispose()
             End If
 
             PictureBox1.Width = wImage.PicWidth
