@@ -156,8 +156,8 @@ Public Class m_AdressBook_Import
             ' show.
             StatusStrip1.Update()
 
-            ' A DBNull in either column throws here and aborts the import.
-            m_foundItems.Add(New AdressBookClass(CStr(row("contactName")), CStr(row("name")), False))
+            ' A DBNull in either column becomes an empty string, so addNewItems skips the item.
+            m_foundItems.Add(New AdressBookClass(row("contactName").ToString, row("name").ToString, False))
 
         Next
 
@@ -276,10 +276,9 @@ Public Class m_AdressBook_Import
 
         Dim result As Boolean = True
 
-        ' An empty found list returns False, so the callers show the database error message even
-        ' when nothing failed.
+        ' An empty found list has nothing to add and counts as success.
         If m_foundItems.Count <= 0 Then
-            Return False
+            Return True
         End If
 
         ' Insert writes each row straight to the database, so an exception here stops the
