@@ -13,13 +13,14 @@ Public Class mc_binaryserializer
     Public Function SerializeMe(whichObject As Object) As Boolean
         Try
             'write it to a file
-            Dim aStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
-            Dim binfor As New BinaryFormatter
-            binfor.Serialize(aStream, whichObject)
-            aStream.Close()
+            Using aStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binfor As New BinaryFormatter
+                binfor.Serialize(aStream, whichObject)
+            End Using
+            Return True
 
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
@@ -30,9 +31,10 @@ Public Class mc_binaryserializer
             Dim binfor As New BinaryFormatter
             binfor.Serialize(aStream, whichObject)
             aStream.Close()
+            Return True
 
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
@@ -42,10 +44,10 @@ Public Class mc_binaryserializer
         If File.Exists(whichXmlFile) Then
             Try
                 'retrieve the class and read it
-                Dim readStream As Stream = File.OpenRead(whichXmlFile)
-                Dim binfor As New BinaryFormatter
-                [myClass] = binfor.Deserialize(readStream)
-                readStream.Close()
+                Using readStream As Stream = File.OpenRead(whichXmlFile)
+                    Dim binfor As New BinaryFormatter
+                    [myClass] = binfor.Deserialize(readStream)
+                End Using
 
                 'return the filled class
                 Return [myClass]
