@@ -2,6 +2,7 @@ Public Class mc_invoicehelper
     Private mMessages As languageFile = cGeneral.mMessages
 
     Private m_myCurrentBookyears As List(Of cBookyear)
+    Private m_fetchFailed As Boolean = False
 
     Friend WithEvents SimplyfactDBDataSet As ZensaTo.simplyfactDBDataSet
     Friend WithEvents out_InvoiceTableAdapter As ZensaTo.simplyfactDBDataSetTableAdapters.Out_InvoiceTableAdapter
@@ -17,16 +18,20 @@ Public Class mc_invoicehelper
         bookYearsTableAdapter = New ZensaTo.simplyfactDBDataSetTableAdapters.BookyearsTableAdapter
     End Sub
     Public Function setMinimumInvoiceValue(ByVal whichDate As Date) As Long
+        m_fetchFailed = False
         Dim myBookyear As cBookyear = fetchBookyear(whichDate)
+        If m_fetchFailed Then Return 0
         Dim minValue As Long = 0
         Dim newNrValue As Long = 0
         If myBookyear IsNot Nothing Then
             minValue = fetchMinValue(myBookyear)
+            If m_fetchFailed Then Return 0
             newNrValue = calculateNewInvNr(minValue)
         Else
             ' An invoice date outside every bookyear continues from the latest number that falls
             ' outside all bookyears.
             minValue = fetchLastKnownFactIdWithoutBookyear()
+            If m_fetchFailed Then Return 0
             newNrValue = calculateNewInvNr(minValue)
         End If
         myBookyear = Nothing
@@ -54,6 +59,7 @@ Public Class mc_invoicehelper
         ElseIf My.Settings.myNumUseDatePrefix Then
             Dim datePrefix As Long = 0
             datePrefix = calculateWithDatePrefix(minimumValue)
+            If datePrefix = 0 Then Return minimumValue + 1
             nextNr = calculateWithPrefix(datePrefix, minimumValue)
             Return nextNr
         Else
@@ -242,10 +248,11 @@ Public Class mc_invoicehelper
             max = "01/01/2000"
         End Try
         lastId = 0
-        ' A failed query keeps lastId at 0.
+        ' A failed query keeps lastId at 0 and flags the failure.
         Try
             lastId = out_InvoiceTableAdapter.SelectLatestInvNrWithoutBookyearQuery(min, max)
         Catch ex As Exception
+            m_fetchFailed = True
             My.Forms.Main.err.appendError(ex, mMessages.translateEntry("<Error while fetching last invoice id or no current invoices found>"))
             MessageBox.Show(mMessages.translateEntry("<Error while fetching last invoice id or no current invoices found>"))
         End Try
@@ -273,12 +280,13 @@ Public Class mc_invoicehelper
     End Sub
     ''' <summary>
     ''' Bookyears are reloaded on each call, and the first one containing the date wins. A load
-    ''' failure gives Nothing, the same as no match.
+    ''' failure gives Nothing and flags the failure.
     ''' </summary>
     Private Function fetchBookyear(ByVal whichDate As Date) As cBookyear
         Try
             loadCurrentBookyears()
         Catch ex As Exception
+            m_fetchFailed = True
             My.Forms.Main.err.appendError(ex, mMessages.translateEntry("<Error while loading current bookyears>"))
             MessageBox.Show(mMessages.translateEntry("<Error while loading current bookyears>"))
             Return Nothing
@@ -291,13 +299,14 @@ Public Class mc_invoicehelper
         Return Nothing
     End Function
     ''' <summary>
-    ''' A failed query leaves 0, so numbering then starts from 0.
+    ''' A failed query leaves 0 and flags the failure.
     ''' </summary>
     Private Function fetchMinValue(ByVal whichBookyear As cBookyear) As Long
         Dim result As Long
         Try
             result = out_InvoiceTableAdapter.SelectLatestFactIdByMinAndMaxDateQuery(whichBookyear.startDate, whichBookyear.endDate)
         Catch ex As Exception
+            m_fetchFailed = True
             My.Forms.Main.err.appendError(ex, "")
             MessageBox.Show(ex.ToString)
             result = Nothing
