@@ -26,12 +26,14 @@ Public Class mc_serializer
 
     Public Function SerializeMe(ByVal whichObject As Object) As Boolean
         Try
-            Dim fileStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
-            Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-            binaryFormatter.Serialize(fileStream, whichObject)
-            fileStream.Close()
+            Using fileStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                binaryFormatter.Serialize(fileStream, whichObject)
+                fileStream.Close()
+            End Using
+            Return True
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
@@ -41,19 +43,21 @@ Public Class mc_serializer
             Dim binaryFormatter As SoapFormatter = New SoapFormatter()
             binaryFormatter.Serialize(fileStream, whichObject)
             fileStream.Close()
+            Return True
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
     Public Function deSerializeToColAndState() As Object()
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim mycolstate As s_ColumnAndState() = CType(binaryFormatter.Deserialize(fileStream), s_ColumnAndState())
-                fileStream.Close()
-                Return mycolstate
+                Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mycolstate As s_ColumnAndState() = CType(binaryFormatter.Deserialize(fileStream), s_ColumnAndState())
+                    fileStream.Close()
+                    Return mycolstate
+                End Using
             Catch ex As Exception
 
             End Try
