@@ -19,12 +19,13 @@ Public Class mc_xmlserializer
 
     Public Function SerializeMeToFile(ByVal whichObject As Object, ByVal whichType As Type, ByVal whichDestFileName As String) As Boolean
         Try
-            Dim fileStream As Stream = File.Create(whichDestFileName)
-            Dim objectExporter As New XmlSerializer(whichType)
-            objectExporter.Serialize(fileStream, whichObject)
-            fileStream.Close()
+            Using fileStream As Stream = File.Create(whichDestFileName)
+                Dim objectExporter As New XmlSerializer(whichType)
+                objectExporter.Serialize(fileStream, whichObject)
+            End Using
+            Return True
         Catch ex As Exception
-
+            Return False
         End Try
     End Function
 
@@ -32,10 +33,10 @@ Public Class mc_xmlserializer
         Dim lemytype As Object = Activator.CreateInstance(whichType)
         If File.Exists(whichXmlFile) Then
             Try
-                Dim fileStream As Stream = File.OpenRead(whichXmlFile)
-                Dim objectImporter As New XmlSerializer(whichType)
-                lemytype = objectImporter.Deserialize(fileStream)
-                fileStream.Close()
+                Using fileStream As Stream = File.OpenRead(whichXmlFile)
+                    Dim objectImporter As New XmlSerializer(whichType)
+                    lemytype = objectImporter.Deserialize(fileStream)
+                End Using
                 Return lemytype
             Catch ex As Exception
 
