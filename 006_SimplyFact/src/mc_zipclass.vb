@@ -61,9 +61,10 @@ Public Class mc_zipclass
         End If
         m_extractedFiles.Add("Temp folder:" & m_destdirectory)
         Dim percentage As Integer = 1
-        Dim s As New ZipInputStream(New FileStream(zipFilename, FileMode.Open, FileAccess.Read))
-        Dim theEntry As ZipEntry = s.GetNextEntry
         Dim filestream As FileStream = Nothing
+        Dim s As New ZipInputStream(New FileStream(zipFilename, FileMode.Open, FileAccess.Read))
+        Try
+        Dim theEntry As ZipEntry = s.GetNextEntry
         Do While (Not theEntry Is Nothing)
             If Not isEntryInsideFolder(m_destdirectory, theEntry.Name) Then
                 ' entries that resolve outside the destination folder are skipped
@@ -74,7 +75,7 @@ Public Class mc_zipclass
                 If Not Directory.Exists(m_destdirectory & "\" & Path.GetDirectoryName(theEntry.Name)) Then
                     Directory.CreateDirectory(m_destdirectory & "\" & Path.GetDirectoryName(theEntry.Name))
                 End If
-                filestream = New FileStream(m_destdirectory & "\" & theEntry.Name, FileMode.OpenOrCreate, FileAccess.Write)
+                filestream = New FileStream(m_destdirectory & "\" & theEntry.Name, FileMode.Create, FileAccess.Write)
                 m_extractedFiles.Add(theEntry.Name)
                 Dim data(4096) As Byte
                 Dim size As Integer = -1
@@ -88,11 +89,13 @@ Public Class mc_zipclass
             Try
                 theEntry = s.GetNextEntry
             Catch ex As Exception
-                theEntry = Nothing
+                Throw
             End Try
         Loop
+        Finally
         If Not s Is Nothing Then s.Close()
         If Not filestream Is Nothing Then filestream.Close()
+        End Try
     End Sub
 
     Private Function isEntryInsideFolder(ByVal baseDir As String, ByVal entryName As String) As Boolean
