@@ -47,7 +47,14 @@ Public Class p_ChangeUpdateServer
         Dim regKey As RegistryKey
         Dim newServerUrl As String = NewServer_tb.Text
 
-        ' The stored address always ends in "/"; an empty box stores just "/".
+        ' An empty box leaves the stored address as it is.
+        If newServerUrl.Length = 0 Then
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Me.Close()
+            Return
+        End If
+
+        ' The stored address always ends in "/".
         If Not newServerUrl.EndsWith("/") Then newServerUrl += "/"
 
         Try
