@@ -1,4 +1,5 @@
 Imports ZensaTo
+Imports System.Text.RegularExpressions
 Imports SimplyFact.mc_serializer
 ''' <summary>
 ''' Dialog for choosing up to three sort columns, each ascending or descending, for the given
@@ -160,10 +161,12 @@ Public Class p_PrintOrder
             Next
         End If
         Try
-            ' This always writes under the outgoing-invoice key, whatever m_FObject is. Only the
-            ' OutgoingInvoice case reads it back.
-            Dim serializer As mc_serializer = New mc_serializer("PrintOrderItems_outgoing")
-            serializer.SerializeMe(lijst)
+            ' Only OutgoingInvoice has a saved order, so only that type writes under the
+            ' outgoing-invoice key.
+            If m_FObject = typeOfDoc.outgoing Then
+                Dim serializer As mc_serializer = New mc_serializer("PrintOrderItems_outgoing")
+                serializer.SerializeMe(lijst)
+            End If
         Catch ex As Exception
             MessageBox.Show("error while trying to serialize" & vbNewLine & ex.ToString)
         End Try
@@ -197,12 +200,12 @@ Public Class p_PrintOrder
         Try
             ' Keys are swapped for their mapped values by plain substring replacement, in
             ' Hashtable order, which is not fixed. "Ascending" and "Descending" become "ASC" and
-            ' "DESC", so the example becomes "inv_date DESC,payed ASC". A key that occurs inside a
-            ' column name is replaced there too.
+            ' "DESC", so the example becomes "inv_date DESC,payed ASC". Only whole words are
+            ' replaced, so a key inside a longer column name is left alone.
             Dim hS As Hashtable = returnHashTable()
             For Each vari As String In hS.Keys
                 If queryString.Contains(vari) Then
-                    queryString = queryString.Replace(vari, hS(vari).ToString)
+                    queryString = Regex.Replace(queryString, "\b" & Regex.Escape(vari) & "\b", hS(vari).ToString)
                 End If
             Next
 
@@ -219,6 +222,7 @@ Public Class p_PrintOrder
             Case typeOfDoc.deliverynote
             Case typeOfDoc.Offert
             Case typeOfDoc.Order
+            Case typeOfDoc.WorkFiche
             Case Else
                 My.Settings.SortOrderQueryOutgoingInvoices = ""
         End Select
@@ -275,6 +279,7 @@ Public Class p_PrintOrder
         If m_toShowList.Count = 3 Then
             MessageBox.Show(mMessages.translateEntry("<Maximum sortable items already reached (3)>"))
         Else
+            If PrintColumns_cb.SelectedItem Is Nothing Then Exit Sub
             Dim nwItem As s_cPrintOrderItem = New s_cPrintOrderItem
             With nwItem
                 ' SelectedItem is late-bound here, and myName/myValue are read from the cListItem
