@@ -68,7 +68,7 @@ Public Class p_ProdSellItem
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' The box keeps full precision behind its four shown decimals, so rounding stores what the
         ' user sees. Only the net price is kept; the end price is always derived.
-        m_MyProduct.price_out_net = Math.Round(nud_out_PricePerPiece.Value, 4)
+        m_MyProduct.price_out_net = Math.Round(nud_out_PricePerPiece.Value, 4, MidpointRounding.AwayFromZero)
         m_MyProduct.out_taxrate = nud_out_TaxRate.Value
 
         m_MyProductIn.remark = Comment_tb.Text
