@@ -65,17 +65,19 @@ Public Class p_TemplateDemo
 
     Private Function getInstallDir() As String
         ' Return the current install directory
-        Dim regKey As RegistryKey
+        Dim regKey As RegistryKey = Nothing
         Dim sPath As String = ""
 
         Try
             ' If the key is absent, OpenSubKey returns Nothing, GetValue then throws, and the
             ' method returns an empty string.
             regKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
-            sPath = DirectCast(regKey.GetValue("InstallPath", Application.StartupPath), String)
+            sPath = DirectCast(regKey.GetValue("InstallPath", Application.StartupPath & "\"), String)
         Catch ex As Exception
             Main.err.appendError(ex, mMessages.translateEntry("<Error while getting current install path>"))
             Return ""
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
 
         Return sPath
