@@ -72,6 +72,7 @@ Public Class prodsheet
         ' The document is closed inside generateDoc, which finishes writing the file. That has to
         ' happen before Process.Start opens it.
         currentDoc = generateDoc(currentDoc)
+        If currentDoc Is Nothing Then Return True
         currentDoc = Nothing
         ' Opens the PDF in whatever program Windows associates with .pdf files.
         System.Diagnostics.Process.Start(m_pdfLocation)
@@ -88,6 +89,7 @@ Public Class prodsheet
     End Function
     Private Function generateProdSheet_Template(ByVal whichDoc As iTextSharp.text.Document) As iTextSharp.text.Document
         m_Css = New css_general(My.Settings.InvoicesStylesFont)
+        Dim generated As Boolean = False
         Try
             Dim logoimage As iTextSharp.text.Image
             ' The logo is read from logo.bmp in the application folder and fitted within 400 by 75
@@ -490,8 +492,11 @@ Public Class prodsheet
             subheaderTable.AddCell(aCell, New Drawing.Point(4, 0))
 
 
-            ' Requires at least one ProductDescription entry. Index 0 is read directly here.
-            aCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(_xProd.ProductDescription(0).ShortDesc & vbCrLf, m_Css.tTen))
+            ' The short description comes from the first product description, or stays empty if
+            ' there is none.
+            Dim shortDesc As String = ""
+            If _xProd.ProductDescription.Count > 0 Then shortDesc = _xProd.ProductDescription(0).ShortDesc
+            aCell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(shortDesc & vbCrLf, m_Css.tTen))
             aCell.Border = 0
             aCell.HorizontalAlignment = 0
             aCell.VerticalAlignment = 5
@@ -656,6 +661,7 @@ Public Class prodsheet
             featuresTable.Offset = 10
 
             whichDoc.Add(featuresTable)
+            generated = True
 
 
         Catch d As iTextSharp.text.DocumentException
@@ -664,11 +670,12 @@ Public Class prodsheet
             MessageBox.Show(i.Message)
         Catch n As NullReferenceException
             MessageBox.Show(n.Message)
+        Finally
+            ' Closing finalises and writes the PDF through the writer created in createProdSheet.
+            whichDoc.Close()
         End Try
 
-
-        ' Closing finalises and writes the PDF through the writer created in createProdSheet.
-        whichDoc.Close()
+        If Not generated Then Return Nothing
 
         Return whichDoc
 
