@@ -62,6 +62,12 @@ Public Class s_AnnualHoliday
     Public Function validNewDateRange(ByVal newStart As DateTime, ByVal newEnd As DateTime) As Boolean
         Dim myStart As New DateTime(CInt("2000"), m_startMonth, m_startDay)
         Dim myEnd As New DateTime(CInt("2000"), m_endMonth, m_endDay)
+        If myEnd < myStart Then
+            If (newStart <= myEnd) AndAlso (newEnd >= myStart.AddYears(-1)) Then
+                Return False
+            End If
+            myEnd = myEnd.AddYears(1)
+        End If
         If (newStart <= myEnd) AndAlso (newEnd >= myStart) Then
             Return False
         End If
