@@ -22,7 +22,7 @@ Partial Public Class template_Default
 
             'afbeelding toevoegen
             'dit logo zal in principe besteld worden samen met de fysieke facuren
-            Dim Logo As Image = Image.GetInstance(System.Environment.CurrentDirectory + "\logo.bmp")
+            Dim Logo As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Scales the logo to fit within 400 by 75 points, keeping its aspect ratio.
             Logo.ScaleToFit(400, 75)
             ' The 60 and -40 offsets position the image relative to the line it sits on.
