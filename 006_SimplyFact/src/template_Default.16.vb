@@ -433,7 +433,7 @@ Partial Public Class template_Default
 
 
             ' Any parse error is caught here, so the document is still built. parsedText then
-            ' stays "", the reminder paragraph prints empty, and the error is logged but not shown
+            ' stays "", the reminder paragraph prints empty, and the error is logged and shown
             ' to the user.
             Try
                 Dim parser_test As Parser = New Parser(user_file, my_object)
@@ -441,6 +441,7 @@ Partial Public Class template_Default
                 parsedText = parser_test.Parse
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while parsing reminder text>"))
+                MessageBox.Show(ex.Message)
 
 
             End Try
