@@ -327,7 +327,6 @@ Partial Public Class template_Default
                 Else
                     l_al_dunno = New Cell(New Phrase(mMessages.translateEntry("<Invoice to be payed>"), m_Css.tMedium))
                 End If
-                l_al_dunno = New Cell(New Phrase(" ", m_Css.tMediumBold))
                 l_al_dunno.Border = 0
                 l_al_dunno.HorizontalAlignment = Element.ALIGN_RIGHT
                 l_Table_5.AddCell(l_al_dunno, New Point(2, 0))
