@@ -256,7 +256,6 @@ Partial Public Class template_Default
                 cRemark = New Cell(New Phrase(mMessages.translateEntry("<Invoice to be payed>"), m_Css.tMedium))
             End If
 
-            cRemark = New Cell(New Phrase(" ", m_Css.tMediumBold))
             cRemark.Border = 0
             cRemark.HorizontalAlignment = Element.ALIGN_RIGHT
             conclusionTable.AddCell(cRemark, New System.Drawing.Point(2, 0))
