@@ -403,12 +403,15 @@ Partial Public Class template_Default
         Catch dfe As iTextSharp.text.DocumentException
             ' Only document and I/O errors are caught here. After one is reported, execution still
             ' reaches Close below, so the document keeps whatever was added before the error. Any
-            ' other exception leaves the method without closing the document.
+            ' other exception closes the document and is then passed on to the caller.
             Main.err.appendError(dfe, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(dfe.Message)
         Catch ioe As System.IO.IOException
             Main.err.appendError(ioe, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ioe.Message)
+        Catch ex As Exception
+            whichDoc.Close()
+            Throw
         End Try
         ' For duplex printing, a new page is requested before closing.
         If m_myFactObject.printDuplex Then
