@@ -19,14 +19,14 @@ Partial Public Class template_Default
             Dim logoPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             Dim destinationInstallBlank As String() = logoPath.Split("\"c, "/"c)
             Dim destinationInstall_path As String = ""
-            ' With two parts or fewer, such as "C:\Fact", the current working directory is used
-            ' instead. That folder can differ from the assembly folder.
+            ' With two parts or fewer, such as "C:\Fact", the assembly folder is used as it is,
+            ' with a trailing backslash added when missing.
             If destinationInstallBlank.Length > 2 Then
                 For p As Integer = 0 To destinationInstallBlank.GetUpperBound(0)
                     destinationInstall_path += destinationInstallBlank(p) & "\"
                 Next
             Else
-                destinationInstall_path = System.Environment.CurrentDirectory
+                destinationInstall_path = logoPath
                 If Not destinationInstall_path.EndsWith("\") Then
                     destinationInstall_path &= "\"
                 End If
