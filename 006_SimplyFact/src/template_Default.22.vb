@@ -30,6 +30,7 @@ Partial Public Class template_Default
                 Next
             Else
                 dirNameString = Environment.CurrentDirectory
+                If Not dirNameString.EndsWith("\") Then dirNameString &= "\"
             End If
 
             Dim img As iTextSharp.text.Image
