@@ -888,13 +888,13 @@ Public Class FactObject
     End Function
 
     ''' <summary>
-    ''' Formats a money value with "F" and the current culture. Precision comes from the culture's
-    ''' NumberDecimalDigits, with no group separator and no currency symbol. For example, 1234.5
-    ''' gives "1234.50" under en-US and "1234,50" under de-DE.
+    ''' Formats a money value with "F" and the current culture. Precision comes from delimiter,
+    ''' with no group separator and no currency symbol. For example, 1234.5 with 2 gives
+    ''' "1234.50" under en-US and "1234,50" under de-DE.
     ''' </summary>
     Private Function returnToCurrencyDbl(ByVal inputValue As Double, ByVal delimiter As Integer) As String
         Dim returnvalue As String
-        returnvalue = inputValue.ToString("F", CultureInfo.CurrentCulture)
+        returnvalue = inputValue.ToString("F" & delimiter.ToString(), CultureInfo.CurrentCulture)
         Return returnvalue
     End Function
 End Class
