@@ -18,9 +18,9 @@ Partial Public Class template_Default
         Try
 
 
-            ' The logo is read from the process's current directory, which need not be the
-            ' application folder. Any exception here is raised before the document is opened.
-            Dim logoImage As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            ' The logo is read from the program's folder, whatever the current directory. Any
+            ' exception here is raised before the document is opened.
+            Dim logoImage As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' scaleToFit keeps the aspect ratio while fitting within 400 by 75 points.
             logoImage.scaleToFit(400, 75)
             ' The image is an inline chunk, offset 60 points right and 40 points down from the
