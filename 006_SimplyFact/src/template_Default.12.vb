@@ -15,7 +15,7 @@ Partial Public Class template_Default
     Private Function generateOutReminderDoc_Template_2(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
         Try
             'logo
-            Dim mylogo As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim mylogo As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Scales the logo to fit within 100 × 100 points and keeps its aspect ratio.
             mylogo.ScaleToFit(100, 100)
             ' The x offset puts the logo 125 points left of the page's right edge. A
