@@ -26,7 +26,7 @@ Partial Public Class template_Default
 
         Try
             'CREATE THE IMAGE FOR THE HEADER AND CUSTOM INFO FOR HEADER
-            Dim img As Image = Image.GetInstance(Environment.CurrentDirectory & "\logo.bmp")
+            Dim img As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' ScaleToFit keeps the aspect ratio and fits the logo within 400 by 75 points. The
             ' chunk then shifts it 60 right and 40 down from the baseline.
             img.ScaleToFit(400, 75)
