@@ -14,9 +14,8 @@ Partial Public Class template_Default
     ''' </summary>
     Private Function generateOutDoc_Custom_3(ByVal whichDoc As iTextSharp.text.Document, useEuroForm As Boolean) As iTextSharp.text.Document
         Try
-            ' The path is built from the process working directory, which need not be the
-            ' application folder.
-            Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(Environment.CurrentDirectory & "\logo.bmp")
+            ' The path is built from the program's folder, whatever the current directory.
+            Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Scales the logo to fit inside 400 x 75 points.
             img.ScaleToFit(400, 75)
 
