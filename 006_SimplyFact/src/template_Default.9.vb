@@ -15,10 +15,9 @@ Partial Public Class template_Default
     Private Function generateOutDoc_Default_2(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
 
         Try
-            ' The logo is read from the current working directory, not from the executable's
-            ' folder, so the working directory at run time decides whether it is found. If this
+            ' The logo is read from the program's folder, whatever the current directory. If this
             ' call fails, it fails before the document is opened, and no further layout runs.
-            Dim logo As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim logo As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' ScaleToFit keeps the aspect ratio, so the logo ends up at most 400 points wide and
             ' 75 points high.
             logo.ScaleToFit(400.0F, 75.0F)
