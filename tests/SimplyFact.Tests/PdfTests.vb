@@ -116,6 +116,19 @@ Public Class PdfTests
     End Sub
 
     <Fact>
+    Public Sub ReminderPdfThroughThePluginWhenAnotherFolderIsCurrent()
+        ' A file dialog moves the current directory (the attachment forms set it to the
+        ' application data folder); the plug-in still finds the program's logo.
+        SetSetting("myRemOutInvoiceTemplate", "Simplytplpluginoutremtemplate3")
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_rem_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf", isReminder:=True)
+        Finally
+            Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReminderPdfWithoutPluginTakesTheProgramsLayoutOfThatName()
         SetSetting("myRemOutInvoiceTemplate", "Default_2")
         AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_rem_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf", isReminder:=True)
