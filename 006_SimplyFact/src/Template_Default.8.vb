@@ -16,7 +16,7 @@ Partial Public Class template_Default
         'intro
         Try
             'Define logo
-            Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim logo As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' The logo is scaled to fit inside 400 by 75 points, keeping its aspect ratio.
             logo.ScaleToFit(400, 75)
             ' The offsets place the logo 60 points to the right of and 40 points below its line's
