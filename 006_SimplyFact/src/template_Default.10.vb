@@ -17,8 +17,8 @@ Partial Public Class template_Default
         Try
 
             '--- insert logo ---
-            Dim image1 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(Environment.CurrentDirectory & "\logo.bmp")
-            ' The logo is read from the process working directory, not from the program folder.
+            Dim image1 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
+            ' The logo is read from the program folder, not from the process working directory.
             ' ScaleToFit keeps the aspect ratio within 400 by 75 points, and the chunk offsets
             ' shift the image 60 points right and 40 points down.
             image1.ScaleToFit(400, 75)
