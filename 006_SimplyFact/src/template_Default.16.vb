@@ -38,9 +38,9 @@ Partial Public Class template_Default
     Private Function generateOutReminderDoc_Custom_3(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
         Try
 
-            ' The logo is read from the current working directory. The reminder text file below is
-            ' read from the application startup path instead, so the two can differ.
-            Dim logoImg As Image = Image.GetInstance(Environment.CurrentDirectory + "\logo.bmp")
+            ' The logo is read from the program folder, like the reminder text file below, which is
+            ' read from the application startup path.
+            Dim logoImg As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
 
 
             ' ScaleToFit keeps the aspect ratio and fits the logo within 400 by 75 points.
