@@ -12,8 +12,8 @@ Partial Public Class template_Default
             Dim imagename As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             ' This rebuilds the assembly folder with a trailing backslash. For example,
             ' "C:\Apps\Fact" splits into three parts and becomes "C:\Apps\Fact\". A path of fewer
-            ' than three parts, such as "C:\Apps", falls back to the current working directory, so
-            ' the logo is then looked up there.
+            ' than three parts, such as "C:\Apps", is used as it is, with a trailing backslash added
+            ' when missing.
             Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
@@ -21,7 +21,7 @@ Partial Public Class template_Default
                     absolutPath = absolutPath + inputStringArr(i) + "\"
                 Next
             Else
-                absolutPath = Environment.CurrentDirectory
+                absolutPath = imagename
                 If Not absolutPath.EndsWith("\") Then
                     absolutPath = absolutPath + "\"
                 End If
