@@ -22,14 +22,14 @@ Partial Public Class template_Default
             Dim dirNameString As String = ""
             ' Rebuilds the assembly folder with a trailing backslash so that "logo.bmp" can be
             ' appended directly. For example, "C:\App\bin" splits into three parts and becomes
-            ' "C:\App\bin\". A folder of two parts or fewer, such as a drive root, uses the
-            ' current directory instead.
+            ' "C:\App\bin\". A folder of two parts or fewer, such as a drive root, is used as it
+            ' is, with a trailing backslash added when missing.
             If dirNameArray.Length > 2 Then
                 For i As Integer = 0 To dirNameArray.GetUpperBound(0)
                     dirNameString &= dirNameArray(i) & "\"
                 Next
             Else
-                dirNameString = Environment.CurrentDirectory
+                dirNameString = dirName
                 If Not dirNameString.EndsWith("\") Then dirNameString &= "\"
             End If
 
