@@ -673,8 +673,8 @@ Partial Public Class template_Default
             Else
 
             End If
-            ' The amount cell passes InvoiceTotalNetWithDiscount minus InvoiceTotalNet to
-            ' returnToCurrencyDbl; for example, 180 minus 200 gives -20. The label formats the
+            ' The amount cell passes InvoiceTotalNet minus InvoiceTotalNetWithDiscount to
+            ' returnToCurrencyDbl; for example, 200 minus 180 gives 20. The label formats the
             ' percentage with CStr, so its decimal separator follows the current culture; for
             ' example, 7.5 can print as "7,5".
             If (Me.m_myFactObject.out_Invoice.percent_discount > 0) Then
@@ -689,7 +689,7 @@ Partial Public Class template_Default
                 reportword2Rematp.UseVariableBorders = True
                 '
                 Dim reportword2RemP As iTextSharp.text.Cell = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(Me.m_myFactObject.currency.symbol & " " _
-                                                         & returnToCurrencyDbl(Me.m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount - Me.m_myFactObject.out_Invoice.InvoiceTotalNet, 2), Me.m_Css.tTen))
+                                                         & returnToCurrencyDbl(Me.m_myFactObject.out_Invoice.InvoiceTotalNet - Me.m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 2), Me.m_Css.tTen))
                 reportword2RemP.Leading = 8
                 reportword2RemP.HorizontalAlignment = Element.ALIGN_RIGHT
                 reportword2RemP.UseVariableBorders = True
