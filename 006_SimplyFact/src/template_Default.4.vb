@@ -667,9 +667,9 @@ Partial Public Class template_Default
                 subCell.UseVariableBorders = True
                 TableSummary.AddCell(subCell, New Point(currentRowToModify, 2))
 
-                ' Printed as the discounted total minus the net total, so the figure comes out
-                ' negative whenever the discount lowers the total, e.g. 180 − 200 gives −20.
-                subCell = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount - m_myFactObject.out_Invoice.InvoiceTotalNet, 2), m_Css.tTen))
+                ' Printed as the net total minus the discounted total, so the figure comes out
+                ' positive whenever the discount lowers the total, e.g. 200 − 180 gives 20.
+                subCell = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 2), m_Css.tTen))
                 subCell.Leading = 8
                 subCell.HorizontalAlignment = Element.ALIGN_RIGHT
                 subCell.UseVariableBorders = True
