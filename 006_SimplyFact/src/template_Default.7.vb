@@ -690,9 +690,9 @@ Partial Public Class template_Default
                 cTotlbl.UseVariableBorders = True
                 tCarySup.AddCell(cTotlbl, New Drawing.Point(colId, 2))
 
-                ' The shown value is the discounted net minus the plain net. For example, 180
-                ' minus 200 prints -20.
-                cTotlbl = New iTextSharp.text.Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount - m_myFactObject.out_Invoice.InvoiceTotalNet, 2), m_Css.tTen))
+                ' The shown value is the plain net minus the discounted net. For example, 200
+                ' minus 180 prints 20.
+                cTotlbl = New iTextSharp.text.Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 2), m_Css.tTen))
                 cTotlbl.Leading = 8
                 cTotlbl.HorizontalAlignment = 2
                 cTotlbl.UseVariableBorders = True
