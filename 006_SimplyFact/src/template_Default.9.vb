@@ -713,12 +713,12 @@ Partial Public Class template_Default
                 cellQ.UseVariableBorders = True
                 tableTotals.AddCell(cellQ, sOffsetX, 2)
 
-                ' The amount shown is InvoiceTotalNetWithDiscount minus InvoiceTotalNet, so a
-                ' reduction prints as a negative value: 90.00 minus 100.00 gives -10.00. The fixed
-                ' discount row above prints amount_discount as stored.
+                ' The amount shown is InvoiceTotalNet minus InvoiceTotalNetWithDiscount, so a
+                ' reduction prints as a positive value: 100.00 minus 90.00 gives 10.00, like the fixed
+                ' discount row above, which prints amount_discount as stored.
                 cellQ = New Cell(New Phrase(m_myFactObject.currency.symbol & " " &
-                                            returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount -
-                                                                m_myFactObject.out_Invoice.InvoiceTotalNet, 2), m_Css.tTen))
+                                            returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet -
+                                                                m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 2), m_Css.tTen))
                 cellQ.Leading = 8
                 cellQ.HorizontalAlignment = Element.ALIGN_RIGHT
                 cellQ.UseVariableBorders = True
