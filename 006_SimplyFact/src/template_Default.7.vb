@@ -415,30 +415,30 @@ Partial Public Class template_Default
                     newCell.Colspan = 2
 
                     newCell.HorizontalAlignment = 0
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 0))
 
                     newCell = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 2))
 
                     newCell = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 3))
 
                     newCell = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
                     newCell.HorizontalAlignment = 2
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 4))
 
                     newCell = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
                     newCell.HorizontalAlignment = 2
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 5))
 
                     newCell = New iTextSharp.text.Cell(New Phrase(" ", m_Css.tTen))
                     newCell.HorizontalAlignment = 2
-                    newCell.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    newCell.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     t2.AddCell(newCell, New Drawing.Point(n, 6))
 
                     n = n + 1
@@ -508,23 +508,23 @@ Partial Public Class template_Default
                             ' table's centred default.
                             newCell2 = New iTextSharp.text.Cell(New Phrase(prod2.quantity, m_Css.tTen))
                             newCell2.Leading = 8
-                            newCell2.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            newCell2.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             t2.AddCell(newCell2, New Drawing.Point(n, 2))
 
                             newCell2 = New iTextSharp.text.Cell(New Phrase(returnToCurrencyDbl(prod2.netprice, 2), m_Css.tTen))
                             newCell2.Leading = 8
-                            newCell2.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            newCell2.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             t2.AddCell(newCell2, New Drawing.Point(n, 3))
 
                             newCell2 = New iTextSharp.text.Cell(New Phrase(returnToCurrencyDbl(prod2.outtax, 2) & " % ", m_Css.tTen))
 
                             newCell2.Leading = 8
-                            newCell2.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            newCell2.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             t2.AddCell(newCell2, New Drawing.Point(n, 4))
 
                             newCell2 = New iTextSharp.text.Cell(New Phrase(wystr, m_Css.tSmall))
                             newCell2.Leading = 8
-                            newCell2.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            newCell2.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             t2.AddCell(newCell2, New Drawing.Point(n, 5))
 
                             ' The amount is quantity times net price for this single line, rounded
@@ -532,7 +532,7 @@ Partial Public Class template_Default
                             newCell2 = New iTextSharp.text.Cell(New Phrase(str_tot2 & " ", m_Css.tTen))
                             newCell2.Leading = 8
                             newCell2.HorizontalAlignment = 2
-                            newCell2.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            newCell2.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             t2.AddCell(newCell2, New Drawing.Point(n, 6))
 
                             n = n + 1
@@ -549,12 +549,12 @@ Partial Public Class template_Default
             newCell4.Colspan = 2
             newCell4.VerticalAlignment = 5
             newCell4.HorizontalAlignment = 0
-            newCell4.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            newCell4.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
             Dim newCell5 As New iTextSharp.text.Cell(New Phrase("  ", m_Css.tTen))
             newCell5.VerticalAlignment = 5
             newCell5.HorizontalAlignment = 0
-            newCell5.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            newCell5.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
             ' The closing rows start at n + 1; the payment terms go at n + 2 and the final blank
             ' row at n + 3.
             t2.AddCell(newCell4, New Drawing.Point(n + 1, 0))
@@ -570,7 +570,7 @@ Partial Public Class template_Default
             newCell6.Leading = 8
             newCell6.VerticalAlignment = 5
             newCell6.HorizontalAlignment = 0
-            newCell6.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            newCell6.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
             t2.AddCell(newCell6, New Drawing.Point(n + 2, 0))
 
             t2.AddCell(newCell5, New Drawing.Point(n + 2, 2))
@@ -588,7 +588,7 @@ Partial Public Class template_Default
                 newCell7.Leading = 8
                 newCell7.VerticalAlignment = 5
                 newCell7.HorizontalAlignment = 0
-                newCell7.Border() = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                newCell7.Border() = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                 t2.AddCell(newCell7, New Drawing.Point(n + 2, 0))
 
                 t2.AddCell(newCell5, New Drawing.Point(n + 2, 2))
