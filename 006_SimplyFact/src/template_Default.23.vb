@@ -576,25 +576,25 @@ Partial Public Class template_Default
                     ' & here joins the two border constants as text, and VB turns that text back
                     ' into a number for the Border property. Keep this in mind before copying the
                     ' expression to new cells or switching it to Or.
-                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
                     mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 0))
 
                     cell2 = New Cell(New Phrase(" ", m_Css.tTen))
 
-                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
                     mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 2))
 
                     cell2 = New Cell(New Phrase(" ", m_Css.tTen))
 
-                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
                     mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 3))
 
                     cell2 = New Cell(New Phrase(" ", m_Css.tTen))
                     cell2.HorizontalAlignment = Element.ALIGN_RIGHT
-                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
                     mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 4))
 
@@ -640,19 +640,19 @@ Partial Public Class template_Default
                             cell2 = New Cell(New Phrase(FPrS.quantity, m_Css.tTen))
                             cell2.Leading = 8
 
-                            cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 2))
 
                             cell2 = New Cell(New Phrase(returnToCurrencyDbl(FPrS.netprice, 2), m_Css.tTen))
                             cell2.Leading = 8
 
-                            cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 3))
 
                             cell2 = New Cell(New Phrase(TotalLine2 & " ", m_Css.tTen))
                             cell2.Leading = 8
                             cell2.HorizontalAlignment = Element.ALIGN_RIGHT
-                            cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 4))
 
                             ix2 = ix2 + 1
@@ -668,12 +668,12 @@ Partial Public Class template_Default
             cellBlankWide.Colspan = 2
             cellBlankWide.VerticalAlignment = Element.ALIGN_MIDDLE
             cellBlankWide.HorizontalAlignment = Element.ALIGN_LEFT
-            cellBlankWide.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            cellBlankWide.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
             Dim cellBlankLine As New Cell(New Phrase("  ", m_Css.tTen))
             cellBlankLine.VerticalAlignment = Element.ALIGN_MIDDLE
             cellBlankLine.HorizontalAlignment = Element.ALIGN_LEFT
-            cellBlankLine.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            cellBlankLine.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
 
             ' blank lines
@@ -691,7 +691,7 @@ Partial Public Class template_Default
             cellBlankSmall.Leading = 8.0F
             cellBlankSmall.VerticalAlignment = Element.ALIGN_MIDDLE
             cellBlankSmall.HorizontalAlignment = Element.ALIGN_LEFT
-            cellBlankSmall.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            cellBlankSmall.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
             mainTable2.AddCell(cellBlankSmall, New System.Drawing.Point(ix2 + 2, 0))
 
             mainTable2.AddCell(cellBlankLine, New System.Drawing.Point(ix2 + 2, 2))
