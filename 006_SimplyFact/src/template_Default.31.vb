@@ -499,27 +499,27 @@ Partial Public Class template_Default
                     cellso = New Cell(PCellRef1)
                     cellso.Colspan = 2 '2 coll
                     cellso.HorizontalAlignment = Element.ALIGN_LEFT
-                    cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     ' The heading spans columns 0 and 1. Columns 2 to 5 get blank cells so the
                     ' vertical rules continue through this row.
                     torder_sell.AddCell(cellso, New System.Drawing.Point(i, 0)) 'rowpos, colpos
 
                     cellso = New Cell(New Phrase(" ", m_Css.tTen))
-                    cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     torder_sell.AddCell(cellso, New System.Drawing.Point(i, 2)) 'rowpos, colpos
 
                     cellso = New Cell(New Phrase(" ", m_Css.tTen))
-                    cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     torder_sell.AddCell(cellso, New System.Drawing.Point(i, 3)) 'rowpos, colpos
 
                     cellso = New Cell(New Phrase(" ", m_Css.tTen))
                     cellso.HorizontalAlignment = Element.ALIGN_RIGHT
-                    cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     torder_sell.AddCell(cellso, New System.Drawing.Point(i, 4)) 'rowpos, colpos
 
                     cellso = New Cell(New Phrase(" ", m_Css.tTen))
                     cellso.HorizontalAlignment = Element.ALIGN_RIGHT
-                    cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                    cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                     torder_sell.AddCell(cellso, New System.Drawing.Point(i, 5)) 'rowpos, colpos
 
                     ' i is the next free row of torder_sell. Row 0 holds the column titles, so the
@@ -542,25 +542,25 @@ Partial Public Class template_Default
                             cellso = New Cell(PCellRef)
                             cellso.Colspan = 2 '2 coll
                             cellso.HorizontalAlignment = Element.ALIGN_LEFT
-                            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             torder_sell.AddCell(cellso, New System.Drawing.Point(i, 0)) 'rowpos, colpos
 
                             cellso = New Cell(New Phrase(" ", m_Css.tTen))
-                            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             torder_sell.AddCell(cellso, New System.Drawing.Point(i, 2)) 'rowpos, colpos
 
                             cellso = New Cell(New Phrase(" ", m_Css.tTen))
-                            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             torder_sell.AddCell(cellso, New System.Drawing.Point(i, 3)) 'rowpos, colpos
 
                             cellso = New Cell(New Phrase(" ", m_Css.tTen))
                             cellso.HorizontalAlignment = Element.ALIGN_RIGHT
-                            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             torder_sell.AddCell(cellso, New System.Drawing.Point(i, 4)) 'rowpos, colpos
 
                             cellso = New Cell(New Phrase(" ", m_Css.tTen))
                             cellso.HorizontalAlignment = Element.ALIGN_RIGHT
-                            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                             torder_sell.AddCell(cellso, New System.Drawing.Point(i, 5)) 'rowpos, colpos
 
                             i = i + 1
@@ -605,12 +605,12 @@ Partial Public Class template_Default
 
                                     cell2 = New Cell(New Phrase(middle.quantity, m_Css.tTen))
                                     cell2.Leading = 8
-                                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 2)) 'rowpos, colpos
 
                                     cell2 = New Cell(New Phrase(returnToCurrencyDbl(middle.netprice, 2), m_Css.tTen))
                                     cell2.Leading = 8
-                                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 3)) 'rowpos, colpos
 
                                     ' The tax rate is passed with 0, so a rate of 21 prints as "21
@@ -618,13 +618,13 @@ Partial Public Class template_Default
                                     cell2 = New Cell(New Phrase(returnToCurrencyDbl(middle.tax, 0) & " % ", m_Css.tTen))
                                     cell2.Leading = 8
                                     cell2.HorizontalAlignment = Element.ALIGN_RIGHT
-                                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 4)) 'rowpos, colpos
 
                                     cell2 = New Cell(New Phrase(amountTable & " ", m_Css.tTen))
                                     cell2.Leading = 8
                                     cell2.HorizontalAlignment = Element.ALIGN_RIGHT
-                                    cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+                                    cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 5)) 'rowpos, colpos
 
                                     i = i + 1
@@ -641,12 +641,12 @@ Partial Public Class template_Default
             cellso.Colspan = 2
             cellso.VerticalAlignment = Element.ALIGN_MIDDLE
             cellso.HorizontalAlignment = Element.ALIGN_LEFT
-            cellso.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            cellso.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
             cell2 = New Cell(New Phrase("  ", m_Css.tTen))
             cell2.VerticalAlignment = Element.ALIGN_MIDDLE
             cell2.HorizontalAlignment = Element.ALIGN_LEFT
-            cell2.Border = Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER
+            cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
             torder_sell.AddCell(cellso, New System.Drawing.Point(i + 1, 0)) 'rowpos, colpos
             torder_sell.AddCell(cell2, New System.Drawing.Point(i + 1, 2)) 'rowpos, colpos
