@@ -266,7 +266,6 @@ Partial Public Class template_Default
             Else
                 myCell_t2 = New Cell(New Phrase(mMessages.translateEntry("<Invoice to be payed>"), m_Css.tMedium))
             End If
-            myCell_t2 = New Cell(New Phrase(" ", m_Css.tMediumBold))
             myCell_t2.Border = 0
             myCell_t2.HorizontalAlignment = 2
             t_total.AddCell(myCell_t2, New Point(2, 0))
