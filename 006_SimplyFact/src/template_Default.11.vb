@@ -402,7 +402,6 @@ Partial Public Class template_Default
                 payedCell = New Cell(New Phrase(mMessages.translateEntry("<Invoice to be payed>"), m_Css.tMedium))
             End If
 
-            payedCell = New Cell(New Phrase(" ", m_Css.tMediumBold))
             payedCell.Border = Rectangle.NO_BORDER
             payedCell.HorizontalAlignment = 2
             totalTable.AddCell(payedCell, New Point(2, 0))
