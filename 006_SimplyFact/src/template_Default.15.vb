@@ -288,7 +288,6 @@ Partial Public Class template_Default
             Else
                 c50Payed = New Cell(New Phrase(mMessages.translateEntry("<To be payed>"), m_Css.tMedium))
             End If
-            c50Payed = New Cell(New Phrase(" ", m_Css.tMediumBold))
             c50Payed.Border = Rectangle.NO_BORDER
             c50Payed.HorizontalAlignment = Element.ALIGN_RIGHT
             table4Bottom.AddCell(c50Payed, New Point(2, 0))
