@@ -156,7 +156,7 @@ Public Class RegisterClass
         Try
             Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(sRegKey, False)
             If Not key Is Nothing Then
-                installPath = CStr(key.GetValue("InstallPath"))
+                installPath = CStr(key.GetValue("InstallPath", String.Empty))
             End If
         Catch ex As Exception
         End Try
@@ -271,6 +271,7 @@ Public Class RegisterClass
         Try
             Dim RegKey As RegistryKey = Registry.CurrentUser.CreateSubKey(sRegKey)
             RegKey.SetValue("LastUpdateDate", startDateString)
+            RegKey.Close()
 
         Catch ex As Exception
             Return False
@@ -422,7 +423,10 @@ Public Class RegisterClass
         currentCount += wDir.GetFiles().GetLength(0)
         Try
             For Each d As DirectoryInfo In wDir.GetDirectories()
-                CountAllFilesInFolder(d, currentCount)
+                Try
+                    CountAllFilesInFolder(d, currentCount)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
 
