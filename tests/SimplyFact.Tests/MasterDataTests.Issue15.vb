@@ -24,6 +24,10 @@ Partial Public Class MasterDataTests
         RunJob(NameOf(TemplatePackageJob))
     End Sub
 
+    <Fact> Public Sub TemplatePackageKeepsItsFileNamesWhenTheFolderEndsInASeparator()
+        RunJob(NameOf(TemplatePackageFolderWithSeparatorJob))
+    End Sub
+
     Private Shared Sub SettingsLayoutListsJob()
         ' Tools > Settings: each document's layout list holds its layouts; the reminder list names
         ' the installed plug-in as cToPDF loads it
@@ -126,6 +130,28 @@ Partial Public Class MasterDataTests
             Next
             Directory.Delete(folder, True)
             If IO.File.Exists(folder & ".zip") Then IO.File.Delete(folder & ".zip")
+        End Try
+    End Sub
+
+    Private Shared Sub TemplatePackageFolderWithSeparatorJob()
+        ' the folder as a folder dialog gives a drive's root: with its separator at the end
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "sf_package_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "rem_PackagedReminder.txt"), "The packaged reminder")
+        Try
+            ' Admin > Template install generator: the package's description names its files
+            MenuDialog("TemplateInstallGeneratorToolStripMenuItem", "TemplateInstallGenerator", Sub(generator)
+                                                                                                     SetText(generator, "Name_tb", "PackagedReminder")
+                                                                                                     CType(Ctl(generator, "Type_combo"), ComboBox).SelectedItem = "outgoing"
+                                                                                                     SetText(generator, "Folder_tb", folder & Path.DirectorySeparatorChar)
+                                                                                                     SetText(generator, "TargetDir_tb", Path.Combine(folder, "install.xml"))
+                                                                                                     Click(generator, "Continue_btn")
+                                                                                                     generator.Close()
+                                                                                                 End Sub)
+            WaitFor(Function() s_Messages.Contains("Installer generated"), "no installer was generated")
+            Assert.Contains(">rem_PackagedReminder.txt<", File.ReadAllText(Path.Combine(folder, "install.xml")))
+        Finally
+            Directory.Delete(folder, True)
         End Try
     End Sub
 
