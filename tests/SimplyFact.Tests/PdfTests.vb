@@ -110,6 +110,21 @@ Public Class PdfTests
     End Sub
 
     <Fact>
+    Public Sub OutgoingInvoicePdfShowsItsPercentageDiscountAsTheAmountTakenOff()
+        SetSetting("myOutInvoiceTemplate", "Subscriptions_1")
+        Dim saved = New Out_InvoiceTableAdapter().GetDataById(s_Docs.Value.OutInvoice)(0)
+        Dim invoice As Long = CLng(New Out_InvoiceTableAdapter().InsertReturnScopeIdentityQuery(8, saved.customer, Today, Today.AddDays(30), False, Nothing, 1, 10D, 0D, False, False, "", False, Nothing, Nothing, Nothing))
+        Call New Out_ProductsTableAdapter().Insert(invoice, New Out_ProductsTableAdapter().GetDataByInvId(s_Docs.Value.OutInvoice)(0).in_prod_id, 50, 4D, 21D, "", 0D, 0D)
+        AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_8_" & invoice & ".pdf")
+        ' 50 x 4.00 = 200.00 less 10 %: the discount line shows the 20.00 taken off
+        Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(m_LogDir, "out/pdf/out_8_" & invoice & ".pdf"))
+        Dim page As String = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
+        reader.Close()
+        Assert.Contains(" 20.00)", page)
+        Assert.DoesNotContain("-20.00", page)
+    End Sub
+
+    <Fact>
     Public Sub ReminderPdfThroughThePlugin()
         SetSetting("myRemOutInvoiceTemplate", "Simplytplpluginoutremtemplate3")
         AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_rem_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf", isReminder:=True)
