@@ -46,8 +46,11 @@ Public Class cHolidayChecker
         m_startDate = startDate
         m_endDate = endDate
         m_ExceptionDates = New List(Of cExceptionDates)
-        getCustomerExceptions()
-        disposeConnections2()
+        Try
+            getCustomerExceptions()
+        Finally
+            disposeConnections2()
+        End Try
     End Sub
 
     Public ReadOnly Property pHoliday() As s_Holidays
@@ -154,8 +157,11 @@ Public Class cHolidayChecker
     Private Sub getCustomerExceptions()
         'resets
         m_ExceptionDates = New List(Of cExceptionDates)
-        'if no holidays have been defined, no exceptions are added
-        If m_Holidays Is Nothing Then Exit Sub
+        'if no holidays have been defined, only the customer's fixed exceptions are added
+        If m_Holidays Is Nothing Then
+            add_customer_fixed_holidays()
+            Exit Sub
+        End If
         'adds nieuwjaar
         If m_Holidays.NewyearsdaySelected Then add_Newyearsdays()
         'allsaintsDay
