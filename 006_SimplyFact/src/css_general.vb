@@ -547,6 +547,7 @@ Public Class css_general
     Public Sub getAllSimplyFonts()
         Dim Fonts As InstalledFontCollection = New InstalledFontCollection
         Dim FontFamilies() As System.Drawing.FontFamily = Fonts.Families
+        Fonts.Dispose()
         m_availableFonts = New List(Of System.Drawing.FontFamily)
         For Each efont As System.Drawing.FontFamily In FontFamilies
             m_availableFonts.Add(efont)
