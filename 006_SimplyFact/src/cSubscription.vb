@@ -1245,6 +1245,7 @@ Public Class cSubscription
                     End Try
                     If newProdId = 0 Then
                         MessageBox.Show(mMessages.translateEntry("<Invalid id (0)>"))
+                        Continue For
                     End If
                     Try
                         outgoingProductsTableAdapter.Insert(createdId, _
