@@ -188,13 +188,13 @@ Public Class cExportSubscription
         'Typecast obj to our object type
         Select Case mintSortOrder
             Case dateSortOrder.DateAsc
-                Return ((Me.myStartDate < CType(obj, cExportSubscription).myStartDate) = True)
+                Return Date.Compare(Me.myStartDate, CType(obj, cExportSubscription).myStartDate)
             Case dateSortOrder.DateDesc
-                Return ((Me.myStartDate > CType(obj, cExportSubscription).myStartDate) = True)
+                Return Date.Compare(CType(obj, cExportSubscription).myStartDate, Me.myStartDate)
             ' Any SortMethod value other than descending sorts the same way as ascending,
             ' including the default 0 before SortMethod is set.
             Case Else
-                Return ((Me.myStartDate < CType(obj, cExportSubscription).myStartDate) = True)
+                Return Date.Compare(Me.myStartDate, CType(obj, cExportSubscription).myStartDate)
         End Select
     End Function
 
