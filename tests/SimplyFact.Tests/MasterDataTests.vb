@@ -943,6 +943,11 @@ Public Class MasterDataTests
             CType(Ctl(holidays, "AnnualEnd_dtp"), DateTimePicker).Value = New Date(Today.Year, 8, 16)
             SetText(holidays, "Comment_tb", "summer")
             Click(holidays, "addAnnualHol_btn")
+            ' a yearly day picked in a leap year: 29 February
+            CType(Ctl(holidays, "AnnualStart_dtp"), DateTimePicker).Value = New Date(2028, 2, 29)
+            CType(Ctl(holidays, "AnnualEnd_dtp"), DateTimePicker).Value = New Date(2028, 2, 29)
+            SetText(holidays, "Comment_tb", "leap day")
+            Click(holidays, "addAnnualHol_btn")
             CType(Ctl(holidays, "StartDate_dtp"), DateTimePicker).Value = New Date(2093, 3, 3)
             CType(Ctl(holidays, "EndDate_dtp"), DateTimePicker).Value = New Date(2093, 3, 3)
             SetText(holidays, "fixedComment_tb", "moving day")
@@ -955,6 +960,8 @@ Public Class MasterDataTests
             Assert.Contains(New Date(2093, 12, 25), days)
             Assert.Contains(New Date(2093, 8, 12), days)
             Assert.Contains(New Date(2093, 3, 3), days)
+            ' 2093 has no 29 February: the yearly day falls on the 28th
+            Assert.Contains(New Date(2093, 2, 28), days)
             Assert.DoesNotContain(New Date(2093, 1, 1), days)
         Finally
             If previous Is Nothing Then File.Delete(holidayFile) Else File.WriteAllBytes(holidayFile, previous)
