@@ -180,6 +180,7 @@ Partial Public Class f86_Current_OutgoingInvoices
             Me.Edit_button.Enabled = True
             Me.CancelPrint_btn.Enabled = False
             Me.ButtonsOverride = False
+            toPrintArray = Nothing
         Else
             Try
                 CombineMultiplePDFs(toPrintArray, "outputPrint.pdf")
