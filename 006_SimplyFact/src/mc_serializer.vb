@@ -39,10 +39,11 @@ Public Class mc_serializer
 
     Public Function SerializeMeToFile(ByVal whichObject As Object, ByVal whichDestFileName As String) As Boolean
         Try
-            Dim fileStream As Stream = File.Create(whichDestFileName)
-            Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-            binaryFormatter.Serialize(fileStream, whichObject)
-            fileStream.Close()
+            Using fileStream As Stream = File.Create(whichDestFileName)
+                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                binaryFormatter.Serialize(fileStream, whichObject)
+                fileStream.Close()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -68,11 +69,12 @@ Public Class mc_serializer
     Public Function deSerializeToHoliday() As Object
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim myholiday As s_Holidays = CType(binaryFormatter.Deserialize(fileStream), s_Holidays)
-                fileStream.Close()
-                Return myholiday
+                Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myholiday As s_Holidays = CType(binaryFormatter.Deserialize(fileStream), s_Holidays)
+                    fileStream.Close()
+                    Return myholiday
+                End Using
             Catch ex As Exception
 
             End Try
@@ -83,11 +85,12 @@ Public Class mc_serializer
     Public Function deSerializeToPrintOrder() As Object
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim myprintorder As s_cPrintOrderItem() = CType(binaryFormatter.Deserialize(fileStream), s_cPrintOrderItem())
-                fileStream.Close()
-                Return myprintorder
+                Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myprintorder As s_cPrintOrderItem() = CType(binaryFormatter.Deserialize(fileStream), s_cPrintOrderItem())
+                    fileStream.Close()
+                    Return myprintorder
+                End Using
             Catch ex As Exception
 
             End Try
@@ -98,11 +101,12 @@ Public Class mc_serializer
     Public Function deSerializeToMarkable() As Object
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim mymarkable As s_MarkableItem() = CType(binaryFormatter.Deserialize(fileStream), s_MarkableItem())
-                fileStream.Close()
-                Return mymarkable
+                Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mymarkable As s_MarkableItem() = CType(binaryFormatter.Deserialize(fileStream), s_MarkableItem())
+                    fileStream.Close()
+                    Return mymarkable
+                End Using
             Catch ex As Exception
 
             End Try
@@ -113,11 +117,12 @@ Public Class mc_serializer
     Public Function deSerializeToListItem() As Object
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim myListItem As s_ListItem = CType(binaryFormatter.Deserialize(fileStream), s_ListItem)
-                fileStream.Close()
-                Return myListItem
+                Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myListItem As s_ListItem = CType(binaryFormatter.Deserialize(fileStream), s_ListItem)
+                    fileStream.Close()
+                    Return myListItem
+                End Using
             Catch ex As Exception
 
             End Try
@@ -128,11 +133,12 @@ Public Class mc_serializer
     Public Function deSerializeToTemplateInstaller(ByVal whichFolder As String) As Object
         If File.Exists(whichFolder & "\" & m_title & ".xml") Then
             Try
-                Dim fileStream As Stream = File.OpenRead(whichFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                Dim mytemplateinstaller As s_TemplateInstaller = CType(binaryFormatter.Deserialize(fileStream), s_TemplateInstaller)
-                fileStream.Close()
-                Return mytemplateinstaller
+                Using fileStream As Stream = File.OpenRead(whichFolder & "\" & m_title & ".xml")
+                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mytemplateinstaller As s_TemplateInstaller = CType(binaryFormatter.Deserialize(fileStream), s_TemplateInstaller)
+                    fileStream.Close()
+                    Return mytemplateinstaller
+                End Using
             Catch ex As Exception
 
             End Try
