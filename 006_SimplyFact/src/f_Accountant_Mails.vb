@@ -275,7 +275,7 @@ Public Class f_Accountant_Mails
 
     ''' <summary>
     ''' Builds a mailto link of the form mailto:addresses?subject=S&amp;body=B&amp;attachment="file"
-    ''' and hands it to the shell. Subject, body and paths are added without escaping. Returns False
+    ''' and hands it to the shell. Subject and body are escaped, paths are not. Returns False
     ''' only when starting the link throws.
     ''' </summary>
     Public Function OpenEmail(ByVal EmailAddress As String, Optional ByVal Subject As String = "", Optional ByVal Body As String = "", Optional ByVal attachments As List(Of String) = Nothing) As Boolean
@@ -288,10 +288,10 @@ Public Class f_Accountant_Mails
             eMail = "mailto:" & eMail
         End If
 
-        If Subject <> "" Then eMail = eMail & "?subject=" & Subject
+        If Subject <> "" Then eMail = eMail & "?subject=" & Uri.EscapeDataString(Subject)
         If Body <> "" Then
             eMail = eMail & IIf(Subject = "", "?", "&")
-            eMail = eMail & "body=" & Body
+            eMail = eMail & "body=" & Uri.EscapeDataString(Body)
         End If
 
         If attachments.Count > 0 Then
