@@ -66,6 +66,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OfferJob))
     End Sub
 
+    <Fact> Public Sub SmallOfferKeepsTheProductsConfirmedBeforeACancelledOne()
+        RunJob(NameOf(SmallOfferJob))
+    End Sub
+
     <Fact> Public Sub OfferListConvertsAnOfferToAnOrder()
         RunJob(NameOf(OfferToOrderJob))
     End Sub
@@ -350,6 +354,34 @@ Public Class DocumentFormsTests
         Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
         Assert.Equal(3.0, CDbl(Scalar("SELECT quantity FROM Offert_Products WHERE offert_id = @p0", offerId)))
         Assert.Equal(25.0, CDbl(Scalar("SELECT net_out_price FROM Offert_Products WHERE offert_id = @p0", offerId)))
+    End Sub
+
+    Private Shared Sub SmallOfferJob()
+        Dim customer As Long = NewCustomer("SOF1")
+        Dim kept As Long = NewProduct("SOFA", 10, 25)
+        NewProduct("SOFB", 10, 30)
+        Dim offer As Form = OpenChild("f86_Offert")
+        CType(Ctl(offer, "Customer_combo"), ComboBox).SelectedValue = customer
+        ' two products picked; the first one's sell dialog confirmed, the second one's cancelled
+        s_Dialogs("f_SelectProduct") = Sub(picker)
+                                             For Each name As String In {"Product SOFA", "Product SOFB"}
+                                                 CType(Ctl(picker, "Search_tb"), TextBox).Text = name
+                                                 Application.DoEvents()
+                                                 Click(picker, "Add_btn")
+                                             Next
+                                             Click(picker, "OK_Button")
+                                         End Sub
+        s_Dialogs("p_ProdSellItem") = Sub(sell)
+                                            s_Dialogs("p_ProdSellItem") = Sub(second) Click(second, "Cancel_Button")
+                                            Click(sell, "OK_Button")
+                                        End Sub
+        CType(Ctl(offer, "TabControl1"), TabControl).SelectedTab = CType(Ctl(offer, "tab_products"), TabPage)
+        Click(offer, "AddExistingProduct_btn")
+        Click(offer, "Save_btn")
+
+        Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Offert_Products WHERE offert_id = @p0", offerId)))
+        Assert.Equal(kept, CLng(Scalar("SELECT prod_id FROM Offert_Products WHERE offert_id = @p0", offerId)))
     End Sub
 
     Private Shared Sub OfferToOrderJob()
