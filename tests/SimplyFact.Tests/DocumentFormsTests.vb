@@ -82,6 +82,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OrderToInvoiceJob))
     End Sub
 
+    <Fact> Public Sub OrderListConvertsAnOrderToAnInvoiceWithADatePrefixOfNoParts()
+        RunJob(NameOf(OrderToInvoiceDatePrefixJob))
+    End Sub
+
     <Fact> Public Sub OutgoingInvoiceIsMadeWithAnItemFromStock()
         RunJob(NameOf(OutgoingInvoiceJob))
     End Sub
@@ -428,6 +432,37 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
         Assert.Equal(customer, CLng(Scalar("SELECT customer FROM Out_Invoice WHERE id = @p0", invoiceId)))
         Assert.Equal(3.0, CDbl(Scalar("SELECT quantity FROM Out_Products WHERE inv_id = @p0 AND in_prod_id = @p1", invoiceId, stock)))
+    End Sub
+
+    Private Shared Sub OrderToInvoiceDatePrefixJob()
+        ' Settings > numbering: a date prefix with neither years, months nor days
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
+            Next
+            Dim customer As Long = NewCustomer("ODP1")
+            Dim stock As Long = NewStock("ODPS", NewProduct("ODPP", 10, 25), 5)
+            ' an invoice of today numbered above 1
+            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
+            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
+            Dim list As Form = OpenChild("f_CurrentOrders")
+            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+            Click(list, "Convert_Invoice_btn")
+
+            Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
+            Dim number As Long = CLng(Scalar("SELECT inv_nr FROM Out_Invoice WHERE id = @p0", invoiceId))
+            Assert.True(number > 41, "invoice number " & number)
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE inv_nr = @p0", number)))
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
     End Sub
 
     Private Shared Sub OutgoingInvoiceJob()
