@@ -126,6 +126,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OutgoingListJob))
     End Sub
 
+    <Fact> Public Sub SmallOutgoingInvoiceListTotalsInAnotherCurrency()
+        RunJob(NameOf(OutgoingTotalsJob))
+    End Sub
+
     <Fact> Public Sub IncomingInvoiceListDeletesAnInvoiceWithItsProducts()
         RunJob(NameOf(IncomingListJob))
     End Sub
@@ -615,6 +619,32 @@ Public Class DocumentFormsTests
         Click(list, "ChangePayed_btn")
 
         Assert.True(CBool(Scalar("SELECT payed FROM Out_Invoice WHERE id = @p0", invoiceId)))
+    End Sub
+
+    Private Shared Sub OutgoingTotalsJob()
+        Dim customer As Long = NewCustomer("OT1")
+        Dim invoiceId As Long = NewInvoice(customer, NewStock("OTS", NewProduct("OTP", 10, 25), 5), 2)
+        Scalar("UPDATE Out_Invoice SET prepaid = 1, prepaid_amount = 10 WHERE id = @p0", invoiceId)
+        Scalar("INSERT INTO Currencies (name, symbol, [value]) VALUES ('Total Dollar', 'T$', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Total Dollar'"))
+        ' the small outgoing invoices' list in that currency: Totals > Calculate
+        Dim list As Form = OpenChild("f86_Current_OutgoingInvoices")
+        CType(Ctl(list, "Currency_combo"), ComboBox).SelectedValue = currency
+        CType(Ctl(list, "TabControl1"), TabControl).SelectedTab = CType(Ctl(list, "Totals_tp"), TabPage)
+        Click(list, "CalcTotals_btn")
+        Dim calc As Button = CType(Ctl(list, "CalcTotals_btn"), Button)
+        Dim until As Date = Now.AddSeconds(60)
+        While Not calc.Enabled AndAlso Now < until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+        Dim shown As Func(Of String, Double) = Function(box) CDbl(CType(Ctl(list, box), TextBox).Text)
+
+        ' the amounts shown add up (to the rounding of each): net and VAT make the totals, the
+        ' prepaid part comes off the amount due
+        Assert.True(shown("VatTotal") > 0, "no VAT shown")
+        Assert.InRange(shown("TotalInclAll_tb") - shown("TotalAmount_all_tb") - shown("VatTotal"), -0.03, 0.03)
+        Assert.InRange(shown("TotalInclUnpayed_tb") - shown("TotalAmount_unpayed_tb") - shown("VatUnpayed_tb") - shown("TotalInclPrepaid_tb"), -0.03, 0.03)
     End Sub
 
     Private Shared Sub IncomingListJob()
