@@ -118,7 +118,7 @@ Partial Class f_Out_Invoice
                 'And thats stupid if you are entering the serial divided on the pc itself
                 If exists_already = True AndAlso in_serial_tb.Text = "" Then
                     'Agregar cantidad.
-                    'Eliminar in_prod con current id.
+                    'Restar uno de in_prod con current id.
                     'Actualizar out_prod para usar id de in_prod que ya existe.
                     Try
                         InProductsTableAdapter.AddQuantityQuery(1, existing_in_prod_with_serial_id)
@@ -137,10 +137,10 @@ Partial Class f_Out_Invoice
                         Exit Sub
                     End Try
                     Try
-                        InProductsTableAdapter.DeleteByIdQuery(current_in_prod_id)
+                        InProductsTableAdapter.AddQuantityQuery(-1, current_in_prod_id)
                     Catch ex As Exception
-                        Main.err.appendError(ex, "<Error while deleting unused in product row>")
-                        MessageBox.Show(mMessages.translateEntry("<Error while deleting unused in product row>"))
+                        Main.err.appendError(ex, "<Error while changing original in products quantity>")
+                        MessageBox.Show(mMessages.translateEntry("<Error while changing original in products quantity>"))
                         errorUpdate()
                         Exit Sub
                     End Try
@@ -212,6 +212,10 @@ Partial Class f_Out_Invoice
         ' 0.5 stays on the original line.
         totalItems = Convert.ToInt64(Math.Floor(Quantity_nud.Value))
         totalItems = Math.Round(totalItems, My.Settings.default_dec_quantities)
+
+        If DataGridView1.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
 
         countRemaining = CType(DataGridView1.SelectedRows(0).Cells("quantity").EditedFormattedValue, Double) - totalItems
         countRemaining = Math.Round(countRemaining, My.Settings.default_dec_quantities)
