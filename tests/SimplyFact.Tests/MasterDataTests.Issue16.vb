@@ -11,6 +11,14 @@ Partial Public Class MasterDataTests
         RunJob(NameOf(InvoiceWithoutPrepaymentJob))
     End Sub
 
+    <Fact> Public Sub InvoiceLineWithItsSerialClearedKeepsTheRestOfItsStock()
+        RunJob(NameOf(InvoiceLineSerialClearedJob))
+    End Sub
+
+    <Fact> Public Sub OrderKeepsTheProductsSoldBeforeASellDialogIsCancelled()
+        RunJob(NameOf(OrderSellDialogCancelledJob))
+    End Sub
+
     <Fact> Public Sub DocumentListsOpenWithoutCurrencyError()
         RunJob(NameOf(DocumentListsJob))
     End Sub
@@ -103,6 +111,67 @@ Partial Public Class MasterDataTests
         Invoke(report, "LinkLabel6_LinkClicked", Ctl(report, "LinkLabel6"), New LinkLabelLinkClickedEventArgs(Nothing))
         Dim rows As BindingSource = CType(Ctl(report, "Reporting_Compl_InvoiceAndProductsBindingSource"), BindingSource)
         Assert.Contains(rows.Cast(Of DataRowView), Function(row) row("OutInvId").Equals(invoiceId))
+    End Sub
+
+    Private Shared Sub InvoiceLineSerialClearedJob()
+        WithOwnDatabase(AddressOf InvoiceLineSerialCleared)
+    End Sub
+
+    Private Shared Sub InvoiceLineSerialCleared()
+        ' File > Create > Invoice: one of three items that came in on one line with a serial
+        Dim customer As Long = NewCustomerWithStock("M22S")
+        Dim withSerial As Long = CLng(Scalar("SELECT MAX(id) FROM In_Products WHERE prod_id = (SELECT MAX(id) FROM Products WHERE code = 'M22S')"))
+        Scalar("UPDATE In_Products SET serial = 'M22S-1', quantity = 3 WHERE id = @p0", withSerial)
+        Dim invoice As Form = FromMenu("InvoiceToolStripMenuItem1", "f86_Out_Invoice")
+        CType(Ctl(invoice, "Customer_combo"), ComboBox).SelectedValue = customer
+        s_Dialogs("f_NewSelectOutProduct") = Sub(picker)
+                                                   SetText(picker, "Search_tb", "Product M22S")
+                                                   Application.DoEvents()
+                                                   CType(Ctl(picker, "Quantity_nud"), NumericUpDown).Value = 1
+                                                   Click(picker, "OK_Button")
+                                               End Sub
+        Click(invoice, "AddExistingItem_btn")
+        ' two more items of the same incoming invoice, without a serial
+        Scalar("INSERT INTO In_Products (prod_id, inv_id, serial, in_tax, remark, manual, quantity, net_in_price) VALUES (@p0, @p1, '', 21, '', 0, 2, 10)", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", withSerial)), CLng(Scalar("SELECT inv_id FROM In_Products WHERE id = @p0", withSerial)))
+        Dim withoutSerial As Long = CLng(Scalar("SELECT MAX(id) FROM In_Products"))
+
+        ' the line's serial cleared: the item joins the line without a serial, the other two keep theirs
+        SelectRow(CType(Ctl(invoice, "DataGridView1"), DataGridView), "serial", "M22S-1")
+        SetText(invoice, "in_serial_tb", "")
+        Click(invoice, "ChangeDetails_button")
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Products WHERE in_prod_id = @p0", withoutSerial)))
+        Assert.Equal(3.0, CDbl(Scalar("SELECT quantity FROM In_Products WHERE id = @p0", withoutSerial)))
+        Assert.Equal(2.0, CDbl(Scalar("SELECT quantity FROM In_Products WHERE id = @p0", withSerial)))
+    End Sub
+
+    Private Shared Sub OrderSellDialogCancelledJob()
+        WithOwnDatabase(AddressOf OrderSellDialogCancelled)
+    End Sub
+
+    Private Shared Sub OrderSellDialogCancelled()
+        ' File > Create > Order: two products picked, the first sold, the second's sell dialog cancelled
+        Dim customer As Long = NewCustomerWithStock("M22O")
+        Scalar("INSERT INTO Products (code, eancode, name, description, netinprice, intaxrate, netoutprice, outtaxrate, war_years, war_months, war_days, nostockcount) VALUES ('M22Q', '', 'Product M22Q', '', 10, 21, 25, 21, 0, 0, 0, 0)")
+        Dim product As Long = CLng(Scalar("SELECT MAX(id) FROM Products WHERE code = 'M22O'"))
+        Dim order As Form = FromMenu("OrderToolStripMenuItem", "f86_Order")
+        CType(Ctl(order, "Customer_combo"), ComboBox).SelectedValue = customer
+        s_Dialogs("f_SelectProduct") = Sub(picker)
+                                             For Each name As String In {"Product M22O", "Product M22Q"}
+                                                 SetText(picker, "Search_tb", name)
+                                                 Application.DoEvents()
+                                                 Click(picker, "Add_btn")
+                                             Next
+                                             Click(picker, "OK_Button")
+                                         End Sub
+        s_Dialogs("p_ProdSellItem") = Sub(sell)
+                                            s_Dialogs("p_ProdSellItem") = Sub(second) Click(second, "Cancel_Button")
+                                            Click(sell, "OK_Button")
+                                        End Sub
+        Click(order, "AddExistingProduct_btn")
+        Click(order, "Save_btn")
+
+        Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+        Assert.Equal(orderId, CLng(Scalar("SELECT order_id FROM Order_Products WHERE prod_id = @p0", product)))
     End Sub
 
     Private Shared Sub DocumentListsJob()
