@@ -168,10 +168,8 @@ Partial Public Class f_In_Invoice
 
     Private Sub ChangeDetails_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDetails_button.Click
 
-        If DataGridView1.SelectedRows Is Nothing Then Exit Sub
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
 
-        ' An empty selection makes SelectedRows(0) throw inside this Try, so it is reported as an
-        ' update error.
         Try
             In_ProductsTableAdapter.UpdateSmallByIdQuery(CType(Quantity_nud.Value, Double), CType(in_serial_tb.Text, String), CType(nud_in_PricePerPiece.Value, Decimal), CType(nud_in_TaxRate.Value, Double), CType(DataGridView1.SelectedRows(0).Cells("id").Value, Long))
         Catch ex As Exception
