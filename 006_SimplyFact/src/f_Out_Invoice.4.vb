@@ -4,7 +4,7 @@ Partial Class f_Out_Invoice
 #Region "Button events"
 
     Private Sub ChangeDetails_button_Click(sender As System.Object, e As System.EventArgs) Handles ChangeDetails_button.Click
-        If DataGridView1.SelectedRows Is Nothing Then
+        If DataGridView1.SelectedRows.Count = 0 Then
             Exit Sub
         End If
         Try
