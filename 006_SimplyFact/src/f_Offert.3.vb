@@ -351,9 +351,9 @@ Partial Public Class f_Offert
                             End Try
                         End If
                     Else
-                        ' Cancelling one item's dialog ends the whole batch, and the grid is not
-                        ' refilled. Items handled before it are already stored.
-                        Exit Sub
+                        ' Cancelling one item's dialog ends the whole batch. Items handled before
+                        ' it are already stored, and the grid refill below still runs.
+                        Exit For
                     End If
                 Next
                 ' The refill happens only after every selected item is handled.
