@@ -89,6 +89,9 @@ Partial Public Class f_Offert
         ' The view is reloaded for this offert only, so the grid shows the current rows. This also
         ' runs when the delete failed.
         Me.Offert_CompleteProductsViewTableAdapter.FillByOffertId(Me.SimplyfactDBDataSet.Offert_CompleteProductsView, Me.m_currentOffertId)
+        Me.changeTableToCurrency()
+        Me.computeTotals()
+        Me.setChangingFactor()
     End Sub
 
     Private Sub AttScanItem_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttScanItem_btn.Click
