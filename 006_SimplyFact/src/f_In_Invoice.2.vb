@@ -297,6 +297,9 @@ Partial Public Class f_In_Invoice
         ' database holds.
         Me.In_ProductsTableAdapter.Fill(Me.SimplyfactDBDataSet.In_Products)
         Me.InCompleteProductsViewTableAdapter.FillByInvAndAuto(Me.SimplyfactDBDataSet.InCompleteProductsView, m_currentInInvoiceId)
+        changeTableToCurrency()
+        computeTotals()
+        setChangingFactor()
     End Sub
 
     Private Sub Paste_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Paste_btn.Click
