@@ -305,6 +305,7 @@ Partial Public Class f_Order
 
             If Not f.listOfProductsIn Is Nothing AndAlso f.listOfProductsIn.Count > 0 Then
 
+                Dim failed As Boolean = False
                 For Each a As cProduct_In In f.listOfProductsIn
 
                     'remark did not change so it goes directly to the sellitem
@@ -350,14 +351,16 @@ Partial Public Class f_Order
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                ' Any failure ends the whole batch without refreshing the grid.
-                                Exit Sub
+                                ' Any failure ends the whole batch; the grid is still refreshed below.
+                                failed = True
+                                Exit For
                             End Try
                             isAdded = True
                             'exit iteration
                             Exit For
                         End If
                     Next
+                    If failed Then Exit For
 
                     If Not isAdded Then
                         'insert new entry and update table
@@ -370,7 +373,7 @@ Partial Public Class f_Order
 
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") & vbCrLf & ex.ToString)
-                            Exit Sub
+                            Exit For
                         End Try
                     End If
 
@@ -406,6 +409,7 @@ Partial Public Class f_Order
 
             If Not f.listOfProductsOut Is Nothing AndAlso f.listOfProductsOut.Count > 0 Then
 
+                Dim failed As Boolean = False
                 For Each a As cProduct_Out In f.listOfProductsOut
 
 
@@ -434,13 +438,15 @@ Partial Public Class f_Order
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                Exit Sub
+                                failed = True
+                                Exit For
                             End Try
                             isAdded = True
                             'exit iteration
                             Exit For
                         End If
                     Next
+                    If failed Then Exit For
 
                     If Not isAdded Then
                         'insert new entry and update table
@@ -455,7 +461,7 @@ Partial Public Class f_Order
                         Catch ex As Exception
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
-                            Exit Sub
+                            Exit For
                         End Try
                     End If
 
