@@ -318,6 +318,7 @@ Partial Public Class f_Offert
 
         If fSelectP.ShowDialog = DialogResult.OK Then
             If (Not fSelectP.listOfProductsIn Is Nothing) AndAlso (fSelectP.listOfProductsIn.Count > 0) Then
+                Dim failed As Boolean = False
                 For Each cProd As cProduct_In In fSelectP.listOfProductsIn
                     Dim fNewProd As New p_ProdSellItem(cProd)
                     If fNewProd.ShowDialog() = DialogResult.OK Then
@@ -334,12 +335,14 @@ Partial Public Class f_Offert
                                 Catch ex As Exception
                                     Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                     MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                    Exit Sub
+                                    failed = True
+                                    Exit For
                                 End Try
                                 foundEquiv = True
                                 Exit For
                             End If
                         Next
+                        If failed Then Exit For
 
                         If Not foundEquiv Then
                             Try
@@ -347,7 +350,7 @@ Partial Public Class f_Offert
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") & vbNewLine & ex.ToString)
-                                Exit Sub
+                                Exit For
                             End Try
                         End If
                     Else
@@ -371,6 +374,7 @@ Partial Public Class f_Offert
         Me.Cursor = Cursors.Default
         If fSelec.ShowDialog = DialogResult.OK Then
             If (Not fSelec.listOfProductsOut Is Nothing) AndAlso (fSelec.listOfProductsOut.Count > 0) Then
+                Dim failed As Boolean = False
                 For Each cProdOut As cProduct_Out In fSelec.listOfProductsOut
                     Dim foundEquiv As Boolean = False
                     For Each Row As DataGridViewRow In DataGridView1.Rows
@@ -384,12 +388,14 @@ Partial Public Class f_Offert
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                Exit Sub
+                                failed = True
+                                Exit For
                             End Try
                             foundEquiv = True
                             Exit For
                         End If
                     Next
+                    If failed Then Exit For
 
                     If Not foundEquiv Then
                         Try
@@ -399,7 +405,7 @@ Partial Public Class f_Offert
                         Catch ex As Exception
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
-                            Exit Sub
+                            Exit For
                         End Try
                     End If
                 Next
