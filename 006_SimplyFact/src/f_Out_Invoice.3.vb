@@ -403,11 +403,10 @@ Partial Public Class f_Out_Invoice
 
             If Not popup_itemSelector.listOfProductsOut Is Nothing AndAlso popup_itemSelector.listOfProductsOut.Count > 0 Then
                 For Each product As cProduct_Out In popup_itemSelector.listOfProductsOut
-                    ' A failed add stops the remaining products and also skips the grid refresh
+                    ' A failed add stops the remaining products; the grid is still refreshed
                     ' below.
                     If addNewProduct(product, False) = False Then
-                        popup_itemSelector.Dispose()
-                        Exit Sub
+                        Exit For
                     End If
                 Next
 
