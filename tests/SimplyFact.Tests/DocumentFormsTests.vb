@@ -500,6 +500,19 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT MAX(id) FROM In_Invoice WHERE supplier = @p0 AND inv_nr = 4711", supplier))
         Assert.Equal(6.0, CDbl(Scalar("SELECT quantity FROM In_Products WHERE inv_id = @p0", invoiceId)))
         Assert.Equal(12.0, CDbl(Scalar("SELECT net_in_price FROM In_Products WHERE inv_id = @p0", invoiceId)))
+
+        ' changed to a supplier that already has an invoice 4711: refused, as on a new invoice
+        Scalar("INSERT INTO Suppliers (enabled, code, name, dutable, suppliersince) VALUES (1, 'INS2', 'Supplier INS2', 0, @p0)", Today)
+        Dim other As Long = CLng(Scalar("SELECT MAX(id) FROM Suppliers WHERE code = 'INS2'"))
+        Scalar("INSERT INTO In_Invoice (inv_nr, supplier, inv_date, payed, paydate, paytype, exp_date) VALUES (4711, @p0, @p1, 0, @p1, 1, @p1)", other, Today)
+        Dim list As Form = OpenChild("f_CurrentIncomingInvoices")
+        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", invoiceId)
+        Click(list, "Edit_button")
+        Dim edit As Form = s_Container.MdiChildren.Last(Function(f) f.GetType().Name = "f_In_Invoice" AndAlso CType(Ctl(f, "Change_Button"), Button).Visible)
+        CType(Ctl(edit, "PaymentType_combo"), ComboBox).SelectedIndex = 0
+        CType(Ctl(edit, "Supplier_combo"), ComboBox).SelectedValue = other
+        Click(edit, "Change_Button")
+        Assert.Equal(supplier, CLng(Scalar("SELECT supplier FROM In_Invoice WHERE id = @p0", invoiceId)))
     End Sub
 
     Private Shared Sub ReminderJob()
