@@ -93,6 +93,7 @@ Public Class f_StockHistory
             Return
         End If
         export_xls_btn.Enabled = False
+        Try
         Me.orderHideColumnsAndRemoveRows()
 
 
@@ -107,7 +108,9 @@ Public Class f_StockHistory
             Diagnostics.Process.Start(fullPath)
         End If
 
-        export_xls_btn.Enabled = True
+        Finally
+            export_xls_btn.Enabled = True
+        End Try
     End Sub
 
     Private Sub orderHideColumnsAndRemoveRows()
