@@ -168,6 +168,7 @@ Public Class m_EAdressBook
             End If
         End If
         export_xls_btn.Enabled = False
+        Try
 
         Dim dgv As DataGridView = DataGridView1
         orderHideColumnsAndRemoveRows(dgv)
@@ -181,7 +182,9 @@ Public Class m_EAdressBook
             Diagnostics.Process.Start(fileLocation)
         End If
 
-        export_xls_btn.Enabled = True
+        Finally
+            export_xls_btn.Enabled = True
+        End Try
 
         m_CompleteList = New List(Of AdressBookClass)
         ZetVolleLijst()
