@@ -256,7 +256,7 @@ Partial Public Class f_TemplateInstaller_ds
         Dim applicationDirectory As String = ""
         Try
             regApplicationDirectory = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
-            applicationDirectory = regApplicationDirectory.GetValue("InstallPath", Application.StartupPath)
+            applicationDirectory = regApplicationDirectory.GetValue("InstallPath", Application.StartupPath & "\")
         Catch ex As Exception
             Return ""
         End Try
