@@ -143,7 +143,7 @@ Public Class f_SubscriptionCheck
                 ' An error on one subscription is reported and the loop goes on with the next one.
                 MessageBox.Show(myex.ToString)
             Finally
-                mySubscription.disposeConnections()
+                If mySubscription IsNot Nothing Then mySubscription.disposeConnections()
                 mySubscription = Nothing
                 Me.Invoke(setProgressMethod, 1)
             End Try
@@ -169,6 +169,8 @@ Public Class f_SubscriptionCheck
 
         Me.Invoke(resetCheckNowBtn, True)
         Me.Invoke(resetCreateBtn, True)
+        ' A cancel pressed during the last subscription waits for this.
+        cancelComplete = True
 
     End Sub
 
@@ -301,6 +303,7 @@ Public Class f_SubscriptionCheck
 
         RaiseEvent finishedCreating()
         Me.Invoke(resetCreateBtn, True)
+        cancelComplete = True
 
     End Sub
 
