@@ -70,6 +70,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(SmallOfferJob))
     End Sub
 
+    <Fact> Public Sub OfferLineKeepsTheNetPriceAsShown()
+        RunJob(NameOf(OfferPriceJob))
+    End Sub
+
     <Fact> Public Sub OfferListConvertsAnOfferToAnOrder()
         RunJob(NameOf(OfferToOrderJob))
     End Sub
@@ -390,6 +394,24 @@ Public Class DocumentFormsTests
         Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Offert_Products WHERE offert_id = @p0", offerId)))
         Assert.Equal(kept, CLng(Scalar("SELECT prod_id FROM Offert_Products WHERE offert_id = @p0", offerId)))
+    End Sub
+
+    Private Shared Sub OfferPriceJob()
+        Dim customer As Long = NewCustomer("OFF2")
+        NewProduct("OFFQ", 10, 25)
+        Dim offer As Form = OpenChild("f_Offert")
+        CType(Ctl(offer, "Customer_combo"), ComboBox).SelectedValue = customer
+        PickProduct("Product OFFQ", 1)
+        ' a net price typed with five decimals, which the box shows as 10.0001
+        s_Dialogs("p_ProdSellItem") = Sub(sell)
+                                          CType(Ctl(sell, "nud_out_PricePerPiece"), NumericUpDown).Value = 10.00005D
+                                          Click(sell, "OK_Button")
+                                      End Sub
+        Click(offer, "AddExistingProduct_btn")
+        Click(offer, "Save_btn")
+
+        Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Assert.Equal(10.0001, CDbl(Scalar("SELECT net_out_price FROM Offert_Products WHERE offert_id = @p0", offerId)), 4)
     End Sub
 
     Private Shared Sub OfferToOrderJob()
