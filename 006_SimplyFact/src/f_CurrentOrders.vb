@@ -137,8 +137,8 @@ Public Class f_CurrentOrders
         m_helpSubTotalNet = 0.0
         m_finalTotal = 0.0
         m_helpSubTotalNetWithDiscount = 0.0
-        ' Only a percentage discount is applied to the totals. With no percentage, the discount
-        ' counts as 0, whatever amount_discount holds.
+        ' A percentage discount is applied to each line. With no percentage, the stored amount
+        ' discount is read after the loop and taken off the net total.
         If DataGridView1.Rows(e.RowIndex).Cells("percent_discount").Value > 0 Then
             m_discountType = "%"
             m_Discount = DataGridView1.Rows(e.RowIndex).Cells("percent_discount").Value
@@ -178,6 +178,19 @@ Public Class f_CurrentOrders
             End If
         Next
 
+        If m_discountType = "" Then
+            Try
+                ' An adapter of its own: the row is also entered while the view's fill still reads
+                ' on the form's adapter connection.
+                Using amountAdapter As New ZensaTo.simplyfactDBDataSetTableAdapters.Orders_CompleteViewTableAdapter
+                    m_Discount = mc_general.mc_dbl(amountAdapter.SelectAmountDiscountById(DataGridView1.Rows(e.RowIndex).Cells("theId").Value))
+                End Using
+            Catch ex As Exception
+                Main.err.appendError(ex, "Error while fetching amount discount, discount set to 0")
+                m_Discount = 0.0
+            End Try
+            m_totalNet = m_totalNet - m_Discount
+        End If
         m_subTotalNet = m_totalNet + m_totalVat
         m_finalTotal = m_subTotalNet
 
