@@ -325,11 +325,11 @@ Public Class f_CurrentOfferts
             theProper = "mailto:" & theProper
         End If
         If Subject <> "" Then
-            theProper = theProper & "?subject=" & Subject
+            theProper = theProper & "?subject=" & Uri.EscapeDataString(Subject)
         End If
         If Body <> "" Then
             theProper = theProper & IIf(Subject = "", "?", "&")
-            theProper = theProper & "body=" & Body
+            theProper = theProper & "body=" & Uri.EscapeDataString(Body)
         End If
         Try
             Process.Start(theProper)
