@@ -362,13 +362,13 @@ Public Class f_CurrentOrders
             Url = "mailto:" & Url
         End If
         If Subject <> "" Then
-            Url = Url & "?subject=" & Subject
+            Url = Url & "?subject=" & Uri.EscapeDataString(Subject)
         End If
         If Body <> "" Then
             ' The first parameter takes "?" and any later one takes "&", giving
-            ' "mailto:<to>?subject=<s>&body=<b>". The values are appended as given.
+            ' "mailto:<to>?subject=<s>&body=<b>". The values are URL-encoded.
             Url = Url & IIf(Subject = "", "?", "&") _
-            & "body=" & Body
+            & "body=" & Uri.EscapeDataString(Body)
         End If
 
         ' Start default email program
