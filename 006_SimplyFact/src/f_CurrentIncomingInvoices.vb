@@ -356,13 +356,13 @@ Public Class f_CurrentIncomingInvoices
         Dim Success As Boolean = True
 
         ' The prefix check ignores case. For example, ("", "Incoming invoice") becomes
-        ' "mailto:?subject=Incoming invoice". A body goes after "?" or "&", depending on whether a
-        ' subject came first. Subject and body are appended as given.
+        ' "mailto:?subject=Incoming%20invoice". A body goes after "?" or "&", depending on whether a
+        ' subject came first. Subject and body are URL-encoded.
         If LCase(Strings.Left(mailTo, 7)) <> "mailto:" Then mailTo = "mailto:" & mailTo
-        If Not Subject = "" Then mailTo = mailTo & "?subject=" & Subject
+        If Not Subject = "" Then mailTo = mailTo & "?subject=" & Uri.EscapeDataString(Subject)
         If Not Body = "" Then
             mailTo = mailTo & IIf(Subject = "", "?", "&")
-            mailTo = mailTo & "body=" & Body
+            mailTo = mailTo & "body=" & Uri.EscapeDataString(Body)
         End If
         Try
             ' Starting a mailto URI opens the default mail program; a failure is logged and the
