@@ -232,9 +232,9 @@ Partial Public Class f_Customer
             setBackgroundVat()
         Else
             'check if the old and new value are different, otherwise skip check
-            If (Not (m_changingCustomer.vat = in_VAT.Text.ToString)) Then
-                ' Same rule as for the code: an unchanged VAT number is accepted without a lookup,
-                ' so the customer's own record never counts as a duplicate.
+            If (Not String.Equals(m_changingCustomer.vat, in_VAT.Text.ToString, StringComparison.CurrentCultureIgnoreCase)) Then
+                ' Same rule as for the code, letter case ignored: an unchanged VAT number is
+                ' accepted without a lookup, so the customer's own record never counts as a duplicate.
                 m_isUniqueVat = checkIfUniqueVat(Me.in_VAT.Text.ToString)
             Else
                 m_isUniqueVat = True
