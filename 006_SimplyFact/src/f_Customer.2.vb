@@ -257,7 +257,7 @@ Partial Public Class f_Customer
             ' column gets about 38% of the width.
             DataGridView1.Columns("startDay").FillWeight = 20
             DataGridView1.Columns("startDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("startDay").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("startDay").ValueType = GetType(Integer)
             DataGridView1.Columns("startDay").ReadOnly = True
             DataGridView1.Columns("startDay").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("startDay").DisplayIndex = 0
@@ -266,7 +266,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("startMonthDisplay").HeaderText = mMessages.translateEntry("<startMonth>")
             DataGridView1.Columns("startMonthDisplay").FillWeight = 60
             DataGridView1.Columns("startMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("startMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("startMonthDisplay").ValueType = GetType(String)
             DataGridView1.Columns("startMonthDisplay").ReadOnly = True
             DataGridView1.Columns("startMonthDisplay").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("startMonthDisplay").DisplayIndex = 1
@@ -275,7 +275,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("endDay").HeaderText = mMessages.translateEntry("<endDay>")
             DataGridView1.Columns("endDay").FillWeight = 20
             DataGridView1.Columns("endDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("endDay").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("endDay").ValueType = GetType(Integer)
             DataGridView1.Columns("endDay").ReadOnly = True
             DataGridView1.Columns("endDay").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("endDay").DisplayIndex = 2
@@ -285,7 +285,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("endMonthDisplay").HeaderText = mMessages.translateEntry("<endMonth>")
             DataGridView1.Columns("endMonthDisplay").FillWeight = 60
             DataGridView1.Columns("endMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("endMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("endMonthDisplay").ValueType = GetType(String)
             DataGridView1.Columns("endMonthDisplay").ReadOnly = True
             DataGridView1.Columns("endMonthDisplay").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("endMonthDisplay").DisplayIndex = 3
@@ -294,7 +294,7 @@ Partial Public Class f_Customer
             DataGridView1.Columns("comment").HeaderText = mMessages.translateEntry("<comment>")
             DataGridView1.Columns("comment").FillWeight = 100
             DataGridView1.Columns("comment").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("comment").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("comment").ValueType = GetType(String)
             DataGridView1.Columns("comment").ReadOnly = True
             DataGridView1.Columns("comment").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("comment").DisplayIndex = 4
