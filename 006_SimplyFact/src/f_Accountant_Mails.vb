@@ -160,8 +160,8 @@ Public Class f_Accountant_Mails
             If Not bookmarks Is Nothing Then
                 If index <> 0 Then
                     iTextSharp.text.pdf.SimpleBookmark.ShiftPageNumbers(bookmarks, index, Nothing)
-                    bookmarksResult.AddRange(bookmarks)
                 End If
+                bookmarksResult.AddRange(bookmarks)
             End If
             ' index is the running page offset. With files of 2 and 3 pages, the second file's
             ' bookmarks are shifted by 2 and the next file would start at page 5.
