@@ -427,6 +427,27 @@ Public Class DocumentFormsTests
         Dim orderId As Long = CLng(Scalar("SELECT order_id FROM Offert WHERE id = @p0", offerId))
         Assert.Equal(customer, CLng(Scalar("SELECT customer FROM [Order] WHERE id = @p0", orderId)))
         Assert.Equal(2.0, CDbl(Scalar("SELECT quantity FROM Order_Products WHERE order_id = @p0 AND prod_id = @p1", orderId, product)))
+
+        ' An offer with an amount discount of 10: the list's total takes it off (2 x 25 - 10 net
+        ' plus 10.5 VAT), and converted while a currency of factor 2 is shown, the order keeps 10
+        Scalar("INSERT INTO Offert (customer, offert_date, exp_date, percent_discount, amount_discount, taxfree, use_remark, remark) VALUES (@p0, @p1, @p1, 0, 10, 0, 0, '')", customer, Today)
+        Dim discounted As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Offert_Products (prod_id, offert_id, quantity, net_out_price, out_tax, remark, in_prod_id) VALUES (@p0, @p1, 2, 25, 21, '', 0)", product, discounted)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Offer Double', 'OD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Offer Double'"))
+        Try
+            Dim list2 As Form = OpenChild("f_CurrentOfferts")
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", offerId)
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", discounted)
+            Assert.Equal(50.5, CDbl(CType(Ctl(list2, "totalInclVat_tb"), TextBox).Text))
+            CType(Ctl(list2, "Currency_combo"), ComboBox).SelectedValue = currency
+            Application.DoEvents()
+            Click(list2, "Convert_btn")
+            Dim discountedOrder As Long = CLng(Scalar("SELECT order_id FROM Offert WHERE id = @p0", discounted))
+            Assert.Equal(10.0, CDbl(Scalar("SELECT amount_discount FROM [Order] WHERE id = @p0", discountedOrder)))
+        Finally
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
+        End Try
     End Sub
 
     Private Shared Sub OrderJob()
@@ -458,6 +479,26 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
         Assert.Equal(customer, CLng(Scalar("SELECT customer FROM Out_Invoice WHERE id = @p0", invoiceId)))
         Assert.Equal(3.0, CDbl(Scalar("SELECT quantity FROM Out_Products WHERE inv_id = @p0 AND in_prod_id = @p1", invoiceId, stock)))
+
+        ' An order with an amount discount of 10, converted while a currency of factor 2 is shown:
+        ' the invoice keeps 10
+        Dim stock2 As Long = NewStock("OTIS2", product, 5)
+        Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 10, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+        Dim discounted As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 3, 25, 21, '')", product, stock2, discounted)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Order Double', 'RD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Order Double'"))
+        Try
+            Dim list2 As Form = OpenChild("f_CurrentOrders")
+            CType(Ctl(list2, "Currency_combo"), ComboBox).SelectedValue = currency
+            Application.DoEvents()
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", discounted)
+            Click(list2, "Convert_Invoice_btn")
+            Dim discountedInvoice As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", discounted))
+            Assert.Equal(10.0, CDbl(Scalar("SELECT amount_discount FROM Out_Invoice WHERE id = @p0", discountedInvoice)))
+        Finally
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
+        End Try
     End Sub
 
     Private Shared Sub OrderToInvoiceDatePrefixJob()
