@@ -226,6 +226,22 @@ Partial Public Class MasterDataTests
         Dim data As Object = Ctl(dataView, "SimplyfactDBDataSet")
         Assert.Equal(CType(Ctl(data, "In_Products"), DataTable).Rows.Count, CType(Ctl(dataView, "DataGridView1"), DataGridView).Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Assert.Equal(CType(Ctl(data, "Out_Products"), DataTable).Rows.Count, CType(Ctl(dataView, "DataGridView2"), DataGridView).Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+
+        ' A remark typed into an in-product's row and saved without leaving the row is stored
+        Dim stock As Long = CLng(Scalar("SELECT MAX(id) FROM In_Products"))
+        Dim inGrid As DataGridView = CType(Ctl(dataView, "DataGridView1"), DataGridView)
+        Dim remark As DataGridViewColumn = inGrid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = "remark")
+        Dim stockRow As DataGridViewRow = inGrid.Rows.Cast(Of DataGridViewRow).First(Function(r) Not r.IsNewRow AndAlso CLng(CType(r.DataBoundItem, DataRowView)("id")) = stock)
+        inGrid.Focus()
+        inGrid.CurrentCell = stockRow.Cells(remark.Index)
+        inGrid.BeginEdit(True)
+        inGrid.EditingControl.Text = "typed in the grid"
+        ' the click takes the focus to the button, as a user's does
+        CType(Ctl(dataView, "Save_In_Btn"), Button).Focus()
+        Application.DoEvents()
+        CType(Ctl(dataView, "Save_In_Btn"), Button).PerformClick()
+        Application.DoEvents()
+        Assert.Equal("typed in the grid", CStr(Scalar("SELECT remark FROM In_Products WHERE id = @p0", stock)))
     End Sub
 
     Private Shared Sub MalformedEanJob()
