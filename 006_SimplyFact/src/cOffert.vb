@@ -316,6 +316,14 @@ Public Class cOffert
             m_OffertTotalAll = m_OffertTotalNetWithDiscount + m_OffertTotalVat
         Next
 
+        ' The amount discount is taken off the discounted net, and the VAT is lowered in the same
+        ' proportion.
+        If m_amount_discount <> 0 AndAlso m_OffertTotalNetWithDiscount <> 0 Then
+            m_OffertTotalVat = m_OffertTotalVat * (m_OffertTotalNetWithDiscount - m_amount_discount) / m_OffertTotalNetWithDiscount
+            m_OffertTotalNetWithDiscount -= m_amount_discount
+            m_OffertTotalAll = m_OffertTotalNetWithDiscount + m_OffertTotalVat
+        End If
+
         'average vat
         m_OffertAverageVat = System.Math.Round(totalProductVat / m_listOfOffertProducts.Count, 2)
 
