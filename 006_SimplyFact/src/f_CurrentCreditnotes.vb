@@ -276,7 +276,7 @@ Public Class f_CurrentCreditnotes
     End Sub
     ''' <summary>
     ''' Builds a mailto URI, e.g. "a@b", "X", "Y" gives "mailto:a@b?subject=X&amp;body=Y". The
-    ''' values are appended as given. It returns False only when Process.Start throws.
+    ''' values are URL-encoded. It returns False only when Process.Start throws.
     ''' </summary>
     Public Function OpenEmail(ByVal EmailAddress As String, Optional ByVal Subject As String = "", Optional ByVal Body As String = "") As Boolean
         OpenEmail = True
@@ -285,11 +285,11 @@ Public Class f_CurrentCreditnotes
             email = "mailto:" & email
         End If
         If Subject <> "" Then
-            email = email & "?subject=" & Subject
+            email = email & "?subject=" & Uri.EscapeDataString(Subject)
         End If
         If Body <> "" Then
             email = email & IIf(Subject = "", "?", "&")
-            email = email & "body=" & Body
+            email = email & "body=" & Uri.EscapeDataString(Body)
         End If
 
 
