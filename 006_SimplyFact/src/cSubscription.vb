@@ -1611,6 +1611,7 @@ Public Class cSubscription
         prefixStr = prefix
         myNr = prefixStr + myZeros
         myNrInt = CLng(myNr)
+        If prefix = 0 Then Return previousInvNr + 1
         Do While myNrInt < previousInvNr
             myZeros = "0" + myZeros
             myNr = prefixStr + myZeros
