@@ -734,6 +734,7 @@ Partial Public Class f86_Out_Invoice
         resultNr_s = prefixString & remainder
 
         resultNr = CLng(resultNr_s)
+        If prefix = 0 Then Return previousInvNr + 1
 
         Do While resultNr < previousInvNr
 
