@@ -59,7 +59,6 @@ Public Class mc_invoicehelper
         ElseIf My.Settings.myNumUseDatePrefix Then
             Dim datePrefix As Long = 0
             datePrefix = calculateWithDatePrefix(minimumValue)
-            If datePrefix = 0 Then Return minimumValue + 1
             nextNr = calculateWithPrefix(datePrefix, minimumValue)
             Return nextNr
         Else
@@ -179,6 +178,7 @@ Public Class mc_invoicehelper
         Dim pString As String = prefix
         checkFound = pString & toCheck
         checkFoundLong = checkFound
+        If prefix = 0 Then Return previousInvNr + 1
         While checkFoundLong < previousInvNr
             toCheck = "0" & toCheck
             checkFound = pString & toCheck
