@@ -651,6 +651,10 @@ Public Class f_CurrentOrders
 
         ' The invoice number is derived from the current date by the helper.
         invoiveNr = myInvoiceHelper.setMinimumInvoiceValue(Now)
+        If invoiveNr = 0 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Try
             ' The due date is 10 days after today. The amount discount is read from the database;
             ' the other discount, tax, remark and prepaid values are copied from the grid cells.
