@@ -90,6 +90,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OrderToInvoiceDatePrefixJob))
     End Sub
 
+    <Fact> Public Sub OrderListMakesNoInvoiceWhenTheNumberIsDeclined()
+        RunJob(NameOf(OrderToInvoiceNoNumberJob))
+    End Sub
+
     <Fact> Public Sub OutgoingInvoiceIsMadeWithAnItemFromStock()
         RunJob(NameOf(OutgoingInvoiceJob))
     End Sub
@@ -525,6 +529,38 @@ Public Class DocumentFormsTests
             Dim number As Long = CLng(Scalar("SELECT inv_nr FROM Out_Invoice WHERE id = @p0", invoiceId))
             Assert.True(number > 41, "invoice number " & number)
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE inv_nr = @p0", number)))
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
+    End Sub
+
+    Private Shared Sub OrderToInvoiceNoNumberJob()
+        ' Settings > numbering: a fixed count of 1 digit, which the last number 41 passes; the
+        ' user declines the proposed last + 1
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumFixCount", "myNumUseDatePrefix"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            settings("myNumUseCustomPrefix") = False
+            settings("myNumUseFixCount") = True
+            settings("myNumFixCount") = 1L
+            settings("myNumUseDatePrefix") = False
+            Dim customer As Long = NewCustomer("ONN1")
+            Dim stock As Long = NewStock("ONNS", NewProduct("ONNP", 10, 25), 5)
+            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
+            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
+            Dim list As Form = OpenChild("f_CurrentOrders")
+            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+            s_YesNo = DialogResult.No
+            Click(list, "Convert_Invoice_btn")
+
+            ' "the invoice has not been saved": no invoice numbered 0, the order not converted
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr = 0", customer)))
+            Assert.Equal(0L, CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId)))
         Finally
             For i As Integer = 0 To names.Length - 1
                 settings(names(i)) = saved(i)
