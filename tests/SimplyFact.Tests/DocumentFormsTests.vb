@@ -154,6 +154,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(SubscriptionCheckJob))
     End Sub
 
+    <Fact> Public Sub SubscriptionCheckCreatesTheInvoicesDueWithADatePrefixOfNoParts()
+        RunJob(NameOf(SubscriptionCheckDatePrefixJob))
+    End Sub
+
     <Fact> Public Sub DirectDebitExportListsTheMonthsDebits()
         RunJob(NameOf(DirectDebitExportJob))
     End Sub
@@ -818,6 +822,42 @@ Public Class DocumentFormsTests
         WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
 
         Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0", customer)) > 0)
+    End Sub
+
+    Private Shared Sub SubscriptionCheckDatePrefixJob()
+        ' Settings > numbering: a date prefix with neither years, months nor days
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
+            Next
+            Dim customer As Long = NewCustomer("SCD1")
+            NewSubscription(customer, NewProduct("SCDP", 10, 30), 0)
+            ' another customer's invoices numbered above 1 on the days the subscription's invoices fall
+            ' (a number no other job uses, so their numbers stay unique)
+            Dim other As Long = NewCustomer("SCD2")
+            For Each day As Date In {New Date(Today.Year, Today.Month, 1).AddMonths(-1), New Date(Today.Year, Today.Month, 1), Today}
+                Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (7341, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", other, day)
+            Next
+            Dim check As Form = OpenChild("f_SubscriptionCheck")
+            CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
+            CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
+            Click(check, "CheckNow_btn")
+            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the check")
+            CType(Ctl(check, "SelectAll_cb"), CheckBox).Checked = True
+            s_Dialogs("p_ShowResults") = Sub(results) Click(results, "OK_Button")
+            s_YesNo = DialogResult.No
+            Click(check, "Create_btn")
+            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
+
+            Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr > 7341", customer)) > 0)
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
     End Sub
 
     Private Shared Sub DirectDebitExportJob()
