@@ -225,7 +225,7 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myCustomerName").HeaderText = mMessages.translateEntry("<Name>")
             DataGridView1.Columns("myCustomerName").FillWeight = 80
             DataGridView1.Columns("myCustomerName").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCustomerName").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCustomerName").ValueType = GetType(String)
             DataGridView1.Columns("myCustomerName").ReadOnly = True
             DataGridView1.Columns("myCustomerName").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -233,7 +233,7 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myCustomerBankAccount").HeaderText = mMessages.translateEntry("<Bank account>")
             DataGridView1.Columns("myCustomerBankAccount").FillWeight = 80
             DataGridView1.Columns("myCustomerBankAccount").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCustomerBankAccount").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCustomerBankAccount").ValueType = GetType(String)
             DataGridView1.Columns("myCustomerBankAccount").ReadOnly = True
             DataGridView1.Columns("myCustomerBankAccount").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -241,7 +241,7 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myDebitKey").HeaderText = mMessages.translateEntry("<Debitkey>")
             DataGridView1.Columns("myDebitKey").FillWeight = 30
             DataGridView1.Columns("myDebitKey").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myDebitKey").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myDebitKey").ValueType = GetType(String)
             DataGridView1.Columns("myDebitKey").ReadOnly = True
             DataGridView1.Columns("myDebitKey").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -249,7 +249,7 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myDebitNr").HeaderText = mMessages.translateEntry("<Debitnr>")
             DataGridView1.Columns("myDebitNr").FillWeight = 50
             DataGridView1.Columns("myDebitNr").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myDebitNr").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myDebitNr").ValueType = GetType(String)
             DataGridView1.Columns("myDebitNr").ReadOnly = True
             DataGridView1.Columns("myDebitNr").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -257,7 +257,7 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myCreditNr").HeaderText = mMessages.translateEntry("<Creditnr id>")
             DataGridView1.Columns("myCreditNr").FillWeight = 60
             DataGridView1.Columns("myCreditNr").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCreditNr").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCreditNr").ValueType = GetType(Long)
             DataGridView1.Columns("myCreditNr").ReadOnly = True
             DataGridView1.Columns("myCreditNr").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -265,21 +265,21 @@ Public Class er_DirectDebits
             DataGridView1.Columns("myCreditNumber").HeaderText = mMessages.translateEntry("<Creditnumber>")
             DataGridView1.Columns("myCreditNumber").FillWeight = 60
             DataGridView1.Columns("myCreditNumber").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCreditNumber").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCreditNumber").ValueType = GetType(String)
             DataGridView1.Columns("myCreditNumber").ReadOnly = True
             DataGridView1.Columns("myCreditNumber").SortMode = DataGridViewColumnSortMode.Automatic
 
             DataGridView1.Columns("myCreditIban").HeaderText = mMessages.translateEntry("<Credit iban>")
             DataGridView1.Columns("myCreditIban").FillWeight = 60
             DataGridView1.Columns("myCreditIban").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCreditIban").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCreditIban").ValueType = GetType(String)
             DataGridView1.Columns("myCreditIban").ReadOnly = True
             DataGridView1.Columns("myCreditIban").SortMode = DataGridViewColumnSortMode.Automatic
 
             DataGridView1.Columns("myCreditRemark").HeaderText = mMessages.translateEntry("<Credit remark>")
             DataGridView1.Columns("myCreditRemark").FillWeight = 60
             DataGridView1.Columns("myCreditRemark").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("myCreditRemark").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("myCreditRemark").ValueType = GetType(String)
             DataGridView1.Columns("myCreditRemark").ReadOnly = True
             DataGridView1.Columns("myCreditRemark").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -566,7 +566,7 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myCustomerName").HeaderText = mMessages.translateEntry("<Name>")
         DataGridView1.Columns("myCustomerName").FillWeight = 80
         DataGridView1.Columns("myCustomerName").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCustomerName").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCustomerName").ValueType = GetType(String)
         DataGridView1.Columns("myCustomerName").ReadOnly = True
         DataGridView1.Columns("myCustomerName").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -574,7 +574,7 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myCustomerBankAccount").HeaderText = mMessages.translateEntry("<Bank account>")
         DataGridView1.Columns("myCustomerBankAccount").FillWeight = 80
         DataGridView1.Columns("myCustomerBankAccount").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCustomerBankAccount").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCustomerBankAccount").ValueType = GetType(String)
         DataGridView1.Columns("myCustomerBankAccount").ReadOnly = True
         DataGridView1.Columns("myCustomerBankAccount").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -582,7 +582,7 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myDebitKey").HeaderText = mMessages.translateEntry("<Debitkey>")
         DataGridView1.Columns("myDebitKey").FillWeight = 30
         DataGridView1.Columns("myDebitKey").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myDebitKey").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myDebitKey").ValueType = GetType(String)
         DataGridView1.Columns("myDebitKey").ReadOnly = True
         DataGridView1.Columns("myDebitKey").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -590,7 +590,7 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myDebitNr").HeaderText = mMessages.translateEntry("<Debitnr>")
         DataGridView1.Columns("myDebitNr").FillWeight = 50
         DataGridView1.Columns("myDebitNr").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myDebitNr").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myDebitNr").ValueType = GetType(String)
         DataGridView1.Columns("myDebitNr").ReadOnly = True
         DataGridView1.Columns("myDebitNr").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -598,7 +598,7 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myCreditNr").HeaderText = mMessages.translateEntry("<Creditnr id>")
         DataGridView1.Columns("myCreditNr").FillWeight = 60
         DataGridView1.Columns("myCreditNr").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCreditNr").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCreditNr").ValueType = GetType(Long)
         DataGridView1.Columns("myCreditNr").ReadOnly = True
         DataGridView1.Columns("myCreditNr").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -606,21 +606,21 @@ Public Class er_DirectDebits
         DataGridView1.Columns("myCreditNumber").HeaderText = mMessages.translateEntry("<Creditnumber>")
         DataGridView1.Columns("myCreditNumber").FillWeight = 60
         DataGridView1.Columns("myCreditNumber").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCreditNumber").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCreditNumber").ValueType = GetType(String)
         DataGridView1.Columns("myCreditNumber").ReadOnly = True
         DataGridView1.Columns("myCreditNumber").SortMode = DataGridViewColumnSortMode.Automatic
 
         DataGridView1.Columns("myCreditIban").HeaderText = mMessages.translateEntry("<Credit iban>")
         DataGridView1.Columns("myCreditIban").FillWeight = 60
         DataGridView1.Columns("myCreditIban").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCreditIban").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCreditIban").ValueType = GetType(String)
         DataGridView1.Columns("myCreditIban").ReadOnly = True
         DataGridView1.Columns("myCreditIban").SortMode = DataGridViewColumnSortMode.Automatic
 
         DataGridView1.Columns("myCreditRemark").HeaderText = mMessages.translateEntry("<Credit remark>")
         DataGridView1.Columns("myCreditRemark").FillWeight = 60
         DataGridView1.Columns("myCreditRemark").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("myCreditRemark").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("myCreditRemark").ValueType = GetType(String)
         DataGridView1.Columns("myCreditRemark").ReadOnly = True
         DataGridView1.Columns("myCreditRemark").SortMode = DataGridViewColumnSortMode.Automatic
 
@@ -747,6 +747,7 @@ Public Class er_DirectDebits
     Private Sub export_xls_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles export_xls_btn.Click
         If finalList Is Nothing OrElse DataGridView1.RowCount <= 0 Then Exit Sub
         export_xls_btn.Enabled = False
+        Try
         orderHideColumnsAndRemoveRows()
         Dim FileName As String = ""
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -756,7 +757,9 @@ Public Class er_DirectDebits
             mWB.Save(FileName)
             Process.Start(FileName)
         End If
-        export_xls_btn.Enabled = True
+        Finally
+            export_xls_btn.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
