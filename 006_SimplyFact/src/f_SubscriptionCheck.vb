@@ -447,14 +447,14 @@ Public Class f_SubscriptionCheck
         DataGridView1.Columns("mySubscriptionId").HeaderText = mMessages.translateEntry("<Id>")
         DataGridView1.Columns("mySubscriptionId").FillWeight = 20
         DataGridView1.Columns("mySubscriptionId").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("mySubscriptionId").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("mySubscriptionId").ValueType = GetType(Long)
         DataGridView1.Columns("mySubscriptionId").ReadOnly = True
         DataGridView1.Columns("mySubscriptionId").SortMode = DataGridViewColumnSortMode.Automatic
 
         DataGridView1.Columns("mySubscriptionCustomer").HeaderText = mMessages.translateEntry("<Customer>")
         DataGridView1.Columns("mySubscriptionCustomer").FillWeight = 100
         DataGridView1.Columns("mySubscriptionCustomer").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("mySubscriptionCustomer").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("mySubscriptionCustomer").ValueType = GetType(String)
         DataGridView1.Columns("mySubscriptionCustomer").ReadOnly = True
         DataGridView1.Columns("mySubscriptionCustomer").SortMode = DataGridViewColumnSortMode.Automatic
 
