@@ -105,13 +105,13 @@ Public Class f_Supplier
         End If
 
         If Not m_changingSupplier Is Nothing Then
-            If m_changingSupplier.code = in_Code.Text Then
+            If String.Equals(m_changingSupplier.code, in_Code.Text, StringComparison.CurrentCultureIgnoreCase) Then
                 Return True
             End If
         End If
 
         ' Any stored supplier with this upper-cased code makes it invalid. This includes the
-        ' supplier being edited, which is why its own code is let through above.
+        ' supplier being edited, which is why its own code, in any letter case, is let through above.
         If SuppliersTableAdapter.CountWithCodeQuery(whichCode.ToUpper) > 0 Then
             Return False
         End If
