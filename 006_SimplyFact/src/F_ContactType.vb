@@ -67,6 +67,7 @@ Public Class f_ContactType
         ' (ClearBeforeFill is True), so unsaved edits would otherwise be lost. This also shows the
         ' "Changes saved" message on every Add.
         Save_DG_Btn_Click(Me, e)
+        If Me.SimplyfactDBDataSet.ContactTypes.GetChanges() IsNot Nothing Then Exit Sub
         If Not m_isValidName Then
             MessageBox.Show(mMessages.translateEntry("<Invalid name>"), mMessages.translateEntry("<Invalid name>"))
             Me.in_Name.Focus()
