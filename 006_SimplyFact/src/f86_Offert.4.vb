@@ -78,6 +78,9 @@ Partial Public Class f86_Offert
         ' holds.
         Offert_ProductsTableAdapter.Fill(SimplyfactDBDataSet.Offert_Products)
         Offert_CompleteProductsViewTableAdapter.FillByOffertId(SimplyfactDBDataSet.Offert_CompleteProductsView, m_currentOffertId)
+        changeTableToCurrency()
+        computeTotals()
+        setChangingFactor()
     End Sub
 
 #Region "Attachments"
