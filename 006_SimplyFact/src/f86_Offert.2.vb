@@ -136,8 +136,9 @@ Partial Public Class f86_Offert
       Dim TotalOut As Double = mc_general.mc_dbl(DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue)
       Dim difference As Double = 0
       difference = mc_general.mc_dbl(Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_general.mc_lng(DataGridView1.Rows(e.RowIndex).Cells("in_prod_id").Value)))
-      ' Remaining stock: an incoming quantity of 100 with 30 already sold gives a maximum of 70.
-      Quantity_nud.Maximum = TotalOut - difference
+      ' Remaining stock, less the other lines of this offer: an incoming quantity of 100 with 30
+      ' already sold gives a maximum of 70.
+      Quantity_nud.Maximum = TotalOut - difference - (TotalIn - mc_general.mc_dbl(DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue))
     End If
 
 
