@@ -253,15 +253,15 @@ Partial Public Class f_Out_Invoice
             ' of 6.
             Quantity_nud.Maximum = (DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - nostockcountquantity) + (DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
         End If
-        ' A value outside a NumericUpDown's range throws. The Catch logs the error; the
-        ' remaining controls keep the previous row's values.
+        ' A value outside a NumericUpDown's range is brought to the nearest limit of that
+        ' control. A value that does not convert throws, and the Catch logs the error.
         Try
 
-            Quantity_nud.Value = DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue
-            nud_out_PricePerPiece.Value = DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue
-            nud_out_TaxRate.Value = DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue
-            nud_out_discount_amount.Value = DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue
-            nud_out_discount_percent.Value = DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue
+            Quantity_nud.Value = clampToRange(Quantity_nud, DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
+            nud_out_PricePerPiece.Value = clampToRange(nud_out_PricePerPiece, DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue)
+            nud_out_TaxRate.Value = clampToRange(nud_out_TaxRate, DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue)
+            nud_out_discount_amount.Value = clampToRange(nud_out_discount_amount, DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue)
+            nud_out_discount_percent.Value = clampToRange(nud_out_discount_percent, DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue)
             ' Expiry is the invoice date plus years, then months, then days. AddMonths clamps to
             ' the month's last day, so a different order could give a different date.
             Dim expdate As Date = InvoiceDate_dtp.Value
@@ -281,6 +281,10 @@ Partial Public Class f_Out_Invoice
         End Try
 
     End Sub
+
+    Private Function clampToRange(ByVal whichControl As System.Windows.Forms.NumericUpDown, ByVal whichValue As Decimal) As Decimal
+        Return Math.Min(whichControl.Maximum, Math.Max(whichControl.Minimum, whichValue))
+    End Function
 
     Private Sub prepaid_cb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prepaid_cb.CheckedChanged
         prepaid_date_dtp.Enabled = prepaid_cb.Checked
