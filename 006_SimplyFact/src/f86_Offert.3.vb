@@ -330,6 +330,7 @@ Partial Public Class f86_Offert
         Me.Cursor = Cursors.Default
         If selectKnownProduct.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If Not (selectKnownProduct.listOfProductsIn Is Nothing OrElse selectKnownProduct.listOfProductsIn.Count <= 0) Then
+                Dim failed As Boolean = False
                 For Each newPIn As cProduct_In In selectKnownProduct.listOfProductsIn
                     Dim newPOut As New p_ProdSellItem(newPIn)
                     ' Cancelling any item stops the whole loop. Items handled before it are
@@ -353,20 +354,22 @@ Partial Public Class f86_Offert
                                 Catch ex As Exception
                                     main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                     MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                    Exit Sub
+                                    failed = True
+                                    Exit For
                                 End Try
                                 foundAndUpdated = True
                                 ' Only the first matching row receives the extra quantity.
                                 Exit For
                             End If
                         Next
+                        If failed Then Exit For
                         If Not foundAndUpdated Then
                             Try
                                 Me.Offert_ProductsTableAdapter.Insert(newPIn.prodid, 0, m_currentOffertId, newPIn.quantity, newPOut.MyProduct.price_out_net, newPOut.MyProduct.out_taxrate, newPOut.MyProductIn.remark)
                             Catch ex As Exception
                                 main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") + vbNewLine + ex.ToString)
-                                Exit Sub
+                                Exit For
                             End Try
                         End If
                     End If
@@ -389,6 +392,7 @@ Partial Public Class f86_Offert
         Me.Cursor = Cursors.Default
         If selectProductFromIn.ShowDialog = Windows.Forms.DialogResult.OK Then
             If Not (selectProductFromIn.listOfProductsOut Is Nothing OrElse selectProductFromIn.listOfProductsOut.Count <= 0) Then
+                Dim failed As Boolean = False
                 For Each newPOut As cProduct_Out In selectProductFromIn.listOfProductsOut
                     Dim foundAndUpdated As Boolean = False
                     'need to check per row if the outlinked id*price*tax is the same, then you can add and increase quant
@@ -403,12 +407,14 @@ Partial Public Class f86_Offert
                             Catch ex As Exception
                                 main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                Exit Sub
+                                failed = True
+                                Exit For
                             End Try
                             foundAndUpdated = True
                             Exit For
                         End If
                     Next
+                    If failed Then Exit For
                     If Not foundAndUpdated Then
                         Try
                             ' Unlike products added by hand, these lines keep their stock item id.
@@ -416,7 +422,7 @@ Partial Public Class f86_Offert
                         Catch ex As Exception
                             main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
-                            Exit Sub
+                            Exit For
                         End Try
                     End If
                 Next
