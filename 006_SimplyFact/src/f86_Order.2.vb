@@ -244,6 +244,7 @@ Partial Public Class f86_Order
             'we have some item selected we'll check if it's a product or category and handle all the rest accordingly
             If selProducts.listOfProductsIn IsNot Nothing AndAlso selProducts.listOfProductsIn.Count > 0 Then
 
+                Dim failed As Boolean = False
                 For Each item As cProduct_In In selProducts.listOfProductsIn
                     Dim F1 As New p_ProdSellItem(item)
                     ' Cancelling any sell dialog ends the whole loop; lines merged or inserted for
@@ -265,7 +266,8 @@ Partial Public Class f86_Order
                                 Catch ex As Exception
                                     Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                     MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                    Exit Sub
+                                    failed = True
+                                    Exit For
                                 End Try
 
                                 productIsInList = True
@@ -273,6 +275,7 @@ Partial Public Class f86_Order
                                 Exit For
                             End If
                         Next
+                        If failed Then Exit For
 
                         If productIsInList = False Then
                             Try
@@ -281,7 +284,7 @@ Partial Public Class f86_Order
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>") & vbCrLf & ex.ToString)
-                                Exit Sub
+                                Exit For
                             End Try
                         Else
                             Continue For
@@ -304,6 +307,7 @@ Partial Public Class f86_Order
         Me.Cursor = Cursors.Default
         If selItems.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             If selItems.listOfProductsOut IsNot Nothing AndAlso selItems.listOfProductsOut.Count > 0 Then
+                Dim failed As Boolean = False
                 For Each item As cProduct_Out In selItems.listOfProductsOut
 
                     Dim productIsInList As Boolean = False
@@ -317,7 +321,8 @@ Partial Public Class f86_Order
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating selected product quantity>"))
-                                Exit Sub
+                                failed = True
+                                Exit For
                             End Try
 
                             productIsInList = True
@@ -325,6 +330,7 @@ Partial Public Class f86_Order
                         End If
 
                     Next
+                    If failed Then Exit For
 
                     If productIsInList = False Then
                         ' Here out_prod_id receives item.inProdId instead of 0.
@@ -334,7 +340,7 @@ Partial Public Class f86_Order
                         Catch ex As Exception
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while adding product to current list>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while adding product to current list>"))
-                            Exit Sub
+                            Exit For
                         End Try
                     Else
                         Continue For
