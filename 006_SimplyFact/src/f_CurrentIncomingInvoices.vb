@@ -356,13 +356,13 @@ Public Class f_CurrentIncomingInvoices
         Dim Success As Boolean = True
 
         ' The prefix check ignores case. For example, ("", "Incoming invoice") becomes
-        ' "mailto:?subject=Incoming invoice". A body goes after "?" or "&", depending on whether a
-        ' subject came first. Subject and body are appended as given.
+        ' "mailto:?subject=Incoming%20invoice". A body goes after "?" or "&", depending on whether a
+        ' subject came first. Subject and body are URL-encoded.
         If LCase(Strings.Left(mailTo, 7)) <> "mailto:" Then mailTo = "mailto:" & mailTo
-        If Not Subject = "" Then mailTo = mailTo & "?subject=" & Subject
+        If Not Subject = "" Then mailTo = mailTo & "?subject=" & Uri.EscapeDataString(Subject)
         If Not Body = "" Then
             mailTo = mailTo & IIf(Subject = "", "?", "&")
-            mailTo = mailTo & "body=" & Body
+            mailTo = mailTo & "body=" & Uri.EscapeDataString(Body)
         End If
         Try
             ' Starting a mailto URI opens the default mail program; a failure is logged and the
@@ -406,6 +406,7 @@ Public Class f_CurrentIncomingInvoices
                         rowText = rowText + CStr(prodId) + " (offert) " + vbNewLine
                     End If
                 Catch ex As Exception
+                    stillUsed = True
                     Main.err.appendError(ex, mMessages.translateEntry("<Error during count current sold products>"))
                     MessageBox.Show(mMessages.translateEntry("<Error during count current sold products>"))
                 End Try
@@ -676,9 +677,8 @@ Public Class f_CurrentIncomingInvoices
             End Try
         Next
 
-        ' This reloads the full view. A filter string still on the binding source keeps applying,
-        ' but a bookyear date range does not.
-        Me.In_CompleteInvoicesViewTableAdapter.Fill(Me.SimplyfactDBDataSet.In_CompleteInvoicesView)
+        ' This reloads the view with the current filters applied again.
+        filterCurrentView()
 
     End Sub
 

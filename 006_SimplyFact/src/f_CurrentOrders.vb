@@ -118,7 +118,7 @@ Public Class f_CurrentOrders
                     Discount = 0.0
                 End Try
                 ' The amount_discount cell now holds the converted value.
-                ' Convert_Invoice_btn_Click copies this cell into the new invoice.
+                ' Convert_Invoice_btn_Click reads the stored amount from the database instead.
                 row.Cells("amount_discount").Value = Math.Round(Discount / m_changingFactor, 2)
             Next
         End If
@@ -137,8 +137,8 @@ Public Class f_CurrentOrders
         m_helpSubTotalNet = 0.0
         m_finalTotal = 0.0
         m_helpSubTotalNetWithDiscount = 0.0
-        ' Only a percentage discount is applied to the totals. With no percentage, the discount
-        ' counts as 0, whatever amount_discount holds.
+        ' A percentage discount is applied to each line. With no percentage, the stored amount
+        ' discount is read after the loop and taken off the net total.
         If DataGridView1.Rows(e.RowIndex).Cells("percent_discount").Value > 0 Then
             m_discountType = "%"
             m_Discount = DataGridView1.Rows(e.RowIndex).Cells("percent_discount").Value
@@ -178,6 +178,19 @@ Public Class f_CurrentOrders
             End If
         Next
 
+        If m_discountType = "" Then
+            Try
+                ' An adapter of its own: the row is also entered while the view's fill still reads
+                ' on the form's adapter connection.
+                Using amountAdapter As New ZensaTo.simplyfactDBDataSetTableAdapters.Orders_CompleteViewTableAdapter
+                    m_Discount = mc_general.mc_dbl(amountAdapter.SelectAmountDiscountById(DataGridView1.Rows(e.RowIndex).Cells("theId").Value))
+                End Using
+            Catch ex As Exception
+                Main.err.appendError(ex, "Error while fetching amount discount, discount set to 0")
+                m_Discount = 0.0
+            End Try
+            m_totalNet = m_totalNet - m_Discount
+        End If
         m_subTotalNet = m_totalNet + m_totalVat
         m_finalTotal = m_subTotalNet
 
@@ -349,13 +362,13 @@ Public Class f_CurrentOrders
             Url = "mailto:" & Url
         End If
         If Subject <> "" Then
-            Url = Url & "?subject=" & Subject
+            Url = Url & "?subject=" & Uri.EscapeDataString(Subject)
         End If
         If Body <> "" Then
             ' The first parameter takes "?" and any later one takes "&", giving
-            ' "mailto:<to>?subject=<s>&body=<b>". The values are appended as given.
+            ' "mailto:<to>?subject=<s>&body=<b>". The values are URL-encoded.
             Url = Url & IIf(Subject = "", "?", "&") _
-            & "body=" & Body
+            & "body=" & Uri.EscapeDataString(Body)
         End If
 
         ' Start default email program
@@ -638,9 +651,13 @@ Public Class f_CurrentOrders
 
         ' The invoice number is derived from the current date by the helper.
         invoiveNr = myInvoiceHelper.setMinimumInvoiceValue(Now)
+        If invoiveNr = 0 Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Try
-            ' The due date is 10 days after today. Discount, tax, remark and prepaid values are
-            ' copied from the grid cells, not from the database.
+            ' The due date is 10 days after today. The amount discount is read from the database;
+            ' the other discount, tax, remark and prepaid values are copied from the grid cells.
             Out_InvoiceTableAdapter.Insert(invoiveNr, _
                             Me.DataGridView1.SelectedRows(0).Cells("CustomerId").Value, _
                             Now.Date, _
@@ -649,7 +666,7 @@ Public Class f_CurrentOrders
                             Now.Date, _
                             My.Settings.defaultPaymentType, _
                             Me.DataGridView1.SelectedRows(0).Cells("percent_discount").Value, _
-                            Me.DataGridView1.SelectedRows(0).Cells("amount_discount").Value, _
+                            System.Convert.ToDouble(Orders_CompleteViewTableAdapter.SelectAmountDiscountById(Me.DataGridView1.SelectedRows(0).Cells("theId").Value)), _
                             Me.DataGridView1.SelectedRows(0).Cells("taxfree").Value, _
                             Me.DataGridView1.SelectedRows(0).Cells("use_remark").Value, _
                             Me.DataGridView1.SelectedRows(0).Cells("remark").Value, _

@@ -103,6 +103,7 @@ Partial Public Class f_Customer
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error during update of customer>"))
                 MessageBox.Show(mMessages.translateEntry("<Error during update of customer>"))
+                Exit Sub
             End Try
             MessageBox.Show(mMessages.translateEntry("<Successfully updated>"), mMessages.translateEntry("<Successfully saved>"))
             'inserting contacts in db
@@ -278,7 +279,7 @@ Partial Public Class f_Customer
         ' 100/260, roughly 38%, of the width, and each month column about 23%.
         DataGridView1.Columns("startDay").FillWeight = 20
         DataGridView1.Columns("startDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("startDay").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("startDay").ValueType = GetType(Integer)
         DataGridView1.Columns("startDay").ReadOnly = True
         DataGridView1.Columns("startDay").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("startDay").DisplayIndex = 0
@@ -286,7 +287,7 @@ Partial Public Class f_Customer
         DataGridView1.Columns("startMonthDisplay").HeaderText = mMessages.translateEntry("<startMonth>")
         DataGridView1.Columns("startMonthDisplay").FillWeight = 60
         DataGridView1.Columns("startMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("startMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("startMonthDisplay").ValueType = GetType(String)
         DataGridView1.Columns("startMonthDisplay").ReadOnly = True
         DataGridView1.Columns("startMonthDisplay").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("startMonthDisplay").DisplayIndex = 1
@@ -294,7 +295,7 @@ Partial Public Class f_Customer
         DataGridView1.Columns("endDay").HeaderText = mMessages.translateEntry("<endDay>")
         DataGridView1.Columns("endDay").FillWeight = 20
         DataGridView1.Columns("endDay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("endDay").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("endDay").ValueType = GetType(Integer)
         DataGridView1.Columns("endDay").ReadOnly = True
         DataGridView1.Columns("endDay").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("endDay").DisplayIndex = 2
@@ -302,7 +303,7 @@ Partial Public Class f_Customer
         DataGridView1.Columns("endMonthDisplay").HeaderText = mMessages.translateEntry("<endMonth>")
         DataGridView1.Columns("endMonthDisplay").FillWeight = 60
         DataGridView1.Columns("endMonthDisplay").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("endMonthDisplay").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("endMonthDisplay").ValueType = GetType(String)
         DataGridView1.Columns("endMonthDisplay").ReadOnly = True
         DataGridView1.Columns("endMonthDisplay").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("endMonthDisplay").DisplayIndex = 3
@@ -310,7 +311,7 @@ Partial Public Class f_Customer
         DataGridView1.Columns("comment").HeaderText = mMessages.translateEntry("<comment>")
         DataGridView1.Columns("comment").FillWeight = 100
         DataGridView1.Columns("comment").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("comment").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("comment").ValueType = GetType(String)
         DataGridView1.Columns("comment").ReadOnly = True
         DataGridView1.Columns("comment").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("comment").DisplayIndex = 4

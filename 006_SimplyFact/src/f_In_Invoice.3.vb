@@ -168,10 +168,8 @@ Partial Public Class f_In_Invoice
 
     Private Sub ChangeDetails_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDetails_button.Click
 
-        If DataGridView1.SelectedRows Is Nothing Then Exit Sub
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
 
-        ' An empty selection makes SelectedRows(0) throw inside this Try, so it is reported as an
-        ' update error.
         Try
             In_ProductsTableAdapter.UpdateSmallByIdQuery(CType(Quantity_nud.Value, Double), CType(in_serial_tb.Text, String), CType(nud_in_PricePerPiece.Value, Decimal), CType(nud_in_TaxRate.Value, Double), CType(DataGridView1.SelectedRows(0).Cells("id").Value, Long))
         Catch ex As Exception
@@ -257,10 +255,9 @@ Partial Public Class f_In_Invoice
                     If s_input.Length > 0 AndAlso serialPresent = 0 Then serialPresent = co
 
                     If co = serialPresent Then
-                        ' This tests soldProducts from the last entered row, not the sold count of
-                        ' this row. With nothing sold, the row itself becomes the first serialised
-                        ' item, with quantity 1.
-                        If soldProducts = 0 Then
+                        ' This tests the sold count of this row. With nothing sold, the row itself
+                        ' becomes the first serialised item, with quantity 1.
+                        If sold = 0 Then
                             Try
                                 In_ProductsTableAdapter.UpdateSmallByIdQuery(CType(1, Double), s_input.ToString, CType(nud_in_PricePerPiece.Value, Decimal), CType(nud_in_TaxRate.Value, Double), CType(product.Cells("id").Value, Long))
                             Catch ex As Exception
@@ -275,6 +272,7 @@ Partial Public Class f_In_Invoice
                             Catch ex As Exception
                                 Main.err.appendError(ex, mMessages.translateEntry("<Error while updating last selected product quantity>"))
                                 MessageBox.Show(mMessages.translateEntry("<Error while updating last selected product quantity>") & vbNewLine & ex.ToString)
+                                Exit Sub
                             End Try
 
                             Try

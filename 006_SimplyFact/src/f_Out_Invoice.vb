@@ -128,7 +128,7 @@ Partial Public Class f_Out_Invoice
 
         If Customer_combo.SelectedValue < 1 Then
             If Customer_combo.Items.Count > 0 Then
-                Customer_combo.SelectedValue = Customer_combo.ValueMember(0)
+                Customer_combo.SelectedIndex = 0
             End If
         End If
         ' Checked again because the fallback above may not yield a valid id.
@@ -253,15 +253,15 @@ Partial Public Class f_Out_Invoice
             ' of 6.
             Quantity_nud.Maximum = (DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - nostockcountquantity) + (DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
         End If
-        ' A value outside a NumericUpDown's range throws. The empty Catch then leaves the
-        ' remaining controls with the previous row's values.
+        ' A value outside a NumericUpDown's range is brought to the nearest limit of that
+        ' control. A value that does not convert throws, and the Catch logs the error.
         Try
 
-            Quantity_nud.Value = DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue
-            nud_out_PricePerPiece.Value = DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue
-            nud_out_TaxRate.Value = DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue
-            nud_out_discount_amount.Value = DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue
-            nud_out_discount_percent.Value = DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue
+            Quantity_nud.Value = clampToRange(Quantity_nud, DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
+            nud_out_PricePerPiece.Value = clampToRange(nud_out_PricePerPiece, DataGridView1.Rows(e.RowIndex).Cells("out_price").EditedFormattedValue)
+            nud_out_TaxRate.Value = clampToRange(nud_out_TaxRate, DataGridView1.Rows(e.RowIndex).Cells("out_tax").EditedFormattedValue)
+            nud_out_discount_amount.Value = clampToRange(nud_out_discount_amount, DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_amount").EditedFormattedValue)
+            nud_out_discount_percent.Value = clampToRange(nud_out_discount_percent, DataGridView1.Rows(e.RowIndex).Cells("OutProd_discount_percent").EditedFormattedValue)
             ' Expiry is the invoice date plus years, then months, then days. AddMonths clamps to
             ' the month's last day, so a different order could give a different date.
             Dim expdate As Date = InvoiceDate_dtp.Value
@@ -277,10 +277,14 @@ Partial Public Class f_Out_Invoice
                 WarrantyExpirationDate_tb.BackColor = Drawing.Color.Red
             End If
         Catch ex As Exception
-
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while loading row values>"))
         End Try
 
     End Sub
+
+    Private Function clampToRange(ByVal whichControl As System.Windows.Forms.NumericUpDown, ByVal whichValue As Decimal) As Decimal
+        Return Math.Min(whichControl.Maximum, Math.Max(whichControl.Minimum, whichValue))
+    End Function
 
     Private Sub prepaid_cb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prepaid_cb.CheckedChanged
         prepaid_date_dtp.Enabled = prepaid_cb.Checked

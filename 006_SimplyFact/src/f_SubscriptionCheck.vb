@@ -143,7 +143,7 @@ Public Class f_SubscriptionCheck
                 ' An error on one subscription is reported and the loop goes on with the next one.
                 MessageBox.Show(myex.ToString)
             Finally
-                mySubscription.disposeConnections()
+                If mySubscription IsNot Nothing Then mySubscription.disposeConnections()
                 mySubscription = Nothing
                 Me.Invoke(setProgressMethod, 1)
             End Try
@@ -169,6 +169,8 @@ Public Class f_SubscriptionCheck
 
         Me.Invoke(resetCheckNowBtn, True)
         Me.Invoke(resetCreateBtn, True)
+        ' A cancel pressed during the last subscription waits for this.
+        cancelComplete = True
 
     End Sub
 
@@ -301,6 +303,7 @@ Public Class f_SubscriptionCheck
 
         RaiseEvent finishedCreating()
         Me.Invoke(resetCreateBtn, True)
+        cancelComplete = True
 
     End Sub
 
@@ -444,14 +447,14 @@ Public Class f_SubscriptionCheck
         DataGridView1.Columns("mySubscriptionId").HeaderText = mMessages.translateEntry("<Id>")
         DataGridView1.Columns("mySubscriptionId").FillWeight = 20
         DataGridView1.Columns("mySubscriptionId").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("mySubscriptionId").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("mySubscriptionId").ValueType = GetType(Long)
         DataGridView1.Columns("mySubscriptionId").ReadOnly = True
         DataGridView1.Columns("mySubscriptionId").SortMode = DataGridViewColumnSortMode.Automatic
 
         DataGridView1.Columns("mySubscriptionCustomer").HeaderText = mMessages.translateEntry("<Customer>")
         DataGridView1.Columns("mySubscriptionCustomer").FillWeight = 100
         DataGridView1.Columns("mySubscriptionCustomer").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("mySubscriptionCustomer").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("mySubscriptionCustomer").ValueType = GetType(String)
         DataGridView1.Columns("mySubscriptionCustomer").ReadOnly = True
         DataGridView1.Columns("mySubscriptionCustomer").SortMode = DataGridViewColumnSortMode.Automatic
 

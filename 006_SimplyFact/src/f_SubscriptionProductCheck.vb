@@ -134,19 +134,19 @@ Public Class f_SubscriptionProductCheck
             DataGridView1.Columns("ProductId").HeaderText = mMessages.translateEntry("<Product Id>")
             DataGridView1.Columns("ProductId").FillWeight = 20
             DataGridView1.Columns("ProductId").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("ProductId").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("ProductId").ValueType = GetType(Long)
             DataGridView1.Columns("ProductId").ReadOnly = True
             DataGridView1.Columns("ProductId").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("ProductName").HeaderText = mMessages.translateEntry("<Product Name>")
             DataGridView1.Columns("ProductName").FillWeight = 100
             DataGridView1.Columns("ProductName").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("ProductName").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("ProductName").ValueType = GetType(String)
             DataGridView1.Columns("ProductName").ReadOnly = True
             DataGridView1.Columns("ProductName").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.Columns("ProductQuantity").HeaderText = mMessages.translateEntry("<Quantity>")
             DataGridView1.Columns("ProductQuantity").FillWeight = 40
             DataGridView1.Columns("ProductQuantity").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            DataGridView1.Columns("ProductQuantity").ValueType = GetType(DataGridViewTextBoxColumn)
+            DataGridView1.Columns("ProductQuantity").ValueType = GetType(Double)
             DataGridView1.Columns("ProductQuantity").ReadOnly = True
             DataGridView1.Columns("ProductQuantity").SortMode = DataGridViewColumnSortMode.Automatic
             DataGridView1.AllowUserToOrderColumns = True
@@ -177,6 +177,8 @@ Public Class f_SubscriptionProductCheck
             ' Cancellation is checked only between subscriptions, and cancelComplete is set only
             ' on this early exit. Cancel_btn waits for it whenever checkIsBusy is true.
             If cancelClicked = True Then
+                RemoveHandler finishedGetting, AddressOf Me.setCurrentData
+                checkIsBusy = False
                 cancelComplete = True
                 Exit Sub
             End If
@@ -251,7 +253,9 @@ Public Class f_SubscriptionProductCheck
             Finally
                 ' Continue For inside the Try still runs this Finally, so skipped subscriptions
                 ' also get their connections disposed and advance the progress bar.
-                s1.disposeConnections()
+                If s1 IsNot Nothing Then
+                    s1.disposeConnections()
+                End If
                 s1 = Nothing
                 Invoke(progressDelegate, 1)
             End Try
@@ -364,19 +368,19 @@ Public Class f_SubscriptionProductCheck
         DataGridView1.Columns("ProductId").HeaderText = mMessages.translateEntry("<Product Id>")
         DataGridView1.Columns("ProductId").FillWeight = 20
         DataGridView1.Columns("ProductId").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("ProductId").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("ProductId").ValueType = GetType(Long)
         DataGridView1.Columns("ProductId").ReadOnly = True
         DataGridView1.Columns("ProductId").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("ProductName").HeaderText = mMessages.translateEntry("<Product Name>")
         DataGridView1.Columns("ProductName").FillWeight = 100
         DataGridView1.Columns("ProductName").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("ProductName").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("ProductName").ValueType = GetType(String)
         DataGridView1.Columns("ProductName").ReadOnly = True
         DataGridView1.Columns("ProductName").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.Columns("ProductQuantity").HeaderText = mMessages.translateEntry("<Quantity>")
         DataGridView1.Columns("ProductQuantity").FillWeight = 40
         DataGridView1.Columns("ProductQuantity").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        DataGridView1.Columns("ProductQuantity").ValueType = GetType(DataGridViewTextBoxColumn)
+        DataGridView1.Columns("ProductQuantity").ValueType = GetType(Double)
         DataGridView1.Columns("ProductQuantity").ReadOnly = True
         DataGridView1.Columns("ProductQuantity").SortMode = DataGridViewColumnSortMode.Automatic
         DataGridView1.AllowUserToOrderColumns = True
@@ -502,8 +506,9 @@ Public Class f_SubscriptionProductCheck
             cancelClicked = True
             ' The worker marshals status and progress updates through Invoke, which needs the UI
             ' thread to keep pumping messages, so this wait uses DoEvents instead of blocking. It
-            ' ends once the worker reaches its next cancel check at the top of the loop.
-            While cancelComplete = False
+            ' ends once the worker reaches its next cancel check at the top of the loop or
+            ' finishes the run.
+            While cancelComplete = False AndAlso checkIsBusy = True
                 System.Windows.Forms.Application.DoEvents()
             End While
         End If

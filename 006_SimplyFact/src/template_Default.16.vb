@@ -38,9 +38,9 @@ Partial Public Class template_Default
     Private Function generateOutReminderDoc_Custom_3(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
         Try
 
-            ' The logo is read from the current working directory. The reminder text file below is
-            ' read from the application startup path instead, so the two can differ.
-            Dim logoImg As Image = Image.GetInstance(Environment.CurrentDirectory + "\logo.bmp")
+            ' The logo is read from the program folder, like the reminder text file below, which is
+            ' read from the application startup path.
+            Dim logoImg As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
 
 
             ' ScaleToFit keeps the aspect ratio and fits the logo within 400 by 75 points.
@@ -433,7 +433,7 @@ Partial Public Class template_Default
 
 
             ' Any parse error is caught here, so the document is still built. parsedText then
-            ' stays "", the reminder paragraph prints empty, and the error is logged but not shown
+            ' stays "", the reminder paragraph prints empty, and the error is logged and shown
             ' to the user.
             Try
                 Dim parser_test As Parser = New Parser(user_file, my_object)
@@ -441,6 +441,7 @@ Partial Public Class template_Default
                 parsedText = parser_test.Parse
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while parsing reminder text>"))
+                MessageBox.Show(ex.Message)
 
 
             End Try

@@ -12,8 +12,8 @@ Partial Public Class template_Default
             Dim imagename As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             ' This rebuilds the assembly folder with a trailing backslash. For example,
             ' "C:\Apps\Fact" splits into three parts and becomes "C:\Apps\Fact\". A path of fewer
-            ' than three parts, such as "C:\Apps", falls back to the current working directory, so
-            ' the logo is then looked up there.
+            ' than three parts, such as "C:\Apps", is used as it is, with a trailing backslash added
+            ' when missing.
             Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
@@ -21,7 +21,7 @@ Partial Public Class template_Default
                     absolutPath = absolutPath + inputStringArr(i) + "\"
                 Next
             Else
-                absolutPath = Environment.CurrentDirectory
+                absolutPath = imagename
                 If Not absolutPath.EndsWith("\") Then
                     absolutPath = absolutPath + "\"
                 End If
@@ -403,12 +403,15 @@ Partial Public Class template_Default
         Catch dfe As iTextSharp.text.DocumentException
             ' Only document and I/O errors are caught here. After one is reported, execution still
             ' reaches Close below, so the document keeps whatever was added before the error. Any
-            ' other exception leaves the method without closing the document.
+            ' other exception closes the document and is then passed on to the caller.
             Main.err.appendError(dfe, mMessages.translateEntry("<Template document exception>"))
             MessageBox.Show(dfe.Message)
         Catch ioe As System.IO.IOException
             Main.err.appendError(ioe, mMessages.translateEntry("<Template I/O exception>"))
             MessageBox.Show(ioe.Message)
+        Catch ex As Exception
+            whichDoc.Close()
+            Throw
         End Try
         ' For duplex printing, a new page is requested before closing.
         If m_myFactObject.printDuplex Then

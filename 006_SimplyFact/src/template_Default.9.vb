@@ -15,10 +15,9 @@ Partial Public Class template_Default
     Private Function generateOutDoc_Default_2(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
 
         Try
-            ' The logo is read from the current working directory, not from the executable's
-            ' folder, so the working directory at run time decides whether it is found. If this
+            ' The logo is read from the program's folder, whatever the current directory. If this
             ' call fails, it fails before the document is opened, and no further layout runs.
-            Dim logo As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim logo As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' ScaleToFit keeps the aspect ratio, so the logo ends up at most 400 points wide and
             ' 75 points high.
             logo.ScaleToFit(400.0F, 75.0F)
@@ -714,12 +713,12 @@ Partial Public Class template_Default
                 cellQ.UseVariableBorders = True
                 tableTotals.AddCell(cellQ, sOffsetX, 2)
 
-                ' The amount shown is InvoiceTotalNetWithDiscount minus InvoiceTotalNet, so a
-                ' reduction prints as a negative value: 90.00 minus 100.00 gives -10.00. The fixed
-                ' discount row above prints amount_discount as stored.
+                ' The amount shown is InvoiceTotalNet minus InvoiceTotalNetWithDiscount, so a
+                ' reduction prints as a positive value: 100.00 minus 90.00 gives 10.00, like the fixed
+                ' discount row above, which prints amount_discount as stored.
                 cellQ = New Cell(New Phrase(m_myFactObject.currency.symbol & " " &
-                                            returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount -
-                                                                m_myFactObject.out_Invoice.InvoiceTotalNet, 2), m_Css.tTen))
+                                            returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet -
+                                                                m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 2), m_Css.tTen))
                 cellQ.Leading = 8
                 cellQ.HorizontalAlignment = Element.ALIGN_RIGHT
                 cellQ.UseVariableBorders = True

@@ -18,9 +18,9 @@ Partial Public Class template_Default
         Try
 
 
-            ' The logo is read from the process's current directory, which need not be the
-            ' application folder. Any exception here is raised before the document is opened.
-            Dim logoImage As Image = Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            ' The logo is read from the program's folder, whatever the current directory. Any
+            ' exception here is raised before the document is opened.
+            Dim logoImage As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' scaleToFit keeps the aspect ratio while fitting within 400 by 75 points.
             logoImage.scaleToFit(400, 75)
             ' The image is an inline chunk, offset 60 points right and 40 points down from the
@@ -427,21 +427,21 @@ Partial Public Class template_Default
                     Dim Product_Test1 = New Phrase(" " & currentProduct.prodDetails.name, m_Css.tTen)
                     Dim ProductName_Test1 = New Cell(Product_Test1)
                     ProductName_Test1.HorizontalAlignment = Element.ALIGN_LEFT
-                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
 
 
                     table_out_invoice.AddCell(ProductName_Test1, New System.Drawing.Point(productQtCounter, 0))
                     ProductName_Test1 = New Cell(New Phrase(" ", m_Css.tTen))
-                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                     ProductName_Test1.UseVariableBorders = True
                     table_out_invoice.AddCell(ProductName_Test1, New System.Drawing.Point(productQtCounter, 1))
                     ProductName_Test1 = New Cell(New Phrase(" ", m_Css.tTen))
-                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                     ProductName_Test1.UseVariableBorders = True
                     table_out_invoice.AddCell(ProductName_Test1, New System.Drawing.Point(productQtCounter, 2))
                     ProductName_Test1 = New Cell(New Phrase(" ", m_Css.tTen))
                     ProductName_Test1.HorizontalAlignment = Element.ALIGN_RIGHT
-                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                    ProductName_Test1.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                     ProductName_Test1.UseVariableBorders = True
                     table_out_invoice.AddCell(ProductName_Test1, New System.Drawing.Point(productQtCounter, 3))
 
@@ -473,25 +473,25 @@ Partial Public Class template_Default
                             Dim ProductName_Test2 = New Cell(Product_Test2_b)
                             ProductName_Test2.Leading = 8
                             ProductName_Test2.HorizontalAlignment = Element.ALIGN_LEFT
-                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
 
 
                             table_out_invoice.AddCell(ProductName_Test2, New System.Drawing.Point(productQtCounter, 0))
                             ' Line amount is quantity times netprice, e.g. 3 × 12.50 gives 37.50.
                             ProductName_Test2 = New Cell(New Phrase(CStr(filterCurrent.quantity), m_Css.tTen))
                             ProductName_Test2.Leading = 8
-                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                             ProductName_Test2.UseVariableBorders = True
                             table_out_invoice.AddCell(ProductName_Test2, New System.Drawing.Point(productQtCounter, 1))
                             ProductName_Test2 = New Cell(New Phrase(returnToCurrencyDbl(filterCurrent.netprice, 2), m_Css.tTen))
                             ProductName_Test2.Leading = 8
-                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                             ProductName_Test2.UseVariableBorders = True
                             table_out_invoice.AddCell(ProductName_Test2, New System.Drawing.Point(productQtCounter, 2))
                             ProductName_Test2 = New Cell(New Phrase(member_interPriceText__2 & " ", m_Css.tTen))
                             ProductName_Test2.Leading = 8
                             ProductName_Test2.HorizontalAlignment = Element.ALIGN_RIGHT
-                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+                            ProductName_Test2.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
                             ProductName_Test2.UseVariableBorders = True
                             table_out_invoice.AddCell(ProductName_Test2, New System.Drawing.Point(productQtCounter, 3))
 
@@ -511,7 +511,7 @@ Partial Public Class template_Default
             ' The same Cell object is used in all four columns.
             ProductName_End.VerticalAlignment = Element.ALIGN_MIDDLE
             ProductName_End.HorizontalAlignment = Element.ALIGN_CENTER
-            ProductName_End.Border = CInt(Rectangle.RIGHT_BORDER & Rectangle.LEFT_BORDER)
+            ProductName_End.Border = CInt(Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER)
             table_out_invoice.AddCell(ProductName_End, New System.Drawing.Point(productQtCounter + 1, 0))
             table_out_invoice.AddCell(ProductName_End, New System.Drawing.Point(productQtCounter + 1, 1))
             table_out_invoice.AddCell(ProductName_End, New System.Drawing.Point(productQtCounter + 1, 2))
@@ -618,7 +618,7 @@ Partial Public Class template_Default
                 Cell_out_invoiceSum.UseVariableBorders = True
                 table_out_invoiceSum.AddCell(Cell_out_invoiceSum, New System.Drawing.Point(sumIterator, 2))
                 ' PRICE
-                Cell_out_invoiceSum = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & CStr(m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount - m_myFactObject.out_Invoice.InvoiceTotalNet), m_Css.tTen))
+                Cell_out_invoiceSum = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & CStr(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount), m_Css.tTen))
                 Cell_out_invoiceSum.Leading = 8
                 Cell_out_invoiceSum.HorizontalAlignment = Element.ALIGN_RIGHT
                 Cell_out_invoiceSum.UseVariableBorders = True

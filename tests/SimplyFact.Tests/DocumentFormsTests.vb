@@ -66,6 +66,14 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OfferJob))
     End Sub
 
+    <Fact> Public Sub SmallOfferKeepsTheProductsConfirmedBeforeACancelledOne()
+        RunJob(NameOf(SmallOfferJob))
+    End Sub
+
+    <Fact> Public Sub OfferLineKeepsTheNetPriceAsShown()
+        RunJob(NameOf(OfferPriceJob))
+    End Sub
+
     <Fact> Public Sub OfferListConvertsAnOfferToAnOrder()
         RunJob(NameOf(OfferToOrderJob))
     End Sub
@@ -76,6 +84,14 @@ Public Class DocumentFormsTests
 
     <Fact> Public Sub OrderListConvertsAnOrderToAnInvoice()
         RunJob(NameOf(OrderToInvoiceJob))
+    End Sub
+
+    <Fact> Public Sub OrderListConvertsAnOrderToAnInvoiceWithADatePrefixOfNoParts()
+        RunJob(NameOf(OrderToInvoiceDatePrefixJob))
+    End Sub
+
+    <Fact> Public Sub OrderListMakesNoInvoiceWhenTheNumberIsDeclined()
+        RunJob(NameOf(OrderToInvoiceNoNumberJob))
     End Sub
 
     <Fact> Public Sub OutgoingInvoiceIsMadeWithAnItemFromStock()
@@ -118,6 +134,10 @@ Public Class DocumentFormsTests
         RunJob(NameOf(OutgoingListJob))
     End Sub
 
+    <Fact> Public Sub SmallOutgoingInvoiceListTotalsInAnotherCurrency()
+        RunJob(NameOf(OutgoingTotalsJob))
+    End Sub
+
     <Fact> Public Sub IncomingInvoiceListDeletesAnInvoiceWithItsProducts()
         RunJob(NameOf(IncomingListJob))
     End Sub
@@ -132,6 +152,10 @@ Public Class DocumentFormsTests
 
     <Fact> Public Sub SubscriptionCheckCreatesTheInvoicesDue()
         RunJob(NameOf(SubscriptionCheckJob))
+    End Sub
+
+    <Fact> Public Sub SubscriptionCheckCreatesTheInvoicesDueWithADatePrefixOfNoParts()
+        RunJob(NameOf(SubscriptionCheckDatePrefixJob))
     End Sub
 
     <Fact> Public Sub DirectDebitExportListsTheMonthsDebits()
@@ -352,6 +376,52 @@ Public Class DocumentFormsTests
         Assert.Equal(25.0, CDbl(Scalar("SELECT net_out_price FROM Offert_Products WHERE offert_id = @p0", offerId)))
     End Sub
 
+    Private Shared Sub SmallOfferJob()
+        Dim customer As Long = NewCustomer("SOF1")
+        Dim kept As Long = NewProduct("SOFA", 10, 25)
+        NewProduct("SOFB", 10, 30)
+        Dim offer As Form = OpenChild("f86_Offert")
+        CType(Ctl(offer, "Customer_combo"), ComboBox).SelectedValue = customer
+        ' two products picked; the first one's sell dialog confirmed, the second one's cancelled
+        s_Dialogs("f_SelectProduct") = Sub(picker)
+                                             For Each name As String In {"Product SOFA", "Product SOFB"}
+                                                 CType(Ctl(picker, "Search_tb"), TextBox).Text = name
+                                                 Application.DoEvents()
+                                                 Click(picker, "Add_btn")
+                                             Next
+                                             Click(picker, "OK_Button")
+                                         End Sub
+        s_Dialogs("p_ProdSellItem") = Sub(sell)
+                                            s_Dialogs("p_ProdSellItem") = Sub(second) Click(second, "Cancel_Button")
+                                            Click(sell, "OK_Button")
+                                        End Sub
+        CType(Ctl(offer, "TabControl1"), TabControl).SelectedTab = CType(Ctl(offer, "tab_products"), TabPage)
+        Click(offer, "AddExistingProduct_btn")
+        Click(offer, "Save_btn")
+
+        Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Offert_Products WHERE offert_id = @p0", offerId)))
+        Assert.Equal(kept, CLng(Scalar("SELECT prod_id FROM Offert_Products WHERE offert_id = @p0", offerId)))
+    End Sub
+
+    Private Shared Sub OfferPriceJob()
+        Dim customer As Long = NewCustomer("OFF2")
+        NewProduct("OFFQ", 10, 25)
+        Dim offer As Form = OpenChild("f_Offert")
+        CType(Ctl(offer, "Customer_combo"), ComboBox).SelectedValue = customer
+        PickProduct("Product OFFQ", 1)
+        ' a net price typed with five decimals, which the box shows as 10.0001
+        s_Dialogs("p_ProdSellItem") = Sub(sell)
+                                          CType(Ctl(sell, "nud_out_PricePerPiece"), NumericUpDown).Value = 10.00005D
+                                          Click(sell, "OK_Button")
+                                      End Sub
+        Click(offer, "AddExistingProduct_btn")
+        Click(offer, "Save_btn")
+
+        Dim offerId As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Assert.Equal(10.0001, CDbl(Scalar("SELECT net_out_price FROM Offert_Products WHERE offert_id = @p0", offerId)), 4)
+    End Sub
+
     Private Shared Sub OfferToOrderJob()
         Dim customer As Long = NewCustomer("OTO1")
         Dim product As Long = NewProduct("OTOP", 10, 25)
@@ -365,6 +435,27 @@ Public Class DocumentFormsTests
         Dim orderId As Long = CLng(Scalar("SELECT order_id FROM Offert WHERE id = @p0", offerId))
         Assert.Equal(customer, CLng(Scalar("SELECT customer FROM [Order] WHERE id = @p0", orderId)))
         Assert.Equal(2.0, CDbl(Scalar("SELECT quantity FROM Order_Products WHERE order_id = @p0 AND prod_id = @p1", orderId, product)))
+
+        ' An offer with an amount discount of 10: the list's total takes it off (2 x 25 - 10 net
+        ' plus 10.5 VAT), and converted while a currency of factor 2 is shown, the order keeps 10
+        Scalar("INSERT INTO Offert (customer, offert_date, exp_date, percent_discount, amount_discount, taxfree, use_remark, remark) VALUES (@p0, @p1, @p1, 0, 10, 0, 0, '')", customer, Today)
+        Dim discounted As Long = CLng(Scalar("SELECT MAX(id) FROM Offert WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Offert_Products (prod_id, offert_id, quantity, net_out_price, out_tax, remark, in_prod_id) VALUES (@p0, @p1, 2, 25, 21, '', 0)", product, discounted)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Offer Double', 'OD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Offer Double'"))
+        Try
+            Dim list2 As Form = OpenChild("f_CurrentOfferts")
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", offerId)
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", discounted)
+            Assert.Equal(50.5, CDbl(CType(Ctl(list2, "totalInclVat_tb"), TextBox).Text))
+            CType(Ctl(list2, "Currency_combo"), ComboBox).SelectedValue = currency
+            Application.DoEvents()
+            Click(list2, "Convert_btn")
+            Dim discountedOrder As Long = CLng(Scalar("SELECT order_id FROM Offert WHERE id = @p0", discounted))
+            Assert.Equal(10.0, CDbl(Scalar("SELECT amount_discount FROM [Order] WHERE id = @p0", discountedOrder)))
+        Finally
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
+        End Try
     End Sub
 
     Private Shared Sub OrderJob()
@@ -396,6 +487,89 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
         Assert.Equal(customer, CLng(Scalar("SELECT customer FROM Out_Invoice WHERE id = @p0", invoiceId)))
         Assert.Equal(3.0, CDbl(Scalar("SELECT quantity FROM Out_Products WHERE inv_id = @p0 AND in_prod_id = @p1", invoiceId, stock)))
+
+        ' An order with an amount discount of 10, converted while a currency of factor 2 is shown:
+        ' the invoice keeps 10
+        Dim stock2 As Long = NewStock("OTIS2", product, 5)
+        Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 10, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+        Dim discounted As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 3, 25, 21, '')", product, stock2, discounted)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Order Double', 'RD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Order Double'"))
+        Try
+            Dim list2 As Form = OpenChild("f_CurrentOrders")
+            CType(Ctl(list2, "Currency_combo"), ComboBox).SelectedValue = currency
+            Application.DoEvents()
+            SelectRow(CType(Ctl(list2, "DataGridView1"), DataGridView), "theId", discounted)
+            Click(list2, "Convert_Invoice_btn")
+            Dim discountedInvoice As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", discounted))
+            Assert.Equal(10.0, CDbl(Scalar("SELECT amount_discount FROM Out_Invoice WHERE id = @p0", discountedInvoice)))
+        Finally
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
+        End Try
+    End Sub
+
+    Private Shared Sub OrderToInvoiceDatePrefixJob()
+        ' Settings > numbering: a date prefix with neither years, months nor days
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
+            Next
+            Dim customer As Long = NewCustomer("ODP1")
+            Dim stock As Long = NewStock("ODPS", NewProduct("ODPP", 10, 25), 5)
+            ' an invoice of today numbered above 1
+            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
+            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
+            Dim list As Form = OpenChild("f_CurrentOrders")
+            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+            Click(list, "Convert_Invoice_btn")
+
+            Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
+            Dim number As Long = CLng(Scalar("SELECT inv_nr FROM Out_Invoice WHERE id = @p0", invoiceId))
+            Assert.True(number > 41, "invoice number " & number)
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE inv_nr = @p0", number)))
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
+    End Sub
+
+    Private Shared Sub OrderToInvoiceNoNumberJob()
+        ' Settings > numbering: a fixed count of 1 digit, which the last number 41 passes; the
+        ' user declines the proposed last + 1
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumFixCount", "myNumUseDatePrefix"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            settings("myNumUseCustomPrefix") = False
+            settings("myNumUseFixCount") = True
+            settings("myNumFixCount") = 1L
+            settings("myNumUseDatePrefix") = False
+            Dim customer As Long = NewCustomer("ONN1")
+            Dim stock As Long = NewStock("ONNS", NewProduct("ONNP", 10, 25), 5)
+            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
+            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
+            Dim list As Form = OpenChild("f_CurrentOrders")
+            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+            s_YesNo = DialogResult.No
+            Click(list, "Convert_Invoice_btn")
+
+            ' "the invoice has not been saved": no invoice numbered 0, the order not converted
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr = 0", customer)))
+            Assert.Equal(0L, CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId)))
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
     End Sub
 
     Private Shared Sub OutgoingInvoiceJob()
@@ -429,6 +603,19 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT MAX(id) FROM In_Invoice WHERE supplier = @p0 AND inv_nr = 4711", supplier))
         Assert.Equal(6.0, CDbl(Scalar("SELECT quantity FROM In_Products WHERE inv_id = @p0", invoiceId)))
         Assert.Equal(12.0, CDbl(Scalar("SELECT net_in_price FROM In_Products WHERE inv_id = @p0", invoiceId)))
+
+        ' changed to a supplier that already has an invoice 4711: refused, as on a new invoice
+        Scalar("INSERT INTO Suppliers (enabled, code, name, dutable, suppliersince) VALUES (1, 'INS2', 'Supplier INS2', 0, @p0)", Today)
+        Dim other As Long = CLng(Scalar("SELECT MAX(id) FROM Suppliers WHERE code = 'INS2'"))
+        Scalar("INSERT INTO In_Invoice (inv_nr, supplier, inv_date, payed, paydate, paytype, exp_date) VALUES (4711, @p0, @p1, 0, @p1, 1, @p1)", other, Today)
+        Dim list As Form = OpenChild("f_CurrentIncomingInvoices")
+        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", invoiceId)
+        Click(list, "Edit_button")
+        Dim edit As Form = s_Container.MdiChildren.Last(Function(f) f.GetType().Name = "f_In_Invoice" AndAlso CType(Ctl(f, "Change_Button"), Button).Visible)
+        CType(Ctl(edit, "PaymentType_combo"), ComboBox).SelectedIndex = 0
+        CType(Ctl(edit, "Supplier_combo"), ComboBox).SelectedValue = other
+        Click(edit, "Change_Button")
+        Assert.Equal(supplier, CLng(Scalar("SELECT supplier FROM In_Invoice WHERE id = @p0", invoiceId)))
     End Sub
 
     Private Shared Sub ReminderJob()
@@ -550,6 +737,32 @@ Public Class DocumentFormsTests
         Assert.True(CBool(Scalar("SELECT payed FROM Out_Invoice WHERE id = @p0", invoiceId)))
     End Sub
 
+    Private Shared Sub OutgoingTotalsJob()
+        Dim customer As Long = NewCustomer("OT1")
+        Dim invoiceId As Long = NewInvoice(customer, NewStock("OTS", NewProduct("OTP", 10, 25), 5), 2)
+        Scalar("UPDATE Out_Invoice SET prepaid = 1, prepaid_amount = 10 WHERE id = @p0", invoiceId)
+        Scalar("INSERT INTO Currencies (name, symbol, [value]) VALUES ('Total Dollar', 'T$', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Total Dollar'"))
+        ' the small outgoing invoices' list in that currency: Totals > Calculate
+        Dim list As Form = OpenChild("f86_Current_OutgoingInvoices")
+        CType(Ctl(list, "Currency_combo"), ComboBox).SelectedValue = currency
+        CType(Ctl(list, "TabControl1"), TabControl).SelectedTab = CType(Ctl(list, "Totals_tp"), TabPage)
+        Click(list, "CalcTotals_btn")
+        Dim calc As Button = CType(Ctl(list, "CalcTotals_btn"), Button)
+        Dim until As Date = Now.AddSeconds(60)
+        While Not calc.Enabled AndAlso Now < until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+        Dim shown As Func(Of String, Double) = Function(box) CDbl(CType(Ctl(list, box), TextBox).Text)
+
+        ' the amounts shown add up (to the rounding of each): net and VAT make the totals, the
+        ' prepaid part comes off the amount due
+        Assert.True(shown("VatTotal") > 0, "no VAT shown")
+        Assert.InRange(shown("TotalInclAll_tb") - shown("TotalAmount_all_tb") - shown("VatTotal"), -0.03, 0.03)
+        Assert.InRange(shown("TotalInclUnpayed_tb") - shown("TotalAmount_unpayed_tb") - shown("VatUnpayed_tb") - shown("TotalInclPrepaid_tb"), -0.03, 0.03)
+    End Sub
+
     Private Shared Sub IncomingListJob()
         Dim stock As Long = NewStock("ILS", NewProduct("ILP", 10, 25), 5)
         Dim invoiceId As Long = CLng(Scalar("SELECT inv_id FROM In_Products WHERE id = @p0", stock))
@@ -609,6 +822,42 @@ Public Class DocumentFormsTests
         WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
 
         Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0", customer)) > 0)
+    End Sub
+
+    Private Shared Sub SubscriptionCheckDatePrefixJob()
+        ' Settings > numbering: a date prefix with neither years, months nor days
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
+        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
+        Try
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
+            Next
+            Dim customer As Long = NewCustomer("SCD1")
+            NewSubscription(customer, NewProduct("SCDP", 10, 30), 0)
+            ' another customer's invoices numbered above 1 on the days the subscription's invoices fall
+            ' (a number no other job uses, so their numbers stay unique)
+            Dim other As Long = NewCustomer("SCD2")
+            For Each day As Date In {New Date(Today.Year, Today.Month, 1).AddMonths(-1), New Date(Today.Year, Today.Month, 1), Today}
+                Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (7341, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", other, day)
+            Next
+            Dim check As Form = OpenChild("f_SubscriptionCheck")
+            CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
+            CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
+            Click(check, "CheckNow_btn")
+            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the check")
+            CType(Ctl(check, "SelectAll_cb"), CheckBox).Checked = True
+            s_Dialogs("p_ShowResults") = Sub(results) Click(results, "OK_Button")
+            s_YesNo = DialogResult.No
+            Click(check, "Create_btn")
+            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
+
+            Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr > 7341", customer)) > 0)
+        Finally
+            For i As Integer = 0 To names.Length - 1
+                settings(names(i)) = saved(i)
+            Next
+        End Try
     End Sub
 
     Private Shared Sub DirectDebitExportJob()
