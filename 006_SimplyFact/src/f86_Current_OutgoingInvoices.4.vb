@@ -169,37 +169,26 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.compListSmallObjects.Clear()
         toSortArray = Nothing
 
-        ' The buttons disabled at the start are re-enabled here. Without a cancel, the
-        ' generated PDFs are combined into outputPrint.pdf first.
-        If Me.printIsCancelled = True Then
-            Me.print_invoice_button.Enabled = True
-            Me.print_preview_button.Enabled = True
-            Me.print_order_button.Enabled = True
-            Me.Delete_button.Enabled = True
-            Me.DeleteProducts_btn.Enabled = True
-            Me.Edit_button.Enabled = True
-            Me.CancelPrint_btn.Enabled = False
-            Me.ButtonsOverride = False
-            toPrintArray = Nothing
-        Else
+        ' Without a cancel, the generated PDFs are combined into outputPrint.pdf first. The
+        ' buttons disabled at the start are re-enabled in both cases.
+        If Me.printIsCancelled = False Then
             Try
                 CombineMultiplePDFs(toPrintArray, "outputPrint.pdf")
             Catch ex As Exception
                 Main.err.appendError(ex, mMessages.translateEntry("<Error while creating output pdf>"))
                 MessageBox.Show(mMessages.translateEntry("<Error while creating output pdf>"))
             End Try
-            toPrintArray = Nothing
-
             Me.Invoke(setTextInvoker, "")
-            Me.print_invoice_button.Enabled = True
-            Me.print_preview_button.Enabled = True
-            Me.print_order_button.Enabled = True
-            Me.Delete_button.Enabled = True
-            Me.DeleteProducts_btn.Enabled = True
-            Me.Edit_button.Enabled = True
-            Me.CancelPrint_btn.Enabled = False
-            Me.ButtonsOverride = False
         End If
+        toPrintArray = Nothing
+        Me.print_invoice_button.Enabled = True
+        Me.print_preview_button.Enabled = True
+        Me.print_order_button.Enabled = True
+        Me.Delete_button.Enabled = True
+        Me.DeleteProducts_btn.Enabled = True
+        Me.Edit_button.Enabled = True
+        Me.CancelPrint_btn.Enabled = False
+        Me.ButtonsOverride = False
     End Sub
 
     Private Sub print_unsorted_btn_Click(sender As System.Object, e As System.EventArgs) Handles print_unsorted_btn.Click

@@ -72,18 +72,7 @@ Partial Public Class f_In_Invoice
         End If
 
         'checks for nr - supplier combination :
-        Try
-            ' The invoice number must be unique per supplier. If the check itself fails, nothing
-            ' is saved.
-            If mc_general.mc_int(In_InvoiceTableAdapter.CountWithInvnrAndSupplierQuery(In_InvoiceNr_nud.Value, Supplier_combo.SelectedValue)) > 0 Then 'ingave bestaat al -> bericht
-                MessageBox.Show(mMessages.translateEntry("<Combination invoice number - supplier already exists, please choose another supplier and/or invoice number>"))
-                Exit Sub
-            End If
-        Catch ex As Exception
-            Main.err.appendError(ex, mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
-            MessageBox.Show(mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
-            Exit Sub
-        End Try
+        If invoiceNrTakenForSupplier() Then Exit Sub
 
         'Setting general invoice settings
         Try
@@ -160,6 +149,23 @@ Partial Public Class f_In_Invoice
 
 
     End Sub
+    ''' <summary>
+    ''' The invoice number must be unique per supplier. True, after a message, when the supplier
+    ''' already has the number or the check itself fails: then nothing is saved.
+    ''' </summary>
+    Private Function invoiceNrTakenForSupplier() As Boolean
+        Try
+            If mc_general.mc_int(In_InvoiceTableAdapter.CountWithInvnrAndSupplierQuery(In_InvoiceNr_nud.Value, Supplier_combo.SelectedValue)) > 0 Then 'ingave bestaat al -> bericht
+                MessageBox.Show(mMessages.translateEntry("<Combination invoice number - supplier already exists, please choose another supplier and/or invoice number>"))
+                Return True
+            End If
+        Catch ex As Exception
+            Main.err.appendError(ex, mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
+            MessageBox.Show(mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
+            Return True
+        End Try
+        Return False
+    End Function
     Private Sub Change_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_Button.Click
         'checking all entries for validity
         If Supplier_combo.SelectedIndex < 0 Then
@@ -198,18 +204,7 @@ Partial Public Class f_In_Invoice
 
 
         'checks for nr - supplier combination when the supplier changes :
-        If CLng(Supplier_combo.SelectedValue) <> CLng(m_changingInvoice.supplier) Then
-            Try
-                If mc_general.mc_int(In_InvoiceTableAdapter.CountWithInvnrAndSupplierQuery(In_InvoiceNr_nud.Value, Supplier_combo.SelectedValue)) > 0 Then
-                    MessageBox.Show(mMessages.translateEntry("<Combination invoice number - supplier already exists, please choose another supplier and/or invoice number>"))
-                    Exit Sub
-                End If
-            Catch ex As Exception
-                Main.err.appendError(ex, mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
-                MessageBox.Show(mMessages.translateEntry("<Error while checking combination supplier - invoice number>"))
-                Exit Sub
-            End Try
-        End If
+        If CLng(Supplier_combo.SelectedValue) <> CLng(m_changingInvoice.supplier) AndAlso invoiceNrTakenForSupplier() Then Exit Sub
 
         Try
             ' This query takes the expiration date before the paid flag and the payment date,
