@@ -510,67 +510,76 @@ Public Class DocumentFormsTests
     End Sub
 
     Private Shared Sub OrderToInvoiceDatePrefixJob()
-        ' Settings > numbering: a date prefix with neither years, months nor days
-        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
-        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
-        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
-        Try
-            For i As Integer = 0 To names.Length - 1
-                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
-            Next
-            Dim customer As Long = NewCustomer("ODP1")
-            Dim stock As Long = NewStock("ODPS", NewProduct("ODPP", 10, 25), 5)
-            ' an invoice of today numbered above 1
-            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
-            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
-            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
-            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
-            Dim list As Form = OpenChild("f_CurrentOrders")
-            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
-            Click(list, "Convert_Invoice_btn")
+        WithNumbering(s_DatePrefixOfNoParts, AddressOf OrderToInvoiceDatePrefix)
+    End Sub
 
-            Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
-            Dim number As Long = CLng(Scalar("SELECT inv_nr FROM Out_Invoice WHERE id = @p0", invoiceId))
-            Assert.True(number > 41, "invoice number " & number)
-            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE inv_nr = @p0", number)))
-        Finally
-            For i As Integer = 0 To names.Length - 1
-                settings(names(i)) = saved(i)
-            Next
-        End Try
+    Private Shared Sub OrderToInvoiceDatePrefix()
+        Dim customer As Long = NewCustomer("ODP1")
+        ' an invoice of today numbered above 1
+        Dim orderId As Long = NewOrderAfterInvoice41(customer, "ODP")
+        Dim list As Form = OpenChild("f_CurrentOrders")
+        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+        Click(list, "Convert_Invoice_btn")
+
+        Dim invoiceId As Long = CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId))
+        Dim number As Long = CLng(Scalar("SELECT inv_nr FROM Out_Invoice WHERE id = @p0", invoiceId))
+        Assert.True(number > 41, "invoice number " & number)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE inv_nr = @p0", number)))
     End Sub
 
     Private Shared Sub OrderToInvoiceNoNumberJob()
         ' Settings > numbering: a fixed count of 1 digit, which the last number 41 passes; the
         ' user declines the proposed last + 1
-        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
-        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumFixCount", "myNumUseDatePrefix"}
-        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
-        Try
-            settings("myNumUseCustomPrefix") = False
-            settings("myNumUseFixCount") = True
-            settings("myNumFixCount") = 1L
-            settings("myNumUseDatePrefix") = False
-            Dim customer As Long = NewCustomer("ONN1")
-            Dim stock As Long = NewStock("ONNS", NewProduct("ONNP", 10, 25), 5)
-            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
-            Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
-            Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
-            Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
-            Dim list As Form = OpenChild("f_CurrentOrders")
-            SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
-            s_YesNo = DialogResult.No
-            Click(list, "Convert_Invoice_btn")
+        WithNumbering(New Dictionary(Of String, Object) From {{"myNumUseCustomPrefix", False}, {"myNumUseFixCount", True}, {"myNumFixCount", 1L}, {"myNumUseDatePrefix", False}}, AddressOf OrderToInvoiceNoNumber)
+    End Sub
 
-            ' "the invoice has not been saved": no invoice numbered 0, the order not converted
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr = 0", customer)))
-            Assert.Equal(0L, CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId)))
+    Private Shared Sub OrderToInvoiceNoNumber()
+        Dim customer As Long = NewCustomer("ONN1")
+        Dim orderId As Long = NewOrderAfterInvoice41(customer, "ONN")
+        Dim list As Form = OpenChild("f_CurrentOrders")
+        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", orderId)
+        s_YesNo = DialogResult.No
+        Click(list, "Convert_Invoice_btn")
+
+        ' "the invoice has not been saved": no invoice numbered 0, the order not converted
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr = 0", customer)))
+        Assert.Equal(0L, CLng(Scalar("SELECT invoice_id FROM [Order] WHERE id = @p0", orderId)))
+    End Sub
+
+    ''' <summary>
+    ''' Runs a job with the numbering settings given, as Settings > numbering sets them, and puts
+    ''' the earlier values back after it.
+    ''' </summary>
+    Private Shared Sub WithNumbering(ByVal values As Dictionary(Of String, Object), ByVal job As Action)
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        Dim saved As Dictionary(Of String, Object) = values.Keys.ToDictionary(Function(n) n, Function(n) settings(n))
+        Try
+            For Each value As KeyValuePair(Of String, Object) In values
+                settings(value.Key) = value.Value
+            Next
+            job()
         Finally
-            For i As Integer = 0 To names.Length - 1
-                settings(names(i)) = saved(i)
+            For Each value As KeyValuePair(Of String, Object) In saved
+                settings(value.Key) = value.Value
             Next
         End Try
     End Sub
+
+    ' Settings > numbering: a date prefix with neither years, months nor days
+    Private Shared ReadOnly s_DatePrefixOfNoParts As New Dictionary(Of String, Object) From {{"myNumUseCustomPrefix", False}, {"myNumUseFixCount", False}, {"myNumUseDatePrefix", True}, {"myNumDateUseYears", False}, {"myNumDateUseMonths", False}, {"myNumDateUseDays", False}}
+
+    ''' <summary>
+    ''' An order of one stock item for the customer, whose invoice of today is numbered 41; gives
+    ''' the order's id. The stock's product and item are coded code &amp; "P" and code &amp; "S".
+    ''' </summary>
+    Private Shared Function NewOrderAfterInvoice41(ByVal customer As Long, ByVal code As String) As Long
+        Dim stock As Long = NewStock(code & "S", NewProduct(code & "P", 10, 25), 5)
+        Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (41, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", customer, Today)
+        Scalar("INSERT INTO [Order] (customer, order_date, expectation_date, percent_discount, amount_discount, taxfree, use_remark, remark, delivered, deliverynote_id, invoice_id, prepaid, isprepaid, prepaid_date, prepaid_paymenttype) VALUES (@p0, @p1, @p1, 0, 0, 0, 0, '', 0, 0, 0, 0, 0, @p1, 1)", customer, Today)
+        Dim orderId As Long = CLng(Scalar("SELECT MAX(id) FROM [Order] WHERE customer = @p0", customer))
+        Scalar("INSERT INTO Order_Products (prod_id, in_prod_id, order_id, quantity, net_out_price, out_tax, remark) VALUES (@p0, @p1, @p2, 1, 25, 21, '')", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", stock)), stock, orderId)
+        Return orderId
+    End Function
 
     Private Shared Sub OutgoingInvoiceJob()
         Dim customer As Long = NewCustomer("OUT1")
@@ -825,39 +834,30 @@ Public Class DocumentFormsTests
     End Sub
 
     Private Shared Sub SubscriptionCheckDatePrefixJob()
-        ' Settings > numbering: a date prefix with neither years, months nor days
-        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
-        Dim names As String() = {"myNumUseCustomPrefix", "myNumUseFixCount", "myNumUseDatePrefix", "myNumDateUseYears", "myNumDateUseMonths", "myNumDateUseDays"}
-        Dim saved As Object() = names.Select(Function(n) settings(n)).ToArray()
-        Try
-            For i As Integer = 0 To names.Length - 1
-                settings(names(i)) = (names(i) = "myNumUseDatePrefix")
-            Next
-            Dim customer As Long = NewCustomer("SCD1")
-            NewSubscription(customer, NewProduct("SCDP", 10, 30), 0)
-            ' another customer's invoices numbered above 1 on the days the subscription's invoices fall
-            ' (a number no other job uses, so their numbers stay unique)
-            Dim other As Long = NewCustomer("SCD2")
-            For Each day As Date In {New Date(Today.Year, Today.Month, 1).AddMonths(-1), New Date(Today.Year, Today.Month, 1), Today}
-                Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (7341, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", other, day)
-            Next
-            Dim check As Form = OpenChild("f_SubscriptionCheck")
-            CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
-            CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
-            Click(check, "CheckNow_btn")
-            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the check")
-            CType(Ctl(check, "SelectAll_cb"), CheckBox).Checked = True
-            s_Dialogs("p_ShowResults") = Sub(results) Click(results, "OK_Button")
-            s_YesNo = DialogResult.No
-            Click(check, "Create_btn")
-            WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
+        WithNumbering(s_DatePrefixOfNoParts, AddressOf SubscriptionCheckDatePrefix)
+    End Sub
 
-            Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr > 7341", customer)) > 0)
-        Finally
-            For i As Integer = 0 To names.Length - 1
-                settings(names(i)) = saved(i)
-            Next
-        End Try
+    Private Shared Sub SubscriptionCheckDatePrefix()
+        Dim customer As Long = NewCustomer("SCD1")
+        NewSubscription(customer, NewProduct("SCDP", 10, 30), 0)
+        ' another customer's invoices numbered above 1 on the days the subscription's invoices fall
+        ' (a number no other job uses, so their numbers stay unique)
+        Dim other As Long = NewCustomer("SCD2")
+        For Each day As Date In {New Date(Today.Year, Today.Month, 1).AddMonths(-1), New Date(Today.Year, Today.Month, 1), Today}
+            Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (7341, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", other, day)
+        Next
+        Dim check As Form = OpenChild("f_SubscriptionCheck")
+        CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
+        CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
+        Click(check, "CheckNow_btn")
+        WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the check")
+        CType(Ctl(check, "SelectAll_cb"), CheckBox).Checked = True
+        s_Dialogs("p_ShowResults") = Sub(results) Click(results, "OK_Button")
+        s_YesNo = DialogResult.No
+        Click(check, "Create_btn")
+        WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
+
+        Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr > 7341", customer)) > 0)
     End Sub
 
     Private Shared Sub DirectDebitExportJob()

@@ -92,12 +92,7 @@ Partial Public Class MasterDataTests
         Dim customer As Long = NewCustomerWithStock("M16P")
         Dim invoice As Form = FromMenu("InvoiceToolStripMenuItem1", "f86_Out_Invoice")
         CType(Ctl(invoice, "Customer_combo"), ComboBox).SelectedValue = customer
-        s_Dialogs("f_NewSelectOutProduct") = Sub(picker)
-                                                   SetText(picker, "Search_tb", "Product M16P")
-                                                   Application.DoEvents()
-                                                   CType(Ctl(picker, "Quantity_nud"), NumericUpDown).Value = 2
-                                                   Click(picker, "OK_Button")
-                                               End Sub
+        PickItem("Product M16P", 2)
         Click(invoice, "AddExistingItem_btn")
         Click(invoice, "Save_btn")
         Dim invoiceId As Long = CLng(Scalar("SELECT MAX(id) FROM Out_Invoice WHERE customer = @p0", customer))
@@ -113,6 +108,16 @@ Partial Public Class MasterDataTests
         Assert.Contains(rows.Cast(Of DataRowView), Function(row) row("OutInvId").Equals(invoiceId))
     End Sub
 
+    ''' <summary>Picks the stock item of the product in the item picker with a quantity and confirms.</summary>
+    Private Shared Sub PickItem(ByVal productName As String, ByVal quantity As Decimal)
+        s_Dialogs("f_NewSelectOutProduct") = Sub(picker)
+                                                   SetText(picker, "Search_tb", productName)
+                                                   Application.DoEvents()
+                                                   CType(Ctl(picker, "Quantity_nud"), NumericUpDown).Value = quantity
+                                                   Click(picker, "OK_Button")
+                                               End Sub
+    End Sub
+
     Private Shared Sub InvoiceLineSerialClearedJob()
         WithOwnDatabase(AddressOf InvoiceLineSerialCleared)
     End Sub
@@ -124,12 +129,7 @@ Partial Public Class MasterDataTests
         Scalar("UPDATE In_Products SET serial = 'M22S-1', quantity = 3 WHERE id = @p0", withSerial)
         Dim invoice As Form = FromMenu("InvoiceToolStripMenuItem1", "f86_Out_Invoice")
         CType(Ctl(invoice, "Customer_combo"), ComboBox).SelectedValue = customer
-        s_Dialogs("f_NewSelectOutProduct") = Sub(picker)
-                                                   SetText(picker, "Search_tb", "Product M22S")
-                                                   Application.DoEvents()
-                                                   CType(Ctl(picker, "Quantity_nud"), NumericUpDown).Value = 1
-                                                   Click(picker, "OK_Button")
-                                               End Sub
+        PickItem("Product M22S", 1)
         Click(invoice, "AddExistingItem_btn")
         ' two more items of the same incoming invoice, without a serial
         Scalar("INSERT INTO In_Products (prod_id, inv_id, serial, in_tax, remark, manual, quantity, net_in_price) VALUES (@p0, @p1, '', 21, '', 0, 2, 10)", CLng(Scalar("SELECT prod_id FROM In_Products WHERE id = @p0", withSerial)), CLng(Scalar("SELECT inv_id FROM In_Products WHERE id = @p0", withSerial)))
