@@ -40,7 +40,7 @@ Partial Public Class template_Default
                 Next
             Else
                 'new xcopy settings to launch out of installation folder
-                oldPath = Environment.CurrentDirectory
+                oldPath = appPath.TrimEnd("\"c) & "\"
             End If
 
             Dim logoImage As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(oldPath & "logo.bmp")
@@ -302,12 +302,12 @@ Partial Public Class template_Default
 
 
             'build day/hour
-            Dim dayHour As String = m_myFactObject.order.exp_date.Date & " - " & m_myFactObject.order.exp_date.Hour & ":" & m_myFactObject.order.exp_date.Minute
+            Dim dayHour As String = m_myFactObject.order.exp_date.Date & " - " & m_myFactObject.order.exp_date.Hour & ":" & m_myFactObject.order.exp_date.Minute.ToString("00")
 
 
 
             ' Date drops the time part, so the string conversion gives only the short date in the
-            ' current culture. Hour and Minute are not zero-padded, so 9:05 prints as 9:5.
+            ' current culture. Hour is not zero-padded and Minute has two digits, so 9:05 prints as 9:05.
             Dim tCel2 As New iTextSharp.text.Phrase(dayHour, m_Css.tTenBold)
             Dim dCel2 As New iTextSharp.text.Cell(tCel2)
             dCel2.Leading = 8
