@@ -34,7 +34,7 @@ Partial Public Class template_Default
                 Next
 
             Else
-                tempPath = Environment.CurrentDirectory
+                tempPath = directoryPath.TrimEnd("\"c) & "\"
             End If
 
             Dim img As iTextSharp.text.Image
@@ -377,7 +377,7 @@ Partial Public Class template_Default
             If m_myFactObject.creditnote.percent_discount > 0 Then
 
 
-                Dim cNetProd7Tp As New Cell(New Phrase(" - " & m_myFactObject.creditnote.DiscountAmount & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
+                Dim cNetProd7Tp As New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.DiscountAmount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 cNetProd7Tp.Border = 0
                 cNetProd7Tp.HorizontalAlignment = Element.ALIGN_RIGHT
                 tProductNet.AddCell(cNetProd7Tp, New Point(cNetProd7ColsNr, 2))
