@@ -35,7 +35,7 @@ Partial Public Class template_Default
                     pathAppExec = pathAppExec & singleDir(l) & "\"
                 Next
             Else
-                pathAppExec = Environment.CurrentDirectory
+                pathAppExec = ePath.TrimEnd("\"c) & "\"
             End If
 
             ' A missing or unreadable logo.bmp fails here, before the document is opened, so
