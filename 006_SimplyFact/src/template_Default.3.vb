@@ -24,10 +24,10 @@ Partial Public Class template_Default
         'image
         Try
 
-            ' The logo path is built from the process working directory, not the program folder.
-            ' If the working directory changes, the load fails with an I/O error. That error is
+            ' The logo path is built from the program folder, not the process working directory.
+            ' If the file is missing, the load fails with an I/O error. That error is
             ' caught below and ends the layout before Open.
-            Dim logo As Image = image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim logo As Image = image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Keeps the logo's aspect ratio inside a 100 x 100 point box. For example, a 400 x 200
             ' bitmap becomes 100 x 50.
             logo.ScaleToFit(100, 100)
