@@ -19,8 +19,7 @@ Partial Public Class template_Default
     ''' </summary>
     Private Function generateCreditNoteDoc_Default_1(ByVal whichDoc As Document) As Document
         Try
-            ' The logo is looked up next to the executing assembly, not in the working directory,
-            ' unless the short-path branch below applies.
+            ' The logo is looked up next to the executing assembly, not in the working directory.
             Dim imgPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             Dim path() As String = imgPath.Split("\"c, "/"c)
             Dim pathString As String = ""
@@ -28,14 +27,14 @@ Partial Public Class template_Default
             ' Rejoining the split parts gives the same directory with a trailing backslash, so
             ' "logo.bmp" can be appended directly, e.g. "C:\Prog\App" becomes "C:\Prog\App\". A
             ' directory with at most one separator, such as "C:\App", splits into two parts and
-            ' uses the current directory instead.
+            ' is used as it is, with a trailing backslash added when missing.
             If path.Length > 2 Then
                 Dim pathCounter As Integer
                 For pathCounter = 0 To path.GetUpperBound(0)
                     pathString = pathString & path(pathCounter) & "\"
                 Next
             Else
-                pathString = Environment.CurrentDirectory
+                pathString = imgPath.TrimEnd("\"c) & "\"
             End If
 
             Dim jpg As Image = Image.GetInstance(pathString & "logo.bmp")
