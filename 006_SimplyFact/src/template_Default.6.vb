@@ -284,7 +284,6 @@ Partial Public Class template_Default
                 p22 = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(mMessages.translateEntry("<To be payed>"), m_Css.tMedium))
             End If
 
-            p22 = New iTextSharp.text.Cell(New iTextSharp.text.Phrase(" ", m_Css.tMediumBold))
             p22.Border = 0
             p22.HorizontalAlignment = 2
 
