@@ -360,6 +360,10 @@ Partial Public Class template_Default
                 p1RBody.IndentationRight = 70
                 p1RBody.Add(chunkR2)
                 p1RBody.Alignment = Element.ALIGN_LEFT
+                whichDoc.Add(p20)
+                whichDoc.Add(p1R)
+                whichDoc.Add(p0R)
+                whichDoc.Add(p1R)
                 whichDoc.Add(p1RBody)
             End If
 
@@ -653,6 +657,7 @@ Partial Public Class template_Default
             cellQ.Border = 0
             tableTotals.AddCell(cellQ, 0, 0)
             tableTotals.AddCell(cellQ, 0, 1)
+            Dim cellQBlank As Cell = cellQ
 
             'Totals info
             'File with content
@@ -681,8 +686,8 @@ Partial Public Class template_Default
             If m_myFactObject.out_Invoice.amount_discount > 0 Then
                 'Discount ==================================================================
 
-                tableTotals.AddCell(cellQ, sOffsetX, 0)
-                tableTotals.AddCell(cellQ, sOffsetX, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 1)
 
                 cellQ = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " ", m_Css.tTen))
                 cellQ.Leading = 8
@@ -702,8 +707,8 @@ Partial Public Class template_Default
 
             If m_myFactObject.out_Invoice.percent_discount > 0 Then
 
-                tableTotals.AddCell(cellQ, sOffsetX, 0)
-                tableTotals.AddCell(cellQ, sOffsetX, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 1)
 
                 cellQ = New Cell(New Phrase(mMessages.translateEntry("<Discount>").ToUpper & " " & "(" &
                                             m_myFactObject.out_Invoice.percent_discount & "%) ", m_Css.tTen))
@@ -730,8 +735,8 @@ Partial Public Class template_Default
             ' or negative discount fields add no row.
             If m_myFactObject.out_Invoice.amount_discount > 0 OrElse m_myFactObject.out_Invoice.percent_discount > 0 Then
                 'Tottal after discount ====================================================
-                tableTotals.AddCell(cellQ, sOffsetX, 0)
-                tableTotals.AddCell(cellQ, sOffsetX, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX, 1)
 
                 cellQ = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tTen))
                 cellQ.Leading = 8
@@ -760,7 +765,7 @@ Partial Public Class template_Default
                 tableTotals.AddCell(cellQ, sOffsetX, 0)
             End If
 
-            tableTotals.AddCell(cellQ, sOffsetX, 1)
+            tableTotals.AddCell(cellQBlank, sOffsetX, 1)
             cellQ = New Cell(New Phrase(mMessages.translateEntry("<Tax>").ToUpper & " ", m_Css.tTen))
             cellQ.Leading = 8
             cellQ.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -776,10 +781,10 @@ Partial Public Class template_Default
             cellQ.UseVariableBorders = True
             tableTotals.AddCell(cellQ, sOffsetX, 3)
 
-            tableTotals.AddCell(cellQ, sOffsetX + 1, 0)
-            tableTotals.AddCell(cellQ, sOffsetX + 1, 1)
-            tableTotals.AddCell(cellQ, sOffsetX + 1, 2)
-            tableTotals.AddCell(cellQ, sOffsetX + 1, 3)
+            tableTotals.AddCell(cellQBlank, sOffsetX + 1, 0)
+            tableTotals.AddCell(cellQBlank, sOffsetX + 1, 1)
+            tableTotals.AddCell(cellQBlank, sOffsetX + 1, 2)
+            tableTotals.AddCell(cellQBlank, sOffsetX + 1, 3)
 
             ' The duplex note shares its row with the grand total and sits in column 0.
             If m_myFactObject.printDuplex Then
@@ -792,7 +797,7 @@ Partial Public Class template_Default
                 tableTotals.AddCell(cellQ, sOffsetX + 2, 0)
             End If
 
-            tableTotals.AddCell(cellQ, sOffsetX + 2, 1)
+            tableTotals.AddCell(cellQBlank, sOffsetX + 2, 1)
             cellQ = New Cell(New Phrase(mMessages.translateEntry("<Total>").ToUpper & " ", m_Css.tElevenBold))
             cellQ.Leading = 12
             cellQ.HorizontalAlignment = Element.ALIGN_RIGHT
@@ -818,13 +823,13 @@ Partial Public Class template_Default
             ' sOffsetX + 3 to sOffsetX + 6.
             If m_myFactObject.out_Invoice.prepaid AndAlso m_myFactObject.out_Invoice.prepaid_amount > 0 Then
 
-                tableTotals.AddCell(cellQ, sOffsetX + 3, 0)
-                tableTotals.AddCell(cellQ, sOffsetX + 3, 1)
-                tableTotals.AddCell(cellQ, sOffsetX + 3, 2)
-                tableTotals.AddCell(cellQ, sOffsetX + 3, 3)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 3, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 3, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 3, 2)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 3, 3)
 
-                tableTotals.AddCell(cellQ, sOffsetX + 4, 0)
-                tableTotals.AddCell(cellQ, sOffsetX + 4, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 4, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 4, 1)
 
                 cellQ = New Cell(New Phrase(mMessages.translateEntry("<Prepaid>").ToUpper & " ", m_Css.tTen))
                 cellQ.Leading = 8
@@ -842,13 +847,13 @@ Partial Public Class template_Default
                 cellQ.UseVariableBorders = True
                 tableTotals.AddCell(cellQ, sOffsetX + 4, 3)
 
-                tableTotals.AddCell(cellQ, sOffsetX + 5, 0)
-                tableTotals.AddCell(cellQ, sOffsetX + 5, 1)
-                tableTotals.AddCell(cellQ, sOffsetX + 5, 2)
-                tableTotals.AddCell(cellQ, sOffsetX + 5, 3)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 5, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 5, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 5, 2)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 5, 3)
 
-                tableTotals.AddCell(cellQ, sOffsetX + 6, 0)
-                tableTotals.AddCell(cellQ, sOffsetX + 6, 1)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 6, 0)
+                tableTotals.AddCell(cellQBlank, sOffsetX + 6, 1)
 
                 cellQ = New Cell(New Phrase(mMessages.translateEntry("<To pay>").ToUpper & " ", m_Css.tElevenBold))
                 cellQ.Leading = 12
@@ -896,9 +901,9 @@ Partial Public Class template_Default
 
             whichDoc.Add(ptComplementaryActivities)
 
-            ' This second paragraph carries myFreeText in every case, whichever branch was taken
-            ' above.
-            Dim ptComplementaryActivities_2 As New Chunk(My.Settings.myFreeText, m_Css.tTenBold)
+            ' This second paragraph is left empty, because myFreeText is already carried by the
+            ' paragraph above whenever it applies.
+            Dim ptComplementaryActivities_2 As New Chunk(String.Empty, m_Css.tTenBold)
             Dim myPairagraph As New Paragraph()
             myPairagraph.Alignment = Element.ALIGN_CENTER
             myPairagraph.Add(ptComplementaryActivities_2)
