@@ -55,8 +55,8 @@ Public Class pLanguageFile
         If lanFile <> "" Then
 
             Try
-                Dim fs As New FileStream(lanFile, FileMode.Open, FileAccess.Read)
-                Dim reader As New StreamReader(fs)
+                Using fs As New FileStream(lanFile, FileMode.Open, FileAccess.Read)
+                Using reader As New StreamReader(fs)
 
                 While reader.EndOfStream = False
                     line = reader.ReadLine
@@ -71,6 +71,8 @@ Public Class pLanguageFile
                 End While
                 reader.Close()
                 fs.Close()
+                End Using
+                End Using
 
             Catch ex As Exception
                 MessageBox.Show("Language File not found !" + vbNewLine + ex.ToString, "Error !", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -172,8 +174,9 @@ Public Class pLanguageFile
         Try
             ' The install path comes only from the current user's hive. If the key is absent, the
             ' exception is caught and the startup folder is used.
-            Dim rkInstallPath As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
-            InstallPath = rkInstallPath.GetValue("InstallPath", Application.StartupPath)
+            Using rkInstallPath As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
+                InstallPath = rkInstallPath.GetValue("InstallPath", Application.StartupPath)
+            End Using
 
         Catch ex As Exception
             Return Application.StartupPath
