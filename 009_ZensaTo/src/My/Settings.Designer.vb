@@ -96,10 +96,12 @@ Namespace My
 
                 Dim sr As New System.IO.StreamReader(fileName)
 
+                sr.Close()
                 sr = System.IO.File.OpenText(fileName)
 
                 Dim tekst As String = Nothing
                 tekst = sr.ReadToEnd()
+                sr.Close()
 
                 Settings("simplyfactDBConnectionString") = tekst
 
