@@ -31,6 +31,7 @@ Public Class cConnector
       If (System.IO.File.Exists(fileName)) Then
 
          sr = New System.IO.StreamReader(fileName)
+         sr.Close()
 
          'create an instance of the IO file
          sr = System.IO.File.OpenText(fileName)
@@ -38,6 +39,7 @@ Public Class cConnector
          ' The whole file text, including any line breaks, becomes the connection string without
          ' trimming.
          tekst = sr.ReadToEnd()
+         sr.Close()
 
          'fill the connection string:
          conString = tekst
@@ -168,7 +170,11 @@ Public Class cConnector
 
       ' Returns the highest id in Out_Products. On an empty table Read returns False and Item
       ' throws to the caller.
-      Return CType(dataLezer.Item(0), Integer)
+      Try
+         Return CType(dataLezer.Item(0), Integer)
+      Finally
+         dataLezer.Close()
+      End Try
 
    End Function
 
@@ -216,7 +222,7 @@ Public Class cConnector
          dataLezer.Read()
 
          ' More than zero rows means locked, and duplicate rows count the same as one. Any
-         ' exception returns False, the same answer as not locked.
+         ' exception is added to myErrors and returns False.
          If (dataLezer.Item("FoundItems") > 0) Then
             Return True
          Else
@@ -224,6 +230,7 @@ Public Class cConnector
          End If
 
       Catch ex As Exception
+         _myErrors.Add("Error while checking lock item")
          Return False
       Finally
          ' Closing the reader also closes verBinding because of CloseConnection.
@@ -260,6 +267,7 @@ Public Class cConnector
 
 
       Catch ex As Exception
+         _myErrors.Add("Error while checking lock item")
          Return False
       Finally
          If dataLezer IsNot Nothing Then
@@ -371,7 +379,7 @@ Public Class cConnector
 
 
    ''' <summary>
-   ''' Returns LockTable row ids. Errors are swallowed, so a failure returns an empty or partly
+   ''' Returns LockTable row ids. A failure is added to myErrors and returns an empty or partly
    ''' filled list.
    ''' </summary>
    Public Function getLockedItemsByUser(ByVal currentUser As String) As List(Of Long)
@@ -391,6 +399,7 @@ Public Class cConnector
          End While
 
       Catch ex As Exception
+         _myErrors.Add("Error while listing locked items")
 
       Finally
          If dataLezer IsNot Nothing Then
