@@ -715,7 +715,7 @@ Namespace simplyfactDBDataSetTableAdapters
             End If
             Dim returnValue As Integer
             Try 
-                returnValue = command.ExecuteNonQuery
+                returnValue = CType(command.ExecuteScalar,Integer)
             Finally
                 If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
                     command.Connection.Close
