@@ -199,10 +199,14 @@ Namespace simplyfactDBDataSetTableAdapters
             Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@whichProductId", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "prod_id", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(7) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(7).Connection = Me.Connection
-            Me._commandCollection(7).CommandText = "SELECT OutProd_Id, OutProd_Invid, OutProd_Quantity, OutProd_Remark, TotalCreditQua"& _ 
-                "ntity, code, description, eancode, id, in_prod_id, in_tax, inv_id, manual, name, "& _ 
-                "nostockcount, out_tax, outtaxrate, prod_id, quantity, remark, serial FROM StockVi"& _ 
-                "ew"
+            Me._commandCollection(7).CommandText = "SELECT id, prod_id, inv_id, quantity, serial, round(net_in_price * @curMultiplier,4) AS net_in_price, "& _ 
+                "in_tax, remark, manual, OutProd_Id, OutProd_Invid, in_prod_id, OutProd_Quantity, "& _ 
+                "round(out_price * @curMultiplier,4) AS out_price, out_tax, OutProd_Remark, "& _ 
+                "round(OutTotalNet * @curMultiplier,4) AS OutTotalNet, round(OutTotalVat * @curMultiplier,4) AS OutTotalVat, "& _ 
+                "round(OutTotalComplete * @curMultiplier,4) AS OutTotalComplete, code, eancode, name, description, "& _ 
+                "round(netoutprice * @curMultiplier,4) AS netoutprice, outtaxrate, nostockcount, "& _ 
+                "round(InTotalNet * @curMultiplier,4) AS InTotalNet, round(InTotalVat * @curMultiplier,4) AS InTotalVat, "& _ 
+                "round(InTotalComplete * @curMultiplier,4) AS InTotalComplete, TotalCreditQuantity FROM StockView"
             Me._commandCollection(7).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(7).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@curMultiplier", Global.System.Data.SqlDbType.Float, 1024, Global.System.Data.ParameterDirection.Input, 0, 0, "", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         End Sub
