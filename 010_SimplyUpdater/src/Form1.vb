@@ -58,7 +58,15 @@ Public Class Form1
     End Sub
 
     Private Function preCheck() As Boolean
-        If Not checkIfUpdateAvailable() Then
+        Dim updateAvailable As Boolean
+        Try
+            updateAvailable = checkIfUpdateAvailable()
+        Catch ex As Exception
+            MessageBox.Show("Unable to check for updates, reason: " & ex.Message)
+            closeUpdater()
+            Return False
+        End Try
+        If Not updateAvailable Then
             MessageBox.Show("No new update available")
             closeUpdater()
             Return False
@@ -99,6 +107,10 @@ Public Class Form1
     End Sub
 
     Private Sub BackgroundWorker1_Completed(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            _errorOccured = True
+            _errorMessage = "Error while downloading update: " & e.Error.Message
+        End If
         If _errorOccured Then
             MessageBox.Show(_errorMessage)
             delayExitTimer.Start()
@@ -110,6 +122,7 @@ Public Class Form1
 
     Private Sub bg_unzipper_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_unzipper.DoWork
         Dim tempFile As String = System.IO.Path.GetTempFileName
+        System.IO.File.Delete(tempFile)
         ' remove last 4 chars:
         tempFile = tempFile.Substring(0, tempFile.Length - 4)
         tempFolderPath = tempFile
@@ -135,7 +148,7 @@ Public Class Form1
     End Sub
 
     Private Sub bg_unzipper_Completed(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_unzipper.RunWorkerCompleted
-        If _errorOccured Then
+        If _errorOccured OrElse e.Error IsNot Nothing Then
             MessageBox.Show("Error while unzipping, exiting")
             delayExitTimer.Start()
         Else
@@ -256,7 +269,8 @@ Public Class Form1
             Dim totalRead As Integer = 0
 
             ' Buffer write
-            Dim fStreamZip As New System.IO.FileStream(updateZipFile, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            Dim fStreamZip As New System.IO.FileStream(updateZipFile, IO.FileMode.Create, IO.FileAccess.Write)
+            Try
             Do Until bytesLeft <= 0
                 sw.Start()
 
@@ -294,8 +308,10 @@ Public Class Form1
                 End If
             Loop
 
-            downloadStream.Close()
-            fStreamZip.Close()
+            Finally
+                downloadStream.Close()
+                fStreamZip.Close()
+            End Try
             Me.Invoke(New setStatusTextCallback(AddressOf setStatusText), "Download completed")
 
         End If
@@ -409,6 +425,7 @@ Public Class Form1
         totalFiles = oZipFile.Count
         totalProcessed = 0
 
+        Try
         For Each oZipEntry In oZipFile
             totalProcessed += 1
             If Not oZipEntry.IsDirectory Then
@@ -439,8 +456,10 @@ Public Class Form1
             End If
         Next
 
-        'ZipFile sluiten
-        oZipFile.Close()
+        Finally
+            'ZipFile sluiten
+            oZipFile.Close()
+        End Try
 
         ' cleanup the zip file
         Try
@@ -596,11 +615,15 @@ Public Class Form1
         ' To include the full path for each entry up to the drive root, assign folderOffset = 0.
         Dim folderOffset As Integer = folderName.Length + (If(folderName.EndsWith("\"), 0, 1))
 
-        CompressFolder(folderName, zipStream, folderOffset)
+        Try
+            CompressFolder(folderName, zipStream, folderOffset)
 
-        zipStream.IsStreamOwner = True
-        ' Makes the Close also Close the underlying stream
-        zipStream.Close()
+            zipStream.IsStreamOwner = True
+            ' Makes the Close also Close the underlying stream
+            zipStream.Close()
+        Finally
+            fsOut.Close()
+        End Try
     End Sub
 
     ' Recurses down the folder structure
@@ -717,6 +740,7 @@ Public Class Form1
                     FolderCopy(srcDir.FullName, IO.Path.Combine(diTarget.FullName, srcDir.Name), _totalFiles, Overwrite, FilesProcessed)
                 Catch ex As Exception
                     MessageBox.Show("FolderCopy error: " & ex.Message)
+                    _errorOccured = True
                 End Try
             Next
         Else
