@@ -171,7 +171,7 @@ Public Class RegisterClass
         Try
             Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey(sRegKey, False)
             If Not key Is Nothing Then
-                updatePath = CStr(key.GetValue("DownloadUrl"))
+                updatePath = CStr(key.GetValue("DownloadUrl", String.Empty))
             End If
         Catch ex As Exception
         End Try
@@ -371,7 +371,12 @@ Public Class RegisterClass
         Dim data As String = "aaaaaaaaaaaaaaaaaaaaaaaaaaaaaaaa"
         Dim buffer As Byte() = Encoding.ASCII.GetBytes(data)
         Dim timeout As Integer = 120
-        Dim reply As PingReply = pingSender.Send(sOnlineServerCheck, timeout, buffer, options)
+        Dim reply As PingReply
+        Try
+            reply = pingSender.Send(sOnlineServerCheck, timeout, buffer, options)
+        Catch ex As Exception
+            Return False
+        End Try
         If reply.Status = IPStatus.Success Then
             Return True
         Else
