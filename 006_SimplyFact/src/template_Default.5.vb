@@ -546,9 +546,9 @@ Partial Public Class template_Default
                 cPDSub1.UseVariableBorders = True
                 tfB.AddCell(cPDSub1, New Point(count2, 2))
 
-                ' Minus binds tighter than &, so InvoiceTotalNet minus InvoiceTotalNetWithDiscount
-                ' is computed first and then appended to the symbol.
-                cPDSub1 = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, m_Css.tTen))
+                ' The discount amount is InvoiceTotalNet minus InvoiceTotalNetWithDiscount,
+                ' formatted like the fixed discount and appended to the symbol.
+                cPDSub1 = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 4), m_Css.tTen))
                 cPDSub1.Leading = 8
                 cPDSub1.HorizontalAlignment = Cell.ALIGN_RIGHT
 
