@@ -618,7 +618,7 @@ Partial Public Class template_Default
                 Cell_out_invoiceSum.UseVariableBorders = True
                 table_out_invoiceSum.AddCell(Cell_out_invoiceSum, New System.Drawing.Point(sumIterator, 2))
                 ' PRICE
-                Cell_out_invoiceSum = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & CStr(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount), m_Css.tTen))
+                Cell_out_invoiceSum = New Cell(New Phrase(m_myFactObject.currency.symbol & " " & returnToCurrencyDbl(m_myFactObject.out_Invoice.InvoiceTotalNet - m_myFactObject.out_Invoice.InvoiceTotalNetWithDiscount, 4), m_Css.tTen))
                 Cell_out_invoiceSum.Leading = 8
                 Cell_out_invoiceSum.HorizontalAlignment = Element.ALIGN_RIGHT
                 Cell_out_invoiceSum.UseVariableBorders = True
