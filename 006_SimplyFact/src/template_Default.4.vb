@@ -17,10 +17,9 @@ Partial Public Class template_Default
         Try
 
             'insert strip
-            Dim strip As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(Environment.CurrentDirectory & "\logo.bmp")
+            Dim strip As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' ScaleToFit keeps the aspect ratio, so the logo ends up at most 400 points wide and
-            ' 75 high. The file path is built from the current working directory, not the
-            ' executable's folder.
+            ' 75 high. The file is read from the program's folder.
             strip.ScaleToFit(400, 75)
 
             ' The offsets place the image 60 points right of and 40 points below the baseline of
