@@ -11,10 +11,9 @@ Partial Public Class template_Default
     Private Function generateOutDoc_Custom_2(ByVal whichDoc As iTextSharp.text.Document, ByVal useEuroForm As Boolean) As iTextSharp.text.Document
         Try
             Dim logo As iTextSharp.text.Image
-            ' The logo is read from the process working directory rather than the executable
-            ' folder. If the file is missing or unreadable, the method stops before any content is
-            ' added.
-            logo = iTextSharp.text.Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            ' The logo is read from the program's folder. If the file is missing or unreadable,
+            ' the method stops before any content is added.
+            logo = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             logo.ScaleAbsolute(100, 50)
             ' The offsets shift the image 15 right and 15 down from the text baseline.
             Dim pcLogo As iTextSharp.text.Chunk = New iTextSharp.text.Chunk(logo, 15, -15)
