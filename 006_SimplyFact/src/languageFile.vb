@@ -36,8 +36,8 @@ Public Class languageFile
         pFullLanguageList = New List(Of languageClass)
         If languageFile <> "" Then
             Try
-                Dim oReader As New System.IO.FileStream(languageFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Dim sr As New System.IO.StreamReader(oReader)
+                Using oReader As New System.IO.FileStream(languageFile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Using sr As New System.IO.StreamReader(oReader)
                 While Not sr.EndOfStream
                     Dim mLine As String = sr.ReadLine
                     ' Lines starting with '#' are comments. Empty lines are skipped.
@@ -48,6 +48,8 @@ Public Class languageFile
                 End While
                 sr.Close()
                 oReader.Close()
+                End Using
+                End Using
             Catch ex As Exception
                 main.err.appendError(ex, "Language file not found")
                 MessageBox.Show("Language File not found !" & vbCrLf & ex.ToString, "Error !", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -213,10 +215,11 @@ Public Class languageFile
     Private Function getInstallDir() As String
         Dim property_install_value As String = ""
         Try
-            Dim oRegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
+            Using oRegistryKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact", False)
             ' If the registry key or its InstallPath value is missing, the startup folder is used.
             If oRegistryKey Is Nothing Then Return Application.StartupPath
             property_install_value = oRegistryKey.GetValue("InstallPath", Application.StartupPath)
+            End Using
         Catch ex As Exception
             main.err.appendError(ex, "Error while getting current install path")
             Return False
