@@ -301,6 +301,7 @@ Public Class cConnector
 
 
       Catch ex As Exception
+         _myErrors.Add("Error while checking lock item")
          Return False
       Finally
          If dataLezer IsNot Nothing Then
@@ -428,6 +429,7 @@ Public Class cConnector
          End While
 
       Catch ex As Exception
+         _myErrors.Add("Error while listing locked items")
 
       Finally
          If dataLezer IsNot Nothing Then
