@@ -93,9 +93,11 @@ Public Class cConnector
         'if exists / if not exists bekijken:
         If File.Exists(path) Then
             Dim stream As New System.IO.StreamReader(path)
+            stream.Close()
             stream = File.OpenText(path)
             'hele path lezen
             Dim dbLocationFull As String = stream.ReadToEnd()
+            stream.Close()
             'binding connection: in de verbindingsstring ver. 
             conString = dbLocationFull
         End If
