@@ -34,7 +34,8 @@ Partial Public Class template_Default
 
             ' The path is rebuilt segment by segment, so it ends in a backslash and "logo.bmp" can
             ' be appended. Example: "C:\App\Bin" splits into 3 parts and becomes "C:\App\Bin\".
-            ' With two parts or fewer, the current directory is used instead.
+            ' With two parts or fewer, the folder is used as it is, with a trailing backslash
+            ' added when missing.
             If secs.Length > 2 Then
 
                 For i As Integer = 0 To secs.GetUpperBound(0)
@@ -45,7 +46,7 @@ Partial Public Class template_Default
 
             Else
 
-                logofilepath = System.Environment.CurrentDirectory
+                logofilepath = folderPath.TrimEnd("\"c) & "\"
 
             End If
 
@@ -573,9 +574,8 @@ Partial Public Class template_Default
                     cell2.Colspan = 2
                     cell2.HorizontalAlignment = Element.ALIGN_LEFT
 
-                    ' & here joins the two border constants as text, and VB turns that text back
-                    ' into a number for the Border property. Keep this in mind before copying the
-                    ' expression to new cells or switching it to Or.
+                    ' Or combines the two border constants, so the cell gets both the right and
+                    ' the left border.
                     cell2.Border = Rectangle.RIGHT_BORDER Or Rectangle.LEFT_BORDER
 
                     mainTable2.AddCell(cell2, New System.Drawing.Point(ix2, 0))
