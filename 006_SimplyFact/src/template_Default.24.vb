@@ -11,8 +11,8 @@ Partial Public Class template_Default
             Dim imagename As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             ' This rebuilds the assembly folder with a trailing backslash. For example,
             ' "C:\Apps\Fact" splits into three parts and becomes "C:\Apps\Fact\". A path of fewer
-            ' than three parts, such as "C:\Apps", falls back to the current working directory, so
-            ' the logo is then looked up there.
+            ' than three parts, such as "C:\Apps", is used as it is, with a trailing backslash added
+            ' when missing.
             Dim inputStringArr() As String = imagename.Split("\"c, "/"c)
             Dim absolutPath As String = ""
             If inputStringArr.Length > 2 Then
@@ -20,7 +20,7 @@ Partial Public Class template_Default
                     absolutPath = absolutPath + inputStringArr(i) + "\"
                 Next
             Else
-                absolutPath = Environment.CurrentDirectory
+                absolutPath = imagename
                 If Not absolutPath.EndsWith("\") Then
                     absolutPath = absolutPath + "\"
                 End If
@@ -429,14 +429,14 @@ Partial Public Class template_Default
             Dim logoPath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             Dim destinationInstallBlank As String() = logoPath.Split("\"c, "/"c)
             Dim destinationInstall_path As String = ""
-            ' With two parts or fewer, such as "C:\Fact", the current working directory is used
-            ' instead. That folder can differ from the assembly folder.
+            ' With two parts or fewer, such as "C:\Fact", the assembly folder is used as it is,
+            ' with a trailing backslash added when missing.
             If destinationInstallBlank.Length > 2 Then
                 For p As Integer = 0 To destinationInstallBlank.GetUpperBound(0)
                     destinationInstall_path += destinationInstallBlank(p) & "\"
                 Next
             Else
-                destinationInstall_path = System.Environment.CurrentDirectory
+                destinationInstall_path = logoPath
                 If Not destinationInstall_path.EndsWith("\") Then
                     destinationInstall_path &= "\"
                 End If
