@@ -18,8 +18,8 @@ Partial Public Class template_Default
         Try
 
             ' Rebuilds the assembly folder with a trailing backslash. For example, C:\Apps\Fact
-            ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, falls back to
-            ' the current directory instead.
+            ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, is used as it
+            ' is, with a trailing backslash added when missing.
             Dim striph As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
             Dim splitt() As String = striph.Split("\"c, "/"c)
 
@@ -29,7 +29,7 @@ Partial Public Class template_Default
                     mainpath &= splitt(i) & "\"
                 Next
             Else
-                mainpath = Environment.CurrentDirectory
+                mainpath = striph
                 If Not mainpath.EndsWith("\") Then mainpath &= "\"
             End If
             ' logo.bmp has to be in that folder. If it is missing, an IOException is raised and
