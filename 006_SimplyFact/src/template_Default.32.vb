@@ -20,7 +20,7 @@ Partial Public Class template_Default
                     absolutPath = absolutPath + inputStringArr(i) + "\"
                 Next
             Else
-                absolutPath = Environment.CurrentDirectory
+                absolutPath = imagename
                 If Not absolutPath.EndsWith("\") Then
                     absolutPath = absolutPath + "\"
                 End If
