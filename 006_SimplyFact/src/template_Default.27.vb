@@ -334,7 +334,7 @@ Partial Public Class template_Default
             End If
 
             If m_myFactObject.creditnote.percent_discount > 0 Then
-                Dim TotalCell_Discount_percent As New Cell(New Phrase(" - " & m_myFactObject.creditnote.DiscountAmount & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
+                Dim TotalCell_Discount_percent As New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.DiscountAmount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 TotalCell_Discount_percent.Border = iTextSharp.text.Rectangle.NO_BORDER
                 TotalCell_Discount_percent.HorizontalAlignment = Element.ALIGN_RIGHT
                 tbl_Total.AddCell(TotalCell_Discount_percent, New System.Drawing.Point(empty_column, 2))
