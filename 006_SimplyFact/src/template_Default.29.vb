@@ -365,8 +365,7 @@ Partial Public Class template_Default
                 ColCorrector += 1
             End If
             If m_myFactObject.creditnote.percent_discount > 0 Then
-                ' DiscountAmount is concatenated as it is, without currency formatting.
-                cellLineTotalDiscount_ = New Cell(New Phrase(" - " & m_myFactObject.creditnote.DiscountAmount & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
+                cellLineTotalDiscount_ = New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.DiscountAmount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 cellLineTotalDiscount_.Border = 0
                 cellLineTotalDiscount_.HorizontalAlignment = 2
                 tableDetailsSumm.AddCell(cellLineTotalDiscount_, New System.Drawing.Point(ColCorrector, 2))
