@@ -6,7 +6,7 @@ Partial Public Class template_Default
 
         Try
             '-- Create Headers
-            Dim file_image As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.Environment.CurrentDirectory & "\logo.bmp")
+            Dim file_image As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Scaled to a fixed 100 x 50 points, whatever the logo's own aspect ratio.
             file_image.ScaleAbsolute(100, 50)
 
