@@ -15,10 +15,10 @@ Partial Public Class template_Default
     Private Function generateOutReminderDoc_Template_1(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
         Try
             Dim logo As iTextSharp.text.Image
-            ' The logo is read from the current working directory, which need not be the program
-            ' folder. ScaleAbsolute forces it to 100 × 50 points whatever the bitmap's aspect
-            ' ratio, and the chunk shifts it 15 points right and 15 down.
-            logo = iTextSharp.text.Image.GetInstance(Environment.CurrentDirectory & "\logo.bmp")
+            ' The logo is read from the program folder. ScaleAbsolute forces it to 100 × 50 points
+            ' whatever the bitmap's aspect ratio, and the chunk shifts it 15 points right and 15
+            ' down.
+            logo = iTextSharp.text.Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             logo.ScaleAbsolute(100, 50)
             Dim pdflogo As New Chunk(logo, 15, -15)
 
