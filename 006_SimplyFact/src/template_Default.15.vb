@@ -14,9 +14,8 @@ Partial Public Class template_Default
     ''' </summary>
     Private Function generateOutReminderDoc_Custom_2(ByVal whichDoc As Document, ByVal useEuroForm As Boolean) As Document
         Try
-            ' The path depends on the process's current directory, which is not necessarily the
-            ' application folder.
-            Dim i1 As Image = Image.GetInstance((System.Environment.CurrentDirectory & "\logo.bmp"))
+            ' The logo is read from the application folder.
+            Dim i1 As Image = Image.GetInstance(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "logo.bmp"))
             ' Forces 100 x 50 points whatever the bitmap's aspect ratio, so a logo with other
             ' proportions is stretched.
             i1.ScaleAbsolute(100.0F, 50.0F)
