@@ -22,8 +22,8 @@ Partial Public Class template_Default
 
                 ' Splitting the assembly folder on backslashes and joining every segment back
                 ' rebuilds the same folder with a trailing separator, e.g. C:\App\bin becomes
-                ' C:\App\bin\. A path of fewer than three segments, such as C:\bin, uses the
-                ' current directory instead.
+                ' C:\App\bin\. A path of fewer than three segments, such as C:\bin, is used as it
+                ' is, with a trailing backslash added when missing.
                 Dim solutionDir() As String = absoluteFilePath.Split("\"c, "/"c)
                 Dim combinedLogoPath As String = ""
 
@@ -34,7 +34,7 @@ Partial Public Class template_Default
                     Next
 
                 Else
-                    combinedLogoPath = Environment.CurrentDirectory & "\"
+                    combinedLogoPath = absoluteFilePath.TrimEnd("\"c) & "\"
 
                 End If
 
