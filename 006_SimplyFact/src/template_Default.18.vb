@@ -19,14 +19,14 @@ Partial Public Class template_Default
             ' \\server\share\app\.
             tmpDir = logoString.Split("\"c, "/"c)
             Dim TmpLogopathString As String = ""
-            ' A path with two parts or fewer, such as C:\App, falls back to the process's current
-            ' directory instead.
+            ' A path with two parts or fewer, such as C:\App, is used as it is, with a trailing
+            ' backslash added when missing.
             If tmpDir.Length > 2 Then
                 For i As Integer = 0 To tmpDir.GetUpperBound(0) 'get networklocation to open sharedfiles
                     TmpLogopathString &= tmpDir(i) & "\"
                 Next
             Else
-                TmpLogopathString = System.Environment.CurrentDirectory() & "\"
+                TmpLogopathString = logoString.TrimEnd("\"c) & "\"
             End If
 
             Dim picLogo As Image
