@@ -24,7 +24,8 @@ Partial Public Class template_Default
             Dim test As String = System.Reflection.Assembly.GetExecutingAssembly.Location
             ' The assembly folder is split on backslashes and every part is joined back with a
             ' trailing backslash, so "C:\Apps\Fact" becomes "C:\Apps\Fact\". A path with fewer
-            ' than three parts, such as "C:\Apps", uses the current directory instead.
+            ' than three parts, such as "C:\Apps", is used as it is, with a trailing backslash
+            ' added when missing.
             Dim array() As String = System.IO.Path.GetDirectoryName(test).Split(New [Char]() {"\"c, "/"c})
             supImage = ""
             If array.Length > 2 Then
@@ -33,7 +34,7 @@ Partial Public Class template_Default
                     supImage = supImage & array(j) & "\"
                 Next
             Else
-                supImage = Environment.CurrentDirectory
+                supImage = System.IO.Path.GetDirectoryName(test)
                 If Not supImage.EndsWith("\") Then
                     supImage = supImage & "\"
                 End If
