@@ -9,8 +9,7 @@ Partial Public Class template_Default
 
     Private Function generateCreditNoteDoc_Default_2(ByVal whichDoc As Document) As Document
         Try
-            ' The logo is looked up next to the executing assembly when its folder has more than
-            ' two path parts. Otherwise it is looked up in the current directory.
+            ' The logo is looked up next to the executing assembly.
             Dim imagePath As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location)
             Dim imagePathTemp() As String = imagePath.Split("\"c, "/"c)
 
@@ -23,7 +22,7 @@ Partial Public Class template_Default
                     exePath &= imagePathTemp(k) + "\"
                 Next
             Else  ' alternative path creation
-                exePath = System.Environment.CurrentDirectory() & "\" ' images are in main folder not pdf folder
+                exePath = imagePath.TrimEnd("\"c) & "\" ' images are in main folder not pdf folder
             End If
 
             ' The logo file must be named logo.bmp and sit in that folder.
