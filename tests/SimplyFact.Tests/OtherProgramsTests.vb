@@ -132,6 +132,30 @@ Public Class OtherProgramsTests
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
                 Assert.NotNull(key.GetValue("LastUpdateDate"))
             End Using
+
+            ' A download cut off half way: nothing is installed, the update is not noted as done,
+            ' and SimplyFact is still started.
+            Dim zipBytes As Byte() = File.ReadAllBytes(zip)
+            File.WriteAllBytes(zip, zipBytes.Take(zipBytes.Length \ 2).ToArray())
+            File.WriteAllText(Path.Combine(installPath, "readme.txt"), "old")
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+                key.DeleteValue("LastUpdateDate")
+            End Using
+            texts = RunForm(Function() New SimplyUpdater.Form1(), DialogResult.Yes, 60000)
+            Assert.Contains(texts, Function(s) s.StartsWith("Error while unzipping"))
+            Assert.Contains(texts, Function(s) s.StartsWith("Unable to launch SimplyFact"))
+            Assert.Equal("old", File.ReadAllText(Path.Combine(installPath, "readme.txt")))
+            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+                Assert.Null(key.GetValue("LastUpdateDate"))
+            End Using
+
+            ' The update server cannot be reached: the updater says so and still starts SimplyFact.
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+                key.SetValue("DownloadUrl", "http://127.0.0.1:" & FreeTcpPort() & "/")
+            End Using
+            texts = RunForm(Function() New SimplyUpdater.Form1(), DialogResult.OK, 60000)
+            Assert.StartsWith("Unable to check for updates", texts(0))
+            Assert.Contains(texts, Function(s) s.StartsWith("Unable to launch SimplyFact"))
         Finally
             server.Stop()
         End Try
