@@ -1,6 +1,7 @@
 Imports System.Configuration
 Imports System.IO
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports Microsoft.Win32
 Imports SimplyFact
@@ -122,6 +123,27 @@ Public Class PdfTests
         reader.Close()
         Assert.Contains(" 20.00)", page)
         Assert.DoesNotContain("-20.00", page)
+    End Sub
+
+    <Theory>
+    <InlineData("Default_2", "(Remark)")>
+    <InlineData("Custom_2", "(Already payed)")>
+    Public Sub PaidOutgoingInvoicePdfShowsItsRemarkOrPaidStateAndEachTotalOnce(layout As String, shown As String)
+        SetSetting("myOutInvoiceTemplate", layout)
+        Dim saved = New Out_InvoiceTableAdapter().GetDataById(s_Docs.Value.OutInvoice)(0)
+        Dim invoice As Long = CLng(New Out_InvoiceTableAdapter().InsertReturnScopeIdentityQuery(9, saved.customer, Today, Today.AddDays(30), True, Today, 1, 10D, 0D, False, True, "Back door", True, Today, 50D, 1))
+        For line As Integer = 1 To 2
+            Call New Out_ProductsTableAdapter().Insert(invoice, New Out_ProductsTableAdapter().GetDataByInvId(s_Docs.Value.OutInvoice)(0).in_prod_id, 25, 4D, 21D, "", 0D, 0D)
+        Next
+        AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_9_" & invoice & ".pdf")
+        Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(m_LogDir, "out/pdf/out_9_" & invoice & ".pdf"))
+        Dim page As String = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
+        reader.Close()
+        Assert.Contains(shown, page)
+        ' 2 x 25 x 4.00 = 200.00 less 10 %, 37.80 tax, 217.80 in all: each printed once
+        For Each amount As String In {"200.00", "37.80", "217.80"}
+            Assert.Equal(1, Regex.Matches(page, Regex.Escape(amount)).Count)
+        Next
     End Sub
 
     <Fact>
