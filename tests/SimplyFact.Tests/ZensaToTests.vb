@@ -94,4 +94,14 @@ Public Class ZensaToTests
         Assert.Equal(1, paused.UpdateDateByIdQuery(New Date(2024, 3, 15), later(0).id))
         Assert.True(CBool(paused.SelectStatusByIdAndDate(product, New Date(2024, 3, 1))))
     End Sub
+
+    <Fact>
+    Public Sub WorkficheInsertReturnsTheNewId()
+        Dim customer As Long = NewCustomer("Workfiche customer")
+        Dim fiches As New WorkficheTableAdapter()
+        For Each problem As String In {"Printer jams", "Screen flickers"}
+            Dim id As Integer = fiches.InsertAndReturnIdQuery(customer, Today, False, False, Nothing, Today, Nothing, Nothing, problem, "")
+            Assert.Equal(problem, fiches.GetDataById(id)(0).problem_description)
+        Next
+    End Sub
 End Class
