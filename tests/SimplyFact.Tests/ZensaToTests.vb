@@ -104,4 +104,17 @@ Public Class ZensaToTests
             Assert.Equal(problem, fiches.GetDataById(id)(0).problem_description)
         Next
     End Sub
+
+    <Fact>
+    Public Sub StockWithCurrencyIsConverted()
+        Dim code As String = Guid.NewGuid().ToString("N").Substring(0, 20)
+        Dim products As New ProductsTableAdapter()
+        products.Insert(code, "5410000000001", "Bulb", code, 20, 21, 50, 21, 2, 0, 0, False)
+        Dim product As Long = CLng(products.GetIdByNameAndDescription("Bulb", code))
+        Call New In_ProductsTableAdapter().Insert(product, Nothing, 3, "", 10D, 21.0, "", False)
+
+        Dim stock As simplyfactDBDataSet.StockViewRow = New StockViewTableAdapter().GetWithCurrency(2.0).Single(Function(r) r.prod_id = product)
+        Assert.Equal(20D, stock.net_in_price)
+        Assert.Equal(60D, stock.InTotalNet)
+    End Sub
 End Class
