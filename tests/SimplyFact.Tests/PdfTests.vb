@@ -110,6 +110,20 @@ Public Class PdfTests
         AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf")
     End Sub
 
+    <Theory>
+    <InlineData("Template_1")>
+    <InlineData("Template_2")>
+    Public Sub OutgoingInvoicePdfWhenAnotherFolderIsCurrent(layout As String)
+        ' These layouts read the program's logo even when a file dialog moved the current directory.
+        SetSetting("myOutInvoiceTemplate", layout)
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            AssertPdf(s_Docs.Value.OutInvoice, typeOfDoc.outgoing, "out/pdf/out_" & s_Docs.Value.OutInvoiceNr & "_" & s_Docs.Value.OutInvoice & ".pdf")
+        Finally
+            Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        End Try
+    End Sub
+
     <Fact>
     Public Sub OutgoingInvoicePdfShowsItsPercentageDiscountAsTheAmountTakenOff()
         SetSetting("myOutInvoiceTemplate", "Subscriptions_1")
