@@ -18,8 +18,8 @@ Partial Public Class template_Default
         Try
 
             ' Rebuilds the assembly folder with a trailing backslash. For example, C:\Apps\Fact
-            ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, falls back to
-            ' the current directory instead.
+            ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, is used as it
+            ' is, with a trailing backslash added when missing.
             Dim striph As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
             Dim splitt() As String = striph.Split("\"c, "/"c)
 
@@ -29,7 +29,7 @@ Partial Public Class template_Default
                     mainpath &= splitt(i) & "\"
                 Next
             Else
-                mainpath = Environment.CurrentDirectory
+                mainpath = striph
                 If Not mainpath.EndsWith("\") Then mainpath &= "\"
             End If
             ' logo.bmp has to be in that folder. If it is missing, an IOException is raised and
@@ -334,7 +334,7 @@ Partial Public Class template_Default
             End If
 
             If m_myFactObject.creditnote.percent_discount > 0 Then
-                Dim TotalCell_Discount_percent As New Cell(New Phrase(" - " & m_myFactObject.creditnote.DiscountAmount & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
+                Dim TotalCell_Discount_percent As New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.DiscountAmount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 TotalCell_Discount_percent.Border = iTextSharp.text.Rectangle.NO_BORDER
                 TotalCell_Discount_percent.HorizontalAlignment = Element.ALIGN_RIGHT
                 tbl_Total.AddCell(TotalCell_Discount_percent, New System.Drawing.Point(empty_column, 2))

@@ -94,4 +94,27 @@ Public Class ZensaToTests
         Assert.Equal(1, paused.UpdateDateByIdQuery(New Date(2024, 3, 15), later(0).id))
         Assert.True(CBool(paused.SelectStatusByIdAndDate(product, New Date(2024, 3, 1))))
     End Sub
+
+    <Fact>
+    Public Sub WorkficheInsertReturnsTheNewId()
+        Dim customer As Long = NewCustomer("Workfiche customer")
+        Dim fiches As New WorkficheTableAdapter()
+        For Each problem As String In {"Printer jams", "Screen flickers"}
+            Dim id As Integer = fiches.InsertAndReturnIdQuery(customer, Today, False, False, Nothing, Today, Nothing, Nothing, problem, "")
+            Assert.Equal(problem, fiches.GetDataById(id)(0).problem_description)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StockWithCurrencyIsConverted()
+        Dim code As String = Guid.NewGuid().ToString("N").Substring(0, 20)
+        Dim products As New ProductsTableAdapter()
+        products.Insert(code, "5410000000001", "Bulb", code, 20, 21, 50, 21, 2, 0, 0, False)
+        Dim product As Long = CLng(products.GetIdByNameAndDescription("Bulb", code))
+        Call New In_ProductsTableAdapter().Insert(product, Nothing, 3, "", 10D, 21.0, "", False)
+
+        Dim stock As simplyfactDBDataSet.StockViewRow = New StockViewTableAdapter().GetWithCurrency(2.0).Single(Function(r) r.prod_id = product)
+        Assert.Equal(20D, stock.net_in_price)
+        Assert.Equal(60D, stock.InTotalNet)
+    End Sub
 End Class
