@@ -819,6 +819,13 @@ Public Class DocumentFormsTests
     Private Shared Sub SubscriptionCheckJob()
         Dim customer As Long = NewCustomer("SC1")
         NewSubscription(customer, NewProduct("SCP", 10, 30), 0)
+        CreateDueSubscriptionInvoices()
+
+        Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0", customer)) > 0)
+    End Sub
+
+    ' Control > Subscriptions > Check over the last 40 days: all due invoices selected and created.
+    Private Shared Sub CreateDueSubscriptionInvoices()
         Dim check As Form = OpenChild("f_SubscriptionCheck")
         CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
         CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
@@ -829,8 +836,6 @@ Public Class DocumentFormsTests
         s_YesNo = DialogResult.No
         Click(check, "Create_btn")
         WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
-
-        Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0", customer)) > 0)
     End Sub
 
     Private Shared Sub SubscriptionCheckDatePrefixJob()
@@ -846,16 +851,7 @@ Public Class DocumentFormsTests
         For Each day As Date In {New Date(Today.Year, Today.Month, 1).AddMonths(-1), New Date(Today.Year, Today.Month, 1), Today}
             Scalar("INSERT INTO Out_Invoice (inv_nr, customer, inv_date, exp_date, payed, paytype, percent_discount, amount_discount, taxfree, use_remark, remark, prepaid, prepaid_paytype) VALUES (7341, @p0, @p1, @p1, 0, 1, 0, 0, 0, 0, '', 0, 1)", other, day)
         Next
-        Dim check As Form = OpenChild("f_SubscriptionCheck")
-        CType(Ctl(check, "StartDate_dtp"), DateTimePicker).Value = Today.AddDays(-40)
-        CType(Ctl(check, "EndDate_dtp"), DateTimePicker).Value = Today
-        Click(check, "CheckNow_btn")
-        WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the check")
-        CType(Ctl(check, "SelectAll_cb"), CheckBox).Checked = True
-        s_Dialogs("p_ShowResults") = Sub(results) Click(results, "OK_Button")
-        s_YesNo = DialogResult.No
-        Click(check, "Create_btn")
-        WaitFor(Function() CType(Ctl(check, "Create_btn"), Button).Enabled, "the invoices")
+        CreateDueSubscriptionInvoices()
 
         Assert.True(CInt(Scalar("SELECT COUNT(*) FROM Out_Invoice WHERE customer = @p0 AND inv_nr > 7341", customer)) > 0)
     End Sub
