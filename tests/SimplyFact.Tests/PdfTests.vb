@@ -67,8 +67,9 @@ Public Class PdfTests
         If failure IsNot Nothing Then Throw New Exception("the program failed", failure)
     End Sub
 
-    ''' <summary>The list forms' preview without the viewer: a complete PDF in the log folder.</summary>
-    Private Sub AssertPdf(id As Long, type As typeOfDoc, fileName As String, Optional isReminder As Boolean = False)
+    ''' <summary>The list forms' preview without the viewer: a complete PDF in the log folder. Returns
+    ''' its first page's content.</summary>
+    Private Function AssertPdf(id As Long, type As typeOfDoc, fileName As String, Optional isReminder As Boolean = False) As String
         Dim location As String = Nothing
         RunProgram(
             Sub()
@@ -79,8 +80,10 @@ Public Class PdfTests
         Assert.Equal(Path.Combine(m_LogDir, fileName), location.Replace("\", "/"))
         Dim reader As New iTextSharp.text.pdf.PdfReader(location)
         Assert.True(reader.NumberOfPages >= 1)
+        Dim page As String = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
         reader.Close()
-    End Sub
+        Return page
+    End Function
 
     ' Offers, orders, delivery notes, credit notes and work fiches: the layout setting as shipped.
     <Fact>
@@ -130,11 +133,8 @@ Public Class PdfTests
         Dim saved = New Out_InvoiceTableAdapter().GetDataById(s_Docs.Value.OutInvoice)(0)
         Dim invoice As Long = CLng(New Out_InvoiceTableAdapter().InsertReturnScopeIdentityQuery(8, saved.customer, Today, Today.AddDays(30), False, Nothing, 1, 10D, 0D, False, False, "", False, Nothing, Nothing, Nothing))
         Call New Out_ProductsTableAdapter().Insert(invoice, New Out_ProductsTableAdapter().GetDataByInvId(s_Docs.Value.OutInvoice)(0).in_prod_id, 50, 4D, 21D, "", 0D, 0D)
-        AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_8_" & invoice & ".pdf")
+        Dim page As String = AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_8_" & invoice & ".pdf")
         ' 50 x 4.00 = 200.00 less 10 %: the discount line shows the 20.00 taken off
-        Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(m_LogDir, "out/pdf/out_8_" & invoice & ".pdf"))
-        Dim page As String = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
-        reader.Close()
         Assert.Contains(" 20.00)", page)
         Assert.DoesNotContain("-20.00", page)
     End Sub
@@ -149,10 +149,7 @@ Public Class PdfTests
         For line As Integer = 1 To 2
             Call New Out_ProductsTableAdapter().Insert(invoice, New Out_ProductsTableAdapter().GetDataByInvId(s_Docs.Value.OutInvoice)(0).in_prod_id, 25, 4D, 21D, "", 0D, 0D)
         Next
-        AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_9_" & invoice & ".pdf")
-        Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(m_LogDir, "out/pdf/out_9_" & invoice & ".pdf"))
-        Dim page As String = System.Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
-        reader.Close()
+        Dim page As String = AssertPdf(invoice, typeOfDoc.outgoing, "out/pdf/out_9_" & invoice & ".pdf")
         Assert.Contains(shown, page)
         ' 2 x 25 x 4.00 = 200.00 less 10 %, 37.80 tax, 217.80 in all: each printed once
         For Each amount As String In {"200.00", "37.80", "217.80"}
