@@ -7,7 +7,7 @@ Partial Public Class simplyfactDBDataSet
     Partial Public Class CompleteSubscriptionsViewDataTable
         Inherits Global.System.Data.TypedTableBase(Of CompleteSubscriptionsViewRow)
         
-#If False Then 'the column fields stand already in pritafenDBDataSet.Designer.vb
+#If False Then 'the column fields stand already in simplyfactDBDataSet.SubscriptionExceptionsCompleteSubscriptionsViewTables.Designer.vb
         Private columnid As Global.System.Data.DataColumn
         
         Private columncustomer As Global.System.Data.DataColumn
