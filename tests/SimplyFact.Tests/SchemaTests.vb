@@ -43,7 +43,7 @@ Public Class SchemaTests
 
     <Fact>
     Public Sub SoldViewTotalsAnInvoiceAsTheInvoiceListDoes()
-        ' The list's own example (f86_Current_OutgoingInvoices.2.vb): 2 x 50 less 10 and 5 %, then 10 %
+        ' The list's own example (f86_Current_OutgoingInvoices.RowTotalsAndGridEvents.vb): 2 x 50 less 10 and 5 %, then 10 %
         ' off the invoice gives 76.95 net and 16.16 VAT at 21 %.
         Dim customer As Long = NewCustomer()
         Dim inProduct As Long = CLng(New In_ProductsTableAdapter().InsertAndReturnScopeIdentityQuery(NewProduct(10), -2, 2, "", 0D, 0, "", False))

@@ -538,7 +538,7 @@ FROM Out_Products
      INNER JOIN Products ON Products.id = In_Products.prod_id
 GO
 
--- Per invoice the totals the program computes itself (f86_Current_OutgoingInvoices.2.vb): each line
+-- Per invoice the totals the program computes itself (f86_Current_OutgoingInvoices.RowTotalsAndGridEvents.vb): each line
 -- quantity * out_price less its discount_amount, less discount_percent of the rest; then the invoice's
 -- percent_discount; VAT is out_tax percent of that net.
 CREATE VIEW SoldView
