@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The main window's items of issue 18: the clean-up of generated subscription products,
+''' <summary>The main window's items for the clean-up of generated subscription products,
 ''' the products' Excel import and several orders to one invoice.</summary>
 Partial Public Class MasterDataTests
 

@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-' Issue 17 (the customers' Excel import, the program's version) and issue 19's
-' address book export, through the program's own forms.
+' The customers' Excel import, the program's version and the address book export, through the
+' program's own forms.
 Partial Public Class MasterDataTests
 
     <Fact> Public Sub CustomersFromExcelEndInTheFormsImportFailedMessage()

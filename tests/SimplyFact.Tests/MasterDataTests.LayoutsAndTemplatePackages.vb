@@ -4,8 +4,8 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
-' Issue 15 (the layout lists, the names in them and the layouts saved, the shipped log locations)
-' and issue 19 point 1 (a template package's samples).
+' The layout lists, the names in them and the layouts saved, the shipped log locations, and a
+' template package's samples.
 Partial Public Class MasterDataTests
 
     <Fact> Public Sub SettingsListEachDocumentsLayoutsByName()

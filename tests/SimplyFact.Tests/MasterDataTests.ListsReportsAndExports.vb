@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
-' Issue 16: lists, reports and exports that showed wrong or nothing.
+' Lists, reports and exports, and what the invoice and product forms refuse.
 Partial Public Class MasterDataTests
 
     <Fact> Public Sub InvoiceWithoutPrepaymentIsListedAndReported()

@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue 15 point 1: the settings saved at the exit are read at the next start (the program's own
+' The settings saved at the exit are read at the next start (the program's own
 ' config file declares them, as SimplyFact.exe runs with it).
 Partial Public Class StartTests
 
