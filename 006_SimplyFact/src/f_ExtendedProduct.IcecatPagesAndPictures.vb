@@ -115,7 +115,7 @@ Partial Public Class f_ExtendedProduct
           If group.FeatureGroup.Count > 0 AndAlso group.FeatureGroup(0).Name.Count > 0 Then
             lstGroup = New ListViewGroup(group.FeatureGroup(0).ID, group.FeatureGroup(0).Name(0).Value)
           Else
-            lstGroup = New ListViewGroup(CStr(group.ID), String.Empty)
+            lstGroup = New ListViewGroup(group.ID, String.Empty)
           End If
 
           rtb_listview.Groups.Add(lstGroup)

@@ -204,7 +204,7 @@ Partial Public Class f_In_Invoice
 
 
         'checks for nr - supplier combination when the supplier changes :
-        If CLng(Supplier_combo.SelectedValue) <> CLng(m_changingInvoice.supplier) AndAlso invoiceNrTakenForSupplier() Then Exit Sub
+        If CLng(Supplier_combo.SelectedValue) <> m_changingInvoice.supplier AndAlso invoiceNrTakenForSupplier() Then Exit Sub
 
         Try
             ' This query takes the expiration date before the paid flag and the payment date,
