@@ -392,22 +392,22 @@ Partial Public Class template_Default
                     Dim mcProd As New Cell(mcFillText)
                     mcProd.Colspan = 2
                     mcProd.HorizontalAlignment = Element.ALIGN_LEFT
-                    mcProd.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                    mcProd.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(mcProd, New System.Drawing.Point(myli, 0))
 
                     mcProd = New Cell(New Phrase(" ", m_Css.tTen)) '--- empty cell ---
-                    mcProd.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                    mcProd.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(mcProd, New System.Drawing.Point(myli, 2))
                     mcProd = New Cell(New Phrase(" ", m_Css.tTen)) '--- empty cell ---
-                    mcProd.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                    mcProd.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(mcProd, New System.Drawing.Point(myli, 3))
                     mcProd = New Cell(New Phrase(" ", m_Css.tTen)) '--- empty cell ---
                     mcProd.HorizontalAlignment = Element.ALIGN_RIGHT
-                    mcProd.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                    mcProd.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                     productTable.AddCell(mcProd, New System.Drawing.Point(myli, 4))
                     mcProd = New Cell(New Phrase(" ", m_Css.tTen)) '--- empty cell ---
                     mcProd.HorizontalAlignment = Element.ALIGN_RIGHT
-                    mcProd.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                    mcProd.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
                     productTable.AddCell(mcProd, New System.Drawing.Point(myli, 5))
                     myli += 1
@@ -439,25 +439,25 @@ Partial Public Class template_Default
 
                             mcProd2 = New Cell((New Phrase(CStr(cProd2.quantity), m_Css.tTen)))
                             mcProd2.Leading = 8
-                            mcProd2.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                            mcProd2.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(mcProd2, New System.Drawing.Point(myli, 2))
                             mcProd2 = New Cell((New Phrase(returnToCurrencyDbl(cProd2.netprice, 2), m_Css.tTen)))
                             mcProd2.Leading = 8
-                            mcProd2.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                            mcProd2.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(mcProd2, New System.Drawing.Point(myli, 3))
                             ' The tax rate is formatted with zero decimals and followed by a
                             ' percent sign.
                             mcProd2 = New Cell((New Phrase(returnToCurrencyDbl(cProd2.outtax, 0) & " % ", m_Css.tTen)))
                             mcProd2.Leading = 8
                             mcProd2.HorizontalAlignment = Element.ALIGN_RIGHT
-                            mcProd2.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                            mcProd2.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(mcProd2, New System.Drawing.Point(myli, 4))
                             ' The trailing space keeps the right-aligned amount clear of the cell
                             ' border.
                             mcProd2 = New Cell((New Phrase(myLine2 & Chr(32), m_Css.tTen)))
                             mcProd2.Leading = 8
                             mcProd2.HorizontalAlignment = Element.ALIGN_RIGHT
-                            mcProd2.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                            mcProd2.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
                             productTable.AddCell(mcProd2, New System.Drawing.Point(myli, 5))
                             myli += 1
                         End If
@@ -470,12 +470,12 @@ Partial Public Class template_Default
             mcSpace00.Colspan = 2
             mcSpace00.VerticalAlignment = Element.ALIGN_MIDDLE
             mcSpace00.HorizontalAlignment = Element.ALIGN_LEFT
-            mcSpace00.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+            mcSpace00.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
             Dim mcSpace01 As New Cell(New Phrase("  ", m_Css.tTen)) '--- zero space2 ---
             mcSpace01.VerticalAlignment = Element.ALIGN_MIDDLE
             mcSpace01.HorizontalAlignment = Element.ALIGN_LEFT
-            mcSpace01.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+            mcSpace01.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
             ' Footer rows are placed relative to myli: a blank row at myli + 1, payment terms at
             ' myli + 2 and a closing blank row at myli + 3. Row myli itself, right after the last
@@ -493,7 +493,7 @@ Partial Public Class template_Default
             mcPayTerm.Leading = 8
             mcPayTerm.VerticalAlignment = Element.ALIGN_MIDDLE
             mcPayTerm.HorizontalAlignment = Element.ALIGN_LEFT
-            mcPayTerm.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+            mcPayTerm.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
             productTable.AddCell(mcPayTerm, New System.Drawing.Point(myli + 2, 0))
             productTable.AddCell(mcSpace01, New System.Drawing.Point(myli + 2, 2))
@@ -510,7 +510,7 @@ Partial Public Class template_Default
                 mcPayedTerm.Leading = 8
                 mcPayedTerm.VerticalAlignment = Element.ALIGN_MIDDLE
                 mcPayedTerm.HorizontalAlignment = Element.ALIGN_LEFT
-                mcPayedTerm.Border = CInt(iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER)
+                mcPayedTerm.Border = iTextSharp.text.Rectangle.RIGHT_BORDER Or iTextSharp.text.Rectangle.LEFT_BORDER
 
                 productTable.AddCell(mcPayedTerm, New System.Drawing.Point(myli + 2, 0))
                 productTable.AddCell(mcSpace01, New System.Drawing.Point(myli + 2, 2))
