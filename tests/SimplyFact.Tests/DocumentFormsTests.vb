@@ -199,7 +199,7 @@ Public Class DocumentFormsTests
     ''' lists loaded.</summary>
     Private Shared Sub StartProgram()
         ' the program folder as the installer registers it (ending with its separator), and the English language files there
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(InstallDir.Key)
             key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar)
         End Using
         ' the settings read the current directory, which a test before may have removed

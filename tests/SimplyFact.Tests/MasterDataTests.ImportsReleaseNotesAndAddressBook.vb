@@ -36,7 +36,7 @@ Partial Public Class MasterDataTests
 
     Private Shared Sub VersionJob()
         ' the start after an update from 1.0.9: the release notes of the program's version
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(InstallDir.Key)
             key.SetValue("installedVersion", "1.0.9")
         End Using
         Dim newVersion As String = Nothing
@@ -49,7 +49,7 @@ Partial Public Class MasterDataTests
         Invoke(MainWindow(), "checkVersion")
         Assert.Equal("1.5.0", newVersion)
         Assert.Contains("Version 1.5.0", notes)
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(InstallDir.Key)
             Assert.Equal("1.5.0", CStr(key.GetValue("installedVersion")))
         End Using
     End Sub

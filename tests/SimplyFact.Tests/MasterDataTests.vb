@@ -185,7 +185,7 @@ Public Class MasterDataTests
     ''' <summary>The program's folder registered, its connection strings at the stand-in, its language English.</summary>
     Private Shared Sub PointAtStandIn()
         ' the program folder as the installer registers it (ending with its separator), with the English language files there
-        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(InstallDir.Key)
             key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar)
         End Using
         Dim connection As String = CStr(AppDomain.CurrentDomain.GetData("connection"))
@@ -576,7 +576,7 @@ Public Class MasterDataTests
             Click(settings, "Save_Btn")
             Assert.Equal("Master Company", CStr(Setting("myCompanyName")))
             Assert.Equal("Nederlands", CStr(Setting("language")))
-            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(InstallDir.Key)
                 Assert.Equal("Nederlands", CStr(key.GetValue("Language")))
             End Using
             Assert.Contains(s_Messages, Function(m) m.Contains("restart"))
@@ -588,16 +588,15 @@ Public Class MasterDataTests
 
     Private Shared Sub SmallSettingsJob()
         ' File > Update > Change update server: the URL the update check and the updater read
-        Dim registry As String = "Software\Bumper.be\SimplyFact"
-        Dim original As Object = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registry).GetValue("DownloadUrl")
+        Dim original As Object = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(InstallDir.Key).GetValue("DownloadUrl")
         Try
             MenuDialog("ChangeUpdateServerToolStripMenuItem", "p_ChangeUpdateServer", Sub(dialog)
                                                                                           SetText(dialog, "NewServer_tb", "http://127.0.0.1:18099")
                                                                                           Click(dialog, "OK_Button")
                                                                                       End Sub)
-            Assert.Equal("http://127.0.0.1:18099/", CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(registry).GetValue("DownloadUrl")))
+            Assert.Equal("http://127.0.0.1:18099/", CStr(Microsoft.Win32.Registry.CurrentUser.OpenSubKey(InstallDir.Key).GetValue("DownloadUrl")))
         Finally
-            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(registry)
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(InstallDir.Key)
                 If original Is Nothing Then key.DeleteValue("DownloadUrl", False) Else key.SetValue("DownloadUrl", original)
             End Using
         End Try

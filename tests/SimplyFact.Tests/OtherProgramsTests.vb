@@ -113,7 +113,7 @@ Public Class OtherProgramsTests
         Dim server As New UpdateServer.UpdateServer(zip, FreeTcpPort())
         server.Start()
         Try
-            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(InstallDir.Key)
                 key.SetValue("DownloadUrl", server.Url)
                 key.DeleteValue("LastUpdateDate", False)
             End Using
@@ -129,7 +129,7 @@ Public Class OtherProgramsTests
             Assert.Single(backups)
             Assert.False(File.Exists(Path.Combine(installPath, "SimplyFact.zip")))
             Assert.Contains(texts, Function(s) s.StartsWith("Unable to launch SimplyFact"))
-            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(InstallDir.Key)
                 Assert.NotNull(key.GetValue("LastUpdateDate"))
             End Using
 
@@ -138,19 +138,19 @@ Public Class OtherProgramsTests
             Dim zipBytes As Byte() = File.ReadAllBytes(zip)
             File.WriteAllBytes(zip, zipBytes.Take(zipBytes.Length \ 2).ToArray())
             File.WriteAllText(Path.Combine(installPath, "readme.txt"), "old")
-            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(InstallDir.Key)
                 key.DeleteValue("LastUpdateDate")
             End Using
             texts = RunForm(Function() New SimplyUpdater.Form1(), DialogResult.Yes, 60000)
             Assert.Contains(texts, Function(s) s.StartsWith("Error while unzipping"))
             Assert.Contains(texts, Function(s) s.StartsWith("Unable to launch SimplyFact"))
             Assert.Equal("old", File.ReadAllText(Path.Combine(installPath, "readme.txt")))
-            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(InstallDir.Key)
                 Assert.Null(key.GetValue("LastUpdateDate"))
             End Using
 
             ' The update server cannot be reached: the updater says so and still starts SimplyFact.
-            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(InstallDir.Key)
                 key.SetValue("DownloadUrl", "http://127.0.0.1:" & FreeTcpPort() & "/")
             End Using
             texts = RunForm(Function() New SimplyUpdater.Form1(), DialogResult.OK, 60000)
@@ -209,7 +209,7 @@ Public Class OtherProgramsTests
     Public Sub BackupCenterCreatesAndRestoresABackup()
         Dim installPath As String = InstallDir.Create()
         For Each hive As RegistryKey In {Registry.LocalMachine, Registry.CurrentUser}
-            Using key As RegistryKey = hive.CreateSubKey("Software\Bumper.be\SimplyFact")
+            Using key As RegistryKey = hive.CreateSubKey(InstallDir.Key)
                 key.SetValue("Language", "English")
             End Using
         Next

@@ -25,7 +25,7 @@ Public Class PdfTests
         ' The program runs in its own folder, which holds the logos, the language files and the
         ' reminder text: the install folder.
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(InstallDir.Key)
             key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory)
         End Using
         SetSetting("language", "Nederlands")

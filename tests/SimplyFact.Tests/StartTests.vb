@@ -37,7 +37,7 @@ Public Class StartTests
 
     ''' <summary>What the installer left: the program folder, the language and (or not) firstrun.</summary>
     Private Shared Sub WriteInstallValues(ByVal firstRun As Boolean)
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Bumper.be\SimplyFact")
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(InstallDir.Key)
             key.SetValue("InstallPath", AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar)
             key.SetValue("Language", "Nederlands")
             For Each name As String In {"firstrun", "startdate", "startdatecheck", "installKey", "hash", "installedVersion"}
