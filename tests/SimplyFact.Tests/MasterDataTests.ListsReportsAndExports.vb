@@ -59,14 +59,14 @@ Partial Public Class MasterDataTests
     ''' <summary>Runs the part of a job on a database of its own, as a new installation has it: the
     ''' run's stand-in also holds rows that other test classes write straight into its tables.</summary>
     Private Shared Sub WithOwnDatabase(ByVal part As Action)
-        Dim runStandIn As Object = AppDomain.CurrentDomain.GetData("connection")
+        Dim runConnection As Object = AppDomain.CurrentDomain.GetData("connection")
         Using own As New SqlStandIn()
             AppDomain.CurrentDomain.SetData("connection", own.ConnectionString)
             Try
                 PointAtStandIn()
                 part()
             Finally
-                AppDomain.CurrentDomain.SetData("connection", runStandIn)
+                AppDomain.CurrentDomain.SetData("connection", runConnection)
                 PointAtStandIn()
             End Try
         End Using
