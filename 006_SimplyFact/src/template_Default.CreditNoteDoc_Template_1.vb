@@ -20,8 +20,8 @@ Partial Public Class template_Default
             ' Rebuilds the assembly folder with a trailing backslash. For example, C:\Apps\Fact
             ' becomes C:\Apps\Fact\. A path of two parts or fewer, such as C:\Fact, is used as it
             ' is, with a trailing backslash added when missing.
-            Dim striph As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
-            Dim splitt() As String = striph.Split("\"c, "/"c)
+            Dim assemblyFolder As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
+            Dim splitt() As String = assemblyFolder.Split("\"c, "/"c)
 
             Dim mainpath As String = ""
             If splitt.Length > 2 Then
@@ -29,7 +29,7 @@ Partial Public Class template_Default
                     mainpath &= splitt(i) & "\"
                 Next
             Else
-                mainpath = striph
+                mainpath = assemblyFolder
                 If Not mainpath.EndsWith("\") Then mainpath &= "\"
             End If
             ' logo.bmp has to be in that folder. If it is missing, an IOException is raised and

@@ -16,33 +16,33 @@ Partial Public Class template_Default
     ''' </summary>
     Private Function generateInDoc_Template_3(ByVal whichDoc As Document) As Document
 
-        Dim supImage As String
+        Dim programFolder As String
         ' Any exception in this block stops the rest of the layout. DocumentException and
         ' IOException are logged and shown, then the document is still closed below. Any other
         ' exception type leaves the function without closing the document.
         Try
-            Dim test As String = System.Reflection.Assembly.GetExecutingAssembly.Location
+            Dim assemblyLocation As String = System.Reflection.Assembly.GetExecutingAssembly.Location
             ' The assembly folder is split on backslashes and every part is joined back with a
             ' trailing backslash, so "C:\Apps\Fact" becomes "C:\Apps\Fact\". A path with fewer
             ' than three parts, such as "C:\Apps", is used as it is, with a trailing backslash
             ' added when missing.
-            Dim array() As String = System.IO.Path.GetDirectoryName(test).Split(New [Char]() {"\"c, "/"c})
-            supImage = ""
+            Dim array() As String = System.IO.Path.GetDirectoryName(assemblyLocation).Split(New [Char]() {"\"c, "/"c})
+            programFolder = ""
             If array.Length > 2 Then
                 Dim j = 0
                 For j = 0 To array.GetUpperBound(0)
-                    supImage = supImage & array(j) & "\"
+                    programFolder = programFolder & array(j) & "\"
                 Next
             Else
-                supImage = System.IO.Path.GetDirectoryName(test)
-                If Not supImage.EndsWith("\") Then
-                    supImage = supImage & "\"
+                programFolder = System.IO.Path.GetDirectoryName(assemblyLocation)
+                If Not programFolder.EndsWith("\") Then
+                    programFolder = programFolder & "\"
                 End If
             End If
 
             ' The logo has to be inhouse.bmp in that folder. A failure here happens before Open,
             ' so nothing is laid out.
-            Dim image As Image = Image.GetInstance(supImage & "inhouse.bmp")
+            Dim image As Image = Image.GetInstance(programFolder & "inhouse.bmp")
             ' The logo is forced to 100 by 50 points whatever the file's aspect ratio.
             image.ScaleAbsolute(100, 50)
             ' The offsets shift the logo 15 points right and 15 points down from the text
