@@ -487,7 +487,7 @@ doloop:
 
                         End If
                         If Not SinglePanel.myValue = "" Then
-                            Dim test As Object
+                            Dim foundControls As Object
                             If needToAddPanel Then
                                 foundPanel = New Panel
                                 With foundPanel
@@ -502,10 +502,10 @@ doloop:
                                 AddHandler foundPanel.DragEnter, AddressOf Panel_DragEnter
                                 AddHandler foundPanel.GiveFeedback, AddressOf Panel_MoveFeedback
                             End If
-                            test = StackFlowPanel.Controls.Find(SinglePanel.myValue, True)
+                            foundControls = StackFlowPanel.Controls.Find(SinglePanel.myValue, True)
 
-                            If test.Length > 0 AndAlso Not foundPanel Is Nothing Then
-                                test(0).parent = foundPanel
+                            If foundControls.Length > 0 AndAlso Not foundPanel Is Nothing Then
+                                foundControls(0).parent = foundPanel
                                 foundPanel.Tag = 1
                             End If
 
