@@ -157,12 +157,12 @@ Partial Public Class f86_Out_Invoice
                 ' checkScreenResolution(1024, 1000) fails or the MDI parent is smaller than 1025
                 ' by 1001; otherwise f_Out_Invoice is used.
                 If checkScreenResolution(1024, 1000) = False Or (Me.MdiParent.Width < 1025 OrElse Me.MdiParent.Height < 1001) Then
-                    Dim new44 As New f86_Out_Invoice
-                    new44.MdiParent = Me.MdiParent
-                    new44.WindowState = FormWindowState.Normal
-                    new44.StartPosition = FormStartPosition.CenterScreen
+                    Dim new_SmallOutInvoice As New f86_Out_Invoice
+                    new_SmallOutInvoice.MdiParent = Me.MdiParent
+                    new_SmallOutInvoice.WindowState = FormWindowState.Normal
+                    new_SmallOutInvoice.StartPosition = FormStartPosition.CenterScreen
 
-                    new44.Show()
+                    new_SmallOutInvoice.Show()
 
                 Else
 
