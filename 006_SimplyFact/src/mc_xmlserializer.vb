@@ -30,14 +30,14 @@ Public Class mc_xmlserializer
     End Function
 
     Public Function deSerializeToType(ByVal whichXmlFile As String, ByVal whichType As Type) As Object
-        Dim lemytype As Object = Activator.CreateInstance(whichType)
+        Dim result As Object = Activator.CreateInstance(whichType)
         If File.Exists(whichXmlFile) Then
             Try
                 Using fileStream As Stream = File.OpenRead(whichXmlFile)
                     Dim objectImporter As New XmlSerializer(whichType)
-                    lemytype = objectImporter.Deserialize(fileStream)
+                    result = objectImporter.Deserialize(fileStream)
                 End Using
-                Return lemytype
+                Return result
             Catch ex As Exception
 
             End Try
