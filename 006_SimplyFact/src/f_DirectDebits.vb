@@ -70,11 +70,11 @@ Public Class f_DirectDebits
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles the add group's code box. The box stays red until a code
+    ''' This handles the add group's code box. The box stays red until a code
     ''' matches case-insensitively. Selecting that customer makes the combo handler write back the
     ''' stored code, in its stored casing.
     ''' </summary>
-    Private Sub Changing_CustomerCode_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerCode_tb.TextChanged
+    Private Sub CustomerCode_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerCode_tb.TextChanged
         CustomerCode_tb.BackColor = Color.OrangeRed
         For Each customer As cTinyCustomer In m_CurrentCustomers
             If customer.mCode.ToUpper = CustomerCode_tb.Text.ToUpper Then
@@ -103,10 +103,10 @@ Public Class f_DirectDebits
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles the change group's code box. It works the same way as the add
+    ''' This handles the change group's code box. It works the same way as the add
     ''' group's handler, but uses the change lists.
     ''' </summary>
-    Private Sub CustomerCode_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_CustomerCode_tb.TextChanged
+    Private Sub Change_CustomerCode_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change_CustomerCode_tb.TextChanged
         Change_CustomerCode_tb.BackColor = Color.OrangeRed
         For Each customer As cTinyCustomer In m_Changing_CurrentCustomers
             If customer.mCode.ToUpper = Change_CustomerCode_tb.Text.ToUpper Then
