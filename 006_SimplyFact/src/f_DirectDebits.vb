@@ -264,9 +264,8 @@ Public Class f_DirectDebits
 
     Private Sub Delete_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Btn.Click
         Try
-            Dim test As Integer = 0
             ' If the usage count throws, the error is logged and nothing is deleted.
-            If SubscriptionsTableAdapter.CountWithDirectdebitQuery(DataGridView1.SelectedRows(0).Cells("theId").FormattedValue) > test Then
+            If SubscriptionsTableAdapter.CountWithDirectdebitQuery(DataGridView1.SelectedRows(0).Cells("theId").FormattedValue) > 0 Then
                 MessageBox.Show(mMessages.translateEntry("<Unable to delete selected direct debit because still in use in a subscription !>"))
                 Exit Sub
             End If
