@@ -229,11 +229,10 @@ Partial Public Class f_In_Invoice
         For Each product As DataGridViewRow In DataGridView1.SelectedRows
 
             Dim sold As Double = 0
-            Dim available As Double = 0
-            ' Despite its name, this holds the quantity already sold for this row.
-            available = mc_dbl(Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_lng(product.Cells("id").Value)))
+            Dim totalOutQuantity As Double = 0
+            totalOutQuantity = mc_dbl(Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_lng(product.Cells("id").Value)))
 
-            sold = Math.Round(available, My.Settings.default_dec_quantities)
+            sold = Math.Round(totalOutQuantity, My.Settings.default_dec_quantities)
 
             ' This is only a warning; the split still goes ahead.
             If Quantity_nud.Value < product.Cells.Item("quantity").Value - sold Then
