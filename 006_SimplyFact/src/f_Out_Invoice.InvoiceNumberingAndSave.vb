@@ -355,11 +355,11 @@ Partial Public Class f_Out_Invoice
             ' A small screen or MDI parent gets the f86_Out_Invoice layout for the next blank
             ' invoice; otherwise a fresh copy of this form opens.
             If Not mc_general.checkScreenResolution(1024, 1000) Or (MdiParent.Width < 1025 OrElse MdiParent.Height < 1001) Then
-                Dim new_FullOutInvoice As f86_Out_Invoice = New f86_Out_Invoice()
-                new_FullOutInvoice.MdiParent = MdiParent
-                new_FullOutInvoice.WindowState = FormWindowState.Normal
-                new_FullOutInvoice.StartPosition = FormStartPosition.CenterScreen
-                new_FullOutInvoice.Show()
+                Dim new_SmallOutInvoice As f86_Out_Invoice = New f86_Out_Invoice()
+                new_SmallOutInvoice.MdiParent = MdiParent
+                new_SmallOutInvoice.WindowState = FormWindowState.Normal
+                new_SmallOutInvoice.StartPosition = FormStartPosition.CenterScreen
+                new_SmallOutInvoice.Show()
             Else
                 Dim new_OutInvoice As f_Out_Invoice = New f_Out_Invoice()
                 new_OutInvoice.MdiParent = MdiParent
