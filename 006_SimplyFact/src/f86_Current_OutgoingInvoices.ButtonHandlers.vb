@@ -249,17 +249,17 @@ Partial Public Class f86_Current_OutgoingInvoices
         ' The f86_Out_Invoice form is used when the screen check fails or this form is under 1025
         ' x 1001. Otherwise f_Out_Invoice is opened. Only the first selected row is edited.
         If mc_general.checkScreenResolution(1024, 1000) = False Or (Me.Width < 1025 OrElse Me.Height < 1001) Then
-            Dim _f86 As New f86_Out_Invoice(oout_invoice)
-            _f86.WindowState = FormWindowState.Normal
-            _f86.StartPosition = FormStartPosition.CenterScreen
-            _f86.MdiParent = Me.MdiParent
-            _f86.Show()
+            Dim fToShow As New f86_Out_Invoice(oout_invoice)
+            fToShow.WindowState = FormWindowState.Normal
+            fToShow.StartPosition = FormStartPosition.CenterScreen
+            fToShow.MdiParent = Me.MdiParent
+            fToShow.Show()
         Else
-            Dim _f86 As New f_Out_Invoice(oout_invoice)
-            _f86.WindowState = FormWindowState.Normal
-            _f86.StartPosition = FormStartPosition.CenterScreen
-            _f86.MdiParent = Me.MdiParent
-            _f86.Show()
+            Dim fToShow As New f_Out_Invoice(oout_invoice)
+            fToShow.WindowState = FormWindowState.Normal
+            fToShow.StartPosition = FormStartPosition.CenterScreen
+            fToShow.MdiParent = Me.MdiParent
+            fToShow.Show()
         End If
         Me.Cursor = Cursors.Default
     End Sub
