@@ -246,12 +246,12 @@ Partial Public Class f_Out_Invoice
         Dim nostockcount As Boolean = mc_general.mc_bool(DataGridView1.Rows(e.RowIndex).Cells("nostockcount").Value)
 
         If Not nostockcount Then
-            Dim nostockcountquantity As Double = 0.0
-            nostockcountquantity = mc_general.mc_dbl(Me.Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_general.mc_lng(DataGridView1.Rows(e.RowIndex).Cells("in_prod_id").Value)))
+            Dim totalOutQuantity As Double = 0.0
+            totalOutQuantity = mc_general.mc_dbl(Me.Out_ProductsTableAdapter.SelectTotalQuantityByProdInQuery(mc_general.mc_lng(DataGridView1.Rows(e.RowIndex).Cells("in_prod_id").Value)))
             ' The limit is In_Quantity minus the total returned for this in_prod_id, plus this
             ' row's own quantity. For example, 10 in, 7 counted and 3 on this row gives a maximum
             ' of 6.
-            Quantity_nud.Maximum = (DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - nostockcountquantity) + (DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
+            Quantity_nud.Maximum = (DataGridView1.Rows(e.RowIndex).Cells("In_Quantity").EditedFormattedValue - totalOutQuantity) + (DataGridView1.Rows(e.RowIndex).Cells("quantity").EditedFormattedValue)
         End If
         ' A value outside a NumericUpDown's range is brought to the nearest limit of that
         ' control. A value that does not convert throws, and the Catch logs the error.
