@@ -306,9 +306,9 @@ Partial Public Class template_Default
             tableDetailsSumm.AddCell(cellTotalDhEuro, New System.Drawing.Point(3, 0))
             tableDetailsSumm.AddCell(cellTotalDh_, New System.Drawing.Point(0, 1))
 
-            ' ColCorrector is the next free row. Each discount that is present pushes the VAT and
+            ' RowCorrector is the next free row. Each discount that is present pushes the VAT and
             ' total rows one row down, so labels and their amounts stay on the same row.
-            Dim ColCorrector As Integer = 1
+            Dim RowCorrector As Integer = 1
             Dim cellTotalDiscount As Cell
             Dim cellLineDiscount_ As Cell
             ' Discount rows appear only for strictly positive values. Zero or negative discounts
@@ -317,16 +317,16 @@ Partial Public Class template_Default
                 cellTotalDiscount = New Cell(New Phrase(mMessages.translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
                 cellTotalDiscount.Border = 0
                 cellTotalDiscount.HorizontalAlignment = 2
-                tableDetailsSumm.AddCell(cellTotalDiscount, New System.Drawing.Point(ColCorrector, 1))
-                ColCorrector += 1
+                tableDetailsSumm.AddCell(cellTotalDiscount, New System.Drawing.Point(RowCorrector, 1))
+                RowCorrector += 1
             End If
 
             If m_myFactObject.creditnote.percent_discount > 0 Then
                 cellLineDiscount_ = New Cell(New Phrase(mMessages.translateEntry("<Discount>") & " : ", m_Css.tMediumBold))
                 cellLineDiscount_.Border = 0
                 cellLineDiscount_.HorizontalAlignment = 2
-                tableDetailsSumm.AddCell(cellLineDiscount_, New System.Drawing.Point(ColCorrector, 1))
-                ColCorrector += 1
+                tableDetailsSumm.AddCell(cellLineDiscount_, New System.Drawing.Point(RowCorrector, 1))
+                RowCorrector += 1
             End If
 
             Dim cellTotalTVAH As Cell = New Cell(New Phrase(mMessages.translateEntry("<Total vat>") & " : ", m_Css.tMediumBold))
@@ -344,15 +344,15 @@ Partial Public Class template_Default
             cellTotalTTCH.HorizontalAlignment = 2
             cellTotalTTCV.HorizontalAlignment = 2
 
-            tableDetailsSumm.AddCell(cellTotalTVAH, New System.Drawing.Point(ColCorrector, 1))
-            tableDetailsSumm.AddCell(cellTotalTVAV, New System.Drawing.Point(ColCorrector + 1, 1))
-            tableDetailsSumm.AddCell(cellTotalTTCH, New System.Drawing.Point(ColCorrector + 2, 1))
+            tableDetailsSumm.AddCell(cellTotalTVAH, New System.Drawing.Point(RowCorrector, 1))
+            tableDetailsSumm.AddCell(cellTotalTVAV, New System.Drawing.Point(RowCorrector + 1, 1))
+            tableDetailsSumm.AddCell(cellTotalTTCH, New System.Drawing.Point(RowCorrector + 2, 1))
             ' This is the amount for the "Total net" label placed at row 1.
             tableDetailsSumm.AddCell(cellTotalTTCV, New System.Drawing.Point(0, 2))
 
             ' Resetting to row 1 makes the amounts in column 2 restart at the same rows as the
             ' labels above, so each amount sits beside its label.
-            ColCorrector = 1
+            RowCorrector = 1
             Dim cellLineTotalDiscount_ As Cell
             Dim cellTotalDiscount_ As Cell
             ' This condition must stay identical to the one in the label loop; otherwise the
@@ -361,15 +361,15 @@ Partial Public Class template_Default
                 cellTotalDiscount_ = New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.amount_discount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 cellTotalDiscount_.Border = 0
                 cellTotalDiscount_.HorizontalAlignment = 2
-                tableDetailsSumm.AddCell(cellTotalDiscount_, New System.Drawing.Point(ColCorrector, 2))
-                ColCorrector += 1
+                tableDetailsSumm.AddCell(cellTotalDiscount_, New System.Drawing.Point(RowCorrector, 2))
+                RowCorrector += 1
             End If
             If m_myFactObject.creditnote.percent_discount > 0 Then
                 cellLineTotalDiscount_ = New Cell(New Phrase(" - " & returnToCurrencyDbl(m_myFactObject.creditnote.DiscountAmount, 4) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
                 cellLineTotalDiscount_.Border = 0
                 cellLineTotalDiscount_.HorizontalAlignment = 2
-                tableDetailsSumm.AddCell(cellLineTotalDiscount_, New System.Drawing.Point(ColCorrector, 2))
-                ColCorrector += 1
+                tableDetailsSumm.AddCell(cellLineTotalDiscount_, New System.Drawing.Point(RowCorrector, 2))
+                RowCorrector += 1
             End If
 
             Dim cellTotalTVAy1_Euro As Cell = New Cell(New Phrase(returnToCurrencyDbl(m_myFactObject.creditnote.TotalVat, 2) & " " & m_myFactObject.currency.symbol, m_Css.tMediumBold))
@@ -384,9 +384,9 @@ Partial Public Class template_Default
             cellTotalTVAy2_Euro.HorizontalAlignment = 2
             cellTotalTTCy1_Euro.HorizontalAlignment = 2
 
-            tableDetailsSumm.AddCell(cellTotalTVAy1_Euro, New System.Drawing.Point(ColCorrector, 2))
-            tableDetailsSumm.AddCell(cellTotalTVAy2_Euro, New System.Drawing.Point(ColCorrector + 1, 2))
-            tableDetailsSumm.AddCell(cellTotalTTCy1_Euro, New System.Drawing.Point(ColCorrector + 2, 2))
+            tableDetailsSumm.AddCell(cellTotalTVAy1_Euro, New System.Drawing.Point(RowCorrector, 2))
+            tableDetailsSumm.AddCell(cellTotalTVAy2_Euro, New System.Drawing.Point(RowCorrector + 1, 2))
+            tableDetailsSumm.AddCell(cellTotalTTCy1_Euro, New System.Drawing.Point(RowCorrector + 2, 2))
 
             ' A single blank cell instance is added in several places as a filler to pad the rows
             ' after the totals.
@@ -396,9 +396,9 @@ Partial Public Class template_Default
             cellTotalTVAy_Euro.Border = 0
 
             ' This adds a spacer row after the last total.
-            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(ColCorrector + 3, 0))
-            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(ColCorrector + 3, 1))
-            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(ColCorrector + 3, 2))
+            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(RowCorrector + 3, 0))
+            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(RowCorrector + 3, 1))
+            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(RowCorrector + 3, 2))
 
             ' The legal notice text comes from user settings and takes column 0 of the row after
             ' the spacer.
@@ -409,9 +409,9 @@ Partial Public Class template_Default
             cellTotalLegal.UseVariableBorders = True
 
             '''''' Paiement
-            tableDetailsSumm.AddCell(cellTotalLegal, New System.Drawing.Point(ColCorrector + 4, 0))
-            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(ColCorrector + 4, 1))
-            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(ColCorrector + 4, 2))
+            tableDetailsSumm.AddCell(cellTotalLegal, New System.Drawing.Point(RowCorrector + 4, 0))
+            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(RowCorrector + 4, 1))
+            tableDetailsSumm.AddCell(cellTotalTVAy_Euro, New System.Drawing.Point(RowCorrector + 4, 2))
 
             whichDoc.Add(tableDetailsSumm)
 
