@@ -54,14 +54,14 @@ Public Class InstallerHelper
             Dim folderACL As DirectorySecurity = _
                Directory.GetAccessControl(savedState("TargetDir").ToString)
 
-            Dim cowboyUserSID As New FileSystemAccessRule(everyoneName, _
+            Dim everyoneFullControlRule As New FileSystemAccessRule(everyoneName, _
                FileSystemRights.FullControl, _
                InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, _
                PropagationFlags.None, _
                AccessControlType.Allow)
 
             ' Add the rule and save the changes
-            folderACL.SetAccessRule(cowboyUserSID)
+            folderACL.SetAccessRule(everyoneFullControlRule)
             Directory.SetAccessControl(savedState("TargetDir").ToString, folderACL)
 
             Using registrykey = Registry.LocalMachine.OpenSubKey("Software\Bumper.be", True)
