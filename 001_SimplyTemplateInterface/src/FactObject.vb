@@ -13,7 +13,7 @@ Public Class FactObject
     Public Enum typeOfDoc
         ''' <summary>
         ''' invoice (0) is the incoming invoice loaded as cIn_Invoice, and outinvoice (1) is the
-        ''' outgoing one. returnHashTable also matches these values as plain numbers.
+        ''' outgoing one.
         ''' </summary>
         outinvoice = 1
         invoice = 0
@@ -744,11 +744,9 @@ Public Class FactObject
             .Add("myCurrencyName", m_currency.name)
             .Add("myCurrencySymbol", m_currency.symbol)
 
-            ' The cases use the raw enum numbers (0 = invoice, 1 = outinvoice, and so on).
-            ' Renumbering typeOfDoc changes which branch each document takes here.
             Select Case Me.m_typeOfDoc
                 ' Incoming invoices add no customer keys and no reminder or to-pay totals.
-                Case 0 'inInvoice
+                Case typeOfDoc.invoice 'inInvoice
                     .Add("docId", m_inInvoice.id)
                     .Add("docNr", m_inInvoice.invoice_nr)
                     .Add("docDate", m_inInvoice.invoice_date)
@@ -762,7 +760,7 @@ Public Class FactObject
                     .Add("payed", m_inInvoice.payed)
                     .Add("paydate", m_inInvoice.paydate)
 
-                Case 1 'outInvoice
+                Case typeOfDoc.outinvoice
                     ' addCustomerData adds to the table it is given and returns that same
                     ' instance, which the With block keeps writing to. If it ever returned a new
                     ' table, the later Adds would go to the old one while the new one is returned.
@@ -788,7 +786,7 @@ Public Class FactObject
                     ' fees gives "112.50" under en-US.
                     .Add("docToPayWithReminder", returnToCurrencyDbl((m_outInvoice.InvoiceReminderTotal + m_outInvoice.InvoiceTotalToPay), 2))
 
-                Case 2 'offert
+                Case typeOfDoc.offert
                     myReturnHashTable = addCustomerData(m_offert.completeCustomer, myReturnHashTable)
                     .Add("docId", m_offert.id)
                     .Add("docDate", m_offert.offert_date)
@@ -800,7 +798,7 @@ Public Class FactObject
                     .Add("docDiscountPercent", m_offert.percent_discount)
                     .Add("remark", m_offert.remark)
 
-                Case 3 'order
+                Case typeOfDoc.order
                     myReturnHashTable = addCustomerData(m_order.completeCustomer, myReturnHashTable)
                     .Add("docId", m_order.id)
                     .Add("docDate", m_order.order_date)
@@ -819,10 +817,10 @@ Public Class FactObject
                     .Add("prepaidmethod", m_order.prepaid_paymentType)
                     .Add("delivered", m_order.isDelivered)
 
-                Case 4  'note
+                Case typeOfDoc.internalNote
 
                 ' Credit notes carry no expiry date, discount, payment or reminder keys.
-                Case 5 'creditnote
+                Case typeOfDoc.creditNote
                     myReturnHashTable = addCustomerData(m_creditnote.completeCustomer, myReturnHashTable)
                     .Add("docId", m_creditnote.id)
                     .Add("docDate", m_creditnote.creditnote_date)
@@ -832,7 +830,7 @@ Public Class FactObject
                     .Add("remark", m_creditnote.remark)
                     .Add("docNr", m_creditnote.creditnote_nr)
 
-                Case 6 'stockitem
+                Case typeOfDoc.stockItem
 
             End Select
         End With
