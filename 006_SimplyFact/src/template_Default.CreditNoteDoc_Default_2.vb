@@ -593,13 +593,13 @@ Partial Public Class template_Default
                                     cell2 = New Cell(New Phrase(" ", m_Css.tTen))
                                     cell2.Leading = 8
                                     cell2.HorizontalAlignment = Element.ALIGN_LEFT
-                                    cell2.Border = 4 'only left border
+                                    cell2.Border = Rectangle.LEFT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 0)) 'rowpos, colpos
 
                                     cell2 = New Cell(PCell2)
                                     cell2.Leading = 8
                                     cell2.HorizontalAlignment = Element.ALIGN_LEFT
-                                    cell2.Border = 8 'only right border
+                                    cell2.Border = Rectangle.RIGHT_BORDER
                                     torder_sell.AddCell(cell2, New System.Drawing.Point(i, 1)) 'rowpos, colpos
 
                                     cell2 = New Cell(New Phrase(middle.quantity, m_Css.tTen))
