@@ -78,7 +78,7 @@ Partial Public Class template_Default
             ' With AutoFillEmptyCells off, a position that gets no cell stays empty and draws no
             ' border. The header layout depends on this.
             headerTable.AutoFillEmptyCells = False
-            headerTable.Border = 0
+            headerTable.Border = iTextSharp.text.Rectangle.NO_BORDER
             headerTable.Widths = tableWidths
             headerTable.Alignment = iTextSharp.text.Table.ALIGN_MIDDLE
 
@@ -612,7 +612,7 @@ Partial Public Class template_Default
             cTotTable.DefaultHorizontalAlignment = iTextSharp.text.Cell.ALIGN_CENTER
 
             cTotTable.Cellpadding = 1.5
-            cTotTable.Border = 0
+            cTotTable.Border = iTextSharp.text.Rectangle.NO_BORDER
             cTotTable.Offset = 5
 
             tableWidths = {30, 15, 40, 15}
@@ -960,28 +960,26 @@ Partial Public Class template_Default
                 celSign1.Leading() = 8
                 celSign1.VerticalAlignment = iTextSharp.text.Cell.ALIGN_TOP
                 celSign1.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
-                ' Border 1 is the TOP constant, so each label has a line above it and none at its
-                ' sides.
-                celSign1.Border = 1
+                ' Each label has a line above it and none at its sides.
+                celSign1.Border = iTextSharp.text.Rectangle.TOP_BORDER
                 tableSignature.AddCell(celSign1, New Point(0, 0))
 
                 celSign1 = New Cell(New Phrase(mMessages.translateEntry("<Signature>"), m_Css.tTenBold))
                 celSign1.Leading() = 8
                 celSign1.VerticalAlignment = iTextSharp.text.Cell.ALIGN_TOP
                 celSign1.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
-                celSign1.Border = 1
+                celSign1.Border = iTextSharp.text.Rectangle.TOP_BORDER
                 tableSignature.AddCell(celSign1, New Point(0, 1))
 
                 'second row of the table
                 Dim celSign1_2 As New Cell(New Phrase(" . ", m_Css.tExtraBigWhite))
                 ' The text is white, so it stays invisible. The large font and the leading of 15
-                ' only give the row enough height to write a date and a signature in. Border 2 is
-                ' the BOTTOM constant and draws the line to sign on. The same cell object serves
-                ' both columns.
+                ' only give the row enough height to write a date and a signature in. The bottom
+                ' border draws the line to sign on. The same cell object serves both columns.
                 celSign1_2.Leading() = 15
                 celSign1_2.VerticalAlignment = iTextSharp.text.Cell.ALIGN_MIDDLE
                 celSign1_2.HorizontalAlignment = iTextSharp.text.Cell.ALIGN_LEFT
-                celSign1_2.Border = 2
+                celSign1_2.Border = iTextSharp.text.Rectangle.BOTTOM_BORDER
                 tableSignature.AddCell(celSign1_2, New Point(1, 0))
                 tableSignature.AddCell(celSign1_2, New Point(1, 1))
 
