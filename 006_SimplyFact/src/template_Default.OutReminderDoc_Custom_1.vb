@@ -61,7 +61,7 @@ Partial Public Class template_Default
             Dim widthTbHD As Single() = {42, 8, 50}
             dataTable_Default_Top = New iTextSharp.text.Table(3, 9)
             dataTable_Default_Top.AutoFillEmptyCells = False
-            dataTable_Default_Top.Border = 0
+            dataTable_Default_Top.Border = Rectangle.NO_BORDER
             dataTable_Default_Top.Widths = widthTbHD
             dataTable_Default_Top.Alignment = Element.ALIGN_MIDDLE
 
