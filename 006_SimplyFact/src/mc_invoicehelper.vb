@@ -206,8 +206,7 @@ Public Class mc_invoicehelper
             Loop
         End If
         Dim addr As String = CStr(prefix) & resultString
-        Dim result As Long = addr
-        Return result
+        Return addr
 
     End Function
     ''' <summary>
@@ -230,8 +229,7 @@ Public Class mc_invoicehelper
             Case Else
                 yearNumeric = Nothing
         End Select
-        Dim result As Decimal = yearNumeric
-        Return result
+        Return yearNumeric
     End Function
     Private Function fetchLastKnownFactIdWithoutBookyear() As Long
 
