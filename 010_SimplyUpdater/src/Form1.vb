@@ -514,7 +514,7 @@ Public Class Form1
         Dim nSize As Integer = 2048
         Dim nReadSize As Integer
         Dim nTotalBytesWritten As Long
-        Dim nBuffer(2048) As Byte
+        Dim nBuffer(nSize) As Byte
 
         Do
             'Filestream vullen
