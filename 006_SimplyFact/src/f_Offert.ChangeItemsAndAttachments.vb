@@ -97,7 +97,7 @@ Partial Public Class f_Offert
     Private Sub AttScanItem_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttScanItem_btn.Click
         Try
             System.Diagnostics.Process.Start("c:\windows\system32\wiaacmgr.exe")
-            Dim antwoord As DialogResult = 0
+            Dim antwoord As DialogResult = DialogResult.None
             ' Starting the scan program does not wait for it to close, so this question appears
             ' while the scanner may still be open. Each Yes starts it once more. Scanned files are
             ' not added to the list here.
