@@ -189,7 +189,7 @@ Public Class languageFile
         Dim txt As String = ""
         If whichTag <> "<ignore>" Then
             If whichTag.StartsWith("<LF>") Then
-                Dim tag1 As String = ChrW(13) & ChrW(10)
+                Dim tag1 As String = vbCrLf
                 Dim tag2 As String = translateEntry(whichTag.Substring(4))
                 txt = tag1 & tag2
             Else
