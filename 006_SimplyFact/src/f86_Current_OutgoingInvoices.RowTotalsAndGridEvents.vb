@@ -73,7 +73,7 @@ Partial Public Class f86_Current_OutgoingInvoices
 
         ' All accumulators are reset on every row entry so totals from the previous row never
         ' carry over.
-        m_subTotalNet = 0
+        m_subTotalWithVat = 0
         m_totalNet = 0
         m_totalNetNoDiscount = 0
         m_totalVat = 0
@@ -173,10 +173,10 @@ Partial Public Class f86_Current_OutgoingInvoices
                 hasCredited = True
             End If
         Next
-        ' Despite its name, m_subTotalNet holds net plus VAT here. The example ends at 76.95 +
+        ' m_subTotalWithVat holds net plus VAT here. The example ends at 76.95 +
         ' 16.16 = 93.11.
-        m_subTotalNet = m_totalNet + m_totalVat 'add the subTotalNet and the total VAT together
-        m_finalTotal = m_subTotalNet  'final total is the subtotal with vat and cost!
+        m_subTotalWithVat = m_totalNet + m_totalVat 'add the subTotalNet and the total VAT together
+        m_finalTotal = m_subTotalWithVat  'final total is the subtotal with vat and cost!
 
         setConvertedTotals()
 

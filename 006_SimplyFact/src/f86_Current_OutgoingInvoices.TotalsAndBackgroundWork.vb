@@ -17,7 +17,7 @@ Partial Public Class f86_Current_OutgoingInvoices
     Private foList As List(Of FactObject)
     Private Printer As printDataGridClass
     Private helpDataTable As DataTable
-    Private m_subTotalNet As Double
+    Private m_subTotalWithVat As Double
     Private m_helpSubTotalNet As Double
     Private m_helpSubTotalNetWithDiscount As Double
     Private m_selectedCurrencyId As Long

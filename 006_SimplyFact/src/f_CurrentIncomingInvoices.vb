@@ -17,7 +17,7 @@ Public Class f_CurrentIncomingInvoices
     ''' </summary>
     Private m_changingFactor As Double = 1
     Private m_helpSubTotalNet As Double
-    Private m_subTotalNet As Double
+    Private m_subTotalWithVat As Double
     Private m_totalNet As Double
     Private m_totalVat As Double
     Private m_Discount As Double
@@ -122,7 +122,7 @@ Public Class f_CurrentIncomingInvoices
         Dim lst_prodIds As New List(Of Long)
 
         'set all totals back to zero
-        m_subTotalNet = 0
+        m_subTotalWithVat = 0
         m_totalNet = 0
         m_totalNetNoDiscount = 0
         m_totalVat = 0
@@ -175,8 +175,8 @@ Public Class f_CurrentIncomingInvoices
         Next
 
         ' The subtotal and the final total are both the discounted net plus VAT.
-        m_subTotalNet = m_totalNet + m_totalVat
-        m_finalTotal = m_subTotalNet
+        m_subTotalWithVat = m_totalNet + m_totalVat
+        m_finalTotal = m_subTotalWithVat
 
         setConvertedTotals()
     End Sub

@@ -21,7 +21,7 @@ Public Class f_CurrentOfferts
     ''' </summary>
     Private m_changingFactor As Double = 1
     Private m_helpSubTotalNet As Double
-    Private m_subTotalNet As Double
+    Private m_subTotalWithVat As Double
     Private m_totalNet As Double
     Private m_totalVat As Double
     Private m_Discount As Double
@@ -113,7 +113,7 @@ Public Class f_CurrentOfferts
         Dim listOfIds As New List(Of Long)
         ' The totals accumulate across the loop below, so they are reset on every row change.
         ' Otherwise they would add up across offerts.
-        m_subTotalNet = 0
+        m_subTotalWithVat = 0
         m_totalNet = 0
         m_totalNetNoDiscount = 0
         m_totalVat = 0
@@ -160,7 +160,7 @@ Public Class f_CurrentOfferts
             m_totalNet = m_totalNet + m_helpSubTotalNetWithDiscount
             m_totalVat = m_totalVat + ((m_helpSubTotalNetWithDiscount * row.Item("out_tax")) / 100)
         Next
-        ' m_subTotalNet and m_finalTotal include VAT. In the example above both are 108.9, while
+        ' m_subTotalWithVat and m_finalTotal include VAT. In the example above both are 108.9, while
         ' SubTotal_tb shows m_totalNet (90).
         If m_discountType = "" Then
             Try
@@ -175,8 +175,8 @@ Public Class f_CurrentOfferts
             End Try
             m_totalNet = m_totalNet - m_Discount
         End If
-        m_subTotalNet = m_totalNet + m_totalVat
-        m_finalTotal = m_subTotalNet
+        m_subTotalWithVat = m_totalNet + m_totalVat
+        m_finalTotal = m_subTotalWithVat
         setConvertedTotals()
     End Sub
 

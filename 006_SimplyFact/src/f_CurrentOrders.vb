@@ -19,7 +19,7 @@ Public Class f_CurrentOrders
     Private m_selectedCurrencyId As Long
     Private m_changingFactor As Double = 1.0
     Private m_helpSubTotalNet As Double
-    Private m_subTotalNet As Double
+    Private m_subTotalWithVat As Double
     Private m_totalNet As Double
     Private m_totalVat As Double
     Private m_Discount As Double
@@ -130,7 +130,7 @@ Public Class f_CurrentOrders
 
         ' Every total is reset on each row entry, so the totals shown always belong to one order
         ' only.
-        m_subTotalNet = 0.0
+        m_subTotalWithVat = 0.0
         m_totalNet = 0.0
         m_totalNetNoDiscount = 0.0
         m_totalVat = 0.0
@@ -191,8 +191,8 @@ Public Class f_CurrentOrders
             End Try
             m_totalNet = m_totalNet - m_Discount
         End If
-        m_subTotalNet = m_totalNet + m_totalVat
-        m_finalTotal = m_subTotalNet
+        m_subTotalWithVat = m_totalNet + m_totalVat
+        m_finalTotal = m_subTotalWithVat
 
         Convert_Invoice_btn.Enabled = allHaveInvoice
         setConvertedTotals()

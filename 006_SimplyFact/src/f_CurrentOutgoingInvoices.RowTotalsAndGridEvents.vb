@@ -4,7 +4,7 @@ Partial Class f_CurrentOutgoingInvoices
     Private Sub DataGridView1_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.RowEnter
         Dim helpTempList As New List(Of Long)
         'make sure the subtotal doesn't sum up again when the tax is changed 
-        m_subTotalNet = 0
+        m_subTotalWithVat = 0
         m_totalNet = 0
         m_totalNetNoDiscount = 0
         m_totalVat = 0
@@ -83,9 +83,8 @@ Partial Class f_CurrentOutgoingInvoices
             End If
         Next
 
-        ' m_subTotalNet and m_finalTotal both hold net plus VAT, not the net alone.
-        m_subTotalNet = m_totalNet + m_totalVat
-        m_finalTotal = m_subTotalNet
+        m_subTotalWithVat = m_totalNet + m_totalVat
+        m_finalTotal = m_subTotalWithVat
 
         'update the total tb 
         setConvertedTotals()

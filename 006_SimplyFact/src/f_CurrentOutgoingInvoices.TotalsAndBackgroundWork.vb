@@ -37,7 +37,7 @@ Partial Public Class f_CurrentOutgoingInvoices
     Private foList As List(Of FactObject)
     Private helpDataTable As DataTable
     Private completeProductsTable As DataTable
-    Private m_subTotalNet As Double
+    Private m_subTotalWithVat As Double
     Private m_helpSubTotalNet As Double
     Private m_helpSubTotalNetWithDiscount As Double
     Private m_currentColumnHeaders As List(Of s_ColumnAndState)
