@@ -27,8 +27,8 @@ Public Class mc_serializer
     Public Function SerializeMe(ByVal whichObject As Object) As Boolean
         Try
             Using fileStream As Stream = File.Create(m_userAppFolder & "\" & m_title & ".xml")
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                binaryFormatter.Serialize(fileStream, whichObject)
+                Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                soapFormatter.Serialize(fileStream, whichObject)
                 fileStream.Close()
             End Using
             Return True
@@ -40,8 +40,8 @@ Public Class mc_serializer
     Public Function SerializeMeToFile(ByVal whichObject As Object, ByVal whichDestFileName As String) As Boolean
         Try
             Using fileStream As Stream = File.Create(whichDestFileName)
-                Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                binaryFormatter.Serialize(fileStream, whichObject)
+                Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                soapFormatter.Serialize(fileStream, whichObject)
                 fileStream.Close()
             End Using
             Return True
@@ -54,8 +54,8 @@ Public Class mc_serializer
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim mycolstate As s_ColumnAndState() = CType(binaryFormatter.Deserialize(fileStream), s_ColumnAndState())
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mycolstate As s_ColumnAndState() = CType(soapFormatter.Deserialize(fileStream), s_ColumnAndState())
                     fileStream.Close()
                     Return mycolstate
                 End Using
@@ -70,8 +70,8 @@ Public Class mc_serializer
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim myholiday As s_Holidays = CType(binaryFormatter.Deserialize(fileStream), s_Holidays)
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myholiday As s_Holidays = CType(soapFormatter.Deserialize(fileStream), s_Holidays)
                     fileStream.Close()
                     Return myholiday
                 End Using
@@ -86,8 +86,8 @@ Public Class mc_serializer
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim myprintorder As s_cPrintOrderItem() = CType(binaryFormatter.Deserialize(fileStream), s_cPrintOrderItem())
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myprintorder As s_cPrintOrderItem() = CType(soapFormatter.Deserialize(fileStream), s_cPrintOrderItem())
                     fileStream.Close()
                     Return myprintorder
                 End Using
@@ -102,8 +102,8 @@ Public Class mc_serializer
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim mymarkable As s_MarkableItem() = CType(binaryFormatter.Deserialize(fileStream), s_MarkableItem())
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mymarkable As s_MarkableItem() = CType(soapFormatter.Deserialize(fileStream), s_MarkableItem())
                     fileStream.Close()
                     Return mymarkable
                 End Using
@@ -118,8 +118,8 @@ Public Class mc_serializer
         If File.Exists(m_userAppFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(m_userAppFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim myListItem As s_ListItem = CType(binaryFormatter.Deserialize(fileStream), s_ListItem)
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim myListItem As s_ListItem = CType(soapFormatter.Deserialize(fileStream), s_ListItem)
                     fileStream.Close()
                     Return myListItem
                 End Using
@@ -134,8 +134,8 @@ Public Class mc_serializer
         If File.Exists(whichFolder & "\" & m_title & ".xml") Then
             Try
                 Using fileStream As Stream = File.OpenRead(whichFolder & "\" & m_title & ".xml")
-                    Dim binaryFormatter As SoapFormatter = New SoapFormatter()
-                    Dim mytemplateinstaller As s_TemplateInstaller = CType(binaryFormatter.Deserialize(fileStream), s_TemplateInstaller)
+                    Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    Dim mytemplateinstaller As s_TemplateInstaller = CType(soapFormatter.Deserialize(fileStream), s_TemplateInstaller)
                     fileStream.Close()
                     Return mytemplateinstaller
                 End Using
