@@ -249,8 +249,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.in_Invoice.invoice_nr, m_factuurObject.in_Invoice.invoice_date, typeOfDoc.incoming)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateIncomingTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateIncomingTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.outgoing
                 disclaimer = My.Settings.myInvoiceDisclaimer
@@ -289,8 +288,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.offert.id, m_factuurObject.offert.offert_date, typeOfDoc.offert)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateOffertTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateOffertTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.order
                 disclaimer = My.Settings.myOrderDisclaimer
@@ -300,8 +298,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.order.id, m_factuurObject.order.order_date, typeOfDoc.order)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateOrderTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateOrderTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.deliverynote
                 disclaimer = My.Settings.myDelNoteDisclaimer
@@ -312,8 +309,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.order.id, m_factuurObject.order.order_date, typeOfDoc.deliverynote)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateDelNoteTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateDelNoteTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.creditnote
                 disclaimer = My.Settings.myCreditNoteDisclaimer
@@ -324,8 +320,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.creditnote.id, m_factuurObject.creditnote.creditnote_date, typeOfDoc.creditnote)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateCreditNoteTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateCreditNoteTemplateDoc(currentDoc, whichTemplate)
 
             Case typeOfDoc.workfiche
                 disclaimer = My.Settings.myWorkficheDisclaimer
@@ -335,8 +330,7 @@ Public Class cToPDF
                 thiseventP = New PDFPageEvent(disclaimerBackside, disclaimer, m_factuurObject.workfiche.id, m_factuurObject.workfiche.reg_date, typeOfDoc.workfiche)
                 myWriter.PageEvent = thiseventP
 
-                Dim temp As New template_Default(m_factuurObject)
-                currentDoc = temp.generateWorkficheTemplateDoc(currentDoc, whichTemplate)
+                currentDoc = New template_Default(m_factuurObject).generateWorkficheTemplateDoc(currentDoc, whichTemplate)
 
         End Select
 
@@ -420,11 +414,11 @@ Public Class cToPDF
             Return whichTemplate.GenerateDoc(currentDoc, isEuroF)
         ElseIf [Enum].IsDefined(GetType(InvoiceTemplates), If(isReminder, My.Settings.myRemOutInvoiceTemplate, My.Settings.myOutInvoiceTemplate)) Then
             ' No plug-in of that name: the name is one of template_Default's own layouts.
-            Dim temp As New template_Default(m_factuurObject)
+            Dim ownLayouts As New template_Default(m_factuurObject)
             If Not isReminder Then
-                Return temp.generateOutgoingTemplateDoc(currentDoc, My.Settings.myOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
+                Return ownLayouts.generateOutgoingTemplateDoc(currentDoc, My.Settings.myOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
             Else
-                Return temp.generateOutgoingReminderTemplateDoc(currentDoc, My.Settings.myRemOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
+                Return ownLayouts.generateOutgoingReminderTemplateDoc(currentDoc, My.Settings.myRemOutInvoiceTemplate, useEuroF OrElse useNewEuroF)
             End If
         Else
             ' Logs the program folder and both template settings so a missing or misnamed DLL can
