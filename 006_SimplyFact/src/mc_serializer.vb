@@ -135,6 +135,7 @@ Public Class mc_serializer
             Try
                 Using fileStream As Stream = File.OpenRead(whichFolder & "\" & m_title & ".xml")
                     Dim soapFormatter As SoapFormatter = New SoapFormatter()
+                    soapFormatter.Binder = New TemplateInstallerBinder()
                     Dim mytemplateinstaller As s_TemplateInstaller = CType(soapFormatter.Deserialize(fileStream), s_TemplateInstaller)
                     fileStream.Close()
                     Return mytemplateinstaller
@@ -146,4 +147,19 @@ Public Class mc_serializer
         Return Nothing
     End Function
 #End Region
+
+    ''' <summary>
+    ''' A template package comes from outside: its description may name only the types
+    ''' s_TemplateInstaller holds.
+    ''' </summary>
+    Private Class TemplateInstallerBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each allowedType As Type In {GetType(s_TemplateInstaller), GetType(typeOfDoc), GetType(String), GetType(String())}
+                If typeName = allowedType.FullName Then Return allowedType
+            Next
+            Throw New System.Runtime.Serialization.SerializationException("Type not allowed in a template package: " & typeName)
+        End Function
+    End Class
 End Class
