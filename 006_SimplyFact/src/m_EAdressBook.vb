@@ -147,6 +147,7 @@ Public Class m_EAdressBook
         Dim AdressIm As New m_AdressBook_Import
         ' Every result except Abort reloads the list.
         If AdressIm.ShowDialog <> Windows.Forms.DialogResult.Abort Then
+            m_CompleteList = New List(Of AdressBookClass)
             ZetVolleLijst()
         End If
 

@@ -95,6 +95,12 @@ Partial Public Class MasterDataTests
         For Each address As String In {"book.one@customer.example", "book.two@customer.example", "otto@outlook.example", "olivia@outlook.example"}
             Assert.Contains(address, listed)
         Next
+
+        ' Import again, the dialog cancelled: each contact still listed once
+        s_Dialogs("m_AdressBook_Import") = Sub(dialog) Click(dialog, "Cancel_btn")
+        Click(book, "ImportAB_btn")
+        listed = CType(Ctl(book, "CompleteList"), IEnumerable).Cast(Of Object).Select(Function(item) CStr(Ctl(item, "EmailAdres"))).ToList()
+        Assert.Equal(listed.Distinct().Count(), listed.Count)
     End Sub
 
 End Class
