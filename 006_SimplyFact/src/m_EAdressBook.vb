@@ -131,7 +131,7 @@ Public Class m_EAdressBook
     Private Function getSelectedItems() As List(Of AdressBookClass)
         Dim thelist As New List(Of AdressBookClass)
         For Each row As DataGridViewRow In DataGridView1.Rows
-            If row.Cells("thename").Value IsNot Nothing AndAlso row.Cells("email") IsNot Nothing Then
+            If row.Cells("thename").Value IsNot Nothing AndAlso Not IsDBNull(row.Cells("email").Value) Then
                 If row.Cells("IsSelected").Value = True Then
                     thelist.Add(New AdressBookClass(CLng(row.Cells("id").Value), CStr(row.Cells("thename").Value), CStr(row.Cells("email").Value), True))
                 End If

@@ -101,6 +101,16 @@ Partial Public Class MasterDataTests
         Click(book, "ImportAB_btn")
         listed = CType(Ctl(book, "CompleteList"), IEnumerable).Cast(Of Object).Select(Function(item) CStr(Ctl(item, "EmailAdres"))).ToList()
         Assert.Equal(listed.Distinct().Count(), listed.Count)
+
+        ' the book as the mail form's select buttons show it, Select all and Select: the contacts
+        ' chosen, not the empty row that select all ticks too
+        book = FromMenu("ViewAdressBookMenuItem", "m_EAdressBook")
+        CType(Ctl(book, "SelectAll_cb"), CheckBox).Checked = True
+        CType(Ctl(book, "Select_btn"), Button).Visible = True
+        Click(book, "Select_btn")
+        Dim chosen As List(Of String) = CType(Ctl(book, "AdresList"), IEnumerable).Cast(Of Object).Select(Function(item) CStr(Ctl(item, "EmailAdres"))).ToList()
+        Assert.Equal(listed.OrderBy(Function(address) address), chosen.OrderBy(Function(address) address))
+        Assert.Empty(s_Messages)
     End Sub
 
 End Class
