@@ -826,7 +826,8 @@ Public Class MasterDataTests
             Assert.Contains(s_Messages, Function(m) m.Contains("Test succesfull"))
             Click(settings, "Cancel_btn")
 
-            ' MailCenter > New mail: sent to one address, archived as text and as data, each with its text
+            ' MailCenter > New mail: sent to one address as plain text, archived as text and as data, each
+            ' with its text
             Setting("myEmailSmtpOut") = "127.0.0.1"
             Setting("MySMTP_port") = sink.Port
             Setting("MySMTP_require_auth") = False
@@ -849,6 +850,7 @@ Public Class MasterDataTests
             Assert.Contains("Your order", sent)
             Assert.Contains("carla@customer.example", sent)
             Assert.Contains("It leaves today.", sent)
+            Assert.Contains("text/plain", sent)
             Assert.Empty(s_Messages)
             Dim text As String = File.ReadAllText(Directory.GetFiles(archive, "*.rtf").Single())
             Assert.Contains("Your order", text)
