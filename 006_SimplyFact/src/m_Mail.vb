@@ -353,7 +353,7 @@ DoneValidating:
         For Each rawAdressStr As String In delairHulp1
             If rawAdressStr.Length >= 1 Then
                 Dim tmpAdressBook As AdressBookClass
-                rawAdressStr = rawAdressStr.Trim(">")
+                rawAdressStr = rawAdressStr.Trim.Trim(">")
                 Dim delairHulp2() As String = rawAdressStr.Split("<")
 
                 If delairHulp2.GetLength(0) > 1 Then

@@ -858,6 +858,18 @@ Public Class MasterDataTests
             Dim data As New Xml.XmlDocument()
             data.Load(Directory.GetFiles(archive, "*.xml").Single())
             Assert.Contains("It leaves today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
+
+            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it
+            Dim both As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
+            CType(Ctl(both, "RadSendBulk"), RadioButton).Checked = True
+            SetText(both, "TextBoxAan", "carla@customer.example; dirk@customer.example")
+            SetText(both, "TextBoxOnderwerp", "Both orders")
+            SetText(both, "TextBoxBericht", "They leave today.")
+            Click(both, "SendButton")
+            WaitFor(Function() sink.Messages.Count = 3 AndAlso queue.Count = 0, "the mail to both was not sent")
+            sent = sink.Messages.Last()
+            Assert.Contains("dirk@customer.example", sent)
+            Assert.Empty(s_Messages)
         Finally
             Setting("myEmailSaveAsTxt") = False
             Setting("myEmailSaveAsData") = False
