@@ -537,7 +537,7 @@ DoneValidating:
                     End If
                 End If
             Else
-                altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
+                altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, If(RadStylePlain.Checked, System.Net.Mime.MediaTypeNames.Text.Plain, System.Net.Mime.MediaTypeNames.Text.Html))
             End If
 
             welkBericht.AlternateViews.Add(altView)

@@ -859,7 +859,7 @@ Public Class MasterDataTests
             data.Load(Directory.GetFiles(archive, "*.xml").Single())
             Assert.Contains("It leaves today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
 
-            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it
+            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it as plain text
             Dim both As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
             CType(Ctl(both, "RadSendBulk"), RadioButton).Checked = True
             SetText(both, "TextBoxAan", "carla@customer.example; dirk@customer.example")
@@ -869,6 +869,7 @@ Public Class MasterDataTests
             WaitFor(Function() sink.Messages.Count = 3 AndAlso queue.Count = 0, "the mail to both was not sent")
             sent = sink.Messages.Last()
             Assert.Contains("dirk@customer.example", sent)
+            Assert.Contains("text/plain", sent)
             Assert.Empty(s_Messages)
         Finally
             Setting("myEmailSaveAsTxt") = False
