@@ -176,28 +176,28 @@ Public Class m_mailConverter
             objWriter.WriteEndElement()
 
             'directe Ontvangers
-            objWriter.WriteStartElement("To")
             For Each toAdress As MailAddress In welkeMail.To
+                objWriter.WriteStartElement("To")
                 objWriter.WriteAttributeString("DisplayName", toAdress.DisplayName.ToString)
                 objWriter.WriteAttributeString("Address", toAdress.Address.ToString)
+                objWriter.WriteEndElement()
             Next
-            objWriter.WriteEndElement()
 
             'Cc-ontvangers
-            objWriter.WriteStartElement("Cc")
             For Each toAdress As MailAddress In welkeMail.CC
+                objWriter.WriteStartElement("Cc")
                 objWriter.WriteAttributeString("DisplayName", toAdress.DisplayName.ToString)
                 objWriter.WriteAttributeString("Address", toAdress.Address.ToString)
+                objWriter.WriteEndElement()
             Next
-            objWriter.WriteEndElement()
 
             'Bcc-ontvangers
-            objWriter.WriteStartElement("Bcc")
             For Each toAdress As MailAddress In welkeMail.Bcc
+                objWriter.WriteStartElement("Bcc")
                 objWriter.WriteAttributeString("DisplayName", toAdress.DisplayName.ToString)
                 objWriter.WriteAttributeString("Address", toAdress.Address.ToString)
+                objWriter.WriteEndElement()
             Next
-            objWriter.WriteEndElement()
 
             'Onderwerp
             objWriter.WriteStartElement("Subject")
@@ -205,11 +205,11 @@ Public Class m_mailConverter
             objWriter.WriteEndElement()
 
             'Bijlagen
-            objWriter.WriteStartElement("Bijlages")
             For Each toAttachment As Attachment In welkeMail.Attachments
+                objWriter.WriteStartElement("Bijlages")
                 objWriter.WriteAttributeString("Name", toAttachment.Name.ToString)
+                objWriter.WriteEndElement()
             Next
-            objWriter.WriteEndElement()
 
             'prioriteit
             objWriter.WriteStartElement("Priority")

@@ -859,7 +859,8 @@ Public Class MasterDataTests
             data.Load(Directory.GetFiles(archive, "*.xml").Single())
             Assert.Contains("It leaves today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
 
-            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it as plain text
+            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it as plain
+            ' text, and the archived data holds both
             Dim both As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
             CType(Ctl(both, "RadSendBulk"), RadioButton).Checked = True
             SetText(both, "TextBoxAan", "carla@customer.example; dirk@customer.example")
@@ -871,6 +872,8 @@ Public Class MasterDataTests
             Assert.Contains("dirk@customer.example", sent)
             Assert.Contains("text/plain", sent)
             Assert.Empty(s_Messages)
+            data.Load(Directory.GetFiles(archive, "*.xml").Single(Function(f) File.ReadAllText(f).Contains("dirk@")))
+            Assert.Equal(2, data.SelectNodes("/MailMessage/To").Count)
         Finally
             Setting("myEmailSaveAsTxt") = False
             Setting("myEmailSaveAsData") = False
