@@ -978,7 +978,7 @@ DoneValidating:
     ''' when MyEmailUseSignature is on. If parsing fails, mSignatureText keeps its previous value.
     ''' </summary>
     Private Sub setSignature()
-        If My.Settings.MyEmailUseSignature = False OrElse My.Settings.MyEmailSignatureLogoLocation.Length <= 0 Then
+        If My.Settings.MyEmailUseSignature = False Then
 
 
             Try

@@ -812,6 +812,7 @@ Public Class MasterDataTests
         Dim sink As New SmtpSink()
         Dim archive As String = Path.Combine(Path.GetTempPath(), "sf_mail_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(archive)
+        Dim signature As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "languages", "English", "mailtemplates", "signatures", "sf_signature.txt")
         Try
             ' Tools > Settings > Test: a test mail through the server on the screen
             Dim settings As Form = FromMenu("SettingsToolStripMenuItem", "f_Settings")
@@ -874,7 +875,24 @@ Public Class MasterDataTests
             Assert.Empty(s_Messages)
             data.Load(Directory.GetFiles(archive, "*.xml").Single(Function(f) File.ReadAllText(f).Contains("dirk@")))
             Assert.Equal(2, data.SelectNodes("/MailMessage/To").Count)
+
+            ' MailCenter > New mail with signatures on and no signature logo: the chosen signature
+            ' goes under the text
+            File.WriteAllText(signature, "Kind regards, Master Shop")
+            Setting("MyEmailUseSignature") = True
+            Setting("MyEmailTemplate_Signature") = signature
+            Dim signed As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
+            SetText(signed, "TextBoxAan", "Carla Customer<carla@customer.example>")
+            SetText(signed, "TextBoxOnderwerp", "Signed")
+            SetText(signed, "TextBoxBericht", "It leaves today.")
+            Click(signed, "SendButton")
+            WaitFor(Function() sink.Messages.Count = 4 AndAlso queue.Count = 0, "the signed mail was not sent")
+            Assert.Contains("Kind regards, Master Shop", sink.Messages.Last())
+            Assert.Empty(s_Messages)
         Finally
+            Setting("MyEmailUseSignature") = False
+            Setting("MyEmailTemplate_Signature") = ""
+            File.Delete(signature)
             Setting("myEmailSaveAsTxt") = False
             Setting("myEmailSaveAsData") = False
             sink.Listener.Stop()
