@@ -249,9 +249,10 @@ Partial Public Class f86_Current_OutgoingInvoices
         ' Single quotes are doubled for the DataView expression literal, so O'Neil becomes
         ' 'O''Neil'.
         Dim safeWord As String = Replace(filterWord, "'", "''")
-        ' An empty word leaves the current filter unchanged after the refill.
+        ' An empty word drops the text filter; the bookyear, customer and paid filters still set
+        ' are applied again.
         If filterWord = "" Then
-
+            filterCurrentView()
         ElseIf colName.Length > 0 Then
             ' LIKE without wildcards matches the whole value only.
             Me.DataGridView1.DataSource.Filter = colName & " LIKE '" & safeWord & "'"

@@ -538,7 +538,11 @@ Public Class f_CurrentCustomers
     Private Sub filterThisTableOn(ByVal filterWord As String, Optional ByVal colName As String = "")
         m_isDgRedraw = True
         CustomersTableAdapter.Fill(SimplyfactDBDataSet.Customers)
-        If filterWord = "" Then Exit Sub
+        ' An emptied search box shows every customer again.
+        If filterWord = "" Then
+            CustomersBindingSource.Filter = ""
+            Exit Sub
+        End If
         ' RowFilter string literals use single quotes, so a quote in the text is doubled: O'Brien
         ' becomes O''Brien.
         filterWord = filterWord.Replace("'", "''")

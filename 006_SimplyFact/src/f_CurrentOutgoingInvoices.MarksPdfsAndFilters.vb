@@ -196,7 +196,9 @@ Partial Public Class f_CurrentOutgoingInvoices
         Me.Out_CompleteInvoicesViewTableAdapter.Fill(Me.SimplyfactDBDataSet.Out_CompleteInvoicesView)
 
         If filterWord = "" Then
-
+            ' An emptied search box drops the text filter; the bookyear, customer and paid filters
+            ' still set are applied again.
+            filterCurrentView()
         Else
             ' Single quotes are doubled for the DataView expression, so O'Brien becomes
             ' 'O''Brien'. The characters * and % are not escaped and still act as LIKE wildcards.

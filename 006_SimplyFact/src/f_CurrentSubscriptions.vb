@@ -387,6 +387,9 @@ Public Class f_CurrentSubscriptions
         Me.CompleteSubscriptionsViewTableAdapter.Fill(Me.SimplyfactDBDataSet.CompleteSubscriptionsView)
 
         If filterWord = "" Then
+            ' An emptied search box drops the text filter; a customer filter still set is applied
+            ' again.
+            filterCurrentView()
         Else
             ' Single quotes are doubled so the word stays one string literal in the DataView
             ' filter expression. No wildcards are added, so LIKE matches the whole value unless

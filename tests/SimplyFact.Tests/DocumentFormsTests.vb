@@ -808,9 +808,22 @@ Public Class DocumentFormsTests
 
     Private Shared Sub SubscriptionListJob()
         Dim subscriptionId As Long = NewSubscription(NewCustomer("SL1"), NewProduct("SLP", 10, 30), 0)
-        Dim list As Form = OpenChild("f_CurrentSubscriptions")
-        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", subscriptionId)
-        Click(list, "Delete_button")
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        settings("Search_FilterDirect") = True
+        Try
+            Dim list As Form = OpenChild("f_CurrentSubscriptions")
+            Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
+            Dim search As TextBox = CType(Ctl(list, "filter_in"), TextBox)
+            ' a search word typed while filtering directly, then wiped: every subscription shows again
+            CType(Ctl(list, "FilterOnDescription_cb"), CheckBox).Checked = True
+            search.Text = "Customer SL"
+            Assert.Equal(0, grid.Rows.Count)
+            search.Text = ""
+            SelectRow(grid, "theId", subscriptionId)
+            Click(list, "Delete_button")
+        Finally
+            settings("Search_FilterDirect") = False
+        End Try
 
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Subscriptions WHERE id = @p0", subscriptionId)))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Subscription_Products WHERE subscription_id = @p0", subscriptionId)))
