@@ -259,6 +259,8 @@ Partial Public Class f86_Current_OutgoingInvoices
         Else
             Me.DataGridView1.DataSource.Filter = "name LIKE '" & safeWord & "' OR code LIKE '" & safeWord & "' OR adress_street LIKE '" & safeWord & "' OR contact LIKE '" & safeWord & "' OR adress_zip LIKE '" & safeWord & "' OR adress_city LIKE '" & safeWord & "' OR adress_country LIKE '" & safeWord & "' OR del_adress_street LIKE '" & safeWord & "' OR del_adress_zip LIKE '" & safeWord & "' OR del_adress_city LIKE '" & safeWord & "' OR del_adress_country LIKE '" & safeWord & "'"
         End If
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     Private Sub CombineMultiplePDFs(ByVal filesNames As String(), ByVal outFile As String)
@@ -470,6 +472,8 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.applyFilterCustomer_button.Enabled = False
         Me.ClearFilterCustomer_button.Enabled = True
         filterCurrentView()
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     Private Sub ClearFilterBookyear_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearFilterBookyear_button.Click
@@ -485,6 +489,7 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.applyFilterCustomer_button.Enabled = True
         Me.ClearFilterCustomer_button.Enabled = False
         filterCurrentView()
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
     Private Sub filterCurrentView()
         ' selectionFreezed is set here and is not reset in this method.

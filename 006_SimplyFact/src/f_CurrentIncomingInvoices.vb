@@ -458,6 +458,8 @@ Public Class f_CurrentIncomingInvoices
         applyFilterCustomer_button.Enabled = False
         ClearFilterSupplier_button.Enabled = True
         filterCurrentView()
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
     'clear filter on bookyear
     Private Sub ClearFilterBookyear_button_Click(sender As System.Object, ByVal e As System.EventArgs) Handles ClearFilterBookyear_button.Click
@@ -473,6 +475,7 @@ Public Class f_CurrentIncomingInvoices
         applyFilterCustomer_button.Enabled = True
         ClearFilterSupplier_button.Enabled = False
         filterCurrentView()
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
     Private Sub filterCurrentView()
         'clear all filters & re-fill

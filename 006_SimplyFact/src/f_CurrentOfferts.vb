@@ -383,6 +383,8 @@ Public Class f_CurrentOfferts
             End If
             OffertsCompleteViewBindingSource.Filter = theFilter
         End If
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     Private Sub print_preview_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print_preview_button.Click

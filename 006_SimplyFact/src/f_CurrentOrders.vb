@@ -412,6 +412,8 @@ Public Class f_CurrentOrders
         ' and applying picks up fresh data.
         OrdersCompleteViewBindingSource.RemoveFilter()
         Me.Orders_CompleteViewTableAdapter.Fill(Me.SimplyfactDBDataSet.Orders_CompleteView)
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
 
         Dim filter As String = ""
         ' An id of 0 or less means no filter.

@@ -216,7 +216,8 @@ Partial Public Class f_CurrentOutgoingInvoices
             End If
 
         End If
-
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -419,6 +420,8 @@ Partial Public Class f_CurrentOutgoingInvoices
         applyFilterCustomer_button.Enabled = False
         ClearFilterCustomer_button.Enabled = True
         filterCurrentView()
+        ' The refilled discounts are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     Private Sub ClearFilterBookyear_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearFilterBookyear_button.Click
@@ -433,6 +436,7 @@ Partial Public Class f_CurrentOutgoingInvoices
         Me.applyFilterCustomer_button.Enabled = True
         Me.ClearFilterCustomer_button.Enabled = False
         filterCurrentView()
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     ''' <summary>

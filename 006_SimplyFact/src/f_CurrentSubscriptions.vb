@@ -271,6 +271,8 @@ Public Class f_CurrentSubscriptions
             End If
             Me.CompleteSubscriptionsViewBindingSource.Filter = completeWhereClause
         End If
+        ' The refilled prices are converted to the chosen currency again.
+        Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
     End Sub
 
     Private Sub print_preview_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print_preview_button.Click
@@ -347,6 +349,7 @@ Public Class f_CurrentSubscriptions
                 deleteRow(CLng(row.Cells("theId").Value))
             Next
             Me.CompleteSubscriptionsViewTableAdapter.Fill(Me.SimplyfactDBDataSet.CompleteSubscriptionsView)
+            Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
         Else
             Exit Sub
         End If
@@ -361,6 +364,7 @@ Public Class f_CurrentSubscriptions
             Me.CompleteSubscriptionsViewBindingSource.Filter = ""
             ' Unchecking clears every filter, including a customer filter.
             Me.CompleteSubscriptionsViewTableAdapter.Fill(Me.SimplyfactDBDataSet.CompleteSubscriptionsView)
+            Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
         Else
             ' full check filtering on (remark+customer)
             filter_in_TextChanged(Me, e)
@@ -404,6 +408,9 @@ Public Class f_CurrentSubscriptions
                 & " remark LIKE '" & filterWord & "' OR" _
                 & " PayTypeName LIKE '" & filterWord & "'"
             End If
+            ' The refill brought the stored prices back, so they are converted to the chosen
+            ' currency again.
+            Currency_combo_SelectedIndexChanged(Currency_combo, EventArgs.Empty)
         End If
 
     End Sub

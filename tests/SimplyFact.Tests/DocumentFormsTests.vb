@@ -807,15 +807,28 @@ Public Class DocumentFormsTests
     End Function
 
     Private Shared Sub SubscriptionListJob()
-        Dim subscriptionId As Long = NewSubscription(NewCustomer("SL1"), NewProduct("SLP", 10, 30), 0)
+        Dim customer As Long = NewCustomer("SL1")
+        Dim subscriptionId As Long = NewSubscription(customer, NewProduct("SLP", 10, 30), 0)
+        Scalar("UPDATE Subscriptions SET overruledperiodnetprice = 100 WHERE id = @p0", subscriptionId)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Subscription Double', 'SD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Subscription Double'"))
         Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
         settings("Search_FilterDirect") = True
         Try
             Dim list As Form = OpenChild("f_CurrentSubscriptions")
             Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
             Dim search As TextBox = CType(Ctl(list, "filter_in"), TextBox)
-            ' a search word typed while filtering directly, then wiped: every subscription shows again
+            Dim shownPrice As Func(Of Double) = Function() CDbl(grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("theId").Value) = subscriptionId).Cells("overruledperiodnetprice").Value)
+            ' in a currency of factor 2 the price shows halved, after the customer's filter and a search too
+            CType(Ctl(list, "Currency_combo"), ComboBox).SelectedValue = currency
+            Assert.Equal(50.0, shownPrice())
+            CType(Ctl(list, "Customers_CB"), ComboBox).SelectedValue = customer
+            Click(list, "applyFilterCustomer_button")
+            Assert.Equal(50.0, shownPrice())
             CType(Ctl(list, "FilterOnDescription_cb"), CheckBox).Checked = True
+            search.Text = "Customer SL1"
+            Assert.Equal(50.0, shownPrice())
+            ' a search word typed while filtering directly, then wiped: every subscription shows again
             search.Text = "Customer SL"
             Assert.Equal(0, grid.Rows.Count)
             search.Text = ""
@@ -823,6 +836,7 @@ Public Class DocumentFormsTests
             Click(list, "Delete_button")
         Finally
             settings("Search_FilterDirect") = False
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
         End Try
 
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Subscriptions WHERE id = @p0", subscriptionId)))
