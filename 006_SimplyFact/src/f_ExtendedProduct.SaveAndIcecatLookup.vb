@@ -158,11 +158,12 @@ Partial Public Class f_ExtendedProduct
                 End If
 
                 Try
-                    ' A failed update is logged and reported, and the steps below still run.
+                    ' A failed update is logged and reported, and the form stays open.
                     Me.ExtendedProductsTableAdapter.UpdateByIdQuery(Me.in_Code.Text, Me.in_Ean.Text, Me.in_CompanyName.Text, Me.in_Description.Text, inp, Convert.ToDouble(Me.nud_in_TaxRate.Value), outp, Convert.ToDouble(Me.nud_out_TaxRate.Value), Me.nud_Years.Value, Me.nud_Months.Value, Me.nud_Days.Value, Me.NonStock_cb.Checked, Me.in_Sku.Text, Me.in_Manufacturer.Text, Me.in_ProductFamily.Text, Me.in_Category.Text, changingExtendedProduct.id)
                 Catch ex As Exception
                     Main.err.appendError(ex, mMessages.translateEntry("<Error during update of product>"))
                     MessageBox.Show(mMessages.translateEntry("<Error during update of product>"))
+                    Exit Sub
                 End Try
 
                 If _askToUpdatePriceSub = True Then
