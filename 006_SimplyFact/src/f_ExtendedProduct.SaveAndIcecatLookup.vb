@@ -173,12 +173,11 @@ Partial Public Class f_ExtendedProduct
 
                         Try
                             Me.Subscription_ProductsTableAdapter1.UpdateAllPriceByProductIdQuery(_nPrice, changingExtendedProduct.id)
+                            MessageBox.Show(mMessages.translateEntry("<Successfully updated subscription products>"), mMessages.translateEntry("<Successfully updated products>"))
                         Catch ex As Exception
                             Main.err.appendError(ex, mMessages.translateEntry("<Error while updating subscription product price>"))
                             MessageBox.Show(mMessages.translateEntry("<Error while updating subscription product price>"))
                         End Try
-
-                        MessageBox.Show(mMessages.translateEntry("<Successfully updated subscription products>"), mMessages.translateEntry("<Successfully updated products>"))
                     End If
                 End If
 
