@@ -264,8 +264,10 @@ doloop:
             ' The drag starts on the button's parent slot, so GiveFeedback fires on the slot,
             ' where Panel_MoveFeedback is attached. The buttons have no GiveFeedback handler.
             ' DoDragDrop returns only when the drag ends. Clearing the flag afterwards stops the
-            ' next move from starting another drag.
+            ' next move from starting another drag. The drag swallows the mouse-up, so its handler
+            ' runs here; otherwise the drag state stays and the next click is ignored.
             clickedButton.Parent.DoDragDrop(clickedButton, DragDropEffects.Move)
+            PicUp(sender, e)
         End If
         m_MouseIsDown = False
 
