@@ -542,6 +542,14 @@ Public Class cOut_Invoice
 
             Next
 
+            ' The amount discount is taken off the discounted net, and the VAT is lowered in the same
+            ' proportion.
+            If m_amount_discount <> 0 AndAlso m_InvoiceTotalNetWithDiscount <> 0 Then
+                m_InvoiceTotalVat = m_InvoiceTotalVat * (m_InvoiceTotalNetWithDiscount - m_amount_discount) / m_InvoiceTotalNetWithDiscount
+                m_InvoiceTotalNetWithDiscount -= m_amount_discount
+                m_InvoiceTotalAll = m_InvoiceTotalNetWithDiscount + m_InvoiceTotalVat
+            End If
+
             ' A plain mean of the line rates, not weighted by amount. For example, rates 21 and 6
             ' give 13.5 whatever the line amounts are. The count is above zero here because of the
             ' check above.

@@ -744,6 +744,13 @@ Public Class DocumentFormsTests
         Click(list, "ChangePayed_btn")
 
         Assert.True(CBool(Scalar("SELECT payed FROM Out_Invoice WHERE id = @p0", invoiceId)))
+
+        ' An amount discount of 10 comes off the invoice as the list's edit, print and mail load
+        ' it: 25 - 10 net plus 3.15 VAT
+        Scalar("UPDATE Out_Invoice SET amount_discount = 10 WHERE id = @p0", invoiceId)
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cOut_Invoice"), invoiceId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Assert.Equal(18.15, CDbl(Ctl(loaded, "InvoiceTotalAll")), 2)
     End Sub
 
     Private Shared Sub OutgoingTotalsJob()
