@@ -407,7 +407,8 @@ Partial Public Class f_CurrentOutgoingInvoices
                         MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected invoice>"))
                     End Try
                 Catch ex As Exception
-
+                    Main.err.appendError(ex, mMessages.translateEntry("<Error while trying to delete selected invoice>"))
+                    MessageBox.Show(mMessages.translateEntry("<Error while trying to delete selected invoice>"))
                 End Try
 
             Next
