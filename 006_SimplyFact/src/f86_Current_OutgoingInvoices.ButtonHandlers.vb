@@ -204,6 +204,7 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.Delete_button.Enabled = False
         Me.DeleteProducts_btn.Enabled = False
         Me.Edit_button.Enabled = False
+        Me.print_unsorted_btn.Enabled = False
 
         ToolStripProgressBar1.Maximum = Me.DataGridView1.SelectedRows.Count
         ToolStripProgressBar1.Value = 0
@@ -223,6 +224,7 @@ Partial Public Class f86_Current_OutgoingInvoices
         Me.DeleteProducts_btn.Enabled = True
         Me.Edit_button.Enabled = True
         Me.CancelPrint_btn.Enabled = False
+        Me.print_unsorted_btn.Enabled = True
         Me.ButtonsOverride = False
     End Sub
 

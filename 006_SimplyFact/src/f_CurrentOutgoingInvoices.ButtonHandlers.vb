@@ -150,6 +150,7 @@ Partial Public Class f_CurrentOutgoingInvoices
             Delete_button.Enabled = False
             DeleteProducts_btn.Enabled = False
             Edit_button.Enabled = False
+            print_unsorted_btn.Enabled = False
 
             ' Progress maximum is the number of selected rows.
             ToolStripProgressBar1.Maximum = DataGridView1.SelectedRows.Count

@@ -326,6 +326,7 @@ Partial Public Class f_CurrentOutgoingInvoices
     ''' finished.
     ''' </summary>
     Private Sub PrintUnsortedBackgroundWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles PrintUnsortedBackgroundWorker.RunWorkerCompleted
+        print_unsorted_btn.Enabled = True
         print_invoice_button.Enabled = True
         print_preview_button.Enabled = True
         print_order_button.Enabled = True

@@ -745,6 +745,11 @@ Public Class DocumentFormsTests
 
         Assert.True(CBool(Scalar("SELECT payed FROM Out_Invoice WHERE id = @p0", invoiceId)))
 
+        ' Print (unsorted) clicked again while that print still runs
+        Click(list, "print_unsorted_btn")
+        Click(list, "print_unsorted_btn")
+        WaitFor(Function() CType(Ctl(list, "print_unsorted_btn"), Button).Enabled, "the unsorted print")
+
         ' An amount discount of 10 comes off the invoice as the list's edit, print and mail load
         ' it: 25 - 10 net plus 3.15 VAT
         Scalar("UPDATE Out_Invoice SET amount_discount = 10 WHERE id = @p0", invoiceId)
