@@ -352,7 +352,6 @@ Partial Public Class f86_Out_Invoice
                 End Try
             End If
         Next
-        MessageBox.Show(CStr(i))
         CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
     End Sub
 

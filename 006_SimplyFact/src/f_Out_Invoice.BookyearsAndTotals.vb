@@ -38,7 +38,6 @@ Partial Public Class f_Out_Invoice
                 End Try
             End If
         Next
-        MessageBox.Show(rowcount)
         Me.CustomerCode_tb.AutoCompleteCustomSource = m_customerCodeList
     End Sub
 
