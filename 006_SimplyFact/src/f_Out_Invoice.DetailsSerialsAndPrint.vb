@@ -264,10 +264,14 @@ Partial Class f_Out_Invoice
             input_serial = InputBox(mMessages.translateEntry("<Please provide the serial number for this product>") & " (" & i & " of " & totalItems & ")", mMessages.translateEntry("<New serial>"), mMessages.translateEntry("<s/n>"))
 
             Try
-                ' An insert failure is ignored here. The latest-id lookup below then returns
-                ' whatever row is newest.
+                ' An insert failure leaves the method, like a missing id below, so the latest-id
+                ' lookup never links the out line to whatever other row is newest.
                 InProductsTableAdapter.Insert(current_prod_id, mc_lng(DataGridView1.SelectedRows(0).Cells("InProd_InvId").Value), 1, input_serial.ToString, mc_dbl(DataGridView1.SelectedRows(0).Cells("InProd_netinprice").FormattedValue), mc_dbl(DataGridView1.SelectedRows(0).Cells("InProd_intax").FormattedValue), mc_str(DataGridView1.SelectedRows(0).Cells("remark").Value), mc_bool(DataGridView1.SelectedRows(0).Cells("manual").Value))
             Catch ex As Exception
+                Main.err.appendError(ex, "<Error while adding seperate in_product with serial>")
+                MessageBox.Show(mMessages.translateEntry("<Error while adding seperate in_product with serial>"))
+                errorUpdate()
+                Exit Sub
             End Try
             Dim total_new_in_prod_id As Long = 0
             Try

@@ -240,7 +240,7 @@ Public Class DocumentFormsTests
                 Dim buttons As FieldInfo = open.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(open), MessageBoxButtons))
                 open.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, s_YesNo, DialogResult.OK)
-            ElseIf s_Dialogs.ContainsKey(name) Then
+            ElseIf open IsNot s_Container AndAlso s_Dialogs.ContainsKey(name) Then
                 Dim handler As Action(Of Form) = s_Dialogs(name)
                 Dim dialog As Form = open
                 s_Dialogs.Remove(name)
@@ -594,6 +594,24 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT MAX(id) FROM Out_Invoice WHERE customer = @p0", customer))
         Assert.Equal(4.0, CDbl(Scalar("SELECT quantity FROM Out_Products WHERE inv_id = @p0 AND in_prod_id = @p1", invoiceId, stock)))
         Assert.Equal(25.0, CDbl(Scalar("SELECT out_price FROM Out_Products WHERE inv_id = @p0", invoiceId)))
+
+        ' The line split to serials, each typed longer than the stock's serial column holds, after
+        ' another item came into stock: no line is linked to that other item
+        Dim other As Long = NewStock("OUTS2", product, 1)
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cOut_Invoice"), invoiceId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Dim edit As Form = OpenChild("f_Out_Invoice", loaded)
+        SelectRow(CType(Ctl(edit, "DataGridView1"), DataGridView), "id", CLng(Scalar("SELECT id FROM Out_Products WHERE inv_id = @p0", invoiceId)))
+        Dim serial As Action(Of Form) = Nothing
+        serial = Sub(box)
+                     s_Dialogs("Form") = serial
+                     box.Controls.OfType(Of TextBox).First().Text = New String("7"c, 60)
+                     box.AcceptButton.PerformClick()
+                 End Sub
+        s_Dialogs("Form") = serial
+        Click(edit, "SplitToSerial_btn")
+        s_Dialogs.Remove("Form")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Products WHERE in_prod_id = @p0", other)))
     End Sub
 
     Private Shared Sub IncomingInvoiceJob()
