@@ -299,6 +299,14 @@ Public Class cCreditnote
             ' grand total, 108.9 in the example.
             m_TotalAll = m_TotalNetWithDiscount + m_TotalVat
         Next
+
+        ' The amount discount is taken off the discounted net, and the VAT is lowered in the same
+        ' proportion.
+        If m_amount_discount <> 0 AndAlso m_TotalNetWithDiscount <> 0 Then
+            m_TotalVat = m_TotalVat * (m_TotalNetWithDiscount - m_amount_discount) / m_TotalNetWithDiscount
+            m_TotalNetWithDiscount -= m_amount_discount
+            m_TotalAll = m_TotalNetWithDiscount + m_TotalVat
+        End If
     End Sub
 
 End Class

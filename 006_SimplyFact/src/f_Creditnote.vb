@@ -139,12 +139,16 @@ Public Class f_Creditnote
             totalNetWithDiscount += lineNetWithDiscount
             If Not IsTaxFree_cb.Checked Then totalVat += lineNetWithDiscount * (mc_dbl(lineRow("tax")) / 100)
         Next
+        If DiscountAmount_nud.Value <> 0 AndAlso totalNetWithDiscount <> 0 Then
+            totalVat = totalVat * (totalNetWithDiscount - DiscountAmount_nud.Value) / totalNetWithDiscount
+            totalNetWithDiscount -= DiscountAmount_nud.Value
+        End If
         TotalNet_tb.Text = Math.Round(totalNet, My.Settings.default_dec_price).ToString
         TotalVat_tb.Text = Math.Round(totalVat, 2).ToString
         TotalAll_tb.Text = Math.Round(totalNetWithDiscount + totalVat, My.Settings.default_dec_price).ToString
     End Sub
 
-    Private Sub DiscountPercent_nud_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DiscountPercent_nud.ValueChanged, IsTaxFree_cb.CheckedChanged
+    Private Sub DiscountPercent_nud_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DiscountPercent_nud.ValueChanged, DiscountAmount_nud.ValueChanged, IsTaxFree_cb.CheckedChanged
         computeTotals()
     End Sub
 

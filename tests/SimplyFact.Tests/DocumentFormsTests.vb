@@ -668,12 +668,18 @@ Public Class DocumentFormsTests
         Click(creditnote, "AddItem_btn")
         ' more than was sold is refused
         Click(creditnote, "AddItem_btn")
+        CType(Ctl(creditnote, "DiscountAmount_nud"), NumericUpDown).Value = 10
         Click(creditnote, "Save_btn")
 
         Dim creditnoteId As Long = CLng(Scalar("SELECT MAX(id) FROM Creditnotes WHERE customer = @p0", customer))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
         Assert.Equal(2.0, CDbl(Scalar("SELECT quantity FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
         Assert.Equal(25.0, CDbl(Scalar("SELECT net_price FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
+        ' the amount discount comes off the total, on the form as on the printed credit note
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cCreditnote"), creditnoteId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Assert.Equal(40.0, CDbl(Ctl(loaded, "TotalNetWithDiscount")), 2)
+        Assert.Equal(Math.Round(CDbl(Ctl(loaded, "TotalAll")), 2), CDbl(CType(Ctl(creditnote, "TotalAll_tb"), TextBox).Text), 2)
     End Sub
 
     Private Shared Sub WorkFicheJob()
