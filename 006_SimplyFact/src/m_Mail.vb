@@ -353,7 +353,7 @@ DoneValidating:
         For Each rawAdressStr As String In delairHulp1
             If rawAdressStr.Length >= 1 Then
                 Dim tmpAdressBook As AdressBookClass
-                rawAdressStr = rawAdressStr.Trim(">")
+                rawAdressStr = rawAdressStr.Trim.Trim(">")
                 Dim delairHulp2() As String = rawAdressStr.Split("<")
 
                 If delairHulp2.GetLength(0) > 1 Then
@@ -537,7 +537,7 @@ DoneValidating:
                     End If
                 End If
             Else
-                altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
+                altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, If(RadStylePlain.Checked, System.Net.Mime.MediaTypeNames.Text.Plain, System.Net.Mime.MediaTypeNames.Text.Html))
             End If
 
             welkBericht.AlternateViews.Add(altView)
@@ -719,7 +719,7 @@ DoneValidating:
                         End If
                     End If
                 Else
-                    altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, System.Net.Mime.MediaTypeNames.Text.Html)
+                    altView = System.Net.Mail.AlternateView.CreateAlternateViewFromString(TextBoxBericht.Text.Trim + vbCrLf, Nothing, If(RadStylePlain.Checked, System.Net.Mime.MediaTypeNames.Text.Plain, System.Net.Mime.MediaTypeNames.Text.Html))
                 End If
 
                 welkBericht.AlternateViews.Add(altView)
@@ -978,7 +978,7 @@ DoneValidating:
     ''' when MyEmailUseSignature is on. If parsing fails, mSignatureText keeps its previous value.
     ''' </summary>
     Private Sub setSignature()
-        If My.Settings.MyEmailUseSignature = False OrElse My.Settings.MyEmailSignatureLogoLocation.Length <= 0 Then
+        If My.Settings.MyEmailUseSignature = False Then
 
 
             Try

@@ -240,7 +240,7 @@ Public Class DocumentFormsTests
                 Dim buttons As FieldInfo = open.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Dim kind As MessageBoxButtons = If(buttons Is Nothing, MessageBoxButtons.OK, CType(buttons.GetValue(open), MessageBoxButtons))
                 open.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, s_YesNo, DialogResult.OK)
-            ElseIf s_Dialogs.ContainsKey(name) Then
+            ElseIf open IsNot s_Container AndAlso s_Dialogs.ContainsKey(name) Then
                 Dim handler As Action(Of Form) = s_Dialogs(name)
                 Dim dialog As Form = open
                 s_Dialogs.Remove(name)
@@ -594,6 +594,24 @@ Public Class DocumentFormsTests
         Dim invoiceId As Long = CLng(Scalar("SELECT MAX(id) FROM Out_Invoice WHERE customer = @p0", customer))
         Assert.Equal(4.0, CDbl(Scalar("SELECT quantity FROM Out_Products WHERE inv_id = @p0 AND in_prod_id = @p1", invoiceId, stock)))
         Assert.Equal(25.0, CDbl(Scalar("SELECT out_price FROM Out_Products WHERE inv_id = @p0", invoiceId)))
+
+        ' The line split to serials, each typed longer than the stock's serial column holds, after
+        ' another item came into stock: no line is linked to that other item
+        Dim other As Long = NewStock("OUTS2", product, 1)
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cOut_Invoice"), invoiceId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Dim edit As Form = OpenChild("f_Out_Invoice", loaded)
+        SelectRow(CType(Ctl(edit, "DataGridView1"), DataGridView), "id", CLng(Scalar("SELECT id FROM Out_Products WHERE inv_id = @p0", invoiceId)))
+        Dim serial As Action(Of Form) = Nothing
+        serial = Sub(box)
+                     s_Dialogs("Form") = serial
+                     box.Controls.OfType(Of TextBox).First().Text = New String("7"c, 60)
+                     box.AcceptButton.PerformClick()
+                 End Sub
+        s_Dialogs("Form") = serial
+        Click(edit, "SplitToSerial_btn")
+        s_Dialogs.Remove("Form")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Out_Products WHERE in_prod_id = @p0", other)))
     End Sub
 
     Private Shared Sub IncomingInvoiceJob()
@@ -650,12 +668,18 @@ Public Class DocumentFormsTests
         Click(creditnote, "AddItem_btn")
         ' more than was sold is refused
         Click(creditnote, "AddItem_btn")
+        CType(Ctl(creditnote, "DiscountAmount_nud"), NumericUpDown).Value = 10
         Click(creditnote, "Save_btn")
 
         Dim creditnoteId As Long = CLng(Scalar("SELECT MAX(id) FROM Creditnotes WHERE customer = @p0", customer))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
         Assert.Equal(2.0, CDbl(Scalar("SELECT quantity FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
         Assert.Equal(25.0, CDbl(Scalar("SELECT net_price FROM Creditnote_products WHERE creditnote_id = @p0", creditnoteId)))
+        ' the amount discount comes off the total, on the form as on the printed credit note
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cCreditnote"), creditnoteId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Assert.Equal(40.0, CDbl(Ctl(loaded, "TotalNetWithDiscount")), 2)
+        Assert.Equal(Math.Round(CDbl(Ctl(loaded, "TotalAll")), 2), CDbl(CType(Ctl(creditnote, "TotalAll_tb"), TextBox).Text), 2)
     End Sub
 
     Private Shared Sub WorkFicheJob()
@@ -744,6 +768,18 @@ Public Class DocumentFormsTests
         Click(list, "ChangePayed_btn")
 
         Assert.True(CBool(Scalar("SELECT payed FROM Out_Invoice WHERE id = @p0", invoiceId)))
+
+        ' Print (unsorted) clicked again while that print still runs
+        Click(list, "print_unsorted_btn")
+        Click(list, "print_unsorted_btn")
+        WaitFor(Function() CType(Ctl(list, "print_unsorted_btn"), Button).Enabled, "the unsorted print")
+
+        ' An amount discount of 10 comes off the invoice as the list's edit, print and mail load
+        ' it: 25 - 10 net plus 3.15 VAT
+        Scalar("UPDATE Out_Invoice SET amount_discount = 10 WHERE id = @p0", invoiceId)
+        Dim loaded As Object = Activator.CreateInstance(s_Program.GetType("SimplyFact.cOut_Invoice"), invoiceId)
+        Call Invoke(loaded, "loadPropertiesById")
+        Assert.Equal(18.15, CDbl(Ctl(loaded, "InvoiceTotalAll")), 2)
     End Sub
 
     Private Shared Sub OutgoingTotalsJob()
@@ -807,10 +843,37 @@ Public Class DocumentFormsTests
     End Function
 
     Private Shared Sub SubscriptionListJob()
-        Dim subscriptionId As Long = NewSubscription(NewCustomer("SL1"), NewProduct("SLP", 10, 30), 0)
-        Dim list As Form = OpenChild("f_CurrentSubscriptions")
-        SelectRow(CType(Ctl(list, "DataGridView1"), DataGridView), "theId", subscriptionId)
-        Click(list, "Delete_button")
+        Dim customer As Long = NewCustomer("SL1")
+        Dim subscriptionId As Long = NewSubscription(customer, NewProduct("SLP", 10, 30), 0)
+        Scalar("UPDATE Subscriptions SET overruledperiodnetprice = 100 WHERE id = @p0", subscriptionId)
+        Scalar("INSERT INTO Currencies (name, symbol, value) VALUES ('Subscription Double', 'SD', 2)")
+        Dim currency As Long = CLng(Scalar("SELECT MAX(id) FROM Currencies WHERE name = 'Subscription Double'"))
+        Dim settings As ApplicationSettingsBase = ProgramSettings(s_Program)
+        settings("Search_FilterDirect") = True
+        Try
+            Dim list As Form = OpenChild("f_CurrentSubscriptions")
+            Dim grid As DataGridView = CType(Ctl(list, "DataGridView1"), DataGridView)
+            Dim search As TextBox = CType(Ctl(list, "filter_in"), TextBox)
+            Dim shownPrice As Func(Of Double) = Function() CDbl(grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells("theId").Value) = subscriptionId).Cells("overruledperiodnetprice").Value)
+            ' in a currency of factor 2 the price shows halved, after the customer's filter and a search too
+            CType(Ctl(list, "Currency_combo"), ComboBox).SelectedValue = currency
+            Assert.Equal(50.0, shownPrice())
+            CType(Ctl(list, "Customers_CB"), ComboBox).SelectedValue = customer
+            Click(list, "applyFilterCustomer_button")
+            Assert.Equal(50.0, shownPrice())
+            CType(Ctl(list, "FilterOnDescription_cb"), CheckBox).Checked = True
+            search.Text = "Customer SL1"
+            Assert.Equal(50.0, shownPrice())
+            ' a search word typed while filtering directly, then wiped: every subscription shows again
+            search.Text = "Customer SL"
+            Assert.Equal(0, grid.Rows.Count)
+            search.Text = ""
+            SelectRow(grid, "theId", subscriptionId)
+            Click(list, "Delete_button")
+        Finally
+            settings("Search_FilterDirect") = False
+            Scalar("DELETE FROM Currencies WHERE id = @p0", currency)
+        End Try
 
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Subscriptions WHERE id = @p0", subscriptionId)))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Subscription_Products WHERE subscription_id = @p0", subscriptionId)))

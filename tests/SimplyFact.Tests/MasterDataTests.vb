@@ -812,6 +812,7 @@ Public Class MasterDataTests
         Dim sink As New SmtpSink()
         Dim archive As String = Path.Combine(Path.GetTempPath(), "sf_mail_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(archive)
+        Dim signature As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "languages", "English", "mailtemplates", "signatures", "sf_signature.txt")
         Try
             ' Tools > Settings > Test: a test mail through the server on the screen
             Dim settings As Form = FromMenu("SettingsToolStripMenuItem", "f_Settings")
@@ -826,7 +827,8 @@ Public Class MasterDataTests
             Assert.Contains(s_Messages, Function(m) m.Contains("Test succesfull"))
             Click(settings, "Cancel_btn")
 
-            ' MailCenter > New mail: sent to one address, archived as text and as data, each with its text
+            ' MailCenter > New mail: sent to one address as plain text, archived as text and as data, each
+            ' with its text
             Setting("myEmailSmtpOut") = "127.0.0.1"
             Setting("MySMTP_port") = sink.Port
             Setting("MySMTP_require_auth") = False
@@ -849,6 +851,7 @@ Public Class MasterDataTests
             Assert.Contains("Your order", sent)
             Assert.Contains("carla@customer.example", sent)
             Assert.Contains("It leaves today.", sent)
+            Assert.Contains("text/plain", sent)
             Assert.Empty(s_Messages)
             Dim text As String = File.ReadAllText(Directory.GetFiles(archive, "*.rtf").Single())
             Assert.Contains("Your order", text)
@@ -856,7 +859,40 @@ Public Class MasterDataTests
             Dim data As New Xml.XmlDocument()
             data.Load(Directory.GetFiles(archive, "*.xml").Single())
             Assert.Contains("It leaves today.", data.SelectSingleNode("/MailMessage/Body/@Content").Value)
+
+            ' MailCenter > New mail, in one mail to two addresses typed as "a; b": both get it as plain
+            ' text, and the archived data holds both
+            Dim both As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
+            CType(Ctl(both, "RadSendBulk"), RadioButton).Checked = True
+            SetText(both, "TextBoxAan", "carla@customer.example; dirk@customer.example")
+            SetText(both, "TextBoxOnderwerp", "Both orders")
+            SetText(both, "TextBoxBericht", "They leave today.")
+            Click(both, "SendButton")
+            WaitFor(Function() sink.Messages.Count = 3 AndAlso queue.Count = 0, "the mail to both was not sent")
+            sent = sink.Messages.Last()
+            Assert.Contains("dirk@customer.example", sent)
+            Assert.Contains("text/plain", sent)
+            Assert.Empty(s_Messages)
+            data.Load(Directory.GetFiles(archive, "*.xml").Single(Function(f) File.ReadAllText(f).Contains("dirk@")))
+            Assert.Equal(2, data.SelectNodes("/MailMessage/To").Count)
+
+            ' MailCenter > New mail with signatures on and no signature logo: the chosen signature
+            ' goes under the text
+            File.WriteAllText(signature, "Kind regards, Master Shop")
+            Setting("MyEmailUseSignature") = True
+            Setting("MyEmailTemplate_Signature") = signature
+            Dim signed As Form = FromMenu("NewMailToolStripMenuItem", "m_Mail")
+            SetText(signed, "TextBoxAan", "Carla Customer<carla@customer.example>")
+            SetText(signed, "TextBoxOnderwerp", "Signed")
+            SetText(signed, "TextBoxBericht", "It leaves today.")
+            Click(signed, "SendButton")
+            WaitFor(Function() sink.Messages.Count = 4 AndAlso queue.Count = 0, "the signed mail was not sent")
+            Assert.Contains("Kind regards, Master Shop", sink.Messages.Last())
+            Assert.Empty(s_Messages)
         Finally
+            Setting("MyEmailUseSignature") = False
+            Setting("MyEmailTemplate_Signature") = ""
+            File.Delete(signature)
             Setting("myEmailSaveAsTxt") = False
             Setting("myEmailSaveAsData") = False
             sink.Listener.Stop()
