@@ -281,6 +281,9 @@ Public Class m_mailConverter
         returnString = returnString.Replace("\", "_")
         returnString = returnString.Replace(":", "_")
         returnString = returnString.Replace("-", "_")
+        For Each illChar As Char In Path.GetInvalidFileNameChars()
+            returnString = returnString.Replace(illChar, "_")
+        Next
 
         Return returnString
     End Function
